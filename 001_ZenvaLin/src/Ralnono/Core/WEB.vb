@@ -1,0 +1,45 @@
+Imports System.Management
+Imports System.Net
+
+Namespace Ralnono.Core
+Public Class Web
+
+    ''' <summary>
+    ''' The request waits for a remote reply. Any failure, including a timeout or DNS error, returns
+    ''' False.
+    ''' </summary>
+    Public Shared Function CheckForInternetConnection() As Boolean
+        Try
+            Using client = New WebClient()
+                Using stream = client.OpenRead("http://www.google.com")
+                    Return True
+                End Using
+            End Using
+        Catch
+            Return False
+        End Try
+    End Function
+
+    Public Shared Function IsNetworkConnected() As Boolean
+        Dim bUdpKill As Boolean = False
+        ' The adapter query is skipped when Windows reports no network at all.
+        If System.Windows.Forms.SystemInformation.Network = True Then
+            bUdpKill = False
+            Dim searcher As New System.Management.ManagementObjectSearcher("SELECT NetConnectionStatus FROM Win32_NetworkAdapter")
+            For Each manOb As System.Management.ManagementObject In searcher.Get()
+                ' Adapters with no status value are ignored.
+                If (Not (manOb.Item("NetConnectionStatus") Is Nothing)) Then
+                    ' One adapter with status 2 is enough to return True.
+                    If (Convert.ToInt32(manOb.Item("NetConnectionStatus")) = 2) Then
+                        bUdpKill = True
+                        Exit For
+                    End If
+                End If
+            Next
+            searcher.Dispose()
+        End If
+        Return bUdpKill
+    End Function
+
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Partial Class XRUClientFiche
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

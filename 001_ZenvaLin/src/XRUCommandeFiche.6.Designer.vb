@@ -1,0 +1,4 @@
+Partial Class XRUCommandeFiche
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

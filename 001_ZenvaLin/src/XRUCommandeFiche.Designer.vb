@@ -1,0 +1,234 @@
+Imports DevExpress.Data.Filtering
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class XRUCommandeFiche
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents UnitOfWork1 As DevExpress.Xpo.UnitOfWork
+    Friend WithEvents XpCollCommande As DevExpress.Xpo.XPCollection
+    Friend WithEvents DataLayoutControl1 As DevExpress.XtraDataLayout.DataLayoutControl
+    Friend WithEvents doe_codeSpinEdit As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents dot_codeSpinEdit As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents TextEdit1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents doe_dateDateEdit As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents doe_datelivraisonDateEdit As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents doe_codeEDITextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents doe_statutenvoiSpinEdit As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents doe_infopiedTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents ItemFordot_code As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlClient As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_codeEDI As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_statutenvoi As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_infopied As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents GrdCtlLigne As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GrvLigne As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents XpCollLigne As DevExpress.Xpo.XPCollection
+    Friend WithEvents coldol_code As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldoe_type As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldoe_piece As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colart_code As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_quantite As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_designation As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_codebarre As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_prixHT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_montantHT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_ordre As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TextEdit3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LkpClient As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents XpCollClient As DevExpress.Xpo.XPCollection
+    Friend WithEvents doe_clotureCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents RptLkpArticle As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents XpCollArticle As DevExpress.Xpo.XPCollection
+    Friend WithEvents RptLkpCarac As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents XpCaracteristiques As DevExpress.Xpo.XPCollection
+    Friend WithEvents coldol_quantiteArticle As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TimeHeureLivraison As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents RptMoney As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RptInteger As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents SplAjoutArticle As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutCtrlSplAjoutArt As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LkpArticle As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LkpSsFam As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LkpFamille As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents GroupRechArt As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutCtrlLkpFamille As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutCtrl_LkpSsFamille As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutCtrl_LkpArticle As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents XpCollFamille As DevExpress.Xpo.XPCollection
+    Friend WithEvents XpCollSousFam As DevExpress.Xpo.XPCollection
+    Friend WithEvents XpCollArt2 As DevExpress.Xpo.XPCollection
+    Friend WithEvents TxtPortable As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TxtTel As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TxtEmail As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents SplAjoutClient As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlBoutonAjoutClient As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents coldol_qtepoids As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_quantitesigne As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GrdColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GrdTypeARticle As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_poidssigne As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_commentaire As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RptTxtCommentaire As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RptPoids As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents LayoutControlGrille As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents XpCollArtCompo As DevExpress.Xpo.XPCollection
+    Friend WithEvents coldol_imprimer As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents XpCollArtCompo1 As DevExpress.Xpo.XPCollection
+    Friend WithEvents coldol_niveaucomposant As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents XpCollLigne1 As DevExpress.Xpo.XPCollection
+    Friend WithEvents GroupClient As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents Spl_LoupeClient As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents prixAchat As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents MontantAchat As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Spl_Commentaire As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutCtrlSplCommentaire As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents XpVwVisuCde As DevExpress.Xpo.XPView
+    Friend WithEvents allergene As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RptCheckAllergene As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LayoutCtrlLivraison As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LkpLivraison As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LkpSite As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents XpCollSite As DevExpress.Xpo.XPCollection
+    Friend WithEvents TabbedControlGroupPied As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents OngletLivraison As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlGroup_Info As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents ItemFordoe_piece As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_date As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_datelivraison As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutCtrlHeure As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_code As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_cloture As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_commentaire As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutCtrlSite As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents doe_livreurTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents doe_vehiculeTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ItemFordoe_livreur As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_vehicule As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_heureEnlevement As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_debutReception As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_depart As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents doe_regleCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents doe_creditCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents doe_nbrePersonneTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents doe_adulteTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ItemFordoe_regle As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_credit As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_nbrePersonne As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_adulte As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_PreneurCde As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents doe_heureEnlevementDateEdit As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents doe_debutReceptionDateEdit As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents doe_departDateEdit As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents doe_commentaireTextEdit As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents LookUpEdit1 As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents doe_commentaireInterneMemoEdit As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents doe_dateActionDateEdit As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents ItemFordoe_commentaireInterne As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_dateAction As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutCtrlStatut As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup5 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem7 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents XpCollStatut As DevExpress.Xpo.XPCollection
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents BarBtnValider As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnAnnuler As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnFermer As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonGrpAction As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonGrpImpression As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonGrpFermer As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarSubTicket As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarSubImprimer As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarBtnAjoutAllArt As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem9 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents doe_pieceTextEdit As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents GroupInfo As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents EmptySpaceItem13 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem14 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem15 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem16 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents GroupCommentaire As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents RptGridLkUpArt As DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit
+    Friend WithEvents RepositoryItemGridLookUpEdit1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents XpVwLiv As DevExpress.Xpo.XPView
+    Friend WithEvents doe_enfantTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ItemFordoe_enfant As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem6 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem17 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem18 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem10 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents SvgImageCollection1 As DevExpress.Utils.SvgImageCollection
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LkpSiteAchat As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LayoutCtrSiteAchat As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents doe_nbEtiquetteTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ItemFordoe_nbEtiquette As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem11 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BarBtnValidDef As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonGrpEcheancier As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarBtnEcheancier As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents doe_prestaExterieurCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ItemFordoe_prestaExterieur As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BarBtnTransfert As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents coldol_montantTVA As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_tauxtva As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_montantReelHT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_compteArticle As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents XpCollAttributDetail As DevExpress.Xpo.XPCollection
+    Friend WithEvents colatd_code As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RptLkpAttributDetail As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents LayoutControlGroupWEB As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents doe_refCdeWebTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ItemFordoe_refCdeWeb As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_WebPaiement As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ItemFordoe_WebTransporteur As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents doe_WebTransporteurTextEdit As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents doe_WebPaiementTextEdit As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents BarBtnAjoutArtFourn As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnEnvoiFournisseur As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonGpeExport As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents coldol_equivalentPoidsUnitaire As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents BarBtnDupliquer As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents XpVwUser As DevExpress.Xpo.XPView
+    Friend WithEvents coldol_pcb As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents coldol_totalColis As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CmbVendeur As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents EmptySpaceItem12 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents coldol_qtePortion As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Rptdec2 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents coldol_parCbPortion As DevExpress.XtraGrid.Columns.GridColumn
+
+#Region "Declaration des variables"
+    Dim m_new As Boolean
+    Dim m_code, m_typedoc As Integer
+    Dim m_type As String
+    Dim m_numAuto As String
+    Dim oDossier As ORDER.DOSSIER
+    Dim m_gestionPoid As Boolean
+    Dim ocom As ORDER.DOCENTETE
+    Dim objParameteurEdition As ParametreurReport
+    Dim objParameteurTicket As ParametreurReport
+    Dim filtreSite As CriteriaOperator
+    Dim filtrePrepa As CriteriaOperator
+
+#End Region
+End Class

@@ -1,0 +1,61 @@
+Partial Class XRUdossier
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents UnitOfWork1 As DevExpress.Xpo.UnitOfWork
+    Friend WithEvents XpCollDossier As DevExpress.Xpo.XPCollection
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents BarBtnValider As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnAnnuler As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnFermer As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnMajLibelle As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnTypeClient As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnNiveau As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnRecalculLigne As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonGroupTraitement As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SvgImageCollection1 As DevExpress.Utils.SvgImageCollection
+    Friend WithEvents XpCollCondition As DevExpress.Xpo.XPCollection
+    Friend WithEvents soc_optDemoCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents DataLayoutControl2 As DevExpress.XtraDataLayout.DataLayoutControl
+    Friend WithEvents SplSignature As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TextMailDestinataire As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SplTestMail As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TxtRepertoireSauv As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents TextCheminEtiquette As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents soc_raisonsocialeTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_adresseTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_cpvilleTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_telTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_faxTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_capitalTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_dombancaireTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_rcsTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_siretTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_identTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_siteinternetTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_mailTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TxtCheminImage As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents soc_stockContinueCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents soc_typeTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_tactilVenteCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents soc_tactilAchatCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents soc_imprCodeBarreCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents soc_nomSMSTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_identifiantSMSTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_loginSMSTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_mdpSMSTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dos_ActiviteTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dos_gestionPoidsCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents dos_gestionCartouchePiedCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents dos_editionRepxCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents dos_logoRepxCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents soc_hoteTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_portTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents soc_affichageMttCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents soc_affichageQteComposantDispoCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents soc_numerotationAutoPersoCheckEdit As DevExpress.XtraEditors.CheckEdit
+End Class

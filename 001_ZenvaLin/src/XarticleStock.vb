@@ -1,0 +1,6 @@
+''' <summary>
+''' Designer part only; the grid has no data source.
+''' </summary>
+Public Class XarticleStock
+
+End Class

@@ -1,0 +1,42 @@
+using System.Collections.Generic;
+
+namespace Tortevik.SqlServerMeta.ServerFeature
+{
+    /// <summary>
+    /// PostgreSQL: full backups only, as ".sql" dumps. Which dump options are accepted depends on
+    /// the version (see PgDumpParameterFactory).
+    /// </summary>
+    public class PostgreSqlServerFeatures : ISqlServerFeatures
+    {
+        public const string BackupSqlFileExtension = ".sql";
+
+        public BackupType[] AvailableBackupTypes => new[] { BackupType.Full };
+
+        public string[] AvailableValueSuccessBackupTypeVar => new[] { "FULL" };
+
+        /// <summary>
+        /// Same archive patterns as the other kinds, followed by the SQL dump extension.
+        /// </summary>
+        public IEnumerable<string> GetBackupFileExtensions()
+        {
+            yield return ".7z";
+            yield return ".zip.\\d";
+            yield return ".7z.\\d";
+            yield return ".zip";
+            yield return ".z\\d";
+            yield return ".exe";
+            yield return BackupSqlFileExtension;
+        }
+
+        public IEnumerable<string> GetDatabaseBackupFileExtensions()
+        {
+            yield return BackupSqlFileExtension;
+        }
+
+        /// <summary>
+        /// Written with a capital P. Keep the case exactly as it is, in case logins are compared
+        /// case-sensitively.
+        /// </summary>
+        public string DefaultUser { get; } = "Postgres";
+    }
+}

@@ -1,0 +1,17 @@
+using System.Runtime.Serialization;
+
+namespace PRINORA.Channel.Contract.DataContract.Destination.BackBlaze
+{
+	/// <summary>
+	/// BackBlazeSettingsInfoDto
+	/// </summary>
+	[DataContract]
+	public class BackBlazeSettingsInfoDto
+	{
+		/// <summary>
+		/// BucketName
+		/// </summary>
+		[DataMember]
+		public string BucketName { get; set; }
+	}
+}

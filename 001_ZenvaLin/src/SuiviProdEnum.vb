@@ -50,6 +50,30 @@ Module SuiviProdEnum
     End Enum
 
     ''' <summary>
+    ''' Types de document (dot_code) que DOCENTETE utilise pour la numérotation, les montants et les transferts.
+    ''' Mêmes valeurs que TypeDoc.
+    ''' </summary>
+    Public Enum DocumentTypeCST
+        CommandeAchat = 10
+        CommandeVente = 20
+        Devis = 30
+        FactureVente = 100
+        AvoirVente = 110
+    End Enum
+
+    ''' <summary>
+    ''' Étapes du circuit des pièces de vente dans la fiche commande (comparées à m_typedoc, un dot_code).
+    ''' CommandeActe et FactureAcompte ont leurs propres codes, distincts des commandes et factures simples.
+    ''' </summary>
+    Public Enum DOCWKF
+        Commande = 20
+        CommandeActe = 21
+        Facture = 100
+        FactureAcompte = 103
+        Avoir = 110
+    End Enum
+
+    ''' <summary>
     ''' Codes are out of declaration order, and VB accepts a duplicate value silently, so check a
     ''' new code is unused.
     ''' </summary>

@@ -143,10 +143,10 @@ Partial Public Class XMdi
             Dim xpc_semaine = New XPCollection(Of ORDER.SEMAINE_TYPE)(UnitOfWork1)
             ' Seeding happens only on an empty table; a partly filled table is not completed.
             If xpc_semaine.Count = 0 Then
-                For Each val In dicoTyp
+                For Each valTyp In dicoTyp
                     semtype = New ORDER.SEMAINE_TYPE(Me.UnitOfWork1)
-                    semtype.ts_libelle = val.Key
-                    semtype.ts_codeScavo = val.Value
+                    semtype.ts_libelle = valTyp.Key
+                    semtype.ts_codeScavo = valTyp.Value
                     UnitOfWork1.CommitChanges()
                 Next
             End If

@@ -103,7 +103,7 @@ Partial Public Class XRUArticle
                 SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
                 ' From here on, repertoire holds the imported file's folder, and the error log
                 ' goes there.
-                repertoire = Fichier.getRepertoire(FOUVRIR.FileName)
+                repertoire = Ralnono.Core.Fichier.getRepertoire(FOUVRIR.FileName)
                 Try
                     ' #### : Lecture du fichier .csv
                     file = New StreamReader(FOUVRIR.FileName, System.Text.Encoding.Default)
@@ -424,7 +424,7 @@ Partial Public Class XRUArticle
                 SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
                 ' From here on, repertoire holds the folder of the imported file. The error log is
                 ' written there, not to the desktop.
-                repertoire = Fichier.getRepertoire(FOUVRIR.FileName)
+                repertoire = Ralnono.Core.Fichier.getRepertoire(FOUVRIR.FileName)
                 Try
                     ' #### : Lecture du fichier .csv
                     file = New StreamReader(FOUVRIR.FileName)

@@ -90,7 +90,7 @@ Partial Public Class XRUCommande
 
         commande = (CType(UnitOfWork1, DevExpress.Xpo.Session)).FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", doecode))
         If Not commande Is Nothing Then
-            If XtraMessageBox.Show("Voulez-vous supprimer la commande " & commande.maj_nopiece & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            If XtraMessageBox.Show("Voulez-vous supprimer la commande " & commande.doe_piece & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
                 Try
                     If m_typedoc = 100 Or m_typedoc = 110 Then

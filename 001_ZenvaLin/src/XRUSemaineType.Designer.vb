@@ -142,7 +142,7 @@ Partial Class XRUSemaineType
         '
         'colts_codeLanlevel
         '
-        Me.colts_codeLanlevel.FieldName = "ts_codeLanlevel"
+        Me.colts_codeLanlevel.FieldName = "ts_codeScavo"
         Me.colts_codeLanlevel.Name = "colts_codeLanlevel"
         Me.colts_codeLanlevel.Visible = True
         Me.colts_codeLanlevel.VisibleIndex = 2

@@ -61,7 +61,7 @@ Public Class XUtilisateursListe
         GridViewUserSite.OptionsView.ShowFooter = True
         GridCtrl.UseEmbeddedNavigator = False
 
-        chemin = configUser.GetCheminJson(ORDER.configUser.typePref.prefLogin)
+        chemin = configUser.GetCheminJson(configUser.typePref.prefLogin)
 
     End Sub
 
@@ -127,7 +127,7 @@ Public Class XUtilisateursListe
                                         ' the grid.
                                         Try
                                             UnitOfWork1.CommitChanges()
-                                            ORDER.configUser.MemoJsonApi(UnitOfWork1)
+                                            configUser.MemoJsonApi(UnitOfWork1)
                                         Catch ex As Exception
                                             Messaging.LogMsg(ex)
                                         End Try

@@ -258,7 +258,7 @@ Public Class parametreurPivotGrille : Implements System.ComponentModel.IComponen
         End If
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose, IComponent.Dispose
+    Public Sub Dispose() Implements IDisposable.Dispose
 
         ' The grid passed to the constructor is disposed along with this component, so callers
         ' must not use it afterwards.

@@ -59,7 +59,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                 // invariant culture so the reader can parse it on any locale and pick the upgrade
                 // stylesheet.
                 if (dt != null)
-                    writer.WriteAttributeString(dt.RootAttributeNamespace, dt.VersionAttributeName, string.Empty,
+                    writer.WriteAttributeString(dt.RootAttributeNamespace, dt.VersionAttributeName, dt.RootAttributeNamespaceValue,
                         dt.CurrentVersion.ToString(System.Globalization.CultureInfo.InvariantCulture));
                 WriteObject(writer, obj);
             }
@@ -87,7 +87,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                 writer.WriteAttributeString("xmlns", "tortevik", string.Empty, "http://www.tortevik.net/2012/XMLSchema");
                 IDocumentTransformer dt = Serializer.DocumentTransformer;
                 if (dt != null)
-                    writer.WriteAttributeString(dt.RootAttributeNamespace, dt.VersionAttributeName, string.Empty,
+                    writer.WriteAttributeString(dt.RootAttributeNamespace, dt.VersionAttributeName, dt.RootAttributeNamespaceValue,
                         dt.CurrentVersion.ToString(System.Globalization.CultureInfo.InvariantCulture));
                 WriteObject_v2(writer, obj);
             }
@@ -408,7 +408,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                             {
                                 // Items are serialized without defaults, so an item equal to a
                                 // default is still written.
-                                string serialized = ValueSerializer.SerializeValue(item, null);
+                                string serialized = ValueSerializer.SerializeValue(item, (IEnumerable<object>)null);
                                 if (serialized != null)
                                     writer.WriteValue(serialized);
                             }

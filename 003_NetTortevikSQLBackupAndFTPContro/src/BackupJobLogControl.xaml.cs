@@ -169,7 +169,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job {
                     () =>
                         new DownloadObjectsWindow
                             {
-                                Owner = GetWindow(this),
+                                Owner = Window.GetWindow(this),
                                 DataContext = new DownloadObjectsModel(jobLogDetailes.BackupId)
                             }
                 );
@@ -183,7 +183,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job {
                     () =>
                         new RestoreObjectsWindow
                             {
-                                Owner = GetWindow(this),
+                                Owner = Window.GetWindow(this),
                                 DataContext = new RestoreObjectsModel(jobLogDetailes.BackupId)
                             }
                 );
@@ -216,7 +216,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job {
 
                         // ShowDialog returns a nullable bool; only an explicit true means the user
                         // confirmed a path.
-                        if (d.ShowDialog(GetWindow(this)) == true) {
+                        if (d.ShowDialog(Window.GetWindow(this)) == true) {
                             model.ExportBackupLogToFileCommand.Execute(d.FileName);
                         }
                     }

@@ -13,7 +13,7 @@ namespace Tortevik.SqlServerMeta
         /// The default value of the enum. It has no feature set, so GetFeatures throws for it.
         /// </summary>
         [EnumMember]
-        Undefined = 0,
+        NotSet = 0,
         [EnumMember]
         LocalSqlServer = 1,
         [EnumMember]

@@ -197,9 +197,8 @@ namespace PRINORA.Channel.Contract.DataContract
 
 		public static bool operator <( VersionInfo v1, VersionInfo v2 )
 		{
-			// Two null operands, or the same instance, give true here, so v < v and null < null
-			// both come out true. A single null operand gives false.
-			var result = ReferenceEquals( v1, v2 );
+			// A null operand gives false.
+			var result = false;
 			if ( result == false && !ReferenceEquals( null, v1 ) && !ReferenceEquals( null, v2 ) )
 			{
 				var index = TakeFirstPosition( v1, v2, ( n1, n2 ) => n1 != n2, out var value1, out var value2 );
@@ -211,7 +210,7 @@ namespace PRINORA.Channel.Contract.DataContract
 
 		public static bool operator >( VersionInfo v1, VersionInfo v2 )
 		{
-			var result = ReferenceEquals( v1, v2 );
+			var result = false;
 			if ( result == false && !ReferenceEquals( null, v1 ) && !ReferenceEquals( null, v2 ) )
 			{
 				var index = TakeFirstPosition( v1, v2, ( n1, n2 ) => n1 != n2, out var value1, out var value2 );

@@ -872,7 +872,7 @@ Public Class DOCENTETE
         End Try
     End Function
 
-    Public Sub majMontantHT(ByVal uow As UnitOfWork, ByVal ForceMajLibEtPrix As Boolean)
+    Public Sub majMontantHT(ByVal uow As UnitOfWork, Optional ByVal ForceMajLibEtPrix As Boolean = False)
         Dim m_MontantHT As Decimal = 0
         Dim m_MontantTVA As Decimal = 0
         Dim m_montantReelHT As Decimal = 0

@@ -33,11 +33,11 @@ Namespace ORDER
         End Property
 
         Private fts_codeScavo As Integer
-        Public Property ts_codeScavo() As String
+        Public Property ts_codeScavo() As Integer
             Get
                 Return Me.fts_codeScavo
             End Get
-            Set(ByVal Value As String)
+            Set(ByVal Value As Integer)
                 SetPropertyValue("ts_codeScavo", fts_codeScavo, Value)
             End Set
         End Property

@@ -18,7 +18,7 @@ Namespace Ralnono.Core
         ''' Frm may be Nothing; then only the status bar caption changes, unless the splash form is
         ''' used.
         ''' </summary>
-        Public Shared Function ShowWait(ByVal Frm As form, ByVal Msg As String) As Boolean
+        Public Shared Function ShowWait(ByVal Frm As form, Optional ByVal Msg As String = "") As Boolean
             If Not IsNothing(Frm) Then Debug.Print("Showwait " + Frm.Name + " -> " + Frm.Text)
             Try
                 If GlobAzureConnect Then

@@ -1,5 +1,5 @@
 Namespace Ralnono.Core
-Public Class utilisateur
+Public Class utilisateurFormat
 
     ''' <summary>
     ''' Splits on spaces only, so "jean-pierre" gives "Jean-pierre". Empty pieces from repeated

@@ -9,7 +9,7 @@ using PRINORA.Channel.Contract.DataContract.AppOptions;
 using PRINORA.Channel.Contract.DataContract.Credentials;
 using PRINORA.Channel.Contract.DataContract.DownAlert;
 using PRINORA.Channel.Contract.DataContract.Enum;
-using PRINORA.Channel.Contract.DataContract.Job;
+using JobCredentials = PRINORA.Channel.Contract.DataContract.JobInfo.JobCredentials;
 using PRINORA.Channel.Contract.DataContract.JobInfo;
 using PRINORA.Channel.Contract.DataContract.JobInfo.BackupOption;
 using PRINORA.Channel.Contract.DataContract.JobInfo.DatabaseBackup;
@@ -20,6 +20,7 @@ using PRINORA.Channel.Contract.DataContract.Restore;
 using PRINORA.Channel.Contract.DataContract.ScheduleInfo;
 using PRINORA.Channel.Contract.DataContract.Destination;
 using PRINORA.Channel.Contract.DataContract.License;
+using BackupType = PRINORA.Channel.Contract.DataContract.Enum.BackupType;
 
 namespace PRINORA.Channel.Contract.OperationContract
 {

@@ -19,7 +19,7 @@ namespace PRINORA.Channel.Contract.Tools
             {
                 // The ProtocolException path reopens the channel before rethrowing, so the next
                 // call gets a fresh client; the rethrow still leaves the current one failed.
-                Log.Error(ex, "RunF");
+                Log.Error(ex, "RunV");
                 channel.Reopen();
                 throw;
             }

@@ -1,0 +1,46 @@
+' Stands in for the DevExpress type DevExpress.XtraEditors.Controls.ComboBoxItemCollection (plain stand-in written from the program's calls).
+Imports System.ComponentModel
+Imports System.Windows.Forms
+
+Namespace DevExpress.XtraEditors.Controls
+
+    ''' <summary>Items of a combo box (values or ComboBoxItem objects).</summary>
+    Public Class ComboBoxItemCollection
+        Inherits System.Collections.ObjectModel.Collection(Of Object)
+
+        Public Event CollectionChanged As EventHandler
+
+        Public Shadows Function Add(item As Object) As Integer
+            MyBase.Add(item)
+            Return Count - 1
+        End Function
+
+        Public Sub AddRange(items As Object())
+            For Each i In items
+                MyBase.Add(i)
+            Next
+        End Sub
+
+        Public Sub BeginUpdate()
+        End Sub
+
+        Public Sub EndUpdate()
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As Object)
+            MyBase.InsertItem(index, item)
+            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
+        End Sub
+    End Class
+
+End Namespace

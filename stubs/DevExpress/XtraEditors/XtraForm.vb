@@ -1,0 +1,33 @@
+' Stands in for the DevExpress type DevExpress.XtraEditors.XtraForm (plain stand-in written from the program's calls).
+Imports System.Drawing
+Imports DevExpress.Utils
+Imports System.ComponentModel
+Imports System.Windows.Forms
+
+Namespace DevExpress.XtraEditors
+
+    ''' <summary>The program's form base: a WinForms form with an appearance, icon options and look and feel.</summary>
+    Public Class XtraForm
+        Inherits Form
+
+        Public Sub New()
+            IconOptions = New FormIconOptions(Me)
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Appearance As New AppearanceObject()
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property IconOptions As FormIconOptions
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel()
+
+        Public Property AllowFormGlass As DefaultBoolean = DefaultBoolean.Default
+        Public Property FormBorderEffect As Integer
+        Public Property ShowMdiChildCaptionInParentTitle As Boolean
+        Public Property HtmlText As String
+    End Class
+
+End Namespace

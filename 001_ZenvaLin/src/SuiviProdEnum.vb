@@ -91,6 +91,8 @@ Module SuiviProdEnum
         DocPied = 101
         DocReglement = 102
         Avoir = 110
+        ''' <summary>Bon de livraison : seul l'ancien Xdossier le lit, et le traite comme les autres types que la facture.</summary>
+        LIVRAISON = 130
         PreparationArticle = 105
         PreparationCde = 106
         PreparationClient = 107

@@ -1,8 +1,8 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Partial Class XEtiq_105mm70mm
+Partial Class XrptEtiquette
     Inherits DevExpress.XtraReports.UI.XtraReport
 
-    'XEtiq_105mm70mm remplace la méthode Dispose pour nettoyer la liste des composants.
+    'XrptEtiquette remplace la méthode Dispose pour nettoyer la liste des composants.
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then
@@ -20,7 +20,7 @@ Partial Class XEtiq_105mm70mm
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(XEtiq_105mm70mm))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(XrptEtiquette))
         Me.Detail = New DevExpress.XtraReports.UI.DetailBand()
         Me.TopMargin = New DevExpress.XtraReports.UI.TopMarginBand()
         Me.BottomMargin = New DevExpress.XtraReports.UI.BottomMarginBand()
@@ -125,7 +125,7 @@ Partial Class XEtiq_105mm70mm
         Me.XrLabel4.Text = "XrLabel4"
         Me.XrLabel4.Visible = False
         '
-        'XEtiq_105mm70mm
+        'XrptEtiquette
         '
         Me.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.Detail, Me.TopMargin, Me.BottomMargin})
         Me.ComponentStorage.AddRange(New System.ComponentModel.IComponent() {Me.XpCollLigne})

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Layout, data source and the site-colour script are all set in the designer part.
 ''' </summary>
-Public Class XEtiq_105mm70mm
+Public Class XrptEtiquette
 
 End Class

@@ -4,7 +4,7 @@
 ''' sheet.
 ''' </summary>
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Public Class XEtiq_68sur38
+Public Class XrptEtiquette1
     Inherits DevExpress.XtraReports.UI.XtraReport
 
     'XtraReport overrides dispose to clean up the component list.
@@ -26,7 +26,7 @@ Public Class XEtiq_68sur38
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(XEtiq_68sur38))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(XrptEtiquette1))
         Me.Detail = New DevExpress.XtraReports.UI.DetailBand()
         Me.TopMargin = New DevExpress.XtraReports.UI.TopMarginBand()
         Me.BottomMargin = New DevExpress.XtraReports.UI.BottomMarginBand()
@@ -215,7 +215,7 @@ Public Class XEtiq_68sur38
         Me.XrCouleurSite.StylePriority.UseTextAlignment = False
         Me.XrCouleurSite.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopLeft
         '
-        'XEtiq_68sur38
+        'XrptEtiquette1
         '
         Me.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.Detail, Me.TopMargin, Me.BottomMargin})
         Me.ComponentStorage.AddRange(New System.ComponentModel.IComponent() {Me.XpCollLigne})

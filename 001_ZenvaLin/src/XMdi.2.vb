@@ -78,6 +78,18 @@ Partial Public Class XMdi
         Me.NavBarAnalyseProd = New DevExpress.XtraNavBar.NavBarItem()
         Me.NavBarAnalyseCommande = New DevExpress.XtraNavBar.NavBarItem()
         Me.NavBarAnalyseDispo = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarGroupProduction = New DevExpress.XtraNavBar.NavBarGroup()
+        Me.NavBarOFab = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarCharge = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarPlanningCharge = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarCapacite = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarParamAnnee = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarOperation = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarBareme = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarEmploye = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarPointageManuel = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarPointageSaisie = New DevExpress.XtraNavBar.NavBarItem()
+        Me.NavBarAnalyseTemps = New DevExpress.XtraNavBar.NavBarItem()
         Me.NavBarCalculMarge = New DevExpress.XtraNavBar.NavBarItem()
         Me.NavBarSeparatorItem2 = New DevExpress.XtraNavBar.NavBarSeparatorItem()
         Me.DefaultLookAndFeel1 = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
@@ -112,8 +124,8 @@ Partial Public Class XMdi
         '
         Me.NavBarControl1.ActiveGroup = Me.NavBarAdmin
         Me.NavBarControl1.Dock = System.Windows.Forms.DockStyle.Left
-        Me.NavBarControl1.Groups.AddRange(New DevExpress.XtraNavBar.NavBarGroup() {Me.NavBarAdmin, Me.NavBarGroupStructure, Me.NavBarGroupTrait, Me.NavBarGroupAnalyse})
-        Me.NavBarControl1.Items.AddRange(New DevExpress.XtraNavBar.NavBarItem() {Me.NavBarDossier, Me.NavBarClient, Me.NavBarArticle, Me.NavBarCommande, Me.NavBarSeparatorItem1, Me.NavBarSeparatorItem2, Me.NavBarProfil, Me.NavBarUtilisateur, Me.NavBarFamille, Me.NavBarArtUnite, Me.NavBarCommandeAchat, Me.NavBarFournisseur, Me.NavBarSaisieDevis, Me.NavBarCommunication, Me.NavBarHistoSMS, Me.NavBarEdition, Me.NavBarAllergene, Me.NavBarValeurNutri, Me.NavBarTypeDoc, Me.NavBarSite, Me.NavBarAccessoire, Me.NavBarMajDossier, Me.NavBarVerrou, Me.NavBarStatut, Me.NavBarTypeClient, Me.NavBarLexique, Me.NavBarAppro, Me.NavBarImportFam, Me.NavBarImportArt, Me.NavBarImportClient, Me.NavBarSeparatorItem3, Me.NavBarDashboardCreator, Me.NavBarDashboard, Me.NavBarTelemaintenance, Me.NavBarLabo, Me.NavBarCategorieComptable, Me.NavBarTva, Me.NavBarTypeCateg, Me.NavBarParamCateg, Me.NavBarFacture, Me.NavBarAvoir, Me.NavBarArtEtape, Me.NavBarModeRegl, Me.NavBarModeleRegl, Me.NavBarAnalyseProd, Me.NavBarAnalyseCommande, Me.NavBarAnalyseDispo, Me.NavBarSauvegarde, Me.NavBarLAF, Me.NavBarSynchroWeb, Me.NavBarAttribut, Me.NavBarSiteInternet, Me.NavBarHistoCde, Me.NavBarCalculMarge, Me.NavBarParamFTP, Me.NavBarSeparatorAdm4, Me.NavBarImportArtFourn, Me.NavBarImportAttributsProduits, Me.NavBarSemaineType})
+        Me.NavBarControl1.Groups.AddRange(New DevExpress.XtraNavBar.NavBarGroup() {Me.NavBarAdmin, Me.NavBarGroupStructure, Me.NavBarGroupTrait, Me.NavBarGroupAnalyse, Me.NavBarGroupProduction})
+        Me.NavBarControl1.Items.AddRange(New DevExpress.XtraNavBar.NavBarItem() {Me.NavBarDossier, Me.NavBarClient, Me.NavBarArticle, Me.NavBarCommande, Me.NavBarSeparatorItem1, Me.NavBarSeparatorItem2, Me.NavBarProfil, Me.NavBarUtilisateur, Me.NavBarFamille, Me.NavBarArtUnite, Me.NavBarCommandeAchat, Me.NavBarFournisseur, Me.NavBarSaisieDevis, Me.NavBarCommunication, Me.NavBarHistoSMS, Me.NavBarEdition, Me.NavBarAllergene, Me.NavBarValeurNutri, Me.NavBarTypeDoc, Me.NavBarSite, Me.NavBarAccessoire, Me.NavBarMajDossier, Me.NavBarVerrou, Me.NavBarStatut, Me.NavBarTypeClient, Me.NavBarLexique, Me.NavBarAppro, Me.NavBarImportFam, Me.NavBarImportArt, Me.NavBarImportClient, Me.NavBarSeparatorItem3, Me.NavBarDashboardCreator, Me.NavBarDashboard, Me.NavBarTelemaintenance, Me.NavBarLabo, Me.NavBarCategorieComptable, Me.NavBarTva, Me.NavBarTypeCateg, Me.NavBarParamCateg, Me.NavBarFacture, Me.NavBarAvoir, Me.NavBarArtEtape, Me.NavBarModeRegl, Me.NavBarModeleRegl, Me.NavBarAnalyseProd, Me.NavBarAnalyseCommande, Me.NavBarAnalyseDispo, Me.NavBarSauvegarde, Me.NavBarLAF, Me.NavBarSynchroWeb, Me.NavBarAttribut, Me.NavBarSiteInternet, Me.NavBarHistoCde, Me.NavBarCalculMarge, Me.NavBarParamFTP, Me.NavBarSeparatorAdm4, Me.NavBarImportArtFourn, Me.NavBarImportAttributsProduits, Me.NavBarSemaineType, Me.NavBarOFab, Me.NavBarCharge, Me.NavBarPlanningCharge, Me.NavBarCapacite, Me.NavBarParamAnnee, Me.NavBarOperation, Me.NavBarBareme, Me.NavBarEmploye, Me.NavBarPointageManuel, Me.NavBarPointageSaisie, Me.NavBarAnalyseTemps})
         Me.NavBarControl1.Location = New System.Drawing.Point(0, 0)
         Me.NavBarControl1.Name = "NavBarControl1"
         Me.NavBarControl1.OptionsNavPane.ExpandedWidth = 203
@@ -514,6 +526,67 @@ Partial Public Class XMdi
         Me.NavBarHistoCde.ImageOptions.SmallImageSize = New System.Drawing.Size(16, 16)
         Me.NavBarHistoCde.ImageOptions.SvgImage = CType(resources.GetObject("NavBarHistoCde.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.NavBarHistoCde.Name = "NavBarHistoCde"
+        '
+        'NavBarGroupProduction
+        '
+        Me.NavBarGroupProduction.Caption = "PRODUCTION"
+        Me.NavBarGroupProduction.ItemLinks.AddRange(New DevExpress.XtraNavBar.NavBarItemLink() {New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarOFab), New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarCharge), New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarPlanningCharge), New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarCapacite), New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarParamAnnee), New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarOperation), New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarBareme), New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarEmploye), New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarPointageManuel), New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarPointageSaisie), New DevExpress.XtraNavBar.NavBarItemLink(Me.NavBarAnalyseTemps)})
+        Me.NavBarGroupProduction.Name = "NavBarGroupProduction"
+        '
+        'NavBarOFab
+        '
+        Me.NavBarOFab.Caption = "Ordres de fabrication"
+        Me.NavBarOFab.Name = "NavBarOFab"
+        '
+        'NavBarCharge
+        '
+        Me.NavBarCharge.Caption = "Plan de charge"
+        Me.NavBarCharge.Name = "NavBarCharge"
+        '
+        'NavBarPlanningCharge
+        '
+        Me.NavBarPlanningCharge.Caption = "Planning de charge"
+        Me.NavBarPlanningCharge.Name = "NavBarPlanningCharge"
+        '
+        'NavBarCapacite
+        '
+        Me.NavBarCapacite.Caption = "Capacités"
+        Me.NavBarCapacite.Name = "NavBarCapacite"
+        '
+        'NavBarParamAnnee
+        '
+        Me.NavBarParamAnnee.Caption = "Semaines de l'année"
+        Me.NavBarParamAnnee.Name = "NavBarParamAnnee"
+        '
+        'NavBarOperation
+        '
+        Me.NavBarOperation.Caption = "Opérations"
+        Me.NavBarOperation.Name = "NavBarOperation"
+        '
+        'NavBarBareme
+        '
+        Me.NavBarBareme.Caption = "Barèmes de temps"
+        Me.NavBarBareme.Name = "NavBarBareme"
+        '
+        'NavBarEmploye
+        '
+        Me.NavBarEmploye.Caption = "Employés"
+        Me.NavBarEmploye.Name = "NavBarEmploye"
+        '
+        'NavBarPointageManuel
+        '
+        Me.NavBarPointageManuel.Caption = "Pointage manuel"
+        Me.NavBarPointageManuel.Name = "NavBarPointageManuel"
+        '
+        'NavBarPointageSaisie
+        '
+        Me.NavBarPointageSaisie.Caption = "Saisie des pointages"
+        Me.NavBarPointageSaisie.Name = "NavBarPointageSaisie"
+        '
+        'NavBarAnalyseTemps
+        '
+        Me.NavBarAnalyseTemps.Caption = "Analyse des temps de production"
+        Me.NavBarAnalyseTemps.Name = "NavBarAnalyseTemps"
         '
         'NavBarGroupAnalyse
         '

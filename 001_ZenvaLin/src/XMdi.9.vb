@@ -217,7 +217,7 @@ Partial Public Class XMdi
                 afficherFenetre(formAdd)
                 XtraTabbedMdiManager1.SelectedPage.Image = NavBarCommandeAchat.SmallImage
             Case "NavBarSaisieDevis"
-                Dim formAdd As Form = New XRUDevis(30, True)
+                Dim formAdd As Form = New XRUCommande(30)
                 formAdd.Tag = formAdd.Name
                 afficherFenetre(formAdd)
                 XtraTabbedMdiManager1.SelectedPage.Image = NavBarSaisieDevis.SmallImage
@@ -282,6 +282,50 @@ Partial Public Class XMdi
                 afficherFenetre(formAdd)
             Case "NavBarDashboard"
                 Dim formAdd As Form = New XRUAnalyseDashBoard
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarOFab"
+                Dim formAdd As Form = New XOFab
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarCharge"
+                Dim formAdd As Form = New XCharge
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarPlanningCharge"
+                Dim formAdd As Form = New XGantPlanningDeCharge
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarCapacite"
+                Dim formAdd As Form = New Xcapacite
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarParamAnnee"
+                Dim formAdd As Form = New XParamAnnee
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarOperation"
+                Dim formAdd As Form = New XOperation
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarBareme"
+                Dim formAdd As Form = New XBareme1
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarEmploye"
+                Dim formAdd As Form = New XEmploye
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarPointageManuel"
+                Dim formAdd As Form = New XPointageManuel
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarPointageSaisie"
+                Dim formAdd As Form = New XPointageSaisie
+                formAdd.Tag = formAdd.Name
+                afficherFenetre(formAdd)
+            Case "NavBarAnalyseTemps"
+                Dim formAdd As Form = New XAnalyseTempsProduction
                 formAdd.Tag = formAdd.Name
                 afficherFenetre(formAdd)
             Case "NavBarTeleMaintenance"

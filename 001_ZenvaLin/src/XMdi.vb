@@ -31,6 +31,18 @@ Partial Public Class XMdi
     Friend WithEvents NavBarAnalyseDispo As DevExpress.XtraNavBar.NavBarItem
     Friend WithEvents NavBarSauvegarde As DevExpress.XtraNavBar.NavBarItem
     Friend WithEvents NavBarLAF As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarGroupProduction As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarOFab As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarCharge As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarPlanningCharge As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarCapacite As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarParamAnnee As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarOperation As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarBareme As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarEmploye As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarPointageManuel As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarPointageSaisie As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarAnalyseTemps As DevExpress.XtraNavBar.NavBarItem
     Friend WithEvents NavBarSynchroWeb As DevExpress.XtraNavBar.NavBarItem
     Friend WithEvents NavBarAttribut As DevExpress.XtraNavBar.NavBarItem
     Friend WithEvents NavBarSiteInternet As DevExpress.XtraNavBar.NavBarItem

@@ -25,7 +25,7 @@ Partial Public Class XParamSignatureMail
     Public m_signature As String
     Private sText As String
 
-    Private Sub XParamSignatureMail_Load(sender As Object, e As EventArgs)
+    Private Sub XParamSignatureMail_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Ralnono.skin.Ribbon.InitSkin(Me.RibbonControl1, UnitOfWork1)
 
         ' The provider is registered before HtmlText is assigned below, so the URIs in the loaded

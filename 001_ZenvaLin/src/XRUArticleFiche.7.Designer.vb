@@ -11,6 +11,7 @@ Partial Class XRUArticleFiche
     Friend WithEvents ItemForart_libelle As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents ItemForart_type As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents XpOperation As DevExpress.Xpo.XPView
+    Friend WithEvents XpoDefaultSession1 As DevExpress.Xpo.Session
     Friend WithEvents art_typeLookUpEdit As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents GroupInfo As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents art_uniteTextEdit As DevExpress.XtraEditors.LookUpEdit

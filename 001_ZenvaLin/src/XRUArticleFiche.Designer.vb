@@ -355,6 +355,7 @@ Partial Class XRUArticleFiche
         Me.XpCollLigneAchat = New DevExpress.Xpo.XPCollection(Me.components)
         Me.XpCollLigneVente = New DevExpress.Xpo.XPCollection(Me.components)
         Me.XpOperation = New DevExpress.Xpo.XPView(Me.components)
+        Me.XpoDefaultSession1 = New DevExpress.Xpo.Session(Me.components)
         Me.RibbonPage2 = New DevExpress.XtraBars.Ribbon.RibbonPage()
         Me.SvgImageCollection1 = New DevExpress.Utils.SvgImageCollection(Me.components)
         Me.XpCollAttributDetail = New DevExpress.Xpo.XPCollection(Me.components)

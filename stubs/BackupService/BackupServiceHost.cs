@@ -48,6 +48,11 @@ namespace BackupServiceStandIn
             }
         }
 
+        /// <summary>
+        /// Stops the service at once, dropping the open connections.
+        /// </summary>
+        public void Kill() => _host.Abort();
+
         private static int FreePort()
         {
             var listener = new TcpListener(IPAddress.Loopback, 0);

@@ -111,7 +111,7 @@ Namespace DevExpress.Data.Filtering
             Return CriteriaWriter.Write(Me)
         End Function
 
-        Public Shared Function ToString(ByVal criteria As CriteriaOperator) As String
+        Public Overloads Shared Function ToString(ByVal criteria As CriteriaOperator) As String
             If criteria Is Nothing Then Return String.Empty
             Return criteria.ToString()
         End Function
@@ -126,6 +126,11 @@ Namespace DevExpress.Data.Filtering
 
         Public Shared Operator Not(ByVal operand As CriteriaOperator) As CriteriaOperator
             Return New NotOperator(operand)
+        End Operator
+
+        ''' <summary>A text assigned where a criteria is expected is a value operand.</summary>
+        Public Shared Widening Operator CType(ByVal value As String) As CriteriaOperator
+            Return New OperandValue(value)
         End Operator
 
         ''' <summary>A plain value becomes an OperandValue; an operator stays as it is.</summary>
@@ -203,6 +208,14 @@ Namespace DevExpress.Data.Filtering
 
         Public Sub New(ByVal propertyName As String, ByVal value As Object, ByVal type As BinaryOperatorType)
             Me.New(New OperandProperty(propertyName), ToOperand(value), type)
+        End Sub
+
+        Public Sub New(ByVal propertyName As String, ByVal value As String)
+            Me.New(propertyName, CObj(value), BinaryOperatorType.Equal)
+        End Sub
+
+        Public Sub New(ByVal propertyName As String, ByVal value As String, ByVal type As BinaryOperatorType)
+            Me.New(propertyName, CObj(value), type)
         End Sub
 
         Public Sub New(ByVal left As CriteriaOperator, ByVal right As CriteriaOperator, ByVal type As BinaryOperatorType)

@@ -103,8 +103,23 @@ Namespace DevExpress.Data.Filtering
                     t.Text = s
                     i = j + 1
                 ElseIf c = "["c Then
-                    Dim j As Integer = _text.IndexOf("]"c, i + 1)
-                    If j < 0 Then Throw New Exceptions.CriteriaParserException("Unterminated [ at " & i & " in """ & _text & """")
+                    ' the matching ]: a collection condition may hold [properties] and 'strings'
+                    Dim j As Integer = i + 1
+                    Dim depth As Integer = 1
+                    Dim quoted As Boolean = False
+                    While j < n
+                        Dim cj As Char = _text(j)
+                        If cj = "'"c Then
+                            quoted = Not quoted
+                        ElseIf Not quoted AndAlso cj = "["c Then
+                            depth += 1
+                        ElseIf Not quoted AndAlso cj = "]"c Then
+                            depth -= 1
+                            If depth = 0 Then Exit While
+                        End If
+                        j += 1
+                    End While
+                    If j >= n Then Throw New Exceptions.CriteriaParserException("Unterminated [ at " & i & " in """ & _text & """")
                     t.Kind = TokKind.Prop
                     t.Text = _text.Substring(i + 1, j - i - 1).Trim()
                     i = j + 1
@@ -392,7 +407,9 @@ Namespace DevExpress.Data.Filtering
             If Peek().Kind = TokKind.Prop Then
                 ' Coll[condition]: the bracket is a condition, parsed from its own text
                 Dim condText As String = NextTok().Text
-                Dim cond As CriteriaOperator = New CriteriaParser(condText, _params.Skip(_paramIndex).ToArray()).ParseCriteria()
+                Dim inner As New CriteriaParser(condText, _params.Skip(_paramIndex).ToArray())
+                Dim cond As CriteriaOperator = inner.ParseCriteria()
+                _paramIndex += inner._paramIndex
                 Return ParseAggregateTail(New OperandProperty(path), cond, True)
             End If
             ' Coll.Count written without a condition
@@ -401,7 +418,6 @@ Namespace DevExpress.Data.Filtering
                 Dim last As String = path.Substring(dot + 1)
                 Dim agg As Aggregate
                 If [Enum].TryParse(last, True, agg) AndAlso Not last.Equals("Single", StringComparison.OrdinalIgnoreCase) Then
-                    _pos -= 0
                     Return ParseAggregateCall(New OperandProperty(path.Substring(0, dot)), Nothing, agg)
                 End If
             End If

@@ -91,6 +91,36 @@ Namespace DevExpress.Xpo.DB
         End Sub
 
 #Region "Raw SQL"
+        Private Shared _classesByTable As Dictionary(Of String, Type)
+
+        ''' <summary>Raw SQL may name the table of a class no session has used yet: its schema is made first.</summary>
+        Private Sub EnsureTablesNamedIn(ByVal sql As String)
+            If AutoCreateOption = AutoCreateOption.SchemaAlreadyExists OrElse AutoCreateOption = AutoCreateOption.None Then Return
+            If _classesByTable Is Nothing Then
+                Dim map As New Dictionary(Of String, Type)(StringComparer.OrdinalIgnoreCase)
+                For Each asm As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
+                    If asm.IsDynamic Then Continue For
+                    Dim types As Type()
+                    Try
+                        types = asm.GetTypes()
+                    Catch ex As Reflection.ReflectionTypeLoadException
+                        types = ex.Types.Where(Function(t) t IsNot Nothing).ToArray()
+                    End Try
+                    For Each t As Type In types
+                        If t.IsClass AndAlso Not t.IsAbstract AndAlso GetType(XPBaseObject).IsAssignableFrom(t) Then
+                            Dim ci As XPClassInfo = XPClassInfo.GetClassInfo(t)
+                            If ci.IsPersistent AndAlso Not map.ContainsKey(ci.TableName) Then map(ci.TableName) = t
+                        End If
+                    Next
+                Next
+                _classesByTable = map
+            End If
+            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(sql, "[A-Za-z_][A-Za-z0-9_]*")
+                Dim t As Type = Nothing
+                If _classesByTable.TryGetValue(m.Value, t) Then EnsureSchema(XPClassInfo.GetClassInfo(t))
+            Next
+        End Sub
+
         Friend Function CreateCommand(ByVal sql As String, ByVal names As IList(Of String), ByVal values As IList(Of Object)) As SqliteCommand
             Dim cmd As SqliteCommand = _connection.CreateCommand()
             cmd.CommandText = sql
@@ -106,6 +136,7 @@ Namespace DevExpress.Xpo.DB
         End Function
 
         Public Function ExecuteNonQuery(ByVal sql As String, ByVal names As IList(Of String), ByVal values As IList(Of Object)) As Integer
+            EnsureTablesNamedIn(sql)
             SyncLock SyncRoot
                 Using cmd As SqliteCommand = CreateCommand(sql, names, values)
                     Return cmd.ExecuteNonQuery()
@@ -114,6 +145,7 @@ Namespace DevExpress.Xpo.DB
         End Function
 
         Public Function ExecuteScalar(ByVal sql As String, ByVal names As IList(Of String), ByVal values As IList(Of Object)) As Object
+            EnsureTablesNamedIn(sql)
             SyncLock SyncRoot
                 Using cmd As SqliteCommand = CreateCommand(sql, names, values)
                     Return cmd.ExecuteScalar()
@@ -122,6 +154,7 @@ Namespace DevExpress.Xpo.DB
         End Function
 
         Public Function ExecuteQuery(ByVal sql As String, ByVal names As IList(Of String), ByVal values As IList(Of Object)) As SelectedData
+            EnsureTablesNamedIn(sql)
             Dim rows As List(Of Object()) = ReadRows(sql, names, values)
             Return New SelectedData(New SelectStatementResult(rows.Select(Function(r) New SelectStatementResultRow(r)).ToArray()))
         End Function
@@ -243,7 +276,7 @@ Namespace DevExpress.Xpo.DB
             If t Is GetType(Byte()) Then Return "BLOB"
             Select Case Type.GetTypeCode(t)
                 Case TypeCode.String, TypeCode.Char
-                    If c.Size <= 0 OrElse c.Size > 4000 Then Return "NVARCHAR(MAX) COLLATE NOCASE"
+                    If c.Size <= 0 OrElse c.Size > 4000 Then Return "NTEXT COLLATE NOCASE"
                     Return "NVARCHAR(" & c.Size & ") COLLATE NOCASE"
                 Case TypeCode.Boolean : Return "BIT"
                 Case TypeCode.Byte : Return "TINYINT"

@@ -285,6 +285,8 @@ Namespace DevExpress.Data.Filtering.Helpers
 
         Private Shared Function GetMember(ByVal obj As Object, ByVal name As String) As Object
             If String.Equals(name, "This", StringComparison.OrdinalIgnoreCase) Then Return obj
+            Dim rec As ViewRecord = TryCast(obj, ViewRecord)
+            If rec IsNot Nothing Then Return rec(name)
             Dim p As XPBaseObject = TryCast(obj, XPBaseObject)
             If p IsNot Nothing Then
                 Dim m As Metadata.XPMemberInfo = p.ClassInfo.FindMember(name)

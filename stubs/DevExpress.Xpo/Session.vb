@@ -89,6 +89,7 @@ Namespace DevExpress.Xpo
     <DesignerCategory("Component"), ToolboxItem(True)>
     Public Class Session
         Inherits Component
+        Implements ISupportInitialize
 
         Private _dataLayer As IDataLayer
         Private ReadOnly _identity As New Dictionary(Of Type, Dictionary(Of Object, XPBaseObject))
@@ -106,6 +107,12 @@ Namespace DevExpress.Xpo
 
         Public Sub New(ByVal layer As IDataLayer)
             _dataLayer = layer
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
         Public Property DataLayer As IDataLayer
@@ -296,7 +303,21 @@ Namespace DevExpress.Xpo
             Dim key As Object = ReadKey(ci, row)
             If key IsNot Nothing Then
                 Dim existing As XPBaseObject = TryGetLoaded(ci, key)
-                If existing IsNot Nothing Then Return existing
+                If existing IsNot Nothing Then
+                    ' XPO's default read behaviour: a row whose lock field moved on is read again,
+                    ' unless this session holds changes not yet committed
+                    If ci.OptimisticLocking AndAlso Dirty.Count = 0 AndAlso Deleted.Count = 0 AndAlso
+                       Not Object.Equals(ToLockValue(row(ci.Columns.Count)), ToLockValue(existing.LockValue)) Then
+                        existing.IsLoadingFlag = True
+                        Try
+                            Fill(existing, ci, row)
+                            existing.OnLoaded()
+                        Finally
+                            existing.IsLoadingFlag = False
+                        End Try
+                    End If
+                    Return existing
+                End If
             End If
             _constructingForLoad = True
             Dim obj As XPBaseObject
@@ -321,6 +342,11 @@ Namespace DevExpress.Xpo
                 obj.IsLoadingFlag = False
             End Try
             Return obj
+        End Function
+
+        Private Shared Function ToLockValue(ByVal v As Object) As Object
+            If v Is Nothing OrElse TypeOf v Is DBNull Then Return Nothing
+            Return Convert.ToInt64(v)
         End Function
 
         Private Sub Fill(ByVal obj As XPBaseObject, ByVal ci As XPClassInfo, ByVal row As Object())
@@ -593,7 +619,7 @@ Namespace DevExpress.Xpo
             Dim parts As New List(Of String)
             For Each c As XPColumn In ci.KeyColumns
                 values.Add(If(c.SubProperty IsNot Nothing, c.SubProperty.GetValue(storedKey, Nothing), storedKey))
-                parts.Add(SqliteDataStore.Quote(c.Name) & " = @p" & (values.Count - 1))
+                parts.Add(SqliteDataStore.Quote(c.Name) & " IS @p" & (values.Count - 1))
             Next
             Return String.Join(" AND ", parts)
         End Function

@@ -128,10 +128,10 @@ Namespace DevExpress.Xpo.Helpers
             Dim sym As String
             Select Case b.OperatorType
                 Case BinaryOperatorType.Equal, BinaryOperatorType.NotEqual
-                    Dim isNot As Boolean = b.OperatorType = BinaryOperatorType.NotEqual
-                    If r.Sql = "NULL" Then Return New SqlExpr("(" & l.Sql & If(isNot, " IS NOT NULL)", " IS NULL)"), GetType(Boolean))
-                    If l.Sql = "NULL" Then Return New SqlExpr("(" & r.Sql & If(isNot, " IS NOT NULL)", " IS NULL)"), GetType(Boolean))
-                    sym = If(isNot, "<>", "=")
+                    Dim negated As Boolean = b.OperatorType = BinaryOperatorType.NotEqual
+                    If r.Sql = "NULL" Then Return New SqlExpr("(" & l.Sql & If(negated, " IS NOT NULL)", " IS NULL)"), GetType(Boolean))
+                    If l.Sql = "NULL" Then Return New SqlExpr("(" & r.Sql & If(negated, " IS NOT NULL)", " IS NULL)"), GetType(Boolean))
+                    sym = If(negated, "<>", "=")
                 Case BinaryOperatorType.Greater : sym = ">"
                 Case BinaryOperatorType.Less : sym = "<"
                 Case BinaryOperatorType.GreaterOrEqual : sym = ">="
@@ -255,8 +255,8 @@ Namespace DevExpress.Xpo.Helpers
                 Dim m As XPMemberInfo = ci.FindMember(part)
                 If m Is Nothing Then Throw New NotSupportedException("No member " & part & " on " & ci.ClassType.Name)
                 If m.IsStruct AndAlso Not isLast Then
-                    Dim sub As String = parts(i + 1)
-                    Dim col As XPColumn = ci.Columns.FirstOrDefault(Function(c) c.Member Is m AndAlso String.Equals(c.SubProperty.Name, sub, StringComparison.OrdinalIgnoreCase))
+                    Dim subName As String = parts(i + 1)
+                    Dim col As XPColumn = ci.Columns.FirstOrDefault(Function(c) c.Member Is m AndAlso String.Equals(c.SubProperty.Name, subName, StringComparison.OrdinalIgnoreCase))
                     If col Is Nothing OrElse i + 1 <> parts.Length - 1 Then Throw New NotSupportedException("Bad struct path " & path)
                     Return New SqlExpr([alias] & "." & SqliteDataStore.Quote(col.Name), col.StorageType)
                 End If

@@ -195,6 +195,9 @@ Namespace DevExpress.Xpo
         Private Sub EnsureLoaded()
             If _loaded Then Return
             _loaded = True
+            For Each o As Object In _items
+                Watch(o, False)
+            Next
             _items = New List(Of Object)
             If _objectType Is Nothing OrElse Not _loadingEnabled Then
                 _visible = New List(Of Object)
@@ -221,7 +224,35 @@ Namespace DevExpress.Xpo
                 If _top > 0 Then found = found.Take(_top).ToList()
                 _items.AddRange(found)
             End If
+            For Each o As Object In _items
+                Watch(o, True)
+            Next
             ApplyFilter()
+        End Sub
+
+        ''' <summary>A change of an object's property shows in bound lists as a changed item.</summary>
+        Private Sub Watch(ByVal o As Object, ByVal [on] As Boolean)
+            Dim n As INotifyPropertyChanged = TryCast(o, INotifyPropertyChanged)
+            If n Is Nothing Then Return
+            If [on] Then
+                AddHandler n.PropertyChanged, AddressOf ItemPropertyChanged
+            Else
+                RemoveHandler n.PropertyChanged, AddressOf ItemPropertyChanged
+            End If
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then
+                For Each o As Object In _items
+                    Watch(o, False)
+                Next
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        Private Sub ItemPropertyChanged(ByVal sender As Object, ByVal e As PropertyChangedEventArgs)
+            Dim i As Integer = _visible.IndexOf(sender)
+            If i >= 0 Then RaiseEvent ListChanged(Me, New ListChangedEventArgs(ListChangedType.ItemChanged, i))
         End Sub
 
         Private Sub ApplyFilter()
@@ -279,6 +310,7 @@ Namespace DevExpress.Xpo
         Friend Sub AddFromAssociation(ByVal obj As Object)
             If Not _loaded OrElse _items.Contains(obj) Then Return
             _items.Add(obj)
+            Watch(obj, True)
             If Fits(obj) Then
                 _visible.Add(obj)
                 RaiseEvent ListChanged(Me, New ListChangedEventArgs(ListChangedType.ItemAdded, _visible.Count - 1))
@@ -287,7 +319,7 @@ Namespace DevExpress.Xpo
 
         Friend Sub RemoveFromAssociation(ByVal obj As Object)
             If Not _loaded Then Return
-            _items.Remove(obj)
+            If _items.Remove(obj) Then Watch(obj, False)
             Dim i As Integer = _visible.IndexOf(obj)
             If i >= 0 Then
                 _visible.RemoveAt(i)
@@ -359,8 +391,13 @@ Namespace DevExpress.Xpo
         End Property
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return Snapshot().GetEnumerator()
+        End Function
+
+        ''' <summary>A copy of the visible objects, so that loops may change the collection.</summary>
+        Friend Function Snapshot() As List(Of Object)
             EnsureLoaded()
-            Return _visible.ToList().GetEnumerator()
+            Return _visible.ToList()
         End Function
 #End Region
 
@@ -487,6 +524,10 @@ Namespace DevExpress.Xpo
             MyBase.New(session, GetType(T), theCriteria, sortProperties)
         End Sub
 
+        Public Sub New(ByVal theCriteria As CriteriaOperator, ByVal ParamArray sortProperties As SortProperty())
+            MyBase.New(Nothing, GetType(T), theCriteria, sortProperties)
+        End Sub
+
         Friend Sub New(ByVal session As Session, ByVal owner As XPBaseObject, ByVal ownerMember As XPMemberInfo)
             MyBase.New(session, owner, ownerMember)
         End Sub
@@ -498,7 +539,7 @@ Namespace DevExpress.Xpo
         End Property
 
         Public Shadows Function GetEnumerator() As IEnumerator(Of T) Implements IEnumerable(Of T).GetEnumerator
-            Return DirectCast(Me, IEnumerable).Cast(Of T)().ToList().GetEnumerator()
+            Return Snapshot().Cast(Of T)().ToList().GetEnumerator()
         End Function
 
         Public Shadows Function Add(ByVal newObject As T) As Integer

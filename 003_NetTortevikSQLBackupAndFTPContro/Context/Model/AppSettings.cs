@@ -1,3 +1,4 @@
+using System;
 using System.Configuration;
 
 namespace Net.Tortevik.PRINORA.Context.Model
@@ -20,5 +21,10 @@ namespace Net.Tortevik.PRINORA.Context.Model
         public string ServiceAddress { get; set; }
 
         public string ApplicationKey { get; set; }
+
+        /// <summary>
+        /// How long a call to the service may take before the channel counts as broken.
+        /// </summary>
+        public TimeSpan SendTimeout { get; set; } = TimeSpan.FromMinutes(1);
     }
 }

@@ -1,4 +1,8 @@
 using System;
+using System.IO;
+using System.Reflection;
+using System.Runtime.Remoting.Messaging;
+using System.Runtime.Remoting.Proxies;
 using System.ServiceModel;
 using NLog;
 using PRINORA.Channel.Contract.OperationContract;
@@ -9,7 +13,9 @@ namespace Net.Tortevik.PRINORA.Context.Model
     /// <summary>
     /// The channel to the backup service: a duplex WCF channel over net.tcp to the address in the
     /// settings, subscribed to the service's callbacks. A faulted or closed channel is replaced on
-    /// the next use; Reopen replaces it at once.
+    /// the next use; Reopen replaces it at once. A call that fails in transport (the connection
+    /// dropped or timed out; Mono leaves such a channel Opened) aborts the channel and raises
+    /// CommunicationObjectFaultedException, as for a faulted channel.
     /// </summary>
     public class ChannelHandler : IDesktopChannel, IDisposable
     {
@@ -17,6 +23,7 @@ namespace Net.Tortevik.PRINORA.Context.Model
         private readonly AppSettings _settings;
         private readonly ICallbackDesktopAppService _callback;
         private DuplexChannelFactory<IDesktopAppService> _factory;
+        private IDesktopAppService _channel;
         private IDesktopAppService _clientService;
         private string _subscriptionId;
 
@@ -32,7 +39,7 @@ namespace Net.Tortevik.PRINORA.Context.Model
             {
                 lock (_syncRoot)
                 {
-                    var state = (_clientService as ICommunicationObject)?.State;
+                    var state = (_channel as ICommunicationObject)?.State;
                     if (state == null || state == CommunicationState.Faulted || state == CommunicationState.Closed)
                         Open();
                     return _clientService;
@@ -53,14 +60,14 @@ namespace Net.Tortevik.PRINORA.Context.Model
         {
             lock (_syncRoot)
             {
-                if (_clientService != null && _subscriptionId != null
-                    && ((ICommunicationObject)_clientService).State == CommunicationState.Opened)
+                if (_channel != null && _subscriptionId != null
+                    && ((ICommunicationObject)_channel).State == CommunicationState.Opened)
                 {
                     try
                     {
-                        _clientService.Unsubscribe(_subscriptionId);
+                        _channel.Unsubscribe(_subscriptionId);
                     }
-                    catch (CommunicationException ex)
+                    catch (Exception ex) when (ex is CommunicationException || ex is TimeoutException || ex is IOException)
                     {
                         Log.Warn(ex, "Unsubscribe");
                     }
@@ -75,27 +82,66 @@ namespace Net.Tortevik.PRINORA.Context.Model
             var binding = new NetTcpBinding(SecurityMode.None)
             {
                 MaxReceivedMessageSize = 64 * 1024 * 1024,
-                SendTimeout = TimeSpan.FromMinutes(1),
+                SendTimeout = _settings.SendTimeout,
                 ReceiveTimeout = TimeSpan.FromDays(1)
             };
             _factory = new DuplexChannelFactory<IDesktopAppService>(
                 new InstanceContext(_callback), binding, new EndpointAddress(_settings.ServiceAddress));
-            var clientService = _factory.CreateChannel();
-            ((ICommunicationObject)clientService).Open();
-            _clientService = clientService;
-            _subscriptionId = clientService.Subscribe();
+            var channel = _factory.CreateChannel();
+            ((ICommunicationObject)channel).Open();
+            _channel = channel;
+            _clientService = (IDesktopAppService)new TransportGuard(channel).GetTransparentProxy();
+            _subscriptionId = channel.Subscribe();
         }
 
         private void Close()
         {
-            if (_clientService is ICommunicationObject channel)
+            if (_channel is ICommunicationObject channel)
                 channel.Abort();
             _factory?.Abort();
+            _channel = null;
             _clientService = null;
             _factory = null;
             _subscriptionId = null;
         }
 
         private static Logger Log => LogManager.GetCurrentClassLogger();
+
+        /// <summary>
+        /// Passes calls on to the channel; a transport failure aborts the channel and becomes
+        /// CommunicationObjectFaultedException. Faults the service sent pass unchanged.
+        /// </summary>
+        private sealed class TransportGuard : RealProxy
+        {
+            private readonly IDesktopAppService _channel;
+
+            public TransportGuard(IDesktopAppService channel)
+                : base(typeof(IDesktopAppService))
+            {
+                _channel = channel;
+            }
+
+            public override IMessage Invoke(IMessage msg)
+            {
+                var call = (IMethodCallMessage)msg;
+                try
+                {
+                    var result = call.MethodBase.Invoke(_channel, call.Args);
+                    return new ReturnMessage(result, null, 0, call.LogicalCallContext, call);
+                }
+                catch (TargetInvocationException ex)
+                {
+                    var error = ex.InnerException;
+                    if (!(error is FaultException) && !(error is CommunicationObjectFaultedException)
+                        && (error is CommunicationException || error is TimeoutException || error is IOException || error is ObjectDisposedException))
+                    {
+                        Log.Warn(error, "Channel broken. Call: \"{0}\"", call.MethodName);
+                        ((ICommunicationObject)_channel).Abort();
+                        error = new CommunicationObjectFaultedException(error.Message, error);
+                    }
+                    return new ReturnMessage(error, call);
+                }
+            }
+        }
     }
 }

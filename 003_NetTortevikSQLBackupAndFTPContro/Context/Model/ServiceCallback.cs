@@ -23,6 +23,6 @@ namespace Net.Tortevik.PRINORA.Context.Model
             _jobsController.RaiseBackupUpdated(jobId, backupId);
 
         public void JobStatusUpdated(int jobId, JobStatus jobStatus) =>
-            _jobsController.RaiseJobStatusUpdated(jobId);
+            _jobsController.RaiseJobStatusUpdated(jobId, (Job.JobRunStatus)jobStatus);
     }
 }

@@ -2,6 +2,7 @@
 ' for the grids and the pivot grid through the standard binding interfaces (IListSource, ITypedList, PropertyDescriptor).
 Imports System.ComponentModel
 Imports System.Reflection
+Imports System.Windows.Forms
 
 Namespace DevExpress.Data
 
@@ -132,10 +133,11 @@ Namespace DevExpress.Data
             Return If(t, GetType(Object))
         End Function
 
-        ''' <summary>The key of a persistent object (its property marked with a Key attribute, else Oid), or the value
-        ''' itself.</summary>
+        ''' <summary>The key of a persistent object, or the value itself.</summary>
         Public Shared Function GetKey(obj As Object) As Object
             If obj Is Nothing Then Return Nothing
+            Dim persistent = TryCast(obj, DevExpress.Xpo.XPBaseObject)
+            If persistent IsNot Nothing Then Return persistent.ClassInfo.GetKeyValue(persistent)
             Dim kp = FindKeyProperty(obj.GetType())
             If kp Is Nothing Then Return obj
             Return kp.GetValue(obj, Nothing)
@@ -149,7 +151,7 @@ Namespace DevExpress.Data
                 If _keyProps.TryGetValue(t, found) Then Return found
                 For Each p In t.GetProperties(BindingFlags.Public Or BindingFlags.Instance)
                     For Each a In p.GetCustomAttributes(True)
-                        If a.GetType().Name = "KeyAttribute" Then found = p : Exit For
+                        If TypeOf a Is DevExpress.Xpo.KeyAttribute Then found = p : Exit For
                     Next
                     If found IsNot Nothing Then Exit For
                 Next
@@ -160,15 +162,10 @@ Namespace DevExpress.Data
         End Function
 
         Private Shared Function FindByKey(owner As Object, targetType As Type, key As Object) As Object
-            Dim sessionProp = owner.GetType().GetProperty("Session")
-            If sessionProp Is Nothing Then Return Nothing
-            Dim session = sessionProp.GetValue(owner, Nothing)
-            If session Is Nothing Then Return Nothing
+            Dim persistent = TryCast(owner, DevExpress.Xpo.XPBaseObject)
+            If persistent Is Nothing OrElse persistent.Session Is Nothing Then Return Nothing
             Dim kp = FindKeyProperty(targetType)
-            Dim k = If(kp Is Nothing, key, ConvertTo(key, kp.PropertyType))
-            Dim m = session.GetType().GetMethod("GetObjectByKey", New Type() {GetType(Type), GetType(Object)})
-            If m Is Nothing Then Return Nothing
-            Return m.Invoke(session, New Object() {targetType, k})
+            Return persistent.Session.GetObjectByKey(targetType, If(kp Is Nothing, key, ConvertTo(key, kp.PropertyType)))
         End Function
 
         Private Shared Function FindProperty(obj As Object, name As String, props As PropertyDescriptorCollection) As PropertyDescriptor

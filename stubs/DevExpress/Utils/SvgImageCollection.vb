@@ -7,7 +7,7 @@ Namespace DevExpress.Utils
 
     ''' <summary>A list of named vector images, read by index or name.</summary>
     Public Class SvgImageCollection
-        Inherits Component
+        Inherits ImageCollection(Of SvgImage, SvgImageInfo)
         Implements ISupportInitialize
 
         Private ReadOnly _items As New List(Of SvgImageInfo)()
@@ -20,15 +20,32 @@ Namespace DevExpress.Utils
         End Sub
 
         ''' <summary>Adds an image given by its URI (the stand-in keeps the URI).</summary>
-        Public Sub Add(name As String, uri As String)
+        Public Overrides Sub Add(name As String, uri As String)
             _items.Add(New SvgImageInfo(name, New SvgImage() With {.Uri = uri}))
         End Sub
 
-        Public Sub Add(name As String, image As SvgImage)
+        ''' <summary>Adds the image held by a shared property of a resource class (SVG bytes or text).</summary>
+        Public Overrides Sub Add(name As String, resourceName As String, resourceType As Type)
+            Dim img As SvgImage = Nothing
+            Dim pi = If(resourceType Is Nothing, Nothing, resourceType.GetProperty(resourceName, Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic))
+            If pi IsNot Nothing Then
+                Dim v = pi.GetValue(Nothing, Nothing)
+                If TypeOf v Is SvgImage Then
+                    img = DirectCast(v, SvgImage)
+                ElseIf TypeOf v Is Byte() Then
+                    img = DirectCast(v, Byte())
+                ElseIf TypeOf v Is String Then
+                    img = New SvgImage() With {.SvgText = CStr(v)}
+                End If
+            End If
+            _items.Add(New SvgImageInfo(name, If(img, New SvgImage() With {.Uri = resourceName})))
+        End Sub
+
+        Public Overloads Sub Add(name As String, image As SvgImage)
             _items.Add(New SvgImageInfo(name, image))
         End Sub
 
-        Public Sub Add(image As SvgImage)
+        Public Overloads Sub Add(image As SvgImage)
             _items.Add(New SvgImageInfo("", image))
         End Sub
 

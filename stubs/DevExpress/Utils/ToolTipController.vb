@@ -8,6 +8,7 @@ Namespace DevExpress.Utils
     ''' <summary>Shows tooltips over the controls attached to it; asks GetActiveObjectInfo for their text.</summary>
     Public Class ToolTipController
         Inherits Component
+        Implements ISupportInitialize
 
         Private ReadOnly _tip As New ToolTip()
         Private ReadOnly _controls As New List(Of Control)()
@@ -45,13 +46,21 @@ Namespace DevExpress.Utils
         End Sub
 
         Private Sub OnMouseMove(sender As Object, e As MouseEventArgs)
-            Dim ctl = DirectCast(sender, Control)
-            Dim args As New ToolTipControllerGetActiveObjectInfoEventArgs(ctl, Nothing, Nothing, e.Location)
+            Dim inner = DirectCast(sender, Control)
+            ' The event names the outermost attached control (the editor or grid, not its inner box).
+            Dim ctl = inner
+            Dim p = inner.Parent
+            While p IsNot Nothing
+                If _controls.Contains(p) Then ctl = p
+                p = p.Parent
+            End While
+            Dim pos = If(ctl Is inner, e.Location, ctl.PointToClient(inner.PointToScreen(e.Location)))
+            Dim args As New ToolTipControllerGetActiveObjectInfoEventArgs(ctl, Nothing, Nothing, pos)
             RaiseEvent GetActiveObjectInfo(Me, args)
             Dim text = If(args.Info Is Nothing, Nothing, args.Info.Text)
             If text <> _lastText Then
                 _lastText = text
-                If String.IsNullOrEmpty(text) Then _tip.Hide(ctl) Else _tip.Show(text, ctl, e.Location.X + 12, e.Location.Y + 16, AutoPopDelay)
+                If String.IsNullOrEmpty(text) Then _tip.Hide(ctl) Else _tip.Show(text, ctl, pos.X + 12, pos.Y + 16, AutoPopDelay)
             End If
         End Sub
 
@@ -72,6 +81,12 @@ Namespace DevExpress.Utils
         Protected Overrides Sub Dispose(disposing As Boolean)
             If disposing Then _tip.Dispose()
             MyBase.Dispose(disposing)
+        End Sub
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

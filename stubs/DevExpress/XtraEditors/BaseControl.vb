@@ -9,6 +9,7 @@ Namespace DevExpress.XtraEditors
     <DesignerCategory("Code")>
     Public Class BaseControl
         Inherits Control
+        Implements ISupportInitialize
 
         Private _toolTipController As ToolTipController
 
@@ -41,6 +42,12 @@ Namespace DevExpress.XtraEditors
                 End If
             End Set
         End Property
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

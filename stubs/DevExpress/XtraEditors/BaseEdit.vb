@@ -26,7 +26,7 @@ Namespace DevExpress.XtraEditors
             _properties = CreateRepositoryItem()
             _properties.SetOwnerEdit(Me)
             SetStyle(ControlStyles.Selectable, True)
-            Size = New Drawing.Size(100, 20)
+            Size = New System.Drawing.Size(100, 20)
         End Sub
 
         ''' <summary>The settings object of this editor kind.</summary>

@@ -7,6 +7,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>Base of list box controls.</summary>
     Public Class BaseListBoxControl
         Inherits ListBox
+        Implements ISupportInitialize
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject()
@@ -25,6 +26,12 @@ Namespace DevExpress.XtraEditors
                 Return MyBase.Items.Count
             End Get
         End Property
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

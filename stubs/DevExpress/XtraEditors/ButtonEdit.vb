@@ -10,7 +10,7 @@ Namespace DevExpress.XtraEditors
     Public Class ButtonEdit
         Inherits TextEdit
 
-        Private ReadOnly _buttonControls As New List(Of Button)()
+        Private ReadOnly _buttonControls As New List(Of EditorButtonControl)()
         Private _buttonsKey As String = Nothing
 
         Public Event ButtonClick As ButtonPressedEventHandler
@@ -59,11 +59,10 @@ Namespace DevExpress.XtraEditors
             _buttonControls.Clear()
             For Each b In list
                 Dim eb = b
-                Dim c As New Button() With {.Text = b.DisplayText(), .Dock = If(b.IsLeft, DockStyle.Left, DockStyle.Right), .TabStop = False,
+                Dim c As New EditorButtonControl() With {.Glyph = b.DisplayText(), .Dock = If(b.IsLeft, DockStyle.Left, DockStyle.Right), .TabStop = False,
                                             .Width = If(b.Width > 0, b.Width, If(String.IsNullOrEmpty(b.Caption), 20, TextRenderer.MeasureText(b.Caption, Font).Width + 10)),
-                                            .Enabled = b.Enabled, .FlatStyle = FlatStyle.Flat, .Padding = Padding.Empty, .Margin = Padding.Empty, .Tag = b}
-                c.FlatAppearance.BorderSize = 0
-                If b.ImageOptions.Image IsNot Nothing Then c.Image = b.ImageOptions.Image : c.Text = ""
+                                            .Enabled = b.Enabled, .FlatStyle = FlatStyle.Standard, .BackColor = System.Drawing.SystemColors.Control, .UseVisualStyleBackColor = True, .Padding = Padding.Empty, .Margin = Padding.Empty, .Tag = b}
+                If b.ImageOptions.Image IsNot Nothing Then c.Image = b.ImageOptions.Image : c.Glyph = ""
                 AddHandler c.Click, Sub(s, e) PerformClick(eb)
                 _buttonControls.Add(c)
                 Controls.Add(c)
@@ -85,6 +84,27 @@ Namespace DevExpress.XtraEditors
             RaiseEvent ButtonClick(Me, e)
             Properties.RaiseButtonClick(Me, e)
         End Sub
+
+        ''' <summary>A button of the editor; draws its glyph itself so narrow buttons still show it.</summary>
+        Private Class EditorButtonControl
+            Inherits Button
+
+            Public Property Glyph As String = ""
+
+            Protected Overrides Sub OnPaint(e As PaintEventArgs)
+                MyBase.OnPaint(e)
+                If String.IsNullOrEmpty(Glyph) Then Return
+                Dim r = ClientRectangle
+                If Glyph = "v" Then
+                    Dim cx = r.Width \ 2, cy = r.Height \ 2
+                    Dim pts = {New System.Drawing.Point(cx - 4, cy - 2), New System.Drawing.Point(cx + 4, cy - 2), New System.Drawing.Point(cx, cy + 3)}
+                    e.Graphics.FillPolygon(If(Enabled, System.Drawing.SystemBrushes.ControlText, System.Drawing.SystemBrushes.GrayText), pts)
+                Else
+                    TextRenderer.DrawText(e.Graphics, Glyph, Font, r, If(Enabled, ForeColor, System.Drawing.SystemColors.GrayText),
+                                          TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPadding)
+                End If
+            End Sub
+        End Class
     End Class
 
 End Namespace

@@ -21,7 +21,7 @@ Namespace DevExpress.XtraEditors
             ForwardEvents(_box)
             AddHandler _box.CheckStateChanged, AddressOf BoxChanged
             EditValue = Properties.ValueUnchecked
-            Size = New Drawing.Size(75, 20)
+            Size = New System.Drawing.Size(75, 20)
         End Sub
 
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
@@ -90,8 +90,8 @@ Namespace DevExpress.XtraEditors
             If Properties.Appearance.HasFont Then _box.Font = Properties.Appearance.Font
             If Not Properties.Appearance.ForeColor.IsEmpty Then _box.ForeColor = Properties.Appearance.ForeColor
             If Not Properties.Appearance.BackColor.IsEmpty Then _box.BackColor = Properties.Appearance.BackColor
-            _box.CheckAlign = If(Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.Far, Drawing.ContentAlignment.MiddleRight,
-                                 If(Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.Center, Drawing.ContentAlignment.MiddleCenter, Drawing.ContentAlignment.MiddleLeft))
+            _box.CheckAlign = If(Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.Far, System.Drawing.ContentAlignment.MiddleRight,
+                                 If(Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.Center, System.Drawing.ContentAlignment.MiddleCenter, System.Drawing.ContentAlignment.MiddleLeft))
         End Sub
 
         Protected Overridable Function DisplayCaption() As String

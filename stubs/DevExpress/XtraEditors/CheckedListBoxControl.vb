@@ -8,6 +8,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A list of check boxes, bound or filled by hand.</summary>
     Public Class CheckedListBoxControl
         Inherits CheckedListBox
+        Implements ISupportInitialize
 
         Public Shadows Event ItemCheck As DevExpress.XtraEditors.Controls.ItemCheckEventHandler
 
@@ -90,6 +91,12 @@ Namespace DevExpress.XtraEditors
             Else
                 RaiseEvent ItemCheck(Me, New DevExpress.XtraEditors.Controls.ItemCheckEventArgs(index, state))
             End If
+        End Sub
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

@@ -24,11 +24,11 @@ Namespace DevExpress.XtraEditors
             RaiseEvent ArrowButtonClick(Me, EventArgs.Empty)
             Dim pm = TryCast(DropDownControl, DevExpress.XtraBars.PopupMenu)
             If pm IsNot Nothing Then
-                pm.ShowPopup(PointToScreen(New Drawing.Point(0, Height)))
+                pm.ShowPopup(PointToScreen(New System.Drawing.Point(0, Height)))
                 Return
             End If
             Dim cms = TryCast(DropDownControl, ContextMenuStrip)
-            If cms IsNot Nothing Then cms.Show(Me, New Drawing.Point(0, Height))
+            If cms IsNot Nothing Then cms.Show(Me, New System.Drawing.Point(0, Height))
         End Sub
     End Class
 

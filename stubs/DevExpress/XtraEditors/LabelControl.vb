@@ -8,6 +8,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A label with an appearance.</summary>
     Public Class LabelControl
         Inherits Label
+        Implements ISupportInitialize
 
         Public Sub New()
             AutoSize = True
@@ -41,6 +42,12 @@ Namespace DevExpress.XtraEditors
         Private Sub ApplyAppearance()
             Appearance.ApplyTo(Me)
             TextAlign = Appearance.TextOptions.ToContentAlignment()
+        End Sub
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

@@ -13,7 +13,7 @@ Namespace DevExpress.XtraEditors
             MaskBox.Multiline = True
             MaskBox.AcceptsReturn = True
             MaskBox.ScrollBars = ScrollBars.Vertical
-            Size = New Drawing.Size(100, 96)
+            Size = New System.Drawing.Size(100, 96)
         End Sub
 
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem

@@ -8,6 +8,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A panel with a border style and an appearance.</summary>
     Public Class PanelControl
         Inherits Panel
+        Implements ISupportInitialize
 
         Private _border As BorderStyles = BorderStyles.Default
 
@@ -21,8 +22,8 @@ Namespace DevExpress.XtraEditors
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel()
 
-        Public Property ContentImage As Drawing.Image
-        Public Property ContentImageAlignment As Drawing.ContentAlignment
+        Public Property ContentImage As System.Drawing.Image
+        Public Property ContentImageAlignment As System.Drawing.ContentAlignment
 
         Public Shadows Property BorderStyle As BorderStyles
             Get
@@ -33,6 +34,12 @@ Namespace DevExpress.XtraEditors
                 MyBase.BorderStyle = If(value = BorderStyles.NoBorder, System.Windows.Forms.BorderStyle.None, System.Windows.Forms.BorderStyle.FixedSingle)
             End Set
         End Property
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

@@ -15,7 +15,7 @@ Namespace DevExpress.XtraEditors
             _bar.Dock = DockStyle.Fill
             Controls.Add(_bar)
             EditValue = 0
-            Size = New Drawing.Size(100, 18)
+            Size = New System.Drawing.Size(100, 18)
         End Sub
 
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem

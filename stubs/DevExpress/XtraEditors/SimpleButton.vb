@@ -9,6 +9,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A push button with an appearance and image options.</summary>
     Public Class SimpleButton
         Inherits Button
+        Implements ISupportInitialize
 
         Public Sub New()
             AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
@@ -48,6 +49,12 @@ Namespace DevExpress.XtraEditors
                 ImageAlign = ContentAlignment.MiddleLeft
                 TextImageRelation = TextImageRelation.ImageBeforeText
             End If
+        End Sub
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

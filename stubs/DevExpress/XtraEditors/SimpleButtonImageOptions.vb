@@ -6,7 +6,7 @@ Namespace DevExpress.XtraEditors
 
     ''' <summary>Image settings of a button.</summary>
     Public Class SimpleButtonImageOptions
-        Inherits DevExpress.Utils.ImageOptions
+        Inherits DevExpress.Utils.ImageCollectionImageOptions
 
         Public Property Location As ImageLocation
         Public Property ImageToTextIndent As Integer

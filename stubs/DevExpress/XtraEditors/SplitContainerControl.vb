@@ -7,6 +7,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>Two panels split by a movable bar; SplitterPosition is the first panel's size.</summary>
     Public Class SplitContainerControl
         Inherits SplitContainer
+        Implements ISupportInitialize
 
         Private _horizontal As Boolean = True
 
@@ -50,6 +51,12 @@ Namespace DevExpress.XtraEditors
         Public Property CollapsePanel As Integer
         Public Property ShowCaption As Boolean
         Public Property StyleController As Object
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

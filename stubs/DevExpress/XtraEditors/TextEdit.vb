@@ -21,7 +21,7 @@ Namespace DevExpress.XtraEditors
             AddHandler _box.TextChanged, AddressOf BoxTextChanged
             AddHandler _box.Enter, Sub(s, e) ShowEditText()
             AddHandler _box.Leave, Sub(s, e) RefreshDisplay()
-            Size = New Drawing.Size(100, 20)
+            Size = New System.Drawing.Size(100, 20)
         End Sub
 
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
@@ -124,7 +124,7 @@ Namespace DevExpress.XtraEditors
                                 If(p.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center, HorizontalAlignment.Center, HorizontalAlignment.Left))
             If p.Appearance.Options.UseFont AndAlso p.Appearance.HasFont Then _box.Font = p.Appearance.Font
             _box.BackColor = If(p.ReadOnly AndAlso Not p.AppearanceReadOnly.BackColor.IsEmpty, p.AppearanceReadOnly.BackColor,
-                                If(Not p.Appearance.BackColor.IsEmpty, p.Appearance.BackColor, If(BackColor = DefaultBackColor, Drawing.SystemColors.Window, BackColor)))
+                                If(Not p.Appearance.BackColor.IsEmpty, p.Appearance.BackColor, If(BackColor = DefaultBackColor, System.Drawing.SystemColors.Window, BackColor)))
             If Not p.Appearance.ForeColor.IsEmpty Then _box.ForeColor = p.Appearance.ForeColor Else _box.ForeColor = ForeColor
             If _fromBox Then Return
             Dim t = If(_box.Focused, EditTextOf(EditValue), Properties.GetDisplayText(EditValue))

@@ -11,7 +11,7 @@ Namespace DevExpress.XtraEditors
 
         Public Shared Property AllowAutoScale As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
         Public Shared Property AllowDpiScale As Boolean = True
-        Public Shared Property DefaultFont As Drawing.Font
+        Public Shared Property DefaultFont As System.Drawing.Font
         Public Shared Property TouchUIMode As DevExpress.LookAndFeel.TouchUIMode
         Public Shared Property DirectXPaint As Boolean
 

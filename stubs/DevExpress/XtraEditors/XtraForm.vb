@@ -9,6 +9,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>The program's form base: a WinForms form with an appearance, icon options and look and feel.</summary>
     Public Class XtraForm
         Inherits Form
+        Implements ISupportInitialize
 
         Public Sub New()
             IconOptions = New FormIconOptions(Me)
@@ -28,6 +29,12 @@ Namespace DevExpress.XtraEditors
         Public Property FormBorderEffect As Integer
         Public Property ShowMdiChildCaptionInParentTitle As Boolean
         Public Property HtmlText As String
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

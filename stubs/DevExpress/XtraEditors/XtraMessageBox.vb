@@ -55,7 +55,7 @@ Namespace DevExpress.XtraEditors
         Public Shared Function Show(args As XtraMessageBoxArgs) As DialogResult
             If args.Showing IsNot Nothing Then
                 Using f As New XtraForm()
-                    args.Showing(Nothing, New XtraMessageShowingArgs(f))
+                    args.Showing.Invoke(Nothing, New XtraMessageShowingArgs(f))
                 End Using
             End If
             Dim buttons = MessageBoxButtons.OK

@@ -7,6 +7,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A WinForms user control with an appearance and look and feel.</summary>
     Public Class XtraUserControl
         Inherits UserControl
+        Implements ISupportInitialize
 
         Public Sub New()
             AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
@@ -17,6 +18,12 @@ Namespace DevExpress.XtraEditors
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel()
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

@@ -10,6 +10,10 @@ Namespace DevExpress.XtraPrinting
         Public Property Landscape As Boolean
         ''' <summary>Characters a line of this page may hold.</summary>
         Public Property Width As Integer = 100
+        ''' <summary>The paper size in points (1/72 inch); empty for A4.</summary>
+        Public Property SizeInPoints As SizeF
+        ''' <summary>Where the first line starts, in points from the top edge.</summary>
+        Public Property TopMarginInPoints As Single = 28
 
         Public Overrides Function ToString() As String
             Return String.Join(Environment.NewLine, Lines)

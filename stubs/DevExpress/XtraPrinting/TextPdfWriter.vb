@@ -34,12 +34,17 @@ Namespace DevExpress.XtraPrinting
                 Dim p = list(i)
                 Dim w = If(p.Landscape, 842, 595)
                 Dim h = If(p.Landscape, 595, 842)
+                If p.SizeInPoints.Width > 0 AndAlso p.SizeInPoints.Height > 0 Then
+                    w = CInt(p.SizeInPoints.Width)
+                    h = CInt(p.SizeInPoints.Height)
+                End If
                 Dim maxChars = Math.Max(p.Width, 1)
                 Dim fontSize = Math.Min(10.0, (w - 56) / (maxChars * 0.6))
-                Dim leading = fontSize * 1.2
+                Dim leading = 12.0
+                Dim top = Math.Max(p.TopMarginInPoints, 14)
                 Dim content As New MemoryStream()
                 Dim header = Latin(String.Format(Globalization.CultureInfo.InvariantCulture,
-                    "BT /F1 {0:0.##} Tf {1:0.##} TL 28 {2:0.##} Td" & vbLf, fontSize, leading, h - 28 - fontSize))
+                    "BT /F1 {0:0.##} Tf {1:0.##} TL 28 {2:0.##} Td" & vbLf, fontSize, leading, h - top - fontSize))
                 content.Write(header, 0, header.Length)
                 For Each line In p.Lines
                     Dim b = Latin("(")

@@ -1,5 +1,8 @@
 using System;
 using System.ServiceModel;
+using BackupServiceStandIn;
+using Net.Tortevik.PRINORA.Context.Model;
+using Net.Tortevik.PRINORA.Context.Model.Job.Controllers;
 using PRINORA.Channel.Contract.Tools;
 using Xunit;
 
@@ -39,21 +42,22 @@ namespace Backup.Tests.Context
         }
 
         [Fact]
-        public void RunF_FaultedChannel_IsReopened()
+        public void RunF_BrokenChannel_IsReopened()
         {
-            var channel = _fixture.Channel;
-            var faulted = channel.ClientService;
-            // An operation the service does not carry fails on its side, which faults the session.
-            Assert.ThrowsAny<FaultException>(() => channel.RunV(s => s.GetSqlSerevers()));
-            FaultsWithin(faulted);
+            using (var host = new BackupServiceHost())
+            using (var channel = new ChannelHandler(
+                new AppSettings { ServiceAddress = host.Address, SendTimeout = TimeSpan.FromSeconds(3) },
+                new ServiceCallback(new JobsController())))
+            {
+                Assert.True(channel.RunF(s => s.Ping()));
+                host.Kill();
+                using (new BackupServiceHost(new Uri(host.Address).Port))
+                {
+                    Assert.Throws<CommunicationObjectFaultedException>(() => channel.RunF(s => s.Ping()));
 
-            Assert.Throws<CommunicationObjectFaultedException>(() => channel.RunF(s => faulted.Ping()));
-
-            Assert.NotSame(faulted, channel.ClientService);
-            Assert.True(channel.RunF(s => s.Ping()));
+                    Assert.True(channel.RunF(s => s.Ping()));
+                }
+            }
         }
-
-        private static void FaultsWithin(PRINORA.Channel.Contract.OperationContract.IDesktopAppService service) =>
-            BackupServiceFixture.WaitUntil(() => ((ICommunicationObject)service).State == CommunicationState.Faulted);
     }
 }

@@ -10,7 +10,7 @@ namespace Backup.Tests.XSerialization
 {
     public class DocumentTransformerTests
     {
-        private static readonly string DataDir = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XSerialization", "Data");
+        private static readonly string DataDir = Path.Combine(Path.GetDirectoryName(typeof(DocumentTransformerTests).Assembly.Location), "XSerialization", "Data");
 
         private class FileTransformers : ITransformersProvider
         {

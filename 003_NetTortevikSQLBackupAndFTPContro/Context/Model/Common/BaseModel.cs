@@ -53,5 +53,17 @@ namespace Net.Tortevik.PRINORA.Context.Model.Common
             else
                 _context.Send(_ => action(), null);
         }
+
+        /// <summary>
+        /// Queues the action on the creating thread's context without waiting (for events that
+        /// arrive on channel threads); runs it at once when there is no context.
+        /// </summary>
+        protected void PostToUiThread(Action action)
+        {
+            if (_context == null)
+                action();
+            else
+                _context.Post(_ => action(), null);
+        }
     }
 }

@@ -1,4 +1,7 @@
+using System.Collections.ObjectModel;
+using System.Linq;
 using Net.Tortevik.PRINORA.Context.Model.Job.JobInfo;
+using Net.Tortevik.PRINORA.Context.Model.Job.JobInfo.Scripts;
 using Net.Tortevik.PRINORA.Context.Model.JobCredentials;
 using PRINORA.Channel.Contract.DataContract;
 
@@ -19,7 +22,17 @@ namespace Net.Tortevik.PRINORA.Context.Model.Job
             _jobInfo = new BaseJobInfoModel(info.JobInfo);
             ScheduleInfo = new ScheduleInfoModel(this, info.ScheduleInfo);
             _systemCredentials = new SystemCredentialsModel(info.SystemCredentialsInfo);
+            var scripts = info.JobInfo?.ScriptsInfo;
+            Scripts = new ObservableCollection<ScriptInfoModel>(
+                (scripts?.Before ?? new global::PRINORA.Channel.Contract.DataContract.JobInfo.Scripts.ScriptInfo[0])
+                .Concat(scripts?.After ?? new global::PRINORA.Channel.Contract.DataContract.JobInfo.Scripts.ScriptInfo[0])
+                .Select(x => new ScriptInfoModel(x)));
         }
+
+        /// <summary>
+        /// The job's custom scripts, those run before the backup first.
+        /// </summary>
+        public ObservableCollection<ScriptInfoModel> Scripts { get; }
 
         public ScheduleInfoModel ScheduleInfo { get; }
 

@@ -18,6 +18,7 @@ namespace Net.Tortevik.PRINORA.Context.Model.Job
             LoadJobsCommand = new CommandModel(_ => LoadJobs());
             DeleteJobCommand = new CommandModel(p => DeleteJob(p as JobItemModel));
             LoadJobSettingsCommand = new CommandModel(p => LoadJobSettings(p as JobItemModel));
+            AppModel.Instance.AppController.JobsController.JobStatusUpdated += OnJobStatusUpdated;
         }
 
         public ObservableCollection<JobItemModel> Jobs { get; }
@@ -71,6 +72,19 @@ namespace Net.Tortevik.PRINORA.Context.Model.Job
                 return;
             var info = Channel.RunF(s => s.LoadJobSettings(job.JobId));
             OnUiThread(() => JobSettings = BaseJobSettingsModel.Create(info, this));
+        }
+
+        /// <summary>
+        /// Shows the status the service reports for a listed job (a run started or ended).
+        /// </summary>
+        private void OnJobStatusUpdated(object sender, Controllers.JobRoutedEventArgs e)
+        {
+            PostToUiThread(() =>
+            {
+                var job = Jobs.FirstOrDefault(j => j.JobId == e.JobId);
+                if (job != null)
+                    job.JobStatus = e.JobStatus;
+            });
         }
 
         /// <summary>

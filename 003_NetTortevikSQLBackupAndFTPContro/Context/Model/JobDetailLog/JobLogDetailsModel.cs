@@ -103,8 +103,14 @@ namespace Net.Tortevik.PRINORA.Context.Model.JobDetailLog
         {
             var type = MessageType;
             var records = Channel.RunF(s => s.LoadChunkJobLogDetail(BackupId, offset, limit, type)) ?? new JobLogRecord[0];
+            // A running job may have written lines since they were counted: the page holds them,
+            // so the count grows and the next delta starts after them.
+            lock (_syncRoot)
+                _lastLogId = Math.Max(_lastLogId, records.Select(r => r.Id).DefaultIfEmpty().Max());
             OnUiThread(() =>
             {
+                if (offset + records.Length > PaginationItems.TotalCount)
+                    PaginationItems.SetTotalCount(offset + records.Length);
                 LogItems.Clear();
                 foreach (var record in records)
                     LogItems.Add(new JobLogDetailsItemModel(record));

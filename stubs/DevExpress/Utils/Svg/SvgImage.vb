@@ -26,6 +26,14 @@ Namespace DevExpress.Utils.Svg
             End Using
         End Function
 
+        ''' <summary>An image read from SVG bytes (as resources hold them); Nothing stays Nothing.</summary>
+        Public Shared Widening Operator CType(data As Byte()) As SvgImage
+            If data Is Nothing Then Return Nothing
+            Using ms As New MemoryStream(data)
+                Return New SvgImage(ms)
+            End Using
+        End Operator
+
         Public Shared Function FromStream(stream As Stream) As SvgImage
             Return New SvgImage(stream)
         End Function

@@ -16,7 +16,7 @@ Namespace DevExpress.XtraEditors.Camera
                 Dim r = dlg.ShowDialog()
                 If r = DialogResult.OK Then
                     Using fs = IO.File.OpenRead(dlg.FileName)
-                        _image = New Bitmap(Drawing.Image.FromStream(fs))
+                        _image = New Bitmap(System.Drawing.Image.FromStream(fs))
                     End Using
                 End If
                 Return r

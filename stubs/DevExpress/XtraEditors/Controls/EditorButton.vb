@@ -50,10 +50,10 @@ Namespace DevExpress.XtraEditors.Controls
         Public Function DisplayText() As String
             If Not String.IsNullOrEmpty(Caption) Then Return Caption
             Select Case Kind
-                Case ButtonPredefines.Combo, ButtonPredefines.DropDown, ButtonPredefines.Down : Return ChrW(&H25BC)
+                Case ButtonPredefines.Combo, ButtonPredefines.DropDown, ButtonPredefines.Down : Return "v"
                 Case ButtonPredefines.Ellipsis : Return "..."
                 Case ButtonPredefines.Clear, ButtonPredefines.Delete, ButtonPredefines.Close : Return "x"
-                Case ButtonPredefines.Up, ButtonPredefines.SpinUp : Return ChrW(&H25B2)
+                Case ButtonPredefines.Up, ButtonPredefines.SpinUp : Return "^"
                 Case ButtonPredefines.Plus : Return "+"
                 Case ButtonPredefines.Minus : Return "-"
                 Case ButtonPredefines.Ok : Return "OK"

@@ -14,6 +14,10 @@ Namespace DevExpress.XtraEditors.Controls
             Next
         End Sub
 
+        Public Overloads Function Add(description As String, value As Object, imageIndex As Integer) As Integer
+            Return Add(New ImageComboBoxItem(description, value, imageIndex))
+        End Function
+
         ''' <summary>The item whose Value equals the given value.</summary>
         Public Function GetItem(value As Object) As ImageComboBoxItem
             For Each o In Me

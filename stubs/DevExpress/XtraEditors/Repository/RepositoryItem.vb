@@ -13,6 +13,7 @@ Namespace DevExpress.XtraEditors.Repository
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class RepositoryItem
         Inherits Component
+        Implements ISupportInitialize
 
         Private _readOnly As Boolean
         Private _ownerEdit As BaseEdit
@@ -170,6 +171,12 @@ Namespace DevExpress.XtraEditors.Repository
 
         Protected Friend Sub RaiseEditValueChanging(sender As Object, e As ChangingEventArgs)
             RaiseEvent EditValueChanging(sender, e)
+        End Sub
+
+        Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

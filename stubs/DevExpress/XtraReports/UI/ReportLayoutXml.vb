@@ -116,6 +116,7 @@ Namespace DevExpress.XtraReports.UI
                 If v Is Nothing Then Continue For
                 e.SetAttributeValue(pi.Name, Convert.ToString(v, Inv))
             Next
+            If c.Tag IsNot Nothing AndAlso IsSimple(c.Tag.GetType()) Then e.SetAttributeValue("Tag", Convert.ToString(c.Tag, Inv))
             e.SetAttributeValue("X", c.LocationFloat.X.ToString(Inv))
             e.SetAttributeValue("Y", c.LocationFloat.Y.ToString(Inv))
             e.SetAttributeValue("Width", c.SizeF.Width.ToString(Inv))
@@ -243,6 +244,9 @@ Namespace DevExpress.XtraReports.UI
             For Each a In e.Attributes()
                 Select Case a.Name.LocalName
                     Case "Type", "X", "Y", "Width", "Height", "Margins", "Font"
+                        Continue For
+                    Case "Tag"
+                        c.Tag = a.Value
                         Continue For
                 End Select
                 Dim pi = c.GetType().GetProperty(a.Name.LocalName, BindingFlags.Public Or BindingFlags.Instance)

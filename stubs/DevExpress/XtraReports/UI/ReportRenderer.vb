@@ -31,6 +31,8 @@ Namespace DevExpress.XtraReports.UI
         Private _capacity As Integer
         Private _landscape As Boolean
         Private _calcDepth As Integer
+        Private _pageSize As SizeF
+        Private _topMargin As Single
 
         Private _pages As List(Of Page)
         Private _page As Page
@@ -54,6 +56,8 @@ Namespace DevExpress.XtraReports.UI
             _contentWidth = Math.Max(w - m.Left - m.Right, _unitsPerInch)
             _chars = CInt(Math.Max(20, Math.Round(_contentWidth / _unitsPerInch * 12)))
             _capacity = CInt(Math.Max(10, Math.Floor((h - m.Top - m.Bottom) / _unitsPerInch * 6)))
+            _pageSize = New SizeF(w / _unitsPerInch * 72, h / _unitsPerInch * 72)
+            _topMargin = m.Top / _unitsPerInch * 72
         End Sub
 
         Public ReadOnly Property CurrentRow As Object
@@ -97,7 +101,7 @@ Namespace DevExpress.XtraReports.UI
             Run()
             If _page IsNot Nothing Then EndPage()
             If _pages.Count = 0 Then
-                _pages.Add(New Page() With {.Landscape = _landscape, .Width = _chars})
+                _pages.Add(New Page() With {.Landscape = _landscape, .Width = _chars, .SizeInPoints = _pageSize, .TopMarginInPoints = _topMargin})
             End If
             Dim total = _pages.Count.ToString()
             For i = 0 To _pages.Count - 1
@@ -255,7 +259,7 @@ Namespace DevExpress.XtraReports.UI
         ' ---- pages ----
 
         Private Sub StartPage()
-            _page = New Page() With {.Landscape = _landscape, .Width = _chars}
+            _page = New Page() With {.Landscape = _landscape, .Width = _chars, .SizeInPoints = _pageSize, .TopMarginInPoints = _topMargin}
             _pages.Add(_page)
             _pageFirstRow = Math.Max(_rowIndex, 0)
             Dim first = _pages.Count = 1
@@ -270,7 +274,8 @@ Namespace DevExpress.XtraReports.UI
         Private Sub EndPage()
             Dim footer = RenderBand(_report.Bands.OfType(Of PageFooterBand)().FirstOrDefault(), -1)
             Dim bottom = RenderBand(_report.Bands.OfType(Of BottomMarginBand)().FirstOrDefault(), -1)
-            While _page.Lines.Count < _capacity - footer.Count
+            ' The page footer sits at the bottom of the page.
+            While (footer.Count > 0 OrElse bottom.Count > 0) AndAlso _page.Lines.Count < _capacity - footer.Count
                 _page.Lines.Add("")
             End While
             _page.Lines.AddRange(footer)

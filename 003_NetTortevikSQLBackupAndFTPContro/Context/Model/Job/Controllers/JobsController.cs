@@ -23,12 +23,15 @@ namespace Net.Tortevik.PRINORA.Context.Model.Job.Controllers
     /// </summary>
     public class JobRoutedEventArgs : EventArgs
     {
-        public JobRoutedEventArgs(int jobId)
+        public JobRoutedEventArgs(int jobId, JobRunStatus jobStatus)
         {
             JobId = jobId;
+            JobStatus = jobStatus;
         }
 
         public int JobId { get; }
+
+        public JobRunStatus JobStatus { get; }
     }
 
     /// <summary>
@@ -43,7 +46,7 @@ namespace Net.Tortevik.PRINORA.Context.Model.Job.Controllers
         public void RaiseBackupUpdated(int jobId, long backupId) =>
             BackupUpdated?.Invoke(this, new BackupRoutedEventArgs(jobId, backupId));
 
-        public void RaiseJobStatusUpdated(int jobId) =>
-            JobStatusUpdated?.Invoke(this, new JobRoutedEventArgs(jobId));
+        public void RaiseJobStatusUpdated(int jobId, JobRunStatus jobStatus) =>
+            JobStatusUpdated?.Invoke(this, new JobRoutedEventArgs(jobId, jobStatus));
     }
 }

@@ -183,7 +183,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Return If(d.TimeOfDay = TimeSpan.Zero, d.ToShortDateString(), d.ToString("g"))
             End If
             If TypeOf value Is Boolean Then Return If(CBool(value), "Oui", "Non")
-            If TypeOf value Is Drawing.Image OrElse TypeOf value Is Byte() Then Return ""
+            If TypeOf value Is System.Drawing.Image OrElse TypeOf value Is Byte() Then Return ""
             Return Convert.ToString(value, Globalization.CultureInfo.CurrentCulture)
         End Function
 

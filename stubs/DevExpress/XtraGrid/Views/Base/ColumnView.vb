@@ -31,6 +31,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _filterEvaluatorText As String
         Private _filterEvaluator As ExpressionEvaluator
         Private _dataVersion As Integer
+        Private _populatePending As Boolean
 
         Public Event FocusedRowChanged As FocusedRowChangedEventHandler
         Public Event FocusedColumnChanged As FocusedColumnChangedEventHandler
@@ -146,13 +147,26 @@ Namespace DevExpress.XtraGrid.Views.Base
             _newRowIndex = -1
             _rowModified = False
             Dim prev = _focused
-            EnsureList()
-            If Columns.Count = 0 AndAlso OptionsBehavior.AutoPopulateColumns AndAlso _list IsNot Nothing Then PopulateColumns()
-            _focused = If(RowCount > 0, 0, GridControl.InvalidRowHandle)
-            SyncCurrency()
+            _focused = GridControl.InvalidRowHandle
+            ' A view without columns shows every field; while it is being initialized its columns may still come.
+            _populatePending = Columns.Count = 0 AndAlso OptionsBehavior.AutoPopulateColumns AndAlso DataSource IsNot Nothing
+            If _populatePending AndAlso Not IsLockUpdate AndAlso Not (GridControl IsNot Nothing AndAlso GridControl.IsInitializing) Then
+                _populatePending = False
+                PopulateColumns()
+            End If
             RaiseEvent DataSourceChanged(Me, EventArgs.Empty)
+            If prev <> GridControl.InvalidRowHandle Then RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, _focused))
+            ' The rows are read when first needed (the grid shows them, or the program asks for a row).
+            If GridControl IsNot Nothing AndAlso GridControl.IsHandleCreated Then EnsureRows()
             OnLayoutChanged()
-            If prev <> _focused OrElse _focused = 0 Then RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, _focused))
+        End Sub
+
+        Public Overrides Sub EndUpdate()
+            MyBase.EndUpdate()
+            If _populatePending AndAlso Not IsLockUpdate AndAlso Not (GridControl IsNot Nothing AndAlso GridControl.IsInitializing) Then
+                _populatePending = False
+                If Columns.Count = 0 Then PopulateColumns()
+            End If
         End Sub
 
         Private Sub EnsureList()
@@ -176,6 +190,9 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Private Sub OnListChanged(sender As Object, e As ListChangedEventArgs)
             If _suppressListChanged Then Return
+            ' The focused object as the rows stood before the change, to find it again afterwards.
+            Dim before As Object = Nothing
+            If Not _rowsDirty AndAlso _focused >= 0 AndAlso _focused < _rows.Count AndAlso _rows(_focused) < _list.Count Then before = _list(_rows(_focused))
             _dataVersion += 1
             Select Case e.ListChangedType
                 Case ListChangedType.ItemChanged
@@ -187,7 +204,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     If _newRowIndex >= 0 AndAlso (_newRowIndex >= _list.Count) Then _newRowIndex = -1
                     _rowsDirty = True
             End Select
-            Dim focusedRow = If(_rowsDirty, GetRow(_focused), Nothing)
+            Dim focusedRow = before
             If _rowsDirty Then
                 EnsureRows()
                 If _focused <> GridControl.NewItemRowHandle Then
@@ -351,7 +368,16 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If si.Column Is Nothing OrElse si.Column.GroupIndex >= 0 OrElse si.SortOrder = ColumnSortOrder.None Then Continue For
                 keys.Add(New KeyValuePair(Of GridColumn, Boolean)(si.Column, si.SortOrder = ColumnSortOrder.Descending))
             Next
-            If keys.Count = 0 OrElse _rows.Count < 2 Then Return
+            If keys.Count > 0 AndAlso _rows.Count > 1 Then SortRows(keys)
+            ' A view with rows always has a focused row: the first one when none was focused yet.
+            If _focused = GridControl.InvalidRowHandle AndAlso _rows.Count > 0 Then
+                _focused = 0
+                SyncCurrency()
+                RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(GridControl.InvalidRowHandle, 0))
+            End If
+        End Sub
+
+        Private Sub SortRows(keys As List(Of KeyValuePair(Of GridColumn, Boolean)))
             Dim values = _rows.ToDictionary(Function(i) i, Function(i) keys.Select(Function(k) SortValue(i, k.Key)).ToArray())
             Dim sorted = _rows.ToList()
             sorted.Sort(Function(a, b)
@@ -745,8 +771,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         ''' <summary>Sets the selection from the display (the user's clicks).</summary>
-        Friend Sub SetSelectionFromDisplay(handles As IEnumerable(Of Integer))
-            Dim now = handles.Where(Function(h) IsValidRowHandle(h)).Distinct().OrderBy(Function(h) h).ToList()
+        Friend Sub SetSelectionFromDisplay(rowHandles As IEnumerable(Of Integer))
+            Dim now = rowHandles.Where(Function(h) IsValidRowHandle(h)).Distinct().OrderBy(Function(h) h).ToList()
             If now.SequenceEqual(_selected.OrderBy(Function(h) h)) Then Return
             _selected.Clear()
             _selected.AddRange(now)

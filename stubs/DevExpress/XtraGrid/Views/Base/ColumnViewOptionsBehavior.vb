@@ -8,7 +8,7 @@ Namespace DevExpress.XtraGrid.Views.Base
     Public Class ColumnViewOptionsBehavior
 
         Public Property Editable As Boolean = True
-        Public Property ReadOnly As Boolean
+        Public Property [ReadOnly] As Boolean
         Public Property EditorShowMode As DevExpress.Utils.EditorShowMode = DevExpress.Utils.EditorShowMode.Default
         Public Property AutoPopulateColumns As Boolean = True
         Public Property AllowAddRows As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default

@@ -1,0 +1,9 @@
+' Stands in for the DevExpress type DevExpress.DashboardWin.Bars.DataRibbonPage (plain stand-in written from the program's calls).
+Namespace DevExpress.DashboardWin.Bars
+
+    ''' <summary>Ribbon page of the dashboard designer.</summary>
+    Public Class DataRibbonPage
+        Inherits DevExpress.XtraBars.Ribbon.RibbonPage
+    End Class
+
+End Namespace

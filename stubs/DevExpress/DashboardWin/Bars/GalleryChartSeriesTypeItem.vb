@@ -1,0 +1,9 @@
+' Stands in for the DevExpress type DevExpress.DashboardWin.Bars.GalleryChartSeriesTypeItem (plain stand-in written from the program's calls).
+Namespace DevExpress.DashboardWin.Bars
+
+    ''' <summary>Ribbon gallery command item of the dashboard designer (a plain gallery item).</summary>
+    Public Class GalleryChartSeriesTypeItem
+        Inherits DevExpress.XtraBars.RibbonGalleryBarItem
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+' Stands in for the DevExpress type DevExpress.DashboardWin.Bars.MapLegendPositionPageGroup (plain stand-in written from the program's calls).
+Namespace DevExpress.DashboardWin.Bars
+
+    ''' <summary>Ribbon page group of the dashboard designer.</summary>
+    Public Class MapLegendPositionPageGroup
+        Inherits DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    End Class
+
+End Namespace

@@ -1,0 +1,18 @@
+' Stands in for the DevExpress type DevExpress.XtraBars.Ribbon.RibbonPageCategoryCollection (plain stand-in written from the program's calls).
+Imports System.ComponentModel
+Imports System.Windows.Forms
+
+Namespace DevExpress.XtraBars.Ribbon
+
+    ''' <summary>Page categories of a ribbon.</summary>
+    Public Class RibbonPageCategoryCollection
+        Inherits System.Collections.ObjectModel.Collection(Of RibbonPageCategory)
+
+        Public Sub AddRange(categories As RibbonPageCategory())
+            For Each c In categories
+                Add(c)
+            Next
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,18 @@
+' Stands in for the DevExpress type DevExpress.XtraBars.ToastNotifications.ToastNotificationCollection (plain stand-in written from the program's calls).
+Imports System.ComponentModel
+Imports System.Windows.Forms
+
+Namespace DevExpress.XtraBars.ToastNotifications
+
+    ''' <summary>Notifications of a toast manager.</summary>
+    Public Class ToastNotificationCollection
+        Inherits System.Collections.ObjectModel.Collection(Of IToastNotificationProperties)
+
+        Public Sub AddRange(items As IToastNotificationProperties())
+            For Each i In items
+                Add(i)
+            Next
+        End Sub
+    End Class
+
+End Namespace

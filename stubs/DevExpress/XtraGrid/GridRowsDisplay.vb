@@ -1,0 +1,830 @@
+' Helper of the DevExpress stand-in (no DevExpress type of this name): the WinForms DataGridView that draws a
+' GridControl's table view in virtual mode and hands the user's clicks and edits back to the view.
+Imports System.ComponentModel
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports DevExpress.Utils
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Views.Base
+Imports DevExpress.XtraGrid.Views.Grid
+Imports DevExpress.XtraGrid.Views.Grid.ViewInfo
+
+Namespace DevExpress.XtraGrid
+
+    Friend Class GridRowsDisplay
+        Inherits DataGridView
+
+        ''' <summary>A column that shows a check box glyph (checked/unchecked) drawn by the grid; clicks toggle it.</summary>
+        Private Class CheckColumn
+            Inherits DataGridViewImageColumn
+
+            Private Shared ReadOnly _glyphs As New Dictionary(Of Boolean, Bitmap)()
+
+            Public Sub New()
+                ImageLayout = DataGridViewImageCellLayout.Normal
+                DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                DefaultCellStyle.NullValue = Nothing
+            End Sub
+
+            Public Shared Function Glyph(isChecked As Boolean) As Bitmap
+                SyncLock _glyphs
+                    Dim bmp As Bitmap = Nothing
+                    If Not _glyphs.TryGetValue(isChecked, bmp) Then
+                        bmp = New Bitmap(13, 13)
+                        Using g = Graphics.FromImage(bmp)
+                            ControlPaint.DrawCheckBox(g, 0, 0, 13, 13, If(isChecked, ButtonState.Checked Or ButtonState.Flat, ButtonState.Normal Or ButtonState.Flat))
+                        End Using
+                        _glyphs(isChecked) = bmp
+                    End If
+                    Return bmp
+                End SyncLock
+            End Function
+        End Class
+
+        Private ReadOnly _grid As GridControl
+        Private _view As ColumnView
+        Private ReadOnly _cols As New List(Of GridColumn)()
+        Private _offset As Integer
+        Private _newSlot As Boolean
+        Private _newSlotTop As Boolean
+        Private _syncing As Integer
+        Private _rawEditCell As Point = New Point(-1, -1)
+        Private _hosted As DevExpress.XtraEditors.BaseEdit
+        Private _hostedHandle As Integer
+        Private _hostedColumn As GridColumn
+        Private _currentBeforeClick As Point = New Point(-1, -1)
+        Private _signature As String
+        Private _editRequested As Boolean
+        Private WithEvents _editTimer As New Timer()
+
+        Public Sub New(grid As GridControl)
+            _grid = grid
+            VirtualMode = True
+            AllowUserToAddRows = False
+            AllowUserToDeleteRows = False
+            AllowUserToResizeRows = False
+            AllowUserToOrderColumns = False
+            SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            EditMode = DataGridViewEditMode.EditProgrammatically
+            RowHeadersWidth = 24
+            BackgroundColor = SystemColors.Window
+            BorderStyle = BorderStyle.None
+            ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize
+            StandardTab = True
+        End Sub
+
+        ' ---------------------------------------------------------------- rows and handles
+
+        Private ReadOnly Property Gv As GridView
+            Get
+                Return TryCast(_view, GridView)
+            End Get
+        End Property
+
+        Private Function HandleOf(displayRow As Integer) As Integer
+            If _view Is Nothing OrElse displayRow < 0 Then Return GridControl.InvalidRowHandle
+            If _newSlot Then
+                If _newSlotTop Then
+                    If displayRow = 0 Then Return GridControl.NewItemRowHandle
+                    Return displayRow - 1
+                End If
+                If displayRow = _view.RowCount Then Return GridControl.NewItemRowHandle
+            End If
+            Return displayRow
+        End Function
+
+        Private Function DisplayRowOf(rowHandle As Integer) As Integer
+            If _view Is Nothing Then Return -1
+            If rowHandle = GridControl.NewItemRowHandle Then
+                If Not _newSlot Then Return -1
+                Return If(_newSlotTop, 0, _view.RowCount)
+            End If
+            If rowHandle < 0 OrElse rowHandle >= _view.RowCount Then Return -1
+            Return If(_newSlot AndAlso _newSlotTop, rowHandle + 1, rowHandle)
+        End Function
+
+        ''' <summary>True for the empty new item row (no new row started yet).</summary>
+        Private Function IsPlaceholder(displayRow As Integer) As Boolean
+            Return HandleOf(displayRow) = GridControl.NewItemRowHandle AndAlso Not _view.IsNewRowEditing
+        End Function
+
+        Private Function ColumnAt(columnIndex As Integer) As GridColumn
+            Dim i = columnIndex - _offset
+            Return If(i >= 0 AndAlso i < _cols.Count, _cols(i), Nothing)
+        End Function
+
+        Private ReadOnly Property HasSelector As Boolean
+            Get
+                Return _offset = 1
+            End Get
+        End Property
+
+        ' ---------------------------------------------------------------- building
+
+        ''' <summary>Recreates the columns from the view's visible columns and sets the row count.</summary>
+        Friend Sub Rebuild(view As ColumnView)
+            Dim signature = LayoutSignature(view)
+            If view IsNot Nothing AndAlso view Is _view AndAlso signature = _signature Then
+                RefreshRows()
+                Return
+            End If
+            _signature = signature
+            CloseHosted(False)
+            _syncing += 1
+            Try
+                If IsCurrentCellInEditMode Then CancelEdit()
+                CurrentCell = Nothing
+                _view = view
+                AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+                Columns.Clear()
+                _cols.Clear()
+                If view Is Nothing Then
+                    RowCount = 0
+                    Return
+                End If
+                Dim gv = TryCast(view, GridView)
+                _offset = 0
+                If gv IsNot Nothing AndAlso gv.OptionsSelection.MultiSelect AndAlso gv.OptionsSelection.MultiSelectMode = GridMultiSelectMode.CheckBoxRowSelect Then
+                    Dim sel As New CheckColumn() With {.Width = Math.Max(20, gv.OptionsSelection.CheckBoxSelectorColumnWidth), .HeaderText = "", .AutoSizeMode = DataGridViewAutoSizeColumnMode.None}
+                    Columns.Add(sel)
+                    _offset = 1
+                End If
+                Dim visible = view.VisibleColumns
+                If visible.Count = 0 AndAlso TypeOf view Is DevExpress.XtraGrid.Views.WinExplorer.WinExplorerView Then
+                    Dim t = DirectCast(view, DevExpress.XtraGrid.Views.WinExplorer.WinExplorerView).ColumnSet.TextColumn
+                    If t IsNot Nothing Then visible.Add(t)
+                End If
+                For Each c In visible
+                    Dim dc As DataGridViewColumn
+                    Dim t = c.ColumnType
+                    If IsCheckColumn(c, t) Then
+                        dc = New CheckColumn()
+                    ElseIf GetType(Image).IsAssignableFrom(t) OrElse t Is GetType(Byte()) Then
+                        dc = New DataGridViewImageColumn() With {.ImageLayout = DataGridViewImageCellLayout.Zoom}
+                    Else
+                        dc = New DataGridViewTextBoxColumn()
+                    End If
+                    dc.HeaderText = c.GetCaption()
+                    dc.ToolTipText = If(c.ToolTip, "")
+                    dc.Width = Math.Max(c.Width, Math.Max(c.MinWidth, 5))
+                    dc.MinimumWidth = Math.Max(2, Math.Min(c.MinWidth, dc.Width))
+                    dc.SortMode = DataGridViewColumnSortMode.Programmatic
+                    dc.ReadOnly = Not view.CanEditColumn(c)
+                    dc.Resizable = If(c.OptionsColumn.FixedWidth, DataGridViewTriState.False, DataGridViewTriState.True)
+                    If c.SortOrder = DevExpress.Data.ColumnSortOrder.Ascending Then dc.HeaderCell.SortGlyphDirection = SortOrder.Ascending
+                    If c.SortOrder = DevExpress.Data.ColumnSortOrder.Descending Then dc.HeaderCell.SortGlyphDirection = SortOrder.Descending
+                    If IsNumericType(t) Then dc.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    Columns.Add(dc)
+                    _cols.Add(c)
+                Next
+                If gv IsNot Nothing Then
+                    If gv.OptionsView.ColumnAutoWidth AndAlso _cols.Count > 0 Then
+                        Try
+                            AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
+                        Catch ex As InvalidOperationException
+                        End Try
+                    End If
+                    If gv.RowHeight > 0 Then RowTemplate.Height = gv.RowHeight
+                    ColumnHeadersVisible = gv.OptionsView.ShowColumnHeaders
+                    RowHeadersVisible = gv.OptionsView.ShowIndicator
+                    MultiSelect = gv.OptionsSelection.MultiSelect
+                Else
+                    MultiSelect = view.OptionsSelection.MultiSelect
+                End If
+                Me.ReadOnly = Not view.OptionsBehavior.Editable OrElse view.OptionsBehavior.[ReadOnly]
+                SetRowCount()
+            Finally
+                _syncing -= 1
+            End Try
+            SyncFocus()
+        End Sub
+
+        ''' <summary>A text that changes whenever the columns or the view options the columns depend on change.</summary>
+        Private Shared Function LayoutSignature(view As ColumnView) As String
+            If view Is Nothing Then Return ""
+            Dim sb As New System.Text.StringBuilder()
+            Dim gv = TryCast(view, GridView)
+            If gv IsNot Nothing Then
+                sb.Append(gv.OptionsSelection.MultiSelect).Append(gv.OptionsSelection.MultiSelectMode).Append(gv.OptionsView.ColumnAutoWidth) _
+                  .Append(gv.RowHeight).Append(gv.OptionsView.ShowColumnHeaders).Append(gv.OptionsView.ShowIndicator).Append("|")
+            End If
+            sb.Append(view.OptionsBehavior.Editable).Append(view.OptionsBehavior.ReadOnly).Append("|")
+            For Each c In view.VisibleColumns
+                sb.Append(c.GetHashCode()).Append(":").Append(c.GetCaption()).Append(":").Append(c.Width).Append(":").Append(c.SortOrder) _
+                  .Append(":").Append(view.CanEditColumn(c)).Append(":").Append(c.ColumnType.Name).Append(":").Append(If(c.ColumnEdit Is Nothing, "", c.ColumnEdit.GetType().Name)).Append(";")
+            Next
+            Return sb.ToString()
+        End Function
+
+        Private Shared Function IsCheckColumn(c As GridColumn, t As Type) As Boolean
+            If TypeOf c.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit Then Return True
+            If c.ColumnEdit IsNot Nothing Then Return False
+            Return t Is GetType(Boolean) OrElse t Is GetType(Boolean?)
+        End Function
+
+        Private Shared Function IsNumericType(t As Type) As Boolean
+            t = If(Nullable.GetUnderlyingType(t), t)
+            Return t Is GetType(Decimal) OrElse t Is GetType(Double) OrElse t Is GetType(Single) OrElse t Is GetType(Integer) OrElse t Is GetType(Long) OrElse t Is GetType(Short)
+        End Function
+
+        Private Sub SetRowCount()
+            Dim gv = Me.Gv
+            Dim pos = If(gv Is Nothing, NewItemRowPosition.None, gv.OptionsView.NewItemRowPosition)
+            _newSlot = _view.IsNewRowEditing OrElse (pos <> NewItemRowPosition.None AndAlso _view.OptionsBehavior.Editable AndAlso _cols.Count > 0)
+            _newSlotTop = pos = NewItemRowPosition.Top
+            Dim n = _view.RowCount + If(_newSlot, 1, 0)
+            If RowCount <> n Then
+                If n = 0 Then
+                    Rows.Clear()
+                Else
+                    RowCount = n
+                End If
+            End If
+        End Sub
+
+        ''' <summary>Re-reads the rows (count and values) without rebuilding the columns.</summary>
+        Friend Sub RefreshRows()
+            If _view Is Nothing Then Return
+            _syncing += 1
+            Try
+                SetRowCount()
+            Finally
+                _syncing -= 1
+            End Try
+            Invalidate()
+            SyncFocus()
+        End Sub
+
+        ''' <summary>Puts the current cell (and selection) on the view's focused row and column.</summary>
+        Friend Sub SyncFocus()
+            If _view Is Nothing OrElse Not IsHandleCreated Then Return
+            _syncing += 1
+            Try
+                Dim r = DisplayRowOf(_view.FocusedRowHandle)
+                Dim ci = _cols.IndexOf(_view.FocusedColumn)
+                If ci < 0 AndAlso _cols.Count > 0 Then ci = 0
+                If r >= 0 AndAlso r < RowCount AndAlso ci >= 0 Then
+                    Dim cell = Rows(r).Cells(ci + _offset)
+                    If CurrentCell IsNot cell Then
+                        If IsCurrentCellInEditMode Then EndEdit()
+                        CurrentCell = cell
+                    End If
+                End If
+                If MultiSelect Then
+                    For Each row As DataGridViewRow In Rows
+                        Dim sel = _view.IsRowSelected(HandleOf(row.Index))
+                        If row.Selected <> sel Then row.Selected = sel
+                    Next
+                End If
+            Catch ex As InvalidOperationException
+            Finally
+                _syncing -= 1
+            End Try
+        End Sub
+
+        Friend Property TopRowHandle As Integer
+            Get
+                Return Math.Max(0, HandleOf(FirstDisplayedScrollingRowIndex))
+            End Get
+            Set(value As Integer)
+                Dim r = DisplayRowOf(value)
+                If r >= 0 AndAlso r < RowCount Then
+                    Try
+                        FirstDisplayedScrollingRowIndex = r
+                    Catch ex As InvalidOperationException
+                    End Try
+                End If
+            End Set
+        End Property
+
+        ''' <summary>The screen rectangle of each visible grid column (for the footer).</summary>
+        Friend Function ColumnBounds() As List(Of KeyValuePair(Of GridColumn, Rectangle))
+            Dim list As New List(Of KeyValuePair(Of GridColumn, Rectangle))()
+            For i = 0 To _cols.Count - 1
+                Dim r = GetColumnDisplayRectangle(i + _offset, False)
+                If r.Width > 0 Then list.Add(New KeyValuePair(Of GridColumn, Rectangle)(_cols(i), New Rectangle(r.X + Left, r.Y, r.Width, r.Height)))
+            Next
+            Return list
+        End Function
+
+        Friend Function HitInfo(pt As Point, clientPt As Point) As GridHitInfo
+            Dim h = HitTest(pt.X, pt.Y)
+            Dim col = ColumnAt(h.ColumnIndex)
+            Select Case h.Type
+                Case DataGridViewHitTestType.Cell, DataGridViewHitTestType.RowHeader
+                    Return New GridHitInfo(clientPt, HandleOf(h.RowIndex), If(h.Type = DataGridViewHitTestType.Cell, col, Nothing), True, False)
+                Case DataGridViewHitTestType.ColumnHeader
+                    Return New GridHitInfo(clientPt, GridControl.InvalidRowHandle, col, False, True)
+            End Select
+            Return New GridHitInfo(clientPt, GridControl.InvalidRowHandle, Nothing, False, False)
+        End Function
+
+        ' ---------------------------------------------------------------- values
+
+        Protected Overrides Sub OnCellValueNeeded(e As DataGridViewCellValueEventArgs)
+            MyBase.OnCellValueNeeded(e)
+            If _view Is Nothing Then Return
+            Dim h = HandleOf(e.RowIndex)
+            If HasSelector AndAlso e.ColumnIndex = 0 Then
+                e.Value = CheckColumn.Glyph(_view.IsRowSelected(h))
+                Return
+            End If
+            Dim col = ColumnAt(e.ColumnIndex)
+            If col Is Nothing Then Return
+            If IsPlaceholder(e.RowIndex) Then
+                Dim gv = Me.Gv
+                If TypeOf Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
+                    e.Value = Blank
+                ElseIf e.ColumnIndex = _offset AndAlso gv IsNot Nothing Then
+                    e.Value = gv.NewItemRowText
+                End If
+                Return
+            End If
+            Dim value = _view.GetRowCellValue(h, col)
+            Dim dc = Columns(e.ColumnIndex)
+            If TypeOf dc Is CheckColumn Then
+                Dim isChecked As Boolean
+                Try
+                    isChecked = value IsNot Nothing AndAlso Convert.ToBoolean(value)
+                Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException
+                    isChecked = False
+                End Try
+                e.Value = CheckColumn.Glyph(isChecked)
+            ElseIf TypeOf dc Is DataGridViewImageColumn Then
+                e.Value = If(ToImage(value), Blank)
+            ElseIf _rawEditCell = New Point(e.ColumnIndex, e.RowIndex) Then
+                e.Value = If(value Is Nothing, "", Convert.ToString(value))
+            Else
+                e.Value = _view.GetDisplayTextCore(col, value, _view.GetDataSourceRowIndex(h), h)
+            End If
+        End Sub
+
+        ''' <summary>An empty picture for image cells without a value (instead of the "missing image" cross).</summary>
+        Private Shared ReadOnly Blank As New Bitmap(1, 1)
+
+        Private Shared Function ToImage(value As Object) As Image
+            If TypeOf value Is Image Then Return DirectCast(value, Image)
+            Dim bytes = TryCast(value, Byte())
+            If bytes Is Nothing OrElse bytes.Length = 0 Then Return Nothing
+            Try
+                Using ms As New IO.MemoryStream(bytes)
+                    Return New Bitmap(Image.FromStream(ms))
+                End Using
+            Catch ex As ArgumentException
+                Return Nothing
+            End Try
+        End Function
+
+        Protected Overrides Sub OnCellValuePushed(e As DataGridViewCellValueEventArgs)
+            MyBase.OnCellValuePushed(e)
+            If _view Is Nothing Then Return
+            Dim h = HandleOf(e.RowIndex)
+            Dim col = ColumnAt(e.ColumnIndex)
+            If col Is Nothing OrElse TypeOf Columns(e.ColumnIndex) Is CheckColumn Then Return
+            If IsPlaceholder(e.RowIndex) Then
+                _view.AddNewRow()
+                h = GridControl.NewItemRowHandle
+            End If
+            Dim value = e.Value
+            Try
+                If TypeOf value Is String Then value = DevExpress.Data.DataFieldAccessor.ConvertTo(value, col.ColumnType)
+            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException OrElse TypeOf ex Is ArgumentException
+                MessageBox.Show("Valeur incorrecte : " & Convert.ToString(e.Value), "Saisie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Return
+            End Try
+            If Object.Equals(value, _view.GetRowCellValue(h, col)) Then Return
+            _view.SetRowCellValue(h, col, value)
+        End Sub
+
+        Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
+            e.ThrowException = False
+        End Sub
+
+        ' ---------------------------------------------------------------- styles
+
+        Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
+            MyBase.OnCellFormatting(e)
+            If _view Is Nothing OrElse e.RowIndex < 0 Then Return
+            Dim col = ColumnAt(e.ColumnIndex)
+            If col Is Nothing Then Return
+            Dim h = HandleOf(e.RowIndex)
+            Dim app As New AppearanceObject()
+            Dim gv = Me.Gv
+            If gv IsNot Nothing Then
+                app.Assign(gv.Appearance.Row)
+                If gv.OptionsView.EnableAppearanceOddRow AndAlso h Mod 2 = 1 Then Merge(app, gv.Appearance.OddRow)
+                If gv.OptionsView.EnableAppearanceEvenRow AndAlso h Mod 2 = 0 Then Merge(app, gv.Appearance.EvenRow)
+            End If
+            Merge(app, col.AppearanceCell)
+            If Not IsPlaceholder(e.RowIndex) Then
+                Dim row = _view.GetRow(h)
+                For Each fc In _view.FormatConditions
+                    If Not (fc.ApplyToRow OrElse fc.Column Is col OrElse fc.Column Is Nothing) Then Continue For
+                    Dim v = If(fc.Column Is Nothing, Nothing, _view.GetRowCellValue(h, fc.Column))
+                    If fc.Matches(row, v) Then Merge(app, fc.Appearance)
+                Next
+                For Each rule In _view.FormatRules
+                    If Not rule.Enabled OrElse Not (rule.ApplyToRow OrElse If(rule.ColumnApplyTo, rule.Column) Is col) Then Continue For
+                    Dim ruleApp = RuleAppearance(rule, row)
+                    If ruleApp IsNot Nothing Then Merge(app, ruleApp)
+                Next
+                If gv IsNot Nothing Then
+                    Dim rs As New RowStyleEventArgs(h, New AppearanceObject())
+                    gv.RaiseRowStyle(rs)
+                    Merge(app, rs.Appearance)
+                    Dim cs As New RowCellStyleEventArgs(h, col, _view.GetRowCellValue(h, col), New AppearanceObject())
+                    gv.RaiseRowCellStyle(cs)
+                    Merge(app, cs.Appearance)
+                End If
+            End If
+            If app.Options.UseBackColor AndAlso Not app.BackColor.IsEmpty Then e.CellStyle.BackColor = app.BackColor
+            If app.Options.UseForeColor AndAlso Not app.ForeColor.IsEmpty Then e.CellStyle.ForeColor = app.ForeColor
+            If app.Options.UseFont AndAlso app.HasFont Then e.CellStyle.Font = app.Font
+            If gv IsNot Nothing Then
+                If Not gv.OptionsSelection.EnableAppearanceFocusedRow AndAlso Not MultiSelect Then
+                    e.CellStyle.SelectionBackColor = e.CellStyle.BackColor
+                    e.CellStyle.SelectionForeColor = e.CellStyle.ForeColor
+                End If
+                If Not gv.Appearance.FocusedRow.BackColor.IsEmpty Then e.CellStyle.SelectionBackColor = gv.Appearance.FocusedRow.BackColor
+                If Not gv.Appearance.FocusedRow.ForeColor.IsEmpty Then e.CellStyle.SelectionForeColor = gv.Appearance.FocusedRow.ForeColor
+                If gv.OptionsSelection.EnableAppearanceFocusedCell AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = e.RowIndex AndAlso CurrentCell.ColumnIndex = e.ColumnIndex AndAlso Not gv.Appearance.FocusedCell.BackColor.IsEmpty Then
+                    e.CellStyle.SelectionBackColor = gv.Appearance.FocusedCell.BackColor
+                    e.CellStyle.SelectionForeColor = If(gv.Appearance.FocusedCell.ForeColor.IsEmpty, ForeColor, gv.Appearance.FocusedCell.ForeColor)
+                End If
+            End If
+            If IsPlaceholder(e.RowIndex) Then e.CellStyle.ForeColor = SystemColors.GrayText
+        End Sub
+
+        Private Shared Sub Merge(target As AppearanceObject, source As AppearanceObject)
+            If source Is Nothing Then Return
+            If source.Options.UseBackColor AndAlso Not source.BackColor.IsEmpty Then target.BackColor = source.BackColor
+            If source.Options.UseForeColor AndAlso Not source.ForeColor.IsEmpty Then target.ForeColor = source.ForeColor
+            If source.Options.UseFont AndAlso source.HasFont Then target.Font = source.Font
+        End Sub
+
+        ''' <summary>The appearance of an expression rule whose expression the row meets (Nothing otherwise).</summary>
+        Private Shared Function RuleAppearance(rule As GridFormatRule, row As Object) As AppearanceObject
+            Dim expr = TryCast(rule.Rule, DevExpress.XtraEditors.FormatConditionRuleExpression)
+            If expr Is Nothing OrElse row Is Nothing OrElse String.IsNullOrEmpty(expr.Expression) Then Return Nothing
+            Try
+                If New DevExpress.Data.Filtering.Helpers.ExpressionEvaluator(expr.Expression).Fit(row) Then Return expr.Appearance
+            Catch ex As Exception
+            End Try
+            Return Nothing
+        End Function
+
+        ' ---------------------------------------------------------------- focus, selection, clicks
+
+        Protected Overrides Sub OnCurrentCellChanged(e As EventArgs)
+            MyBase.OnCurrentCellChanged(e)
+            If _syncing > 0 OrElse _view Is Nothing OrElse CurrentCell Is Nothing Then Return
+            Dim r = CurrentCell.RowIndex
+            Dim col = ColumnAt(CurrentCell.ColumnIndex)
+            Dim h = HandleOf(r)
+            If Not IsPlaceholder(r) AndAlso h <> _view.FocusedRowHandle Then
+                If Not _view.SetFocusedRowHandleCore(h) Then
+                    BeginInvoke(New MethodInvoker(AddressOf SyncFocus))
+                    Return
+                End If
+            End If
+            If col IsNot Nothing Then _view.SetFocusedColumnFromDisplay(col)
+        End Sub
+
+        Protected Overrides Sub OnSelectionChanged(e As EventArgs)
+            MyBase.OnSelectionChanged(e)
+            If _syncing > 0 OrElse _view Is Nothing OrElse Not MultiSelect Then Return
+            If HasSelector Then
+                ' With check-box selection only the check boxes select rows.
+                BeginInvoke(New MethodInvoker(AddressOf SyncFocus))
+                Return
+            End If
+            Dim rowHandles As New List(Of Integer)()
+            For Each row As DataGridViewRow In SelectedRows
+                rowHandles.Add(HandleOf(row.Index))
+            Next
+            _view.SetSelectionFromDisplay(rowHandles)
+        End Sub
+
+        Protected Overrides Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
+            _currentBeforeClick = If(CurrentCell Is Nothing, New Point(-1, -1), New Point(CurrentCell.ColumnIndex, CurrentCell.RowIndex))
+            MyBase.OnCellMouseDown(e)
+        End Sub
+
+        Protected Overrides Sub OnCellMouseClick(e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseClick(e)
+            If _view Is Nothing OrElse e.RowIndex < 0 Then Return
+            RaiseClicks(e, 1)
+            If e.Button = MouseButtons.Left AndAlso e.ColumnIndex >= 0 AndAlso TypeOf Columns(e.ColumnIndex) Is CheckColumn Then
+                ToggleCheck(e.RowIndex, e.ColumnIndex)
+                Return
+            End If
+            If e.Button <> MouseButtons.Left Then Return
+            If _currentBeforeClick = New Point(e.ColumnIndex, e.RowIndex) OrElse IsPlaceholder(e.RowIndex) Then
+                ' The editor opens once it is clear the click is not the first half of a double click.
+                _editTimer.Interval = Math.Max(100, SystemInformation.DoubleClickTime)
+                _editTimer.Start()
+            End If
+        End Sub
+
+        ''' <summary>A click on a check box: selects/unselects the row (selector column) or flips the cell's value.</summary>
+        Private Sub ToggleCheck(rowIndex As Integer, columnIndex As Integer)
+            Dim h = HandleOf(rowIndex)
+            If HasSelector AndAlso columnIndex = 0 Then
+                If _view.IsRowSelected(h) Then _view.UnselectRow(h) Else _view.SelectRow(h)
+            Else
+                Dim col = ColumnAt(columnIndex)
+                If col Is Nothing OrElse Not _view.CanEditColumn(col) OrElse Not _view.RaiseShowingEditor() Then
+                    InvalidateCell(columnIndex, rowIndex)
+                    Return
+                End If
+                If IsPlaceholder(rowIndex) Then
+                    _view.AddNewRow()
+                    h = GridControl.NewItemRowHandle
+                End If
+                Dim v = _view.GetRowCellValue(h, col)
+                Dim now = v IsNot Nothing AndAlso Not TypeOf v Is DBNull AndAlso Convert.ToBoolean(v)
+                _view.SetRowCellValue(h, col, Not now)
+            End If
+            InvalidateRow(rowIndex)
+        End Sub
+
+        Private Sub OnEditTimer(sender As Object, e As EventArgs) Handles _editTimer.Tick
+            _editTimer.Stop()
+            If _view IsNot Nothing AndAlso Not IsDisposed Then ShowEditor()
+        End Sub
+
+        Protected Overrides Sub OnCellMouseDoubleClick(e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseDoubleClick(e)
+            _editTimer.Stop()
+            If _view Is Nothing OrElse e.RowIndex < 0 Then Return
+            RaiseClicks(e, 2)
+        End Sub
+
+        Private Sub RaiseClicks(e As DataGridViewCellMouseEventArgs, clicks As Integer)
+            Dim gv = Me.Gv
+            If gv Is Nothing Then Return
+            Dim cell = GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False)
+            Dim pt = _grid.DisplayToClient(New Point(cell.X + e.X, cell.Y + e.Y), Me)
+            Dim m As New MouseEventArgs(e.Button, clicks, pt.X, pt.Y, 0)
+            Dim h = HandleOf(e.RowIndex)
+            Dim col = ColumnAt(e.ColumnIndex)
+            gv.RaiseRowClick(New RowClickEventArgs(m, h))
+            If col IsNot Nothing Then gv.RaiseRowCellClick(New RowCellClickEventArgs(m, h, col, _view.GetRowCellValue(h, col)))
+        End Sub
+
+        Protected Overrides Sub OnColumnHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
+            MyBase.OnColumnHeaderMouseClick(e)
+            Dim col = ColumnAt(e.ColumnIndex)
+            Dim gv = Me.Gv
+            If col Is Nothing OrElse e.Button <> MouseButtons.Left OrElse (gv IsNot Nothing AndAlso Not gv.OptionsCustomization.AllowSort) Then Return
+            If col.OptionsColumn.AllowSort = DefaultBoolean.False Then Return
+            If Not _view.UpdateCurrentRow() Then Return
+            Dim order = If(col.SortOrder = DevExpress.Data.ColumnSortOrder.Ascending, DevExpress.Data.ColumnSortOrder.Descending, DevExpress.Data.ColumnSortOrder.Ascending)
+            _view.BeginUpdate()
+            Try
+                If (ModifierKeys And Keys.Shift) = 0 Then
+                    For Each si In _view.SortInfo.ToList()
+                        If si.Column IsNot col Then si.Column.SortOrder = DevExpress.Data.ColumnSortOrder.None
+                    Next
+                End If
+                col.SortOrder = order
+            Finally
+                _view.EndUpdate()
+            End Try
+        End Sub
+
+        Protected Overrides Sub OnColumnWidthChanged(e As DataGridViewColumnEventArgs)
+            MyBase.OnColumnWidthChanged(e)
+            If _syncing > 0 OrElse AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill Then Return
+            Dim col = ColumnAt(e.Column.Index)
+            If col Is Nothing Then Return
+            _syncing += 1
+            Try
+                col.Width = e.Column.Width
+            Finally
+                _syncing -= 1
+            End Try
+            _grid.Invalidate(True)
+        End Sub
+
+        Protected Overrides Sub OnScroll(e As ScrollEventArgs)
+            CloseHosted(True)
+            MyBase.OnScroll(e)
+            Parent?.Invalidate(True)
+        End Sub
+
+        Protected Overrides Sub OnDoubleClick(e As EventArgs)
+            MyBase.OnDoubleClick(e)
+            If _view IsNot Nothing Then _view.RaiseDoubleClick(e)
+        End Sub
+
+        Protected Overrides Sub OnClick(e As EventArgs)
+            MyBase.OnClick(e)
+            If _view IsNot Nothing Then _view.RaiseClick(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            If _view IsNot Nothing Then _view.RaiseMouseDown(ToGrid(e))
+        End Sub
+
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            MyBase.OnMouseUp(e)
+            If _view IsNot Nothing Then _view.RaiseMouseUp(ToGrid(e))
+        End Sub
+
+        Protected Overrides Sub OnMouseWheel(e As MouseEventArgs)
+            MyBase.OnMouseWheel(e)
+            If _view IsNot Nothing Then _view.RaiseMouseWheel(ToGrid(e))
+        End Sub
+
+        Private Function ToGrid(e As MouseEventArgs) As MouseEventArgs
+            Dim pt = _grid.DisplayToClient(e.Location, Me)
+            Return New MouseEventArgs(e.Button, e.Clicks, pt.X, pt.Y, e.Delta)
+        End Function
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            If _view IsNot Nothing Then
+                _view.RaiseKeyDown(e)
+                If e.Handled Then Return
+                If e.KeyCode = Keys.F2 AndAlso Not IsCurrentCellInEditMode Then
+                    ShowEditor()
+                    e.Handled = True
+                    Return
+                End If
+                If e.KeyCode = Keys.Escape AndAlso _view.IsRowModified AndAlso Not IsCurrentCellInEditMode Then
+                    _view.CancelUpdateCurrentRow()
+                    e.Handled = True
+                    Return
+                End If
+            End If
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            If _view IsNot Nothing Then _view.RaiseKeyPress(e)
+            If e.Handled Then Return
+            ' A typed character opens the cell's text editor and starts it with that character.
+            If Not Char.IsControl(e.KeyChar) AndAlso Not IsCurrentCellInEditMode AndAlso _hosted Is Nothing AndAlso CurrentCell IsNot Nothing Then
+                ShowEditor()
+                Dim box = TryCast(EditingControl, TextBox)
+                If box IsNot Nothing Then
+                    box.Text = e.KeyChar.ToString()
+                    box.SelectionStart = box.Text.Length
+                    e.Handled = True
+                    Return
+                End If
+            End If
+            MyBase.OnKeyPress(e)
+        End Sub
+
+        Protected Overrides Sub OnEnter(e As EventArgs)
+            MyBase.OnEnter(e)
+            If _view IsNot Nothing Then _view.RaiseGotFocus(e)
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            MyBase.OnLeave(e)
+            If _view Is Nothing Then Return
+            If _hosted IsNot Nothing AndAlso _hosted.ContainsFocus Then Return
+            If IsCurrentCellInEditMode Then EndEdit()
+            _view.RaiseLostFocus(e)
+            _view.UpdateCurrentRow()
+        End Sub
+
+        ' ---------------------------------------------------------------- editors
+
+        ''' <summary>Opens the editor of the current cell: the column's repository editor over the cell, or the
+        ''' grid's text/check cell editor.</summary>
+        Friend Sub ShowEditor()
+            If _view Is Nothing OrElse CurrentCell Is Nothing Then Return
+            If IsCurrentCellInEditMode OrElse _hosted IsNot Nothing Then Return
+            _editRequested = True
+            Try
+                BeginEdit(True)
+            Finally
+                _editRequested = False
+            End Try
+        End Sub
+
+        Friend Sub CloseEditor(post As Boolean)
+            If _hosted IsNot Nothing Then CloseHosted(post)
+            If IsCurrentCellInEditMode Then
+                If post Then EndEdit() Else CancelEdit()
+            End If
+        End Sub
+
+        Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+            MyBase.OnCellBeginEdit(e)
+            If _view Is Nothing Then Return
+            ' Editors open only when asked (click on the focused cell, a typed key, F2, ShowEditor).
+            If Not _editRequested Then
+                e.Cancel = True
+                Return
+            End If
+            If HasSelector AndAlso e.ColumnIndex = 0 Then Return
+            Dim col = ColumnAt(e.ColumnIndex)
+            If col Is Nothing OrElse Not _view.CanEditColumn(col) Then
+                e.Cancel = True
+                Return
+            End If
+            If IsPlaceholder(e.RowIndex) Then
+                _view.AddNewRow()
+                If Not _view.IsNewRowEditing Then
+                    e.Cancel = True
+                    Return
+                End If
+            End If
+            If Not _view.RaiseShowingEditor() Then
+                e.Cancel = True
+                Return
+            End If
+            If col.ColumnEdit IsNot Nothing Then
+                e.Cancel = True
+                BeginInvoke(New MethodInvoker(Sub() HostEditor(e.RowIndex, e.ColumnIndex)))
+                Return
+            End If
+            _rawEditCell = New Point(e.ColumnIndex, e.RowIndex)
+            InvalidateCell(e.ColumnIndex, e.RowIndex)
+        End Sub
+
+        Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
+            MyBase.OnEditingControlShowing(e)
+            Dim box = TryCast(e.Control, TextBox)
+            If box IsNot Nothing Then BeginInvoke(New MethodInvoker(AddressOf box.SelectAll))
+            If _view IsNot Nothing Then _view.RaiseShownEditor()
+        End Sub
+
+        Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
+            MyBase.OnCellEndEdit(e)
+            _rawEditCell = New Point(-1, -1)
+            If _view IsNot Nothing Then _view.RaiseHiddenEditor()
+        End Sub
+
+        ''' <summary>Shows the column's repository editor over the cell and focuses it.</summary>
+        Private Sub HostEditor(rowIndex As Integer, columnIndex As Integer)
+            If _view Is Nothing OrElse rowIndex >= RowCount Then Return
+            Dim col = ColumnAt(columnIndex)
+            If col Is Nothing OrElse col.ColumnEdit Is Nothing Then Return
+            CloseHosted(True)
+            Dim editor As DevExpress.XtraEditors.BaseEdit
+            Try
+                editor = col.ColumnEdit.CreateEditor()
+            Catch ex As Exception
+                editor = Nothing
+            End Try
+            If editor Is Nothing Then Return
+            _hostedHandle = HandleOf(rowIndex)
+            _hostedColumn = col
+            editor.EditValue = _view.GetRowCellValue(_hostedHandle, col)
+            editor.Bounds = GetCellDisplayRectangle(columnIndex, rowIndex, False)
+            _hosted = editor
+            Controls.Add(editor)
+            editor.BringToFront()
+            AddHandler editor.Leave, AddressOf OnHostedLeave
+            AddHandler editor.KeyDown, AddressOf OnHostedKeyDown
+            _view.SetActiveEditor(editor)
+            editor.Focus()
+            _view.RaiseShownEditor()
+        End Sub
+
+        Private Sub OnHostedLeave(sender As Object, e As EventArgs)
+            If sender Is _hosted Then BeginInvoke(New MethodInvoker(Sub() If sender Is _hosted AndAlso Not _hosted.ContainsFocus Then CloseHosted(True)))
+        End Sub
+
+        Private Sub OnHostedKeyDown(sender As Object, e As KeyEventArgs)
+            If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Tab Then
+                CloseHosted(True)
+                Focus()
+                e.Handled = True
+            ElseIf e.KeyCode = Keys.Escape Then
+                CloseHosted(False)
+                Focus()
+                e.Handled = True
+            End If
+        End Sub
+
+        ''' <summary>Closes the hosted editor, writing its value to the cell when post is True.</summary>
+        Private Sub CloseHosted(post As Boolean)
+            Dim editor = _hosted
+            If editor Is Nothing Then Return
+            _hosted = Nothing
+            RemoveHandler editor.Leave, AddressOf OnHostedLeave
+            RemoveHandler editor.KeyDown, AddressOf OnHostedKeyDown
+            Try
+                If post AndAlso _view IsNot Nothing AndAlso _view.IsValidRowHandle(_hostedHandle) Then
+                    Dim value = editor.EditValue
+                    If Not DevExpress.XtraEditors.BaseEdit.ValuesEqual(value, _view.GetRowCellValue(_hostedHandle, _hostedColumn)) Then
+                        _view.SetRowCellValue(_hostedHandle, _hostedColumn, value)
+                    End If
+                End If
+            Finally
+                If _view IsNot Nothing Then _view.SetActiveEditor(Nothing)
+                Controls.Remove(editor)
+                editor.Dispose()
+                If _view IsNot Nothing Then _view.RaiseHiddenEditor()
+            End Try
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,18 @@
+' Stands in for the DevExpress type DevExpress.XtraLayout.HiddenItemsCollection (plain stand-in written from the program's calls).
+Imports System.ComponentModel
+Imports System.Windows.Forms
+
+Namespace DevExpress.XtraLayout
+
+    ''' <summary>Items kept out of the layout.</summary>
+    Public Class HiddenItemsCollection
+        Inherits System.Collections.ObjectModel.Collection(Of BaseLayoutItem)
+
+        Public Sub AddRange(items As BaseLayoutItem())
+            For Each i In items
+                Add(i)
+            Next
+        End Sub
+    End Class
+
+End Namespace

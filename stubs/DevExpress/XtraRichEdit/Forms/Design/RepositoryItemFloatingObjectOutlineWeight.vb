@@ -1,0 +1,11 @@
+' Stands in for the DevExpress type DevExpress.XtraRichEdit.Forms.Design.RepositoryItemFloatingObjectOutlineWeight (plain stand-in written from the program's calls).
+Namespace DevExpress.XtraRichEdit.Forms.Design
+
+    ''' <summary>The outline weight editor of the rich text editor's ribbon (a plain combo box).</summary>
+    Public Class RepositoryItemFloatingObjectOutlineWeight
+        Inherits DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+
+        Public Property Control As DevExpress.XtraRichEdit.RichEditControl
+    End Class
+
+End Namespace

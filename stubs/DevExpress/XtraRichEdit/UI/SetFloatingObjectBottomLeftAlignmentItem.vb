@@ -1,0 +1,9 @@
+' Stands in for the DevExpress type DevExpress.XtraRichEdit.UI.SetFloatingObjectBottomLeftAlignmentItem (plain stand-in written from the program's calls).
+Namespace DevExpress.XtraRichEdit.UI
+
+    ''' <summary>Ribbon command item of the rich text editor (a plain bar button).</summary>
+    Public Class SetFloatingObjectBottomLeftAlignmentItem
+        Inherits DevExpress.XtraBars.BarButtonItem
+    End Class
+
+End Namespace

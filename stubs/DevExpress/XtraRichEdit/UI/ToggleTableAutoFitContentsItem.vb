@@ -1,0 +1,9 @@
+' Stands in for the DevExpress type DevExpress.XtraRichEdit.UI.ToggleTableAutoFitContentsItem (plain stand-in written from the program's calls).
+Namespace DevExpress.XtraRichEdit.UI
+
+    ''' <summary>Ribbon toggle command item of the rich text editor (a plain check item).</summary>
+    Public Class ToggleTableAutoFitContentsItem
+        Inherits DevExpress.XtraBars.BarCheckItem
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+' Stands in for the DevExpress type DevExpress.XtraScheduler.UI.ActionsRibbonPageGroup (plain stand-in written from the program's calls).
+Namespace DevExpress.XtraScheduler.UI
+
+    ''' <summary>Ribbon page group of the scheduler.</summary>
+    Public Class ActionsRibbonPageGroup
+        Inherits DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+' Stands in for the DevExpress type DevExpress.XtraScheduler.UI.NewAppointmentItem (plain stand-in written from the program's calls).
+Namespace DevExpress.XtraScheduler.UI
+
+    ''' <summary>Ribbon command item of the scheduler (a plain bar button).</summary>
+    Public Class NewAppointmentItem
+        Inherits DevExpress.XtraBars.BarButtonItem
+    End Class
+
+End Namespace

@@ -1,0 +1,60 @@
+Imports DevExpress.Data.Filtering
+Imports DevExpress.Xpo
+Imports ZenvaLin.ORDER
+
+''' <summary>
+''' Validation définitive de factures (les étapes de XRUCommandeFiche.Validation après la
+''' confirmation) puis contrôle de la chaîne par l'écran L.A.F (XRUFactureValid).
+''' </summary>
+<Collection("XpoDefault")>
+Public Class ChaineFacturesTests
+    Inherits BaseDeTest
+
+    ''' <summary>Une facture d'une ligne, validée définitivement comme le fait la fiche.</summary>
+    Private Shared Sub ValiderFacture(uow As UnitOfWork, cli As CLIENT, numero As String)
+        Dim facture As New DOCENTETE(uow) With {.doe_piece = numero, .doe_tiers = cli, .dot_code = 100, .doe_date = New Date(2026, 3, 2)}
+        Dim ligne As New DOCLIGNE(uow) With {.doe_code = facture, .dol_designation = "Plateau", .dol_quantite = 1, .dol_montantHT = 12, .dol_imprimer = True}
+        uow.CommitChanges()
+        facture.majMontantHT(uow, False)
+        facture.DOCECHEANCIERs.Reload()
+        facture.calculEcheance(uow)
+        Assert.True(facture.verifEcheance(uow))
+        facture.doe_estDocValide = True
+        facture.doe_cloture = True
+        uow.CommitChanges()
+        Assert.True(facture.AddBlock(uow, "Validation FACTURE"))
+    End Sub
+
+    ''' <summary>Le bouton de contrôle de l'écran L.A.F ; rend l'état de chaque maillon, dans l'ordre.</summary>
+    Private Shared Function Controler() As Boolean()
+        Using ecran As New XRUFactureValid()
+            ecran.Show()
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarButtonVerif").PerformClick()
+            Return Champ(Of XPCollection)(ecran, "XpCollBlockChain").Cast(Of BLOCKCHAIN_HISTO)().Select(Function(b) b.bkc_checkValid).ToArray()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub DeuxFacturesValidees_ChaineIntacte_PuisDateModifieeSignalee()
+        Using uow As New UnitOfWork()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1}
+            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
+            Dim modele As New CLIENT_MODELE_REGLEMENT(uow) With {.cli_code = cli, .ccr_pardefaut = True, .ccr_solde = True}
+            uow.CommitChanges()
+            ValiderFacture(uow, cli, "FA0001")
+            ValiderFacture(uow, cli, "FA0002")
+        End Using
+
+        Assert.Equal({True, True}, Controler())
+
+        ' Une pièce validée modifiée après coup : son maillon et le suivant ne correspondent plus.
+        Using uow As New UnitOfWork()
+            Dim facture As DOCENTETE = uow.FindObject(Of DOCENTETE)(New BinaryOperator("doe_piece", "FA0001"))
+            facture.doe_date = facture.doe_date.AddDays(1)
+            uow.CommitChanges()
+        End Using
+
+        Assert.Equal({False, False}, Controler())
+    End Sub
+
+End Class

@@ -1,0 +1,94 @@
+Imports System.IO
+Imports DevExpress.Xpo
+Imports DevExpress.Xpo.DB
+Imports Mono.Data.Sqlite
+
+''' <summary>
+''' Le démarrage tel que ModMain l'enchaîne sur une base neuve qui a reçu seed.sql : fenêtre principale, identification,
+''' droits, accueil. Les fenêtres modales (identification, messages) reçoivent leurs réponses d'un minuteur, dans leur
+''' propre boucle de messages.
+''' </summary>
+<Collection("XpoDefault")>
+Public Class DemarrageTests
+    Implements IDisposable
+
+    Private ReadOnly _base As String = Path.Combine(Path.GetTempPath(), "zenvalin_demarrage_" & Guid.NewGuid().ToString("N") & ".db")
+    Private ReadOnly _couche As IDataLayer
+    Private ReadOnly _minuteur As New Timer With {.Interval = 200}
+    Private _login As String
+    Private _motDePasse As String
+    Private ReadOnly _messages As New List(Of String)
+
+    Public Sub New()
+        Using cnx As New SqliteConnection("Data Source=" & _base)
+            cnx.Open()
+            Using cmd = cnx.CreateCommand()
+                cmd.CommandText = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "seed.sql"))
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        _couche = XpoDefault.GetDataLayer("XpoProvider=SQLite;Data Source=" & _base, AutoCreateOption.SchemaOnly)
+        XpoDefault.DataLayer = _couche
+        XpoDefault.Session = Nothing
+        AddHandler _minuteur.Tick, AddressOf Repondre
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _minuteur.Dispose()
+        XpoDefault.DataLayer = Nothing
+        DirectCast(_couche, IDisposable).Dispose()
+        File.Delete(_base)
+    End Sub
+
+    ''' <summary>Remplit et valide la fenêtre d'identification ; ferme les boîtes de message en répondant Non.</summary>
+    Private Sub Repondre(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If TypeOf f Is LumisCore.XIdentificationLumis Then
+                If _login Is Nothing Then
+                    CType(f.Controls("BtnAnnuler"), Button).PerformClick()
+                Else
+                    f.Controls("TxtLogin").Text = _login
+                    f.Controls("TxtMotDePasse").Text = _motDePasse
+                    _login = Nothing
+                    CType(f.Controls("BtnValider"), Button).PerformClick()
+                End If
+                Exit Sub
+            ElseIf f.Modal AndAlso f.GetType().Name.Contains("MessageBox") Then
+                _messages.Add(f.Text)
+                f.DialogResult = DialogResult.No
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Identification_OuvreLaFenetrePrincipaleEtLAccueil()
+        _login = "AdminRALNONO"
+        _motDePasse = ""
+        _minuteur.Start()
+        Dim mdi As New XMdi()
+        mdi.Show()
+        Application.DoEvents()
+
+        Assert.Equal("AdminRalnono", ModMain.GlobCodeUtilisateur)
+        Assert.Contains(mdi.MdiChildren, Function(f) TypeOf f Is Xaccueil)
+        mdi.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MauvaisMotDePasse_EstRefuse()
+        Using uow As New UnitOfWork()
+            Dim user As New ZenvaLin.ORDER.UTILISATEUR(uow) With {.CodeUtilisateur = "U1", .login = "marie", .motDePasse = "juste"}
+            uow.CommitChanges()
+        End Using
+        _login = "marie"
+        _motDePasse = "faux"
+        _minuteur.Start()
+        Dim frm As New LumisCore.XIdentificationLumis(False, Nothing)
+        frm.ShowDialog()
+
+        Assert.False(frm.m_res)
+        Assert.Equal({"Identification"}, _messages)
+    End Sub
+
+End Class

@@ -2721,7 +2721,7 @@ Public Class RalnonoPrestaShop
         ''' 1600×1200 into 800×800 uses 0.5 and gives 800×600. The original image is returned if
         ''' drawing fails.
         ''' </summary>
-        Public Function ResizeImage(ByVal image As Drawing.Image, ByVal size As Drawing.Size, Optional preserveAspectRatio As Boolean = True) As Drawing.Image
+        Public Function ResizeImage(ByVal image As System.Drawing.Image, ByVal size As System.Drawing.Size, Optional preserveAspectRatio As Boolean = True) As System.Drawing.Image
             Try
                 Dim newWidth As Integer
                 Dim newHeight As Integer
@@ -2739,10 +2739,10 @@ Public Class RalnonoPrestaShop
                     newHeight = size.Height
                 End If
 
-                Dim newImage As Drawing.Image = New Drawing.Bitmap(newWidth, newHeight)
+                Dim newImage As System.Drawing.Image = New System.Drawing.Bitmap(newWidth, newHeight)
 
-                Using graphicsHandle As Drawing.Graphics = Drawing.Graphics.FromImage(newImage)
-                    graphicsHandle.InterpolationMode = Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
+                Using graphicsHandle As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(newImage)
+                    graphicsHandle.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
                     graphicsHandle.DrawImage(image, 0, 0, newWidth, newHeight)
                 End Using
 

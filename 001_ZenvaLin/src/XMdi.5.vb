@@ -42,7 +42,7 @@ Partial Public Class XMdi
     Sub InitSkins()
         SkinManager.EnableFormSkins()
         BonusSkins.Register()
-        DevExpress.Utils.AppearanceObject.DefaultFont = New Drawing.Font("Verdana", 8)
+        DevExpress.Utils.AppearanceObject.DefaultFont = New System.Drawing.Font("Verdana", 8)
         WindowsFormsSettings.AllowDpiScale = True
 
 

@@ -260,7 +260,7 @@ Partial Public Class XRUClientFiche
 
     Private Sub SplGeoVille_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim ville As String = cli_facvilleTextEdit.Text
-        RalnonoAPIGeo.RechercheParVille(ville, Me)
+        RalnonoAPIGeo.RechercheParVille(ville, Me, m_arrayCommune)
     End Sub
 
     Public Sub ActualiseCommune()

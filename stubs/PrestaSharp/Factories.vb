@@ -334,8 +334,8 @@ Namespace Bukimedia.PrestaSharp.Lib
         ''' characters turned into one "-". "Pâtes fraîches 1kg" gives "pates-fraiches-1kg".
         ''' </summary>
         Public Shared Function GetLinkRewrite(text As String) As String
-            Dim decomposed As String = If(text, "").Normalize(Text.NormalizationForm.FormD)
-            Dim sb As New Text.StringBuilder()
+            Dim decomposed As String = If(text, "").Normalize(System.Text.NormalizationForm.FormD)
+            Dim sb As New System.Text.StringBuilder()
             For Each c As Char In decomposed
                 If Globalization.CharUnicodeInfo.GetUnicodeCategory(c) = Globalization.UnicodeCategory.NonSpacingMark Then Continue For
                 If Char.IsLetterOrDigit(c) AndAlso c < ChrW(128) Then

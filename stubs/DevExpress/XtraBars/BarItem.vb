@@ -176,6 +176,7 @@ Namespace DevExpress.XtraBars
             ti.Enabled = _enabled
             ti.Visible = IsVisible AndAlso (link Is Nothing OrElse link.Visible)
             ti.Image = ImageOptions.Image
+            ti.AutoToolTip = False
             ti.ToolTipText = If(String.IsNullOrEmpty(Hint), Description, Hint)
             ti.Tag = Me
             If ti.Image IsNot Nothing AndAlso (RibbonStyle And RibbonItemStyles.Large) <> 0 AndAlso Not TypeOf ti Is ToolStripMenuItem Then

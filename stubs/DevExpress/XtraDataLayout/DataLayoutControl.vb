@@ -13,13 +13,16 @@ Namespace DevExpress.XtraDataLayout
         Public Property DataMember As String
         Public Property AutoRetrieveFields As Boolean
 
-        ''' <summary>Writes the captions and displayed values of the shown items to a tab-separated file Excel opens.</summary>
+        ''' <summary>Writes the captions and displayed values of the shown items to an Excel workbook (.xlsx when the
+        ''' name says so, else .xls).</summary>
         Public Sub ExportToXls(path As String)
-            Using w As New StreamWriter(path, False, System.Text.Encoding.UTF8)
-                For Each ci In Items.OfType(Of DevExpress.XtraLayout.LayoutControlItem)()
-                    If ci.Control Is Nothing OrElse Not ci.IsShown Then Continue For
-                    w.WriteLine(ci.Text.Replace(vbTab, " ") & vbTab & If(ci.Control.Text, "").Replace(vbTab, " ").Replace(vbCrLf, " "))
-                Next
+            Dim rows As New List(Of Object())()
+            For Each ci In Items.OfType(Of DevExpress.XtraLayout.LayoutControlItem)()
+                If ci.Control Is Nothing OrElse Not ci.IsShown Then Continue For
+                rows.Add(New Object() {ci.Text, ci.Control.Text})
+            Next
+            Using fs As New FileStream(path, FileMode.Create, FileAccess.Write)
+                DevExpress.XtraGrid.Export.GridExcelExporter.WriteTable(New String() {"", ""}, rows, fs, path.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase))
             End Using
         End Sub
 

@@ -123,22 +123,75 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overridable Sub OnEditValueChanging(e As ChangingEventArgs)
+            If _properties.IsLoading Then Return
             RaiseEvent EditValueChanging(Me, e)
             If Not e.Cancel Then _properties.RaiseEditValueChanging(Me, e)
         End Sub
 
         Protected Overridable Sub OnEditValueChanged()
+            If _properties.IsLoading Then
+                OnTextChanged(EventArgs.Empty)
+                Return
+            End If
             IsModified = True
+            If _userInput AndAlso _properties.EditValueChangedFiringMode = EditValueChangedFiringMode.Buffered Then
+                ' Buffered: typing raises EditValueChanged once the user pauses (or leaves the editor).
+                If _bufferTimer Is Nothing Then
+                    _bufferTimer = New Timer()
+                    AddHandler _bufferTimer.Tick, Sub(s, e) FlushEditValueChanged()
+                End If
+                _bufferTimer.Stop()
+                _bufferTimer.Interval = If(_properties.EditValueChangedDelay > 0, _properties.EditValueChangedDelay, 500)
+                _bufferTimer.Start()
+                _changePending = True
+            Else
+                RaiseEditValueChangedEvents()
+            End If
+            OnTextChanged(EventArgs.Empty)
+        End Sub
+
+        Private _userInput As Boolean
+        Private _changePending As Boolean
+        Private _bufferTimer As Timer
+
+        Private Sub RaiseEditValueChangedEvents()
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             _properties.RaiseEditValueChanged(Me, EventArgs.Empty)
             RaiseEvent Modified(Me, EventArgs.Empty)
-            OnTextChanged(EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Raises a buffered EditValueChanged now.</summary>
+        Protected Sub FlushEditValueChanged()
+            If _bufferTimer IsNot Nothing Then _bufferTimer.Stop()
+            If Not _changePending Then Return
+            _changePending = False
+            RaiseEditValueChangedEvents()
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            FlushEditValueChanged()
+            MyBase.OnLeave(e)
+        End Sub
+
+        Protected Overrides Sub OnValidating(e As CancelEventArgs)
+            FlushEditValueChanged()
+            MyBase.OnValidating(e)
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso _bufferTimer IsNot Nothing Then _bufferTimer.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
 
         ''' <summary>Sets the value as the user's input (through the changing/changed events).</summary>
         Protected Sub SetEditValueFromUser(value As Object)
             If _updatingDisplay > 0 Then Return
-            EditValue = value
+            _userInput = True
+            Try
+                EditValue = value
+            Finally
+                _userInput = False
+            End Try
         End Sub
 
         ''' <summary>True while the editor itself writes its display (so the inner control's change events are its own).</summary>

@@ -77,6 +77,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnEditValueChanged()
             MyBase.OnEditValueChanged()
+            If MyBase.Properties.IsLoading Then Return
             RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             RaiseEvent CheckStateChanged(Me, EventArgs.Empty)
             Properties.RaiseCheckedChanged(Me)

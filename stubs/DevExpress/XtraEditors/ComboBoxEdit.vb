@@ -65,6 +65,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnEditValueChanged()
             MyBase.OnEditValueChanged()
+            If MyBase.Properties.IsLoading Then Return
             RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
             Properties.RaiseSelectedIndexChanged(Me)

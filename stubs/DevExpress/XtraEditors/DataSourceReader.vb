@@ -1,4 +1,4 @@
-' Stands in for the DevExpress type DevExpress.XtraEditors.DataSourceReader (plain stand-in written from the program's calls).
+' Part of the DevExpress stand-in (no DevExpress type of this name): reads rows and fields of editors' data sources.
 Imports System.ComponentModel
 Imports System.Windows.Forms
 

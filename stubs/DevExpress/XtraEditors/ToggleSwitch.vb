@@ -38,6 +38,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnEditValueChanged()
             MyBase.OnEditValueChanged()
+            If MyBase.Properties.IsLoading Then Return
             RaiseEvent Toggled(Me, EventArgs.Empty)
         End Sub
     End Class

@@ -35,6 +35,9 @@ Namespace DevExpress.XtraGrid
         Private ReadOnly _tiles As TileRowsDisplay
         Private ReadOnly _footer As New Panel()
 
+        ''' <summary>A button of the embedded navigator was clicked (raised after EmbeddedNavigator.ButtonClick).</summary>
+        Public Event ButtonClick As DevExpress.XtraEditors.NavigatorButtonClickEventHandler
+
         Public Sub New()
             ViewCollection = New ViewRepositoryCollection(Me)
             EmbeddedNavigator = New GridControlNavigator(Me)
@@ -214,7 +217,7 @@ Namespace DevExpress.XtraGrid
 
         ''' <summary>Rebuilds the display of the main view: columns, rows, find panel, footer and navigator.</summary>
         Private Sub RefreshLayout()
-            If _initCount > 0 OrElse _updateCount > 0 OrElse IsDisposed Then
+            If _initCount > 0 OrElse _updateCount > 0 OrElse IsDisposed OrElse Disposing Then
                 _pendingRefresh = True
                 Return
             End If
@@ -312,6 +315,10 @@ Namespace DevExpress.XtraGrid
         Friend Function DisplayToClient(pt As Point, source As Control) As Point
             Return New Point(pt.X + source.Left, pt.Y + source.Top)
         End Function
+
+        Friend Sub RaiseButtonClick(e As DevExpress.XtraEditors.NavigatorButtonClickEventArgs)
+            RaiseEvent ButtonClick(Me, e)
+        End Sub
 
         Private Sub OnFindText(sender As Object, e As EventArgs)
             Dim view = TryCast(_mainView, ColumnView)

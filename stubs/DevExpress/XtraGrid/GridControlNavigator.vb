@@ -84,6 +84,7 @@ Namespace DevExpress.XtraGrid
         Public Sub PerformClick(button As NavigatorButtonBase)
             Dim args As New NavigatorButtonClickEventArgs(button)
             RaiseEvent ButtonClick(Me, args)
+            _grid.RaiseButtonClick(args)
             If args.Handled Then Return
             Dim view = TryCast(_grid.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
             If view Is Nothing Then Return

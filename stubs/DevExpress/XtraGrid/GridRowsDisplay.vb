@@ -548,6 +548,11 @@ Namespace DevExpress.XtraGrid
             InvalidateRow(rowIndex)
         End Sub
 
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then _editTimer.Dispose()
+            MyBase.Dispose(disposing)
+        End Sub
+
         Private Sub OnEditTimer(sender As Object, e As EventArgs) Handles _editTimer.Tick
             _editTimer.Stop()
             If _view IsNot Nothing AndAlso Not IsDisposed Then ShowEditor()

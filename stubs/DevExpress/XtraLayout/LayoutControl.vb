@@ -19,7 +19,7 @@ Namespace DevExpress.XtraLayout
         Private _initCount As Integer
         Private _pending As Boolean
         Private ReadOnly _labels As New Dictionary(Of BaseLayoutItem, Label)()
-        Private ReadOnly _tabStrips As New Dictionary(Of TabbedControlGroup, TabControl)()
+        Private ReadOnly _tabStrips As New Dictionary(Of TabbedControlGroup, ToolStrip)()
         Private ReadOnly _groupFrames As New List(Of KeyValuePair(Of LayoutControlGroup, Rectangle))()
         Private _focusedControl As Control
 
@@ -185,23 +185,27 @@ Namespace DevExpress.XtraLayout
         End Function
 
         Private Sub PlaceTabStrip(t As TabbedControlGroup)
-            Dim strip As TabControl = Nothing
+            Dim strip As ToolStrip = Nothing
             If Not _tabStrips.TryGetValue(t, strip) Then
-                strip = New TabControl()
+                strip = New ToolStrip() With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True, .CanOverflow = False, .RenderMode = ToolStripRenderMode.System, .ShowItemToolTips = False}
                 _tabStrips(t) = strip
                 Controls.Add(strip)
-                AddHandler strip.SelectedIndexChanged, Sub(s, e)
-                                                           If strip.SelectedIndex >= 0 AndAlso strip.SelectedIndex < t.TabPages.Count Then t.SelectedTabPage = t.TabPages(strip.SelectedIndex)
-                                                       End Sub
             End If
-            If strip.TabPages.Count <> t.TabPages.Count Then
-                strip.TabPages.Clear()
+            If strip.Items.Count <> t.TabPages.Count Then
+                strip.Items.Clear()
                 For Each p In t.TabPages
-                    strip.TabPages.Add(New TabPage(p.Text))
+                    Dim page = p
+                    Dim b As New ToolStripButton(p.Text) With {.Tag = p, .AutoToolTip = False}
+                    AddHandler b.Click, Sub(s, e) t.SelectedTabPage = page
+                    strip.Items.Add(b)
                 Next
             End If
             For i = 0 To t.TabPages.Count - 1
-                strip.TabPages(i).Text = t.TabPages(i).Text
+                Dim b = DirectCast(strip.Items(i), ToolStripButton)
+                b.Text = t.TabPages(i).Text
+                b.Visible = t.TabPages(i).Visible
+                b.Checked = t.TabPages(i) Is t.SelectedTabPage
+                b.Font = New Font(Font, If(b.Checked, FontStyle.Bold, FontStyle.Regular))
             Next
             strip.Visible = t.IsShown AndAlso t.TabPages.Count > 0
             If Not strip.Visible Then Return
@@ -210,12 +214,10 @@ Namespace DevExpress.XtraLayout
                 Dim b = ControlsBounds(p)
                 If Not b.IsEmpty Then r = If(r.IsEmpty, b, Rectangle.Union(r, b))
             Next
-            If r.IsEmpty Then r = New Rectangle(10, 10, Math.Max(100, ClientSize.Width - 20), 10)
-            Dim h = strip.ItemSize.Height + 4
-            strip.SetBounds(r.Left - 4, r.Top - h - 4, r.Width + 8, h)
-            Dim idx = t.SelectedTabPageIndex
-            If idx >= 0 AndAlso strip.SelectedIndex <> idx Then strip.SelectedIndex = idx
-            strip.SendToBack()
+            If r.IsEmpty Then r = New Rectangle(10, 30, Math.Max(100, ClientSize.Width - 20), 10)
+            Dim h = strip.PreferredSize.Height
+            strip.Location = New Point(Math.Max(0, r.Left - 4), Math.Max(0, r.Top - h - 4))
+            strip.BringToFront()
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)

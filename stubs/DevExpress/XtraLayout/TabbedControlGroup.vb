@@ -24,8 +24,9 @@ Namespace DevExpress.XtraLayout
 
         Public Property SelectedTabPage As LayoutControlGroup
             Get
-                If _selected Is Nothing AndAlso TabPages.Count > 0 Then Return TabPages(0)
-                Return _selected
+                ' A hidden page shows no tab: the first shown page is selected instead.
+                If _selected IsNot Nothing AndAlso (_selected.Visible OrElse Not TabPages.Contains(_selected)) Then Return _selected
+                Return If(TabPages.FirstOrDefault(Function(p) p.Visible), _selected)
             End Get
             Set(value As LayoutControlGroup)
                 If _selected Is value Then Return

@@ -84,7 +84,7 @@ Namespace DevExpress.XtraPrinting
 
         Public Sub ShowPreview()
             Ensure()
-            TextPrinter.Preview(PrintingSystemBase.Pages, PrintingSystemBase.Title, False, AddressOf Print, AddressOf ExportToPdf)
+            TextPrinter.Preview(PrintingSystemBase.Pages, PrintingSystemBase.Title, False, AddressOf Print, AddressOf ExportToPdf, PrintingSystemBase.ExportOptions)
         End Sub
 
         Public Sub ShowRibbonPreview(lookAndFeel As DevExpress.LookAndFeel.UserLookAndFeel)
@@ -93,7 +93,7 @@ Namespace DevExpress.XtraPrinting
 
         Public Sub ShowPreviewDialog()
             Ensure()
-            TextPrinter.Preview(PrintingSystemBase.Pages, PrintingSystemBase.Title, True, AddressOf Print, AddressOf ExportToPdf)
+            TextPrinter.Preview(PrintingSystemBase.Pages, PrintingSystemBase.Title, True, AddressOf Print, AddressOf ExportToPdf, PrintingSystemBase.ExportOptions)
         End Sub
 
         Public Sub Print()

@@ -1,5 +1,6 @@
 ' Stands in for the printing and preview of DevExpress XtraPrinting (DevExpress.XtraPrinting): prints text
 ' pages through a PrintDocument and shows them in a plain window (plain stand-in written from the program's calls).
+Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports System.Windows.Forms
 
@@ -46,8 +47,12 @@ Namespace DevExpress.XtraPrinting
             End Using
         End Sub
 
-        ''' <summary>Shows the pages in a plain window; modal when asked.</summary>
-        Public Shared Sub Preview(pages As IList(Of Page), title As String, modal As Boolean, print As Action, exportPdf As Action(Of String))
+        ''' <summary>
+        ''' Shows the pages in a plain window; modal when asked. Its PDF export writes straight to
+        ''' the default folder and file name of the export options when they ask for it
+        ''' (SaveMode.UsingDefaultPath), else asks for the file.
+        ''' </summary>
+        Public Shared Sub Preview(pages As IList(Of Page), title As String, modal As Boolean, print As Action, exportPdf As Action(Of String), options As ExportOptions)
             Dim frm As New Form()
             frm.Text = If(String.IsNullOrEmpty(title), "Aperçu", title)
             frm.Width = 900
@@ -72,13 +77,29 @@ Namespace DevExpress.XtraPrinting
             bar.Dock = DockStyle.Top
             bar.Height = 34
             Dim btnPrint As New Button() With {.Text = "Imprimer", .AutoSize = True}
-            AddHandler btnPrint.Click, Sub() print()
+            AddHandler btnPrint.Click,
+                Sub()
+                    Try
+                        print()
+                    Catch ex As Exception When TypeOf ex Is InvalidPrinterException OrElse TypeOf ex Is Win32Exception
+                        MessageBox.Show(frm, ex.Message, frm.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    End Try
+                End Sub
             Dim btnPdf As New Button() With {.Text = "Exporter PDF", .AutoSize = True}
             AddHandler btnPdf.Click,
                 Sub()
+                    Dim pp = If(options IsNot Nothing, options.PrintPreview, New PrintPreviewExportOptions())
+                    Dim fileName = If(String.IsNullOrEmpty(pp.DefaultFileName), frm.Text, pp.DefaultFileName) & ".pdf"
+                    If pp.SaveMode = SaveMode.UsingDefaultPath AndAlso Not String.IsNullOrEmpty(pp.DefaultDirectory) Then
+                        Dim path = IO.Path.Combine(pp.DefaultDirectory, fileName)
+                        exportPdf(path)
+                        If pp.ActionAfterExport = ActionAfterExport.Open Then Process.Start(path)
+                        Return
+                    End If
                     Using sfd As New SaveFileDialog()
                         sfd.Filter = "PDF|*.pdf"
-                        sfd.FileName = frm.Text & ".pdf"
+                        sfd.FileName = fileName
+                        If Not String.IsNullOrEmpty(pp.DefaultDirectory) Then sfd.InitialDirectory = pp.DefaultDirectory
                         If sfd.ShowDialog(frm) = DialogResult.OK Then exportPdf(sfd.FileName)
                     End Using
                 End Sub

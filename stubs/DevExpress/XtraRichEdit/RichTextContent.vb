@@ -57,7 +57,7 @@ Namespace DevExpress.XtraRichEdit
             Dim sb As New Text.StringBuilder()
             sb.Append("<html><body>")
             For Each line In If(text, "").Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).Split(ControlChars.Lf)
-                sb.Append("<p>").Append(Net.WebUtility.HtmlEncode(line)).Append("</p>")
+                sb.Append("<p>").Append(line.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")).Append("</p>")
             Next
             sb.Append("</body></html>")
             Return sb.ToString()

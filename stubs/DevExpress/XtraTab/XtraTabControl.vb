@@ -23,7 +23,7 @@ Namespace DevExpress.XtraTab
                 Return TryCast(SelectedTab, XtraTabPage)
             End Get
             Set(value As XtraTabPage)
-                SelectedTab = value
+                If value IsNot Nothing AndAlso TabPages.Contains(value) Then SelectedTab = value Else _pendingPage = value
             End Set
         End Property
 
@@ -35,6 +35,17 @@ Namespace DevExpress.XtraTab
                 SelectedIndex = value
             End Set
         End Property
+
+        Private _pendingPage As XtraTabPage
+
+        ''' <summary>Selects a page the designer named before adding it.</summary>
+        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            If _pendingPage IsNot Nothing AndAlso e.Control Is _pendingPage Then
+                SelectedTab = _pendingPage
+                _pendingPage = Nothing
+            End If
+        End Sub
 
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)

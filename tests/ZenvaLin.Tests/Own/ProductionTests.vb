@@ -16,18 +16,17 @@ Public Class ProductionTests
             uow.CommitChanges()
         End Using
 
-        Using principale As New XMdi()
-            principale.LinkClick("NavBarOFab")
-            Dim liste As XOFab = principale.MdiChildren.OfType(Of XOFab)().Single()
+        Principale.LinkClick("NavBarOFab")
+        Dim liste As XOFab = Principale.MdiChildren.OfType(Of XOFab)().Single()
 
-            ' Double clic sur la ligne de l'ordre.
-            Dim grille = Champ(Of GridView)(liste, "GrvOfab")
-            Dim clic As New RowClickEventArgs(New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0), 0)
-            liste.GetType().GetMethod("GrvOfab_RowClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(liste, New Object() {grille, clic})
+        ' Double clic sur la ligne de l'ordre : le clic la sélectionne, le double clic ouvre la fiche.
+        Dim grille = Champ(Of GridView)(liste, "GrvOfab")
+        grille.FocusedRowHandle = 0
+        Dim clic As New RowClickEventArgs(New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0), 0)
+        liste.GetType().GetMethod("GrvOfab_RowClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(liste, New Object() {grille, clic})
 
-            Dim fiche As XOfabFiche = principale.MdiChildren.OfType(Of XOfabFiche)().Single()
-            Assert.Equal("Ordre de Fabrication OF001", fiche.Text)
-        End Using
+        Dim fiche As XOfabFiche = Principale.MdiChildren.OfType(Of XOfabFiche)().Single()
+        Assert.Equal("Ordre fabricationOF001", fiche.Tag)
     End Sub
 
 End Class

@@ -23,7 +23,7 @@ Public Class DemarrageTests
         Using cnx As New SqliteConnection("Data Source=" & _base)
             cnx.Open()
             Using cmd = cnx.CreateCommand()
-                cmd.CommandText = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "seed.sql"))
+                cmd.CommandText = File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(DemarrageTests).Assembly.Location), "seed.sql"))
                 cmd.ExecuteNonQuery()
             End Using
         End Using
@@ -40,25 +40,28 @@ Public Class DemarrageTests
         File.Delete(_base)
     End Sub
 
-    ''' <summary>Remplit et valide la fenêtre d'identification ; ferme les boîtes de message en répondant Non.</summary>
+    ''' <summary>Ferme les boîtes de message en répondant Non ; remplit et valide la fenêtre d'identification, puis l'annule.</summary>
     Private Sub Repondre(sender As Object, e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If TypeOf f Is LumisCore.XIdentificationLumis Then
-                If _login Is Nothing Then
-                    CType(f.Controls("BtnAnnuler"), Button).PerformClick()
-                Else
-                    f.Controls("TxtLogin").Text = _login
-                    f.Controls("TxtMotDePasse").Text = _motDePasse
-                    _login = Nothing
-                    CType(f.Controls("BtnValider"), Button).PerformClick()
-                End If
-                Exit Sub
-            ElseIf f.Modal AndAlso f.GetType().Name.Contains("MessageBox") Then
-                _messages.Add(f.Text)
-                f.DialogResult = DialogResult.No
-                Exit Sub
-            End If
-        Next
+        Dim fenetres = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim boite = fenetres.FirstOrDefault(Function(f) f.Modal AndAlso f.GetType().Name.Contains("MessageBox"))
+        If boite IsNot Nothing Then
+            _messages.Add(boite.Text)
+            boite.DialogResult = DialogResult.No
+            Exit Sub
+        End If
+        Dim identification = fenetres.OfType(Of LumisCore.XIdentificationLumis)().FirstOrDefault()
+        If identification Is Nothing Then Exit Sub
+        Dim bouton As Button
+        If _login Is Nothing Then
+            bouton = CType(identification.Controls("BtnAnnuler"), Button)
+        Else
+            identification.Controls("TxtLogin").Text = _login
+            identification.Controls("TxtMotDePasse").Text = _motDePasse
+            _login = Nothing
+            bouton = CType(identification.Controls("BtnValider"), Button)
+        End If
+        ' Le clic part après ce Tick : une boîte de message qu'il ouvre reste ainsi sous le contrôle du minuteur.
+        identification.BeginInvoke(New MethodInvoker(AddressOf bouton.PerformClick))
     End Sub
 
     <Fact>

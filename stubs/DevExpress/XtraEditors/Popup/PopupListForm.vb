@@ -1,4 +1,4 @@
-' Stands in for the DevExpress type DevExpress.XtraEditors.Popup.PopupListForm (plain stand-in written from the program's calls).
+' Part of the DevExpress stand-in (no DevExpress type of this name): the drop-down list of combo boxes and lookups.
 Imports System.Drawing
 Imports System.ComponentModel
 Imports System.Windows.Forms

@@ -30,6 +30,7 @@ Namespace DevExpress.XtraReports.UI
             Dim m = report.Margins
             If m IsNot Nothing Then root.Element("Control").SetAttributeValue("Margins", String.Format(Inv, "{0},{1},{2},{3}", m.Left, m.Right, m.Top, m.Bottom))
             If Not String.IsNullOrEmpty(report.ScriptsSource) Then root.Element("Control").Add(New XElement("ScriptsSource", report.ScriptsSource))
+            root.Element("Control").SetAttributeValue("DetailCountOnEmptyDataSource", report.ReportPrintOptions.DetailCountOnEmptyDataSource)
             Dim pars = New XElement("Parameters")
             For Each p In report.Parameters
                 pars.Add(New XElement("Parameter",
@@ -91,6 +92,8 @@ Namespace DevExpress.XtraReports.UI
                 Dim v = margins.Split(","c).Select(Function(s) Single.Parse(s, Inv)).ToArray()
                 report.Margins = New DevExpress.Drawing.DXMargins(v(0), v(1), v(2), v(3))
             End If
+            Dim detailCount = rc.Attribute("DetailCountOnEmptyDataSource")
+            If detailCount IsNot Nothing Then report.ReportPrintOptions.DetailCountOnEmptyDataSource = CInt(detailCount.Value)
             Dim scripts = rc.Element("ScriptsSource")
             If scripts IsNot Nothing Then report.ScriptsSource = scripts.Value
             For Each b In rc.Elements("Bands").Elements("Control")
@@ -146,7 +149,13 @@ Namespace DevExpress.XtraReports.UI
             Dim gh = TryCast(c, GroupHeaderBand)
             If gh IsNot Nothing Then e.Add(FieldsElement("GroupFields", gh.GroupFields))
             Dim detail = TryCast(c, DetailBand)
-            If detail IsNot Nothing Then e.Add(FieldsElement("SortFields", detail.SortFields))
+            If detail IsNot Nothing Then
+                e.Add(FieldsElement("SortFields", detail.SortFields))
+                Dim mc = detail.MultiColumn
+                e.Add(New XElement("MultiColumn", New XAttribute("Mode", mc.Mode.ToString()), New XAttribute("ColumnCount", mc.ColumnCount),
+                    New XAttribute("ColumnWidth", mc.ColumnWidth.ToString(Inv)), New XAttribute("ColumnSpacing", mc.ColumnSpacing.ToString(Inv)),
+                    New XAttribute("Layout", mc.Layout.ToString())))
+            End If
             Dim table = TryCast(c, XRTable)
             If table IsNot Nothing Then e.Add(New XElement("Rows", table.Rows.Select(Function(r) ControlElement(r))))
             Dim row = TryCast(c, XRTableRow)
@@ -207,7 +216,18 @@ Namespace DevExpress.XtraReports.UI
                     CStr(s.Attribute("FormatString")))
             End If
             If TypeOf c Is GroupHeaderBand Then ReadFields(e.Element("GroupFields"), DirectCast(c, GroupHeaderBand).GroupFields)
-            If TypeOf c Is DetailBand Then ReadFields(e.Element("SortFields"), DirectCast(c, DetailBand).SortFields)
+            If TypeOf c Is DetailBand Then
+                Dim detail = DirectCast(c, DetailBand)
+                ReadFields(e.Element("SortFields"), detail.SortFields)
+                Dim mc = e.Element("MultiColumn")
+                If mc IsNot Nothing Then
+                    detail.MultiColumn.Mode = CType([Enum].Parse(GetType(MultiColumnMode), CStr(mc.Attribute("Mode"))), MultiColumnMode)
+                    detail.MultiColumn.ColumnCount = CInt(mc.Attribute("ColumnCount"))
+                    detail.MultiColumn.ColumnWidth = Single.Parse(CStr(mc.Attribute("ColumnWidth")), Inv)
+                    detail.MultiColumn.ColumnSpacing = Single.Parse(CStr(mc.Attribute("ColumnSpacing")), Inv)
+                    detail.MultiColumn.Layout = CType([Enum].Parse(GetType(DevExpress.XtraPrinting.ColumnLayout), CStr(mc.Attribute("Layout"))), DevExpress.XtraPrinting.ColumnLayout)
+                End If
+            End If
             If TypeOf c Is XRTable Then
                 For Each r In e.Elements("Rows").Elements("Control")
                     DirectCast(c, XRTable).Rows.Add(DirectCast(ReadControl(r, report), XRTableRow))
@@ -243,7 +263,7 @@ Namespace DevExpress.XtraReports.UI
         Private Shared Sub ApplyAttributes(c As XRControl, e As XElement)
             For Each a In e.Attributes()
                 Select Case a.Name.LocalName
-                    Case "Type", "X", "Y", "Width", "Height", "Margins", "Font"
+                    Case "Type", "X", "Y", "Width", "Height", "Margins", "Font", "DetailCountOnEmptyDataSource"
                         Continue For
                     Case "Tag"
                         c.Tag = a.Value

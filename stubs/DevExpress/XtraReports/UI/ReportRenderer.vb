@@ -31,6 +31,8 @@ Namespace DevExpress.XtraReports.UI
         Private _capacity As Integer
         Private _landscape As Boolean
         Private _calcDepth As Integer
+        ''' <summary>How many groups, outermost first, have their header printed and footer not yet.</summary>
+        Private _openGroups As Integer
         Private _pageSize As SizeF
         Private _topMargin As Single
 
@@ -144,22 +146,28 @@ Namespace DevExpress.XtraReports.UI
                     If i > 0 Then
                         _rowIndex = i - 1
                         For g = n - 1 To k Step -1
+                            _openGroups = g
                             Emit(RenderBand(FooterOf(footers, g), g))
                         Next
                     End If
                     _rowIndex = i
+                    _openGroups = k
                     For g = k To n - 1
                         Emit(RenderBand(_groups(g), g))
+                        _openGroups = g + 1
                     Next
-                    Emit(RenderBand(detail, n - 1))
+                    EmitDetail(RenderBand(detail, n - 1), detail)
                 Next
                 If _rows.Count > 0 Then
                     _rowIndex = _rows.Count - 1
                     For g = n - 1 To 0 Step -1
+                        _openGroups = g
                         Emit(RenderBand(FooterOf(footers, g), g))
                     Next
                 End If
+                _openGroups = 0
                 Emit(RenderBand(reportFooter, -1))
+                FlushColumns()
                 _report.DoAfterPrint()
             Finally
                 _report.ActiveRenderer = previous
@@ -269,6 +277,12 @@ Namespace DevExpress.XtraReports.UI
             For Each line In RenderBand(_report.Bands.OfType(Of PageHeaderBand)().FirstOrDefault(), -1)
                 _page.Lines.Add(line)
             Next
+            ' Headers of the groups still open that repeat on every page.
+            If Not first Then
+                For g = 0 To Math.Min(_openGroups, _groups.Count) - 1
+                    If _groups(g).RepeatEveryPage Then _page.Lines.AddRange(RenderBand(_groups(g), g))
+                Next
+            End If
         End Sub
 
         Private Sub EndPage()
@@ -283,8 +297,59 @@ Namespace DevExpress.XtraReports.UI
             _page = Nothing
         End Sub
 
+        Private ReadOnly _columnBlocks As New List(Of List(Of String))
+        Private _columnCount As Integer
+        Private _columnStep As Integer
+
+        ''' <summary>Detail bands of a multi-column detail are set side by side, as many as fit a line.</summary>
+        Private Sub EmitDetail(lines As List(Of String), detail As DetailBand)
+            If detail Is Nothing OrElse detail.MultiColumn.Mode = MultiColumnMode.None Then
+                Emit(lines)
+                Return
+            End If
+            Dim mc = detail.MultiColumn
+            Dim count As Integer
+            Dim width As Single
+            If mc.Mode = MultiColumnMode.UseColumnCount Then
+                count = Math.Max(mc.ColumnCount, 1)
+                width = _contentWidth / count
+            Else
+                width = Math.Max(mc.ColumnWidth, 1)
+                count = CInt(Math.Max(1, Math.Floor((_contentWidth + mc.ColumnSpacing) / (width + mc.ColumnSpacing))))
+            End If
+            _columnCount = count
+            _columnStep = CInt(Math.Round((width + mc.ColumnSpacing) / _contentWidth * _chars))
+            If lines.Count = 0 Then lines = New List(Of String) From {""}
+            _columnBlocks.Add(lines)
+            If _columnBlocks.Count >= _columnCount Then FlushColumns()
+        End Sub
+
+        Private Sub FlushColumns()
+            If _columnBlocks.Count = 0 Then Return
+            Dim height = _columnBlocks.Max(Function(b) b.Count)
+            Dim merged As New List(Of String)
+            For li = 0 To height - 1
+                Dim sb As New Text.StringBuilder()
+                For ci = 0 To _columnBlocks.Count - 1
+                    Dim block = _columnBlocks(ci)
+                    Dim text = If(li < block.Count, block(li), "")
+                    Dim start = ci * _columnStep
+                    If sb.Length < start Then
+                        sb.Append(" "c, start - sb.Length)
+                    ElseIf sb.Length > 0 AndAlso text.Length > 0 Then
+                        sb.Append(" "c)
+                    End If
+                    sb.Append(text)
+                Next
+                merged.Add(sb.ToString().TrimEnd())
+            Next
+            _columnBlocks.Clear()
+            Emit(merged)
+        End Sub
+
         Private Sub Emit(lines As List(Of String))
             If lines Is Nothing OrElse lines.Count = 0 Then Return
+            If _columnBlocks.Count > 0 Then FlushColumns()
             If _embedded Then
                 _embeddedLines.AddRange(lines)
                 Return

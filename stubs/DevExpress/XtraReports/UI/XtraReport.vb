@@ -153,7 +153,7 @@ Namespace DevExpress.XtraReports.UI
 
         Public Sub ShowPreview()
             EnsureDocument()
-            TextPrinter.Preview(Pages, Title, False, Sub() Print(), Sub(p) ExportToPdf(p))
+            TextPrinter.Preview(Pages, Title, False, Sub() Print(), Sub(p) ExportToPdf(p), ExportOptions)
         End Sub
 
         Public Sub ShowPreview(lookAndFeel As Object)
@@ -170,7 +170,7 @@ Namespace DevExpress.XtraReports.UI
 
         Public Sub ShowPreviewDialog()
             EnsureDocument()
-            TextPrinter.Preview(Pages, Title, True, Sub() Print(), Sub(p) ExportToPdf(p))
+            TextPrinter.Preview(Pages, Title, True, Sub() Print(), Sub(p) ExportToPdf(p), ExportOptions)
         End Sub
 
         Public Sub ShowPreviewDialog(lookAndFeel As Object)

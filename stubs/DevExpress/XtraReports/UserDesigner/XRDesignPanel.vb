@@ -105,7 +105,7 @@ Namespace DevExpress.XtraReports.UserDesigner
         End Sub
 
         Private Shared Sub AddNode(nodes As TreeNodeCollection, c As XRControl)
-            Dim n = nodes.Add(c.GetType().Name & " " & c.Name)
+            Dim n = nodes.Add(c.GetType().Name & " " & If(String.IsNullOrEmpty(c.Name), "'" & c.Text & "'", c.Name))
             n.Tag = c
             For Each child In c.Controls
                 AddNode(n.Nodes, child)

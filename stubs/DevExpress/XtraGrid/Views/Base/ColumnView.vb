@@ -180,6 +180,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             If _bindingList IsNot Nothing Then AddHandler _bindingList.ListChanged, AddressOf OnListChanged
         End Sub
 
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then Unbind()
+            MyBase.Dispose(disposing)
+        End Sub
+
         Private Sub Unbind()
             If _bindingList IsNot Nothing Then RemoveHandler _bindingList.ListChanged, AddressOf OnListChanged
             _bindingList = Nothing

@@ -1,0 +1,80 @@
+Imports Bukimedia.PrestaSharp.Entities
+Imports Bukimedia.PrestaSharp.Factories
+Imports DevExpress.Data.Filtering
+Imports DevExpress.Xpo
+Imports ZenvaLin.ORDER
+
+''' <summary>
+''' Synchronisation avec la boutique en ligne (RalnonoPrestaShop.Synchro par PrestaSharp) : familles et articles
+''' poussés, commande web reprise en pièce. La boutique est le magasin local de PrestaSharp propre à chaque test (son
+''' adresse de base est unique) ; les appels HTTP directs du module vers cette adresse échouent et suivent leur chemin
+''' d'erreur.
+''' </summary>
+<Collection("XpoDefault")>
+Public Class SynchroBoutiqueTests
+    Inherits BaseDeTest
+
+    Private ReadOnly _boutique As String = "http://127.0.0.1:9/api-" & Guid.NewGuid().ToString("N") & "/"
+
+    Private Sub Preparer()
+        Using uow As New UnitOfWork()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1, .soc_URLPrestashop = _boutique, .soc_comptePrestashop = "CLE", .soc_motDePassePrestashop = ""}
+            Dim fam As New ARTICLE_FAMILLE(uow) With {.fam_code = 1, .fam_libelle = "Plateaux", .fam_publicationWeb = True}
+            Dim sfm As New ARTICLE_FAMILLE_SSFAM(uow) With {.sfm_code = 1, .fam_code = 1, .sfm_designation = "Plateaux repas", .sfm_publicationWeb = True}
+            uow.CommitChanges()
+            Dim art As New ARTICLE(uow) With {.art_code = "A1", .art_libelle = "Plateau saumon", .fam_code = fam, .sfm_code = sfm, .art_publicationWeb = True, .art_prixVente = 14.5D}
+            uow.CommitChanges()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FamilleEtArticle_PoussesVersLaBoutique()
+        Preparer()
+
+        Using uow As New UnitOfWork(), boites As New BoitesDeMessage()
+            RalnonoPrestaShop.Synchro.synchroArticle(uow, True, Nothing, True, False, True)
+
+            Dim categories = New CategoryFactory(_boutique, "CLE", "").GetAll()
+            Dim famille As category = categories.Single(Function(c) c.name(0).Value = "Plateaux")
+            Dim sousFamille As category = categories.Single(Function(c) c.name(0).Value = "Plateaux repas")
+            Assert.Equal(famille.id, sousFamille.id_parent)
+            Dim produit As product = New ProductFactory(_boutique, "CLE", "").GetAll().Single()
+            Assert.Equal("A1", produit.reference)
+            Assert.Equal("plateau-saumon", produit.link_rewrite(0).Value)
+            Assert.Equal(14.5D, produit.price)
+            Assert.Equal(sousFamille.id, produit.id_category_default)
+            Dim art As ARTICLE = uow.FindObject(Of ARTICLE)(New BinaryOperator("art_code", "A1"))
+            Assert.Equal(produit.id.Value, art.art_idWeb)
+            Assert.Equal(famille.id, uow.FindObject(Of ARTICLE_FAMILLE)(New BinaryOperator("fam_code", 1)).fam_idWeb)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CommandeWeb_RepriseEnPieceDeVente()
+        Preparer()
+        Dim client As customer = New CustomerFactory(_boutique, "CLE", "").Add(New customer With {.email = "jeanne@exemple.test", .lastname = "Durand", .firstname = "Jeanne", .newsletter = 1})
+        Dim adresse As address = New AddressFactory(_boutique, "CLE", "").Add(New address With {.id_customer = client.id, .[alias] = "Maison", .address1 = "3 rue des Lilas", .postcode = "44000", .city = "Nantes", .phone_mobile = "0611223344"})
+        Dim cde As Bukimedia.PrestaSharp.Entities.order = New OrderFactory(_boutique, "CLE", "").Add(New Bukimedia.PrestaSharp.Entities.order With {.reference = "WEB0001", .id_customer = client.id, .id_address_invoice = adresse.id,
+            .id_address_delivery = adresse.id, .id_carrier = 0, .payment = "Carte bancaire", .total_paid = 29D, .current_state = 2})
+
+        Using uow As New UnitOfWork(), boites As New BoitesDeMessage()
+            Dim art As ARTICLE = uow.FindObject(Of ARTICLE)(New BinaryOperator("art_code", "A1"))
+            art.art_idWeb = 77
+            uow.CommitChanges()
+            Call New OrderDetailFactory(_boutique, "CLE", "").Add(New order_detail With {.id_order = cde.id, .product_id = 77, .product_reference = "A1", .product_quantity = 2, .product_attribute_id = 0})
+
+            RalnonoPrestaShop.Synchro.synchroCommande(uow, True, Nothing)
+
+            Dim piece As DOCENTETE = uow.FindObject(Of DOCENTETE)(New BinaryOperator("doe_idCdeWeb", cde.id.Value))
+            Assert.Equal("WEB0001", piece.doe_refCdeWeb)
+            Assert.Equal(20, piece.dot_code)
+            Assert.True(piece.doe_CdeWeb)
+            Assert.Equal("jeanne@exemple.test", piece.doe_tiers.cli_email)
+            Assert.Equal("Durand Jeanne", piece.doe_tiers.cli_facintitule)
+            Dim ligne As DOCLIGNE = piece.DOCLIGNEs.Cast(Of DOCLIGNE)().Single()
+            Assert.Equal("A1", ligne.art_code.art_code)
+            Assert.Equal(2D, ligne.dol_quantite)
+        End Using
+    End Sub
+
+End Class

@@ -30,6 +30,15 @@ Namespace DevExpress.XtraEditors
         Public Property ShowMdiChildCaptionInParentTitle As Boolean
         Public Property HtmlText As String
 
+        Private _enDestruction As Boolean
+
+        ''' <summary>A form disposed again from its own Disposed handler is left alone, as .NET does (Mono would recurse).</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If _enDestruction Then Return
+            _enDestruction = True
+            MyBase.Dispose(disposing)
+        End Sub
+
         Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 

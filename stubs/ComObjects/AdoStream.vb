@@ -44,18 +44,12 @@ Namespace ComObjects
             m_stream.Write(data, 0, data.Length)
         End Sub
 
-        ''' <summary>Reads the bytes from the position to the end (or numBytes of them).</summary>
-        Public Function Read(Optional numBytes As Integer = -1) As Byte()
-            Dim count As Long = m_stream.Length - m_stream.Position
-            If numBytes >= 0 AndAlso numBytes < count Then count = numBytes
-            Dim data(CInt(count) - 1) As Byte
+        ''' <summary>Reads the bytes from the position to the end.</summary>
+        Public Function Read() As Byte()
+            Dim data(CInt(m_stream.Length - m_stream.Position) - 1) As Byte
             m_stream.Read(data, 0, data.Length)
             Return data
         End Function
-
-        Public Sub Close()
-            m_stream = Nothing
-        End Sub
     End Class
 
 End Namespace

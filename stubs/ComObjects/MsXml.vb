@@ -15,10 +15,10 @@ Namespace ComObjects
         Private m_url As String
         Private ReadOnly m_headers As New List(Of KeyValuePair(Of String, String))
 
-        Public ReadOnly Property status As Integer
         Public ReadOnly Property responseText As String = ""
 
-        Public Sub open(method As String, url As String, Optional async As Boolean = False, Optional user As String = Nothing, Optional password As String = Nothing)
+        ''' <summary>Only synchronous requests (async False) are made.</summary>
+        Public Sub open(method As String, url As String, async As Boolean)
             m_method = method
             m_url = url
             m_headers.Clear()
@@ -29,24 +29,16 @@ Namespace ComObjects
         End Sub
 
         ''' <summary>Sends the request; an HTTP error status still gives its reply text.</summary>
-        Public Sub send(Optional body As Object = Nothing)
+        Public Sub send()
             Dim request As HttpWebRequest = CType(WebRequest.Create(m_url), HttpWebRequest)
             request.Method = m_method
             For Each h In m_headers
                 Select Case h.Key.ToLowerInvariant()
                     Case "host" : request.Host = h.Value
                     Case "content-type" : request.ContentType = h.Value
-                    Case "accept" : request.Accept = h.Value
-                    Case "user-agent" : request.UserAgent = h.Value
                     Case Else : request.Headers(h.Key) = h.Value
                 End Select
             Next
-            If body IsNot Nothing Then
-                Dim data As Byte() = If(TypeOf body Is Byte(), CType(body, Byte()), System.Text.Encoding.UTF8.GetBytes(body.ToString()))
-                Using s As Stream = request.GetRequestStream()
-                    s.Write(data, 0, data.Length)
-                End Using
-            End If
             Dim response As HttpWebResponse
             Try
                 response = CType(request.GetResponse(), HttpWebResponse)
@@ -54,7 +46,6 @@ Namespace ComObjects
                 response = CType(ex.Response, HttpWebResponse)
             End Try
             Using response
-                _status = CInt(response.StatusCode)
                 Using reader As New StreamReader(response.GetResponseStream())
                     _responseText = reader.ReadToEnd()
                 End Using
@@ -91,14 +82,7 @@ Namespace ComObjects
             End Set
         End Property
 
-        Public Property nodeTypedValue As Object
-            Get
-                Select Case dataType
-                    Case "bin.base64" : Return Convert.FromBase64String(m_element.InnerText)
-                    Case "bin.hex" : Return Enumerable.Range(0, m_element.InnerText.Length \ 2).Select(Function(i) Convert.ToByte(m_element.InnerText.Substring(i * 2, 2), 16)).ToArray()
-                    Case Else : Return m_element.InnerText
-                End Select
-            End Get
+        Public WriteOnly Property nodeTypedValue As Object
             Set(value As Object)
                 Select Case dataType
                     Case "bin.base64" : m_element.InnerText = Convert.ToBase64String(CType(value, Byte()))

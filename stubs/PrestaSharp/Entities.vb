@@ -97,7 +97,6 @@ Namespace Bukimedia.PrestaSharp.Entities
         Inherits PrestaShopEntity
         Public Property rate As Decimal
         Public Property active As Integer
-        Public Property name As New List(Of language)
     End Class
 
     Public Class tax_rule
@@ -110,8 +109,6 @@ Namespace Bukimedia.PrestaSharp.Entities
 
     Public Class tax_rule_group
         Inherits PrestaShopEntity
-        Public Property name As String
-        Public Property active As Integer
     End Class
 
     Public Class order
@@ -136,7 +133,6 @@ Namespace Bukimedia.PrestaSharp.Entities
         Public Property product_id As Long?
         Public Property product_attribute_id As Long?
         Public Property product_reference As String
-        Public Property product_name As String
         Public Property product_quantity As Long?
     End Class
 
@@ -151,7 +147,6 @@ Namespace Bukimedia.PrestaSharp.Entities
 
     Public Class address
         Inherits PrestaShopEntity
-        Public Property id_customer As Long?
         Public Property [alias] As String
         Public Property address1 As String
         Public Property address2 As String
@@ -189,18 +184,14 @@ Namespace Bukimedia.PrestaSharp.Entities
 
     Public Class shop
         Inherits PrestaShopEntity
-        Public Property name As String
     End Class
 
     Public Class product_feature
         Inherits PrestaShopEntity
-        Public Property name As New List(Of language)
     End Class
 
     Public Class product_feature_value
         Inherits PrestaShopEntity
-        Public Property id_feature As Long?
-        Public Property value As New List(Of language)
     End Class
 
 End Namespace
@@ -246,9 +237,8 @@ Namespace Bukimedia.PrestaSharp.Entities.AuxEntities
         Public Property id As Long?
     End Class
 
-    ''' <summary>A product variant as listed by the caller.</summary>
+    ''' <summary>A product variant (the caller only declares a list of them).</summary>
     Public Class declination
-        Public Property id As Long?
     End Class
 
     Public Class AssociationsProduct

@@ -31,7 +31,6 @@ Namespace SocketTools
             Public FileName As String
             Public FileDate As Date
             Public IsDirectory As Boolean
-            Public FileSize As Long
         End Structure
 
         ''' <summary>Raised after each command with the server's reply.</summary>
@@ -128,8 +127,7 @@ Namespace SocketTools
             fileInfo = New FileInformation With {
                 .FileName = item.Name,
                 .FileDate = item.Modified,
-                .IsDirectory = (item.Type = FtpObjectType.Directory),
-                .FileSize = item.Size}
+                .IsDirectory = (item.Type = FtpObjectType.Directory)}
             Return True
         End Function
 

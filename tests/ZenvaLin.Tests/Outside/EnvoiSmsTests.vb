@@ -61,4 +61,13 @@ Public Class EnvoiSmsTests
         End Using
     End Sub
 
+    ''' <summary>L'identifiant Basic de la demande de crédit SMS, fait par les objets MSXML et ADODB de CreateObject.</summary>
+    <Fact>
+    Public Sub IdentifiantDeConsultationDuCredit_EnBase64()
+        Preparer()
+        Using ecran As New XRUCommunication()
+            Assert.Equal("YWI6Y2Q=", ecran.Base64Encode("ab:cd"))
+        End Using
+    End Sub
+
 End Class

@@ -20,7 +20,7 @@ Public Class EtiquetteTests
         End Using
         Dim avant As Long = If(File.Exists(bpac.Document.PrintFile), New FileInfo(bpac.Document.PrintFile).Length, 0)
 
-        Using ecran As New XRUArticle(""), boites As New BoitesDeMessage()
+        Using boites As New BoitesDeMessage(), ecran As New XRUArticle("")
             ecran.DoPrint("A1", "Plateau saumon", "pièce", 14.5D)
         End Using
 

@@ -13,8 +13,14 @@ Imports ZenvaLin.ORDER
 <Collection("XpoDefault")>
 Public Class SynchroBoutiqueTests
     Inherits BaseDeTest
+    Implements IDisposable
 
     Private ReadOnly _boutique As String = "http://127.0.0.1:9/api-" & Guid.NewGuid().ToString("N") & "/"
+
+    Public Overloads Sub Dispose() Implements IDisposable.Dispose
+        If IO.Directory.Exists(ShopStore.Folder(_boutique)) Then IO.Directory.Delete(ShopStore.Folder(_boutique), True)
+        MyBase.Dispose()
+    End Sub
 
     Private Sub Preparer()
         Using uow As New UnitOfWork()
@@ -53,7 +59,7 @@ Public Class SynchroBoutiqueTests
     Public Sub CommandeWeb_RepriseEnPieceDeVente()
         Preparer()
         Dim client As customer = New CustomerFactory(_boutique, "CLE", "").Add(New customer With {.email = "jeanne@exemple.test", .lastname = "Durand", .firstname = "Jeanne", .newsletter = 1})
-        Dim adresse As address = New AddressFactory(_boutique, "CLE", "").Add(New address With {.id_customer = client.id, .[alias] = "Maison", .address1 = "3 rue des Lilas", .postcode = "44000", .city = "Nantes", .phone_mobile = "0611223344"})
+        Dim adresse As address = New AddressFactory(_boutique, "CLE", "").Add(New address With {.[alias] = "Maison", .address1 = "3 rue des Lilas", .postcode = "44000", .city = "Nantes", .phone_mobile = "0611223344"})
         Dim cde As Bukimedia.PrestaSharp.Entities.order = New OrderFactory(_boutique, "CLE", "").Add(New Bukimedia.PrestaSharp.Entities.order With {.reference = "WEB0001", .id_customer = client.id, .id_address_invoice = adresse.id,
             .id_address_delivery = adresse.id, .id_carrier = 0, .payment = "Carte bancaire", .total_paid = 29D, .current_state = 2})
 

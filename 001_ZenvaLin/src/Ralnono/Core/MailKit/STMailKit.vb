@@ -231,7 +231,7 @@ Namespace Ralnono.Core.MailKit
                             End If
                         End If
 
-                        _mySmtp.Authenticate(smtpUsername, smtpPassword)
+                        If authentification Then _mySmtp.Authenticate(smtpUsername, smtpPassword)
                         _mySmtp.Send(MimeKit.FormatOptions.Default, _myMail)
                         _mySmtp.Disconnect(True)
                     End Using

@@ -328,7 +328,7 @@ Partial Public Class XMdi
                 Dim formAdd As Form = New XAnalyseTempsProduction
                 formAdd.Tag = formAdd.Name
                 afficherFenetre(formAdd)
-            Case "NavBarTeleMaintenance"
+            Case "NavBarTelemaintenance"
                 Dim formAdd As New Xassistance
                 formAdd.StartPosition = FormStartPosition.CenterScreen
                 formAdd.ShowDialog()

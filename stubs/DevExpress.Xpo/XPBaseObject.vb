@@ -5,6 +5,7 @@ Imports DevExpress.Xpo.Metadata
 
 Namespace DevExpress.Xpo
 
+    <TypeDescriptionProvider(GetType(XPObjectTypeDescriptionProvider))>
     Public MustInherit Class XPBaseObject
         Implements INotifyPropertyChanged
 

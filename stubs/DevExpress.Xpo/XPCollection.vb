@@ -547,7 +547,7 @@ Namespace DevExpress.Xpo
         End Function
     End Class
 
-    ''' <summary>A bindable column of persistent objects: a member, a dotted path (a.b.c) or a reference key (ref!Key).</summary>
+    ''' <summary>A bindable column of persistent objects: a member, a dotted path (a.b.c) or a reference key (ref!Key, writable).</summary>
     Friend Class XPPathDescriptor
         Inherits PropertyDescriptor
 
@@ -556,6 +556,8 @@ Namespace DevExpress.Xpo
         Private ReadOnly _componentType As Type
         Private ReadOnly _member As XPMemberInfo
         Private ReadOnly _inner As PropertyDescriptor
+        ''' <summary>The reference a "ref!Key" path sets: a key written to it sets the object of that key.</summary>
+        Private _keyRef As XPMemberInfo
 
         Private Sub New(ByVal name As String, ByVal componentType As Type, ByVal type As Type, ByVal member As XPMemberInfo, ByVal inner As PropertyDescriptor)
             MyBase.New(name, Nothing)
@@ -566,7 +568,7 @@ Namespace DevExpress.Xpo
             _inner = inner
         End Sub
 
-        ''' <summary>The direct members of a class, one level into each reference, plus the listed extra paths.</summary>
+        ''' <summary>The direct members of a class, each reference's key and one level into it, plus the listed extra paths.</summary>
         Public Shared Function ForType(ByVal t As Type, ByVal displayable As String) As PropertyDescriptorCollection
             Dim list As New List(Of PropertyDescriptor)
             If t Is Nothing Then Return New PropertyDescriptorCollection(list.ToArray())
@@ -584,6 +586,8 @@ Namespace DevExpress.Xpo
                         names.Add(m.Name)
                     End If
                     If m.IsReference Then
+                        Dim kp As String = m.Name & "!Key"
+                        If names.Add(kp) Then list.Add(New XPPathDescriptor(kp, t, PathType(t, kp), Nothing, Nothing) With {._keyRef = m})
                         For Each sm As XPMemberInfo In m.ReferenceType.PersistentProperties
                             Dim p As String = m.Name & "." & sm.Name
                             If names.Add(p) Then list.Add(New XPPathDescriptor(p, t, sm.MemberType, Nothing, Nothing))
@@ -638,7 +642,7 @@ Namespace DevExpress.Xpo
         Public Overrides ReadOnly Property IsReadOnly As Boolean
             Get
                 If _inner IsNot Nothing Then Return _inner.IsReadOnly
-                Return _member Is Nothing
+                Return _member Is Nothing AndAlso _keyRef Is Nothing
             End Get
         End Property
 
@@ -653,6 +657,10 @@ Namespace DevExpress.Xpo
                 _inner.SetValue(component, value)
             ElseIf _member IsNot Nothing Then
                 DirectCast(component, XPBaseObject).SetMemberValue(_member.Name, value)
+            ElseIf _keyRef IsNot Nothing Then
+                Dim obj As XPBaseObject = DirectCast(component, XPBaseObject)
+                Dim empty As Boolean = value Is Nothing OrElse IsDBNull(value) OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0)
+                obj.SetMemberValue(_keyRef.Name, If(empty, Nothing, obj.Session.GetObjectByKey(_keyRef.ReferenceType.ClassType, value)))
             Else
                 Throw New NotSupportedException("The path " & _path & " is read-only")
             End If

@@ -11,6 +11,7 @@ Namespace DevExpress.DashboardWin
     ''' </summary>
     Public Class DashboardDesigner
         Inherits UserControl
+        Implements ISupportInitialize
 
         Private ReadOnly _viewer As New DashboardViewer() With {.Dock = DockStyle.Fill}
 
@@ -80,6 +81,12 @@ Namespace DevExpress.DashboardWin
                 End Using
             End If
             SaveDashboard(path)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

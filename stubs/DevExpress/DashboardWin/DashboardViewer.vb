@@ -13,6 +13,7 @@ Namespace DevExpress.DashboardWin
     ''' </summary>
     Public Class DashboardViewer
         Inherits UserControl
+        Implements ISupportInitialize
 
         Private _definition As DashboardDefinition
         Private ReadOnly _data As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
@@ -148,6 +149,12 @@ Namespace DevExpress.DashboardWin
             Next
             Return table
         End Function
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

@@ -27,6 +27,22 @@ Namespace DevExpress.XtraEditors
             _properties.SetOwnerEdit(Me)
             SetStyle(ControlStyles.Selectable, True)
             Size = New System.Drawing.Size(100, 20)
+            AddHandler DataBindings.CollectionChanged, AddressOf OnDataBindingsChanged
+        End Sub
+
+        ''' <summary>
+        ''' An empty editor (EditValue Nothing) writes Nothing to a bound member of a reference or nullable type. Mono's
+        ''' Binding would write its DataSourceNullValue (DBNull), which such a member refuses: the validation would then be
+        ''' cancelled and the form could not be left or closed.
+        ''' </summary>
+        Private Sub OnDataBindingsChanged(sender As Object, e As CollectionChangeEventArgs)
+            Dim b = TryCast(e.Element, Binding)
+            If e.Action = CollectionChangeAction.Add AndAlso b IsNot Nothing Then AddHandler b.Parse, AddressOf ParseEmptyValue
+        End Sub
+
+        Private Shared Sub ParseEmptyValue(sender As Object, e As ConvertEventArgs)
+            If Not (e.Value Is Nothing OrElse IsDBNull(e.Value)) OrElse e.DesiredType Is Nothing OrElse e.DesiredType Is GetType(Object) Then Return
+            If Not e.DesiredType.IsValueType OrElse Nullable.GetUnderlyingType(e.DesiredType) IsNot Nothing Then e.Value = Nothing
         End Sub
 
         ''' <summary>The settings object of this editor kind.</summary>
@@ -166,6 +182,19 @@ Namespace DevExpress.XtraEditors
             If Not _changePending Then Return
             _changePending = False
             RaiseEditValueChangedEvents()
+        End Sub
+
+        ''' <summary>
+        ''' A binding through a reference ("doe_tiers.cli_facintitule") is checked by Mono against the reference's value
+        ''' and refused while the reference is unset (.NET checks its type): the editor then stays empty and the context
+        ''' still reaches its inner controls (the second pass finds the binding checked).
+        ''' </summary>
+        Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+            Try
+                MyBase.OnBindingContextChanged(e)
+            Catch ex As ArgumentException When ex.ParamName = "dataMember"
+                MyBase.OnBindingContextChanged(e)
+            End Try
         End Sub
 
         Protected Overrides Sub OnLeave(e As EventArgs)

@@ -39,6 +39,15 @@ Namespace DevExpress.XtraEditors
             If drv IsNot Nothing AndAlso drv.DataView.Table.Columns.Contains(member) Then Return drv(member)
             Dim dr = TryCast(row, DataRow)
             If dr IsNot Nothing AndAlso dr.Table.Columns.Contains(member) Then Return dr(member)
+            Dim vr = TryCast(row, DevExpress.Xpo.ViewRecord)
+            If vr IsNot Nothing Then
+                ' An XPView row: its fields are the view's properties.
+                Try
+                    Return vr(member)
+                Catch ex As DevExpress.Xpo.Exceptions.PropertyMissingException
+                    Return Nothing
+                End Try
+            End If
             Dim cur = row
             For Each part In member.Split("."c)
                 If cur Is Nothing OrElse TypeOf cur Is DBNull Then Return Nothing

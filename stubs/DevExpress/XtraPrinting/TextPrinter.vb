@@ -12,7 +12,10 @@ Namespace DevExpress.XtraPrinting
         Private Sub New()
         End Sub
 
-        ''' <summary>Sends the pages to a printer (the default one when printerName is empty), optionally after a print dialog.</summary>
+        ''' <summary>
+        ''' Sends the pages to a printer (the default one when printerName is empty), optionally after a print dialog;
+        ''' printed to a file, they are written there as PDF.
+        ''' </summary>
         Public Shared Sub Print(pages As IList(Of Page), printerName As String, title As String, withDialog As Boolean)
             Using doc As New PrintDocument()
                 doc.DocumentName = If(String.IsNullOrEmpty(title), "Document", title)
@@ -24,6 +27,18 @@ Namespace DevExpress.XtraPrinting
                         dlg.UseEXDialog = True
                         If dlg.ShowDialog() <> DialogResult.OK Then Return
                     End Using
+                End If
+                If doc.PrinterSettings.PrintToFile Then
+                    ' Mono prints, even to a file, only through an installed printer: a print to file writes the pages as PDF.
+                    Dim path = doc.PrinterSettings.PrintFileName
+                    If String.IsNullOrEmpty(path) Then
+                        Using sfd As New SaveFileDialog() With {.Filter = "PDF|*.pdf", .FileName = doc.DocumentName & ".pdf"}
+                            If sfd.ShowDialog() <> DialogResult.OK Then Return
+                            path = sfd.FileName
+                        End Using
+                    End If
+                    TextPdfWriter.Write(pages, path)
+                    Return
                 End If
                 Dim index = 0
                 AddHandler doc.PrintPage,

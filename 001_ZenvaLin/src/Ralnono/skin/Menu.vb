@@ -1003,7 +1003,7 @@ Namespace Ralnono.skin
                         TileItem1.Elements(0).ImageToTextAlignment = TileControlImageToTextAlignment.Right
                         TileItem1.Elements(0).ImageAlignment = TileItemContentAlignment.MiddleCenter
                         ' This replaces the Tag set above; only this value identifies the tile.
-                        TileItem1.Tag = "NavBarTeleMaintenance"
+                        TileItem1.Tag = "NavBarTelemaintenance"
                         goutil.Items.Add(TileItem1)
                     End If
 

@@ -113,10 +113,9 @@ Partial Public Class XRUArticleFiche
     ''' </summary>
     Dim m_codearticle As String
     ''' <summary>
-    ''' ArrayList is untyped, so items come back as Object and need a cast. It is Nothing until
-    ''' created, so Count or Add on it throws before then.
+    ''' ArrayList is untyped, so items come back as Object and need a cast.
     ''' </summary>
-    Dim m_listAllerg As ArrayList
+    Dim m_listAllerg As New ArrayList
     ''' <summary>
     ''' Nothing until assigned, so any member access before that throws.
     ''' </summary>

@@ -54,7 +54,7 @@ Public Class XRUSynchroPrestashop
 
                     ' Dates before SqlDateTime.MinValue (1753-01-01), such as Date.MinValue, are
                     ' treated as never synced, and the date fields keep their text.
-                    If doss.soc_dateDernRecupPrestashop > SqlTypes.SqlDateTime.MinValue Then
+                    If doss.soc_dateDernRecupPrestashop > SqlTypes.SqlDateTime.MinValue.Value Then
                         TxtDateSynchro.Text = doss.soc_dateDernRecupPrestashop.ToLongDateString & " " & doss.soc_dateDernRecupPrestashop.ToLongTimeString
 
                         ' Covers web orders from midnight 15 days ago. Run on the 20th of a month,

@@ -287,17 +287,7 @@ Namespace DevExpress.Data.Filtering
             End If
             If IsWord("in") Then
                 NextTok()
-                Expect("(")
-                Dim items As New List(Of CriteriaOperator)
-                If Not IsSym(")") Then
-                    Do
-                        items.Add(ParseAdditive())
-                        If Not IsSym(",") Then Exit Do
-                        NextTok()
-                    Loop
-                End If
-                Expect(")")
-                Return New InOperator(left, items.ToArray())
+                Return New InOperator(left, ParseList(AddressOf ParseAdditive).ToArray())
             End If
             NextTok() ' between
             Expect("(")
@@ -448,17 +438,23 @@ Namespace DevExpress.Data.Filtering
             Return New AggregateOperand(coll, expr, agg, cond)
         End Function
 
-        Private Function ParseFunction(ByVal name As String) As CriteriaOperator
+        ''' <summary>Reads a parenthesised, comma-separated list, each item with the given reader.</summary>
+        Private Function ParseList(ByVal parseItem As Func(Of CriteriaOperator)) As List(Of CriteriaOperator)
             Expect("(")
-            Dim args As New List(Of CriteriaOperator)
+            Dim items As New List(Of CriteriaOperator)
             If Not IsSym(")") Then
                 Do
-                    args.Add(ParseOr())
+                    items.Add(parseItem())
                     If Not IsSym(",") Then Exit Do
                     NextTok()
                 Loop
             End If
             Expect(")")
+            Return items
+        End Function
+
+        Private Function ParseFunction(ByVal name As String) As CriteriaOperator
+            Dim args As List(Of CriteriaOperator) = ParseList(AddressOf ParseOr)
             Dim agg As Aggregate
             If [Enum].TryParse(name, True, agg) AndAlso agg <> Aggregate.Exists AndAlso agg <> Aggregate.Single Then
                 If args.Count > 1 OrElse (args.Count = 0 AndAlso agg <> Aggregate.Count) Then Fail(name & " takes one argument")

@@ -266,21 +266,27 @@ Namespace DevExpress.Data.Filtering.Helpers
             Dim current As Object = obj
             For Each rawPart As String In path.Split("."c)
                 If IsNull(current) Then Return Nothing
-                Dim part As String = rawPart
-                Dim wantKey As Boolean = False
-                If part.EndsWith("!Key", StringComparison.OrdinalIgnoreCase) Then
-                    part = part.Substring(0, part.Length - 4)
-                    wantKey = True
-                ElseIf part.EndsWith("!") Then
-                    part = part.Substring(0, part.Length - 1)
-                End If
-                current = GetMember(current, part)
-                If wantKey Then
+                Dim suffix As String = Nothing
+                current = GetMember(current, SplitPathStep(rawPart, suffix))
+                If suffix = "!Key" Then
                     Dim p As XPBaseObject = TryCast(current, XPBaseObject)
                     If p IsNot Nothing Then current = p.ClassInfo.GetKeyValue(p)
                 End If
             Next
             Return current
+        End Function
+
+        ''' <summary>One step of a dotted path without its suffix, which comes back in suffix:
+        ''' "!Key" (the key of the reference), "!" (the reference itself) or "".</summary>
+        Friend Shared Function SplitPathStep(ByVal part As String, ByRef suffix As String) As String
+            If part.EndsWith("!Key", StringComparison.OrdinalIgnoreCase) Then
+                suffix = "!Key"
+            ElseIf part.EndsWith("!") Then
+                suffix = "!"
+            Else
+                suffix = ""
+            End If
+            Return part.Substring(0, part.Length - suffix.Length)
         End Function
 
         Private Shared Function GetMember(ByVal obj As Object, ByVal name As String) As Object

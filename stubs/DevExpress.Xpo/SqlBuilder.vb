@@ -238,15 +238,9 @@ Namespace DevExpress.Xpo.Helpers
             Dim [alias] As String = scope.Alias
             Dim prefix As String = ""
             For i As Integer = 0 To parts.Length - 1
-                Dim part As String = parts(i)
-                Dim asKey As Boolean = False
-                If part.EndsWith("!Key", StringComparison.OrdinalIgnoreCase) Then
-                    part = part.Substring(0, part.Length - 4)
-                    asKey = True
-                ElseIf part.EndsWith("!") Then
-                    part = part.Substring(0, part.Length - 1)
-                    asKey = True
-                End If
+                Dim suffix As String = Nothing
+                Dim part As String = DevExpress.Data.Filtering.Helpers.ExpressionEvaluator.SplitPathStep(parts(i), suffix)
+                Dim asKey As Boolean = suffix <> ""
                 Dim isLast As Boolean = i = parts.Length - 1
                 If String.Equals(part, "This", StringComparison.OrdinalIgnoreCase) AndAlso ci.KeyColumns.Count = 1 Then
                     If isLast Then Return New SqlExpr([alias] & "." & SqliteDataStore.Quote(ci.KeyColumns(0).Name), ci.ClassType)

@@ -609,18 +609,11 @@ Namespace DevExpress.Xpo
         Private Shared Function PathType(ByVal t As Type, ByVal path As String) As Type
             Dim current As Type = t
             For Each rawPart As String In path.Split("."c)
-                Dim part As String = rawPart
-                Dim asKey As Boolean = False
-                If part.EndsWith("!Key", StringComparison.OrdinalIgnoreCase) Then
-                    part = part.Substring(0, part.Length - 4)
-                    asKey = True
-                ElseIf part.EndsWith("!") Then
-                    part = part.Substring(0, part.Length - 1)
-                End If
-                Dim pd As PropertyDescriptor = TypeDescriptor.GetProperties(current).Find(part, True)
+                Dim suffix As String = Nothing
+                Dim pd As PropertyDescriptor = TypeDescriptor.GetProperties(current).Find(ExpressionEvaluator.SplitPathStep(rawPart, suffix), True)
                 If pd Is Nothing Then Return GetType(Object)
                 current = pd.PropertyType
-                If asKey AndAlso GetType(XPBaseObject).IsAssignableFrom(current) Then
+                If suffix = "!Key" AndAlso GetType(XPBaseObject).IsAssignableFrom(current) Then
                     current = If(XPClassInfo.GetClassInfo(current).KeyProperty?.MemberType, GetType(Object))
                 End If
             Next

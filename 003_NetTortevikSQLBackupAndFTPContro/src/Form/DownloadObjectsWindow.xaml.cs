@@ -1,83 +1,14 @@
-using System;
-using System.Linq;
-using System.Threading.Tasks;
-using System.Windows;
-using System.Windows.Threading;
-using Net.Tortevik.PRINORA.Context.Model.JobDetailLog;
-
 namespace Net.Tortevik.SQLBackupAndFTP.Form
 {
     /// <summary>
     /// Lists the files of one backup (its DataContext, a DownloadObjectsModel) and downloads them,
     /// showing each download's progress.
     /// </summary>
-    public partial class DownloadObjectsWindow : Window
+    public partial class DownloadObjectsWindow : BackupObjectsWindow
     {
-        private readonly DispatcherTimer _stateTimer;
-
         public DownloadObjectsWindow()
         {
             InitializeComponent();
-            _stateTimer = new DispatcherTimer { Interval = TimeSpan.FromSeconds(1) };
-            _stateTimer.Tick += StateTimerOnTick;
-        }
-
-        private DownloadObjectsModel Model => DataContext as DownloadObjectsModel;
-
-        private void DownloadObjectsWindow_OnLoaded(object sender, RoutedEventArgs e)
-        {
-            var model = Model;
-            if (model != null)
-                RunInBackground(() => model.LoadCommand.Execute(null));
-        }
-
-        private void StateTimerOnTick(object sender, EventArgs e)
-        {
-            var model = Model;
-            if (model == null || model.Objects.All(x => x.ProcessId == null))
-            {
-                _stateTimer.Stop();
-                return;
-            }
-            RunInBackground(() => model.RefreshStateCommand.Execute(null));
-        }
-
-        private void StartButton_OnClick(object sender, RoutedEventArgs e)
-        {
-            var model = Model;
-            if (model != null && (sender as FrameworkElement)?.DataContext is BackupObjectItemModel item && item.ProcessId == null)
-            {
-                // The progress is polled once the service has started the process.
-                Task.Run(() => model.StartCommand.Execute(item)).ContinueWith(t =>
-                {
-                    if (t.Exception != null)
-                        App.ShowErrorMessage(t.Exception);
-                    else
-                        _stateTimer.Start();
-                }, TaskScheduler.FromCurrentSynchronizationContext());
-            }
-        }
-
-        private void CancelButton_OnClick(object sender, RoutedEventArgs e)
-        {
-            var model = Model;
-            if (model != null && (sender as FrameworkElement)?.DataContext is BackupObjectItemModel item)
-                RunInBackground(() => model.CancelCommand.Execute(item));
-        }
-
-        private void CloseButton_OnClick(object sender, RoutedEventArgs e)
-        {
-            Close();
-        }
-
-        private void DownloadObjectsWindow_OnClosed(object sender, EventArgs e)
-        {
-            _stateTimer.Stop();
-        }
-
-        private static void RunInBackground(Action action)
-        {
-            Task.Run(action).ContinueWith(t => App.ShowErrorMessage(t.Exception), TaskContinuationOptions.OnlyOnFaulted);
         }
     }
 }

@@ -1,9 +1,5 @@
-using System;
-using System.Linq;
-using System.Threading.Tasks;
 using System.Windows;
 using System.Windows.Controls;
-using System.Windows.Threading;
 using Net.Tortevik.PRINORA.Context.Model.JobDetailLog;
 
 namespace Net.Tortevik.SQLBackupAndFTP.Form
@@ -12,58 +8,11 @@ namespace Net.Tortevik.SQLBackupAndFTP.Form
     /// Lists the objects of one backup (its DataContext, a RestoreObjectsModel) and restores them,
     /// each under the name or to the folder given in its row, showing the progress.
     /// </summary>
-    public partial class RestoreObjectsWindow : Window
+    public partial class RestoreObjectsWindow : BackupObjectsWindow
     {
-        private readonly DispatcherTimer _stateTimer;
-
         public RestoreObjectsWindow()
         {
             InitializeComponent();
-            _stateTimer = new DispatcherTimer { Interval = TimeSpan.FromSeconds(1) };
-            _stateTimer.Tick += StateTimerOnTick;
-        }
-
-        private RestoreObjectsModel Model => DataContext as RestoreObjectsModel;
-
-        private void RestoreObjectsWindow_OnLoaded(object sender, RoutedEventArgs e)
-        {
-            var model = Model;
-            if (model != null)
-                RunInBackground(() => model.LoadCommand.Execute(null));
-        }
-
-        private void StateTimerOnTick(object sender, EventArgs e)
-        {
-            var model = Model;
-            if (model == null || model.Objects.All(x => x.ProcessId == null))
-            {
-                _stateTimer.Stop();
-                return;
-            }
-            RunInBackground(() => model.RefreshStateCommand.Execute(null));
-        }
-
-        private void StartButton_OnClick(object sender, RoutedEventArgs e)
-        {
-            var model = Model;
-            if (model != null && (sender as FrameworkElement)?.DataContext is BackupObjectItemModel item && item.ProcessId == null)
-            {
-                // The progress is polled once the service has started the process.
-                Task.Run(() => model.StartCommand.Execute(item)).ContinueWith(t =>
-                {
-                    if (t.Exception != null)
-                        App.ShowErrorMessage(t.Exception);
-                    else
-                        _stateTimer.Start();
-                }, TaskScheduler.FromCurrentSynchronizationContext());
-            }
-        }
-
-        private void CancelButton_OnClick(object sender, RoutedEventArgs e)
-        {
-            var model = Model;
-            if (model != null && (sender as FrameworkElement)?.DataContext is BackupObjectItemModel item)
-                RunInBackground(() => model.CancelCommand.Execute(item));
         }
 
         /// <summary>
@@ -73,21 +22,6 @@ namespace Net.Tortevik.SQLBackupAndFTP.Form
         {
             if (sender is PasswordBox box && box.DataContext is BackupObjectItemModel item)
                 item.Password = box.Password;
-        }
-
-        private void CloseButton_OnClick(object sender, RoutedEventArgs e)
-        {
-            Close();
-        }
-
-        private void RestoreObjectsWindow_OnClosed(object sender, EventArgs e)
-        {
-            _stateTimer.Stop();
-        }
-
-        private static void RunInBackground(Action action)
-        {
-            Task.Run(action).ContinueWith(t => App.ShowErrorMessage(t.Exception), TaskContinuationOptions.OnlyOnFaulted);
         }
     }
 }

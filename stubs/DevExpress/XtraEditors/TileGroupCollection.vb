@@ -6,7 +6,7 @@ Namespace DevExpress.XtraEditors
 
     ''' <summary>Groups of a tile control.</summary>
     Public Class TileGroupCollection
-        Inherits System.Collections.ObjectModel.Collection(Of TileGroup)
+        Inherits DevExpress.Utils.StandInCollection(Of TileGroup)
 
         Private ReadOnly _owner As TileControl
 
@@ -14,25 +14,11 @@ Namespace DevExpress.XtraEditors
             _owner = owner
         End Sub
 
-        Public Sub AddRange(groups As TileGroup())
-            For Each g In groups
-                Add(g)
-            Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As TileGroup)
-            MyBase.InsertItem(index, item)
+        Protected Overrides Sub OnItemAdded(item As TileGroup)
             item.Control = _owner
-            _owner.RefreshTiles()
         End Sub
 
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            _owner.RefreshTiles()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
+        Protected Overrides Sub OnItemsChanged()
             _owner.RefreshTiles()
         End Sub
     End Class

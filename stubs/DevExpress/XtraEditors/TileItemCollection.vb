@@ -6,7 +6,7 @@ Namespace DevExpress.XtraEditors
 
     ''' <summary>Tiles of a group.</summary>
     Public Class TileItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of TileItem)
+        Inherits DevExpress.Utils.StandInCollection(Of TileItem)
 
         Private ReadOnly _owner As TileGroup
 
@@ -14,25 +14,11 @@ Namespace DevExpress.XtraEditors
             _owner = owner
         End Sub
 
-        Public Sub AddRange(items As TileItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As TileItem)
-            MyBase.InsertItem(index, item)
+        Protected Overrides Sub OnItemAdded(item As TileItem)
             item.Group = _owner
-            _owner.NotifyChanged()
         End Sub
 
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            _owner.NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
+        Protected Overrides Sub OnItemsChanged()
             _owner.NotifyChanged()
         End Sub
     End Class

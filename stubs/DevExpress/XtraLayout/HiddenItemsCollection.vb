@@ -6,13 +6,7 @@ Namespace DevExpress.XtraLayout
 
     ''' <summary>Items kept out of the layout.</summary>
     Public Class HiddenItemsCollection
-        Inherits System.Collections.ObjectModel.Collection(Of BaseLayoutItem)
-
-        Public Sub AddRange(items As BaseLayoutItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.StandInCollection(Of BaseLayoutItem)
     End Class
 
 End Namespace

@@ -6,18 +6,12 @@ Namespace DevExpress.XtraNavBar
 
     ''' <summary>Items of a navigation bar.</summary>
     Public Class NavBarItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of NavBarItem)
+        Inherits DevExpress.Utils.StandInCollection(Of NavBarItem)
 
         Private ReadOnly _owner As NavBarControl
 
         Public Sub New(owner As NavBarControl)
             _owner = owner
-        End Sub
-
-        Public Sub AddRange(items As NavBarItem())
-            For Each i In items
-                Add(i)
-            Next
         End Sub
 
         Default Public Overloads ReadOnly Property Item(name As String) As NavBarItem
@@ -29,8 +23,7 @@ Namespace DevExpress.XtraNavBar
             End Get
         End Property
 
-        Protected Overrides Sub InsertItem(index As Integer, item As NavBarItem)
-            MyBase.InsertItem(index, item)
+        Protected Overrides Sub OnItemAdded(item As NavBarItem)
             item.NavBar = _owner
         End Sub
     End Class

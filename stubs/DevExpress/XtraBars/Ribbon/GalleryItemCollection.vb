@@ -6,13 +6,7 @@ Namespace DevExpress.XtraBars.Ribbon
 
     ''' <summary>Items of a gallery group.</summary>
     Public Class GalleryItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GalleryItem)
-
-        Public Sub AddRange(items As GalleryItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.StandInCollection(Of GalleryItem)
     End Class
 
 End Namespace

@@ -6,13 +6,7 @@ Namespace DevExpress.XtraBars.Ribbon
 
     ''' <summary>Groups of a gallery.</summary>
     Public Class GalleryItemGroupCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GalleryItemGroup)
-
-        Public Sub AddRange(groups As GalleryItemGroup())
-            For Each g In groups
-                Add(g)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.StandInCollection(Of GalleryItemGroup)
     End Class
 
 End Namespace

@@ -6,13 +6,7 @@ Namespace DevExpress.XtraBars.Ribbon
 
     ''' <summary>Page categories of a ribbon.</summary>
     Public Class RibbonPageCategoryCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RibbonPageCategory)
-
-        Public Sub AddRange(categories As RibbonPageCategory())
-            For Each c In categories
-                Add(c)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.StandInCollection(Of RibbonPageCategory)
     End Class
 
 End Namespace

@@ -6,15 +6,9 @@ Namespace DevExpress.XtraBars.Ribbon
 
     ''' <summary>Pages of a ribbon or page category.</summary>
     Public Class RibbonPageCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RibbonPage)
+        Inherits DevExpress.Utils.StandInCollection(Of RibbonPage)
 
         Public Event CollectionChanged As EventHandler
-
-        Public Sub AddRange(pages As RibbonPage())
-            For Each p In pages
-                Add(p)
-            Next
-        End Sub
 
         Default Public Overloads ReadOnly Property Item(text As String) As RibbonPage
             Get
@@ -25,23 +19,15 @@ Namespace DevExpress.XtraBars.Ribbon
             End Get
         End Property
 
-        Protected Overrides Sub InsertItem(index As Integer, item As RibbonPage)
-            MyBase.InsertItem(index, item)
+        Protected Overrides Sub OnItemAdded(item As RibbonPage)
             AddHandler item.Changed, AddressOf OnChildChanged
-            OnChildChanged(Me, EventArgs.Empty)
         End Sub
 
-        Protected Overrides Sub RemoveItem(index As Integer)
-            RemoveHandler Me(index).Changed, AddressOf OnChildChanged
-            MyBase.RemoveItem(index)
-            OnChildChanged(Me, EventArgs.Empty)
+        Protected Overrides Sub OnItemRemoving(item As RibbonPage)
+            RemoveHandler item.Changed, AddressOf OnChildChanged
         End Sub
 
-        Protected Overrides Sub ClearItems()
-            For Each p In Me
-                RemoveHandler p.Changed, AddressOf OnChildChanged
-            Next
-            MyBase.ClearItems()
+        Protected Overrides Sub OnItemsChanged()
             OnChildChanged(Me, EventArgs.Empty)
         End Sub
 

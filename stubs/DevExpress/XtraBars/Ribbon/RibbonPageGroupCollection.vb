@@ -6,18 +6,12 @@ Namespace DevExpress.XtraBars.Ribbon
 
     ''' <summary>Groups of a ribbon page.</summary>
     Public Class RibbonPageGroupCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RibbonPageGroup)
+        Inherits DevExpress.Utils.StandInCollection(Of RibbonPageGroup)
 
         Private ReadOnly _page As RibbonPage
 
         Public Sub New(page As RibbonPage)
             _page = page
-        End Sub
-
-        Public Sub AddRange(groups As RibbonPageGroup())
-            For Each g In groups
-                Add(g)
-            Next
         End Sub
 
         Default Public Overloads ReadOnly Property Item(name As String) As RibbonPageGroup
@@ -29,24 +23,16 @@ Namespace DevExpress.XtraBars.Ribbon
             End Get
         End Property
 
-        Protected Overrides Sub InsertItem(index As Integer, item As RibbonPageGroup)
-            MyBase.InsertItem(index, item)
+        Protected Overrides Sub OnItemAdded(item As RibbonPageGroup)
             item.Page = _page
             AddHandler item.Changed, AddressOf _page.OnChildChanged
-            _page.OnChildChanged(Me, EventArgs.Empty)
         End Sub
 
-        Protected Overrides Sub RemoveItem(index As Integer)
-            RemoveHandler Me(index).Changed, AddressOf _page.OnChildChanged
-            MyBase.RemoveItem(index)
-            _page.OnChildChanged(Me, EventArgs.Empty)
+        Protected Overrides Sub OnItemRemoving(item As RibbonPageGroup)
+            RemoveHandler item.Changed, AddressOf _page.OnChildChanged
         End Sub
 
-        Protected Overrides Sub ClearItems()
-            For Each g In Me
-                RemoveHandler g.Changed, AddressOf _page.OnChildChanged
-            Next
-            MyBase.ClearItems()
+        Protected Overrides Sub OnItemsChanged()
             _page.OnChildChanged(Me, EventArgs.Empty)
         End Sub
     End Class

@@ -6,13 +6,7 @@ Namespace DevExpress.XtraBars.ToastNotifications
 
     ''' <summary>Notifications of a toast manager.</summary>
     Public Class ToastNotificationCollection
-        Inherits System.Collections.ObjectModel.Collection(Of IToastNotificationProperties)
-
-        Public Sub AddRange(items As IToastNotificationProperties())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.StandInCollection(Of IToastNotificationProperties)
     End Class
 
 End Namespace

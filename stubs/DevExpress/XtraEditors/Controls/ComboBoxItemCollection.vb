@@ -6,7 +6,7 @@ Namespace DevExpress.XtraEditors.Controls
 
     ''' <summary>Items of a combo box (values or ComboBoxItem objects).</summary>
     Public Class ComboBoxItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of Object)
+        Inherits DevExpress.Utils.StandInCollection(Of Object)
 
         Public Event CollectionChanged As EventHandler
 
@@ -15,30 +15,13 @@ Namespace DevExpress.XtraEditors.Controls
             Return Count - 1
         End Function
 
-        Public Sub AddRange(items As Object())
-            For Each i In items
-                MyBase.Add(i)
-            Next
-        End Sub
-
         Public Sub BeginUpdate()
         End Sub
 
         Public Sub EndUpdate()
         End Sub
 
-        Protected Overrides Sub InsertItem(index As Integer, item As Object)
-            MyBase.InsertItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
+        Protected Overrides Sub OnItemsChanged()
             RaiseEvent CollectionChanged(Me, EventArgs.Empty)
         End Sub
     End Class

@@ -6,32 +6,12 @@ Namespace DevExpress.XtraEditors.Controls
 
     ''' <summary>Buttons of a button editor.</summary>
     Public Class EditorButtonCollection
-        Inherits System.Collections.ObjectModel.Collection(Of EditorButton)
+        Inherits DevExpress.Utils.StandInCollection(Of EditorButton)
 
         Public Event CollectionChanged As EventHandler
 
-        Public Sub AddRange(buttons As EditorButton())
-            For Each b In buttons
-                Add(b)
-            Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As EditorButton)
-            MyBase.InsertItem(index, item)
-            Renumber()
-        End Sub
-
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            Renumber()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            Renumber()
-        End Sub
-
-        Private Sub Renumber()
+        ''' <summary>Renumbers the buttons.</summary>
+        Protected Overrides Sub OnItemsChanged()
             For i = 0 To Count - 1
                 Me(i).Index = i
             Next

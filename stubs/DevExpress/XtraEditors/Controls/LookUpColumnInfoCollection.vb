@@ -6,13 +6,7 @@ Namespace DevExpress.XtraEditors.Controls
 
     ''' <summary>Columns of a lookup's drop-down list.</summary>
     Public Class LookUpColumnInfoCollection
-        Inherits System.Collections.ObjectModel.Collection(Of LookUpColumnInfo)
-
-        Public Sub AddRange(columns As LookUpColumnInfo())
-            For Each c In columns
-                Add(c)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.StandInCollection(Of LookUpColumnInfo)
 
         Default Public Overloads ReadOnly Property Item(fieldName As String) As LookUpColumnInfo
             Get

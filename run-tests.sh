@@ -1,5 +1,6 @@
 #!/bin/bash
-# Builds every project of EnterpriseApplications.sln and runs every test assembly under Mono; exits non-zero on a failure.
+# Builds every project of EnterpriseApplications.sln and runs every test assembly under Mono (a hung run is stopped
+# after 20 minutes); exits non-zero on a failure.
 set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
@@ -8,6 +9,6 @@ runner=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.ex
 rc=0
 for t in tests/*/bin/Debug/net48/*.Tests.dll; do
   [ -f "$t" ] || continue
-  xvfb-run -a mono "$runner" "$t" -noappdomain || rc=1
+  timeout 1200 xvfb-run -a mono "$runner" "$t" -noappdomain || rc=1
 done
 exit $rc

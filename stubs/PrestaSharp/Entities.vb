@@ -125,6 +125,9 @@ Namespace Bukimedia.PrestaSharp.Entities
         Public Property total_paid As Decimal
         Public Property total_discounts_tax_incl As Decimal
         Public Property total_shipping_tax_incl As Decimal
+        ''' <summary>Delivery day ("yyyy-MM-dd 00:00:00") and slot ("09:00 - 12:00") chosen by the customer.</summary>
+        Public Property ddw_order_date As String
+        Public Property ddw_order_time As String
     End Class
 
     Public Class order_detail
@@ -134,6 +137,7 @@ Namespace Bukimedia.PrestaSharp.Entities
         Public Property product_attribute_id As Long?
         Public Property product_reference As String
         Public Property product_quantity As Long?
+        Public Property id_customization As Long
     End Class
 
     Public Class customer

@@ -3,6 +3,7 @@
 ' is sent in a local store named by the base URL: one XML file per resource under
 ' <local application data>/PrestaSharp/<base URL>/ (the temp folder when there is none). Add gives
 ' the next id, Update replaces the stored entity, and Get/GetAll/GetByFilter answer from the store.
+' On a loopback http:// base URL the first factory also starts the shop's web service there (WebService.vb).
 Imports System.IO
 Imports System.Reflection
 Imports System.Xml.Serialization
@@ -50,6 +51,7 @@ Namespace Bukimedia.PrestaSharp.Factories
         Protected Sub New(baseUrl As String, account As String, password As String, resource As String)
             m_baseUrl = baseUrl
             m_resource = resource
+            WebService.ShopWebService.Serve(baseUrl)
         End Sub
 
         ''' <summary>Stores the entity with the next id and returns the stored entity.</summary>

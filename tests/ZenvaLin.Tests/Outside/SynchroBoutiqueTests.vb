@@ -7,15 +7,22 @@ Imports ZenvaLin.ORDER
 ''' <summary>
 ''' Synchronisation avec la boutique en ligne (RalnonoPrestaShop.Synchro par PrestaSharp) : familles et articles
 ''' poussés, commande web reprise en pièce. La boutique est le magasin local de PrestaSharp propre à chaque test (son
-''' adresse de base est unique) ; les appels HTTP directs du module vers cette adresse échouent et suivent leur chemin
-''' d'erreur.
+''' adresse de base, sur 127.0.0.1, est unique) ; les appels HTTP directs du module (champ de personnalisation, date de
+''' livraison) vont au service web de la boutique qui répond de ce magasin.
 ''' </summary>
 <Collection("XpoDefault")>
 Public Class SynchroBoutiqueTests
     Inherits BaseDeTest
     Implements IDisposable
 
-    Private ReadOnly _boutique As String = "http://127.0.0.1:9/api-" & Guid.NewGuid().ToString("N") & "/"
+    Private ReadOnly _boutique As String = "http://127.0.0.1:" & PortLibre() & "/api-" & Guid.NewGuid().ToString("N") & "/"
+
+    Private Shared Function PortLibre() As Integer
+        Dim ecoute As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        ecoute.Start()
+        PortLibre = CType(ecoute.LocalEndpoint, Net.IPEndPoint).Port
+        ecoute.Stop()
+    End Function
 
     Public Overloads Sub Dispose() Implements IDisposable.Dispose
         If IO.Directory.Exists(ShopStore.Folder(_boutique)) Then IO.Directory.Delete(ShopStore.Folder(_boutique), True)
@@ -52,6 +59,9 @@ Public Class SynchroBoutiqueTests
             Dim art As ARTICLE = uow.FindObject(Of ARTICLE)(New BinaryOperator("art_code", "A1"))
             Assert.Equal(produit.id.Value, art.art_idWeb)
             Assert.Equal(famille.id, uow.FindObject(Of ARTICLE_FAMILLE)(New BinaryOperator("fam_code", 1)).fam_idWeb)
+            Dim champs As String = IO.File.ReadAllText(IO.Path.Combine(ShopStore.Folder(_boutique), "product_customization_fields.xml"))
+            Assert.Contains("<Value>Commentaire</Value>", champs)
+            Assert.Empty(boites.Textes)
         End Using
     End Sub
 
@@ -61,7 +71,8 @@ Public Class SynchroBoutiqueTests
         Dim client As customer = New CustomerFactory(_boutique, "CLE", "").Add(New customer With {.email = "jeanne@exemple.test", .lastname = "Durand", .firstname = "Jeanne", .newsletter = 1})
         Dim adresse As address = New AddressFactory(_boutique, "CLE", "").Add(New address With {.[alias] = "Maison", .address1 = "3 rue des Lilas", .postcode = "44000", .city = "Nantes", .phone_mobile = "0611223344"})
         Dim cde As Bukimedia.PrestaSharp.Entities.order = New OrderFactory(_boutique, "CLE", "").Add(New Bukimedia.PrestaSharp.Entities.order With {.reference = "WEB0001", .id_customer = client.id, .id_address_invoice = adresse.id,
-            .id_address_delivery = adresse.id, .id_carrier = 0, .payment = "Carte bancaire", .total_paid = 29D, .current_state = 2})
+            .id_address_delivery = adresse.id, .id_carrier = 0, .payment = "Carte bancaire", .total_paid = 29D, .current_state = 2,
+            .ddw_order_date = "2026-12-24 00:00:00", .ddw_order_time = "18:00 - 20:00"})
 
         Using uow As New UnitOfWork(), boites As New BoitesDeMessage()
             Dim art As ARTICLE = uow.FindObject(Of ARTICLE)(New BinaryOperator("art_code", "A1"))
@@ -77,9 +88,12 @@ Public Class SynchroBoutiqueTests
             Assert.True(piece.doe_CdeWeb)
             Assert.Equal("jeanne@exemple.test", piece.doe_tiers.cli_email)
             Assert.Equal("Durand Jeanne", piece.doe_tiers.cli_facintitule)
+            Assert.Equal(#12/24/2026#, piece.doe_datelivraison)
+            Assert.Equal(#12/24/2026 18:00#, piece.doe_heurelivraison)
             Dim ligne As DOCLIGNE = piece.DOCLIGNEs.Cast(Of DOCLIGNE)().Single()
             Assert.Equal("A1", ligne.art_code.art_code)
             Assert.Equal(2D, ligne.dol_quantite)
+            Assert.Empty(boites.Textes)
         End Using
     End Sub
 

@@ -115,7 +115,9 @@ Namespace DevExpress.Xpo.DB
                 Next
                 _classesByTable = map
             End If
-            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(sql, "[A-Za-z_][A-Za-z0-9_]*")
+            ' names in quotes are data; a view that the SQL makes or drops is no table
+            Dim named As String = Text.RegularExpressions.Regex.Replace(sql, "'[^']*'|\bVIEW\s+(\[?dbo\]?\.)?\[?\w+", "", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(named, "[A-Za-z_][A-Za-z0-9_]*")
                 Dim t As Type = Nothing
                 If _classesByTable.TryGetValue(m.Value, t) Then EnsureSchema(XPClassInfo.GetClassInfo(t))
             Next
@@ -137,6 +139,9 @@ Namespace DevExpress.Xpo.DB
 
         Public Function ExecuteNonQuery(ByVal sql As String, ByVal names As IList(Of String), ByVal values As IList(Of Object)) As Integer
             EnsureTablesNamedIn(sql)
+            If TSqlDialect.IsBatch(sql) Then Return TSqlDialect.RunBatch(sql, Me)
+            sql = TSqlDialect.Translate(sql)
+            If sql Is Nothing Then Return 0
             SyncLock SyncRoot
                 Using cmd As SqliteCommand = CreateCommand(sql, names, values)
                     Return cmd.ExecuteNonQuery()
@@ -146,6 +151,7 @@ Namespace DevExpress.Xpo.DB
 
         Public Function ExecuteScalar(ByVal sql As String, ByVal names As IList(Of String), ByVal values As IList(Of Object)) As Object
             EnsureTablesNamedIn(sql)
+            sql = TSqlDialect.Translate(sql)
             SyncLock SyncRoot
                 Using cmd As SqliteCommand = CreateCommand(sql, names, values)
                     Return cmd.ExecuteScalar()
@@ -155,7 +161,7 @@ Namespace DevExpress.Xpo.DB
 
         Public Function ExecuteQuery(ByVal sql As String, ByVal names As IList(Of String), ByVal values As IList(Of Object)) As SelectedData
             EnsureTablesNamedIn(sql)
-            Dim rows As List(Of Object()) = ReadRows(sql, names, values)
+            Dim rows As List(Of Object()) = ReadRows(TSqlDialect.Translate(sql), names, values)
             Return New SelectedData(New SelectStatementResult(rows.Select(Function(r) New SelectStatementResultRow(r)).ToArray()))
         End Function
 

@@ -472,6 +472,7 @@ Namespace DevExpress.Xpo
                 End If
             Next
             obj.IsDeletedFlag = True
+            obj.RaisePropertyChanged("IsDeleted")
             Dirty.Remove(obj)
             If obj.StoredKey IsNot Nothing Then
                 Deleted.Add(obj)

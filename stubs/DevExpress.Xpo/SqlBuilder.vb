@@ -125,6 +125,11 @@ Namespace DevExpress.Xpo.Helpers
         Private Function TranslateBinary(ByVal b As BinaryOperator, ByVal scope As SqlScope) As SqlExpr
             Dim l As SqlExpr = Translate(b.LeftOperand, scope)
             Dim r As SqlExpr = Translate(b.RightOperand, scope)
+            ' a constant compared with a member takes the member's type ([flag] = 'false')
+            Dim v As OperandValue = TryCast(b.RightOperand, OperandValue)
+            If b.OperatorType < BinaryOperatorType.Like AndAlso v IsNot Nothing AndAlso v.Value IsNot Nothing AndAlso l.Member IsNot Nothing AndAlso Not l.Member.IsReference AndAlso Not l.ClrType.IsInstanceOfType(v.Value) Then
+                Values(Values.Count - 1) = SqliteDataStore.ToDb(XPMemberInfo.ConvertTo(v.Value, l.ClrType))
+            End If
             Dim sym As String
             Select Case b.OperatorType
                 Case BinaryOperatorType.Equal, BinaryOperatorType.NotEqual

@@ -110,6 +110,11 @@ Namespace DevExpress.Xpo
             Return True
         End Function
 
+        ''' <summary>Tells the lists that hold the object (a delete: "IsDeleted").</summary>
+        Friend Sub RaisePropertyChanged(ByVal propertyName As String)
+            RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(propertyName))
+        End Sub
+
         Protected Sub OnChanged(ByVal propertyName As String)
             OnChanged(propertyName, Nothing, Nothing)
         End Sub

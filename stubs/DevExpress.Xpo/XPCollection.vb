@@ -251,8 +251,14 @@ Namespace DevExpress.Xpo
         End Sub
 
         Private Sub ItemPropertyChanged(ByVal sender As Object, ByVal e As PropertyChangedEventArgs)
+            If TypeOf sender Is XPBaseObject AndAlso DirectCast(sender, XPBaseObject).IsDeleted Then
+                RemoveFromAssociation(sender)
+                Return
+            End If
+            ' Mono's CurrencyManager hands an item change to its bound editors only while it edits that row: a value
+            ' set in code (not the one an editor writes) reaches them through a reset
             Dim i As Integer = _visible.IndexOf(sender)
-            If i >= 0 Then RaiseEvent ListChanged(Me, New ListChangedEventArgs(ListChangedType.ItemChanged, i))
+            If i >= 0 Then RaiseEvent ListChanged(Me, New ListChangedEventArgs(If(e.PropertyName = XPPathDescriptor.Writing, ListChangedType.ItemChanged, ListChangedType.Reset), i))
         End Sub
 
         Private Sub ApplyFilter()
@@ -596,11 +602,13 @@ Namespace DevExpress.Xpo
                 Next
             End If
             If Not String.IsNullOrEmpty(displayable) Then
+                ' the displayable properties are the list's only columns
+                Dim all As New PropertyDescriptorCollection(list.ToArray())
+                list.Clear()
                 For Each raw As String In displayable.Split(";"c)
                     Dim p As String = raw.Trim()
-                    If p.Length = 0 OrElse names.Contains(p) Then Continue For
-                    names.Add(p)
-                    list.Add(New XPPathDescriptor(p, t, PathType(t, p), Nothing, Nothing))
+                    If p.Length = 0 OrElse list.Any(Function(d) String.Equals(d.Name, p, StringComparison.OrdinalIgnoreCase)) Then Continue For
+                    list.Add(If(all.Find(p, True), New XPPathDescriptor(p, t, PathType(t, p), Nothing, Nothing)))
                 Next
             End If
             Return New PropertyDescriptorCollection(list.ToArray())
@@ -645,7 +653,20 @@ Namespace DevExpress.Xpo
             Return ExpressionEvaluator.GetPathValue(component, _path)
         End Function
 
+        ''' <summary>The member a bound editor or grid writes through a descriptor, while it writes.</summary>
+        <ThreadStatic> Friend Shared Writing As String
+
         Public Overrides Sub SetValue(ByVal component As Object, ByVal value As Object)
+            Writing = _path.Split("."c, "!"c)(0)
+            Try
+                SetMemberValue(component, value)
+            Finally
+                Writing = Nothing
+            End Try
+            OnValueChanged(component, EventArgs.Empty)
+        End Sub
+
+        Private Sub SetMemberValue(ByVal component As Object, ByVal value As Object)
             If _inner IsNot Nothing Then
                 _inner.SetValue(component, value)
             ElseIf _member IsNot Nothing Then
@@ -657,7 +678,6 @@ Namespace DevExpress.Xpo
             Else
                 Throw New NotSupportedException("The path " & _path & " is read-only")
             End If
-            OnValueChanged(component, EventArgs.Empty)
         End Sub
 
         Public Overrides Function CanResetValue(ByVal component As Object) As Boolean

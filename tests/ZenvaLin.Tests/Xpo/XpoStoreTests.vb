@@ -248,7 +248,7 @@ Public Class XpoStoreTests
             coll.ObjectType = GetType(DOCLIGNE)
             coll.Session = uow
             coll.CriteriaString = "[dol_code] = -1"
-            coll.DisplayableProperties = "dol_quantite;art_code!Key;doe_code.doe_tiers.cli_facintitule"
+            coll.DisplayableProperties = "dol_quantite;art_code!Key;art_code.art_libelle;doe_code.doe_tiers.cli_facintitule"
             coll.Sorting.AddRange(New SortProperty() {New SortProperty("[art_code.art_libelle]", SortingDirection.Descending)})
             CType(coll, ISupportInitialize).EndInit()
             Assert.Equal(0, coll.Count)

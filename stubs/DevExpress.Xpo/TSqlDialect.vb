@@ -13,7 +13,7 @@ Namespace DevExpress.Xpo.DB
         Friend Shared Function Translate(ByVal sql As String) As String
             If Regex.IsMatch(sql, "^\s*(PRINT\b|ALTER\s+TABLE\s.*\b(ALTER\s+COLUMN|CHECK\s+CONSTRAINT|NOCHECK)\b)", Opt) Then Return Nothing
             Dim s As String = Regex.Replace(sql, "\[dbo\]\.|\bdbo\.", "", Opt)
-            s = Regex.Replace(s, "\bN'", "'")
+            s = Regex.Replace(s, "(?<!\w)N?'(?:[^']|'')*'", Function(m) m.Value.TrimStart("N"c))
             s = Regex.Replace(s, "CAST\(\s*'([^']*)'\s+AS\s+DateTime\s*\)", Function(m) "'" & m.Groups(1).Value.Replace("T", " ") & "'", Opt)
             s = Regex.Replace(s, "\bright\s*\(([^,()]+),\s*(\d+)\s*\)", "substr($1, -$2)", Opt)
             s = Regex.Replace(s, "\bCONCAT\s*\(([^()]*)\)", Function(m) "(" & String.Join(" || ", m.Groups(1).Value.Split(","c).Select(Function(a) "ifnull(" & a.Trim() & ", '')")) & ")", Opt)

@@ -47,7 +47,7 @@ Module ModTraitement
             Dim fieldName As String
             Dim i As Integer
             For i = 0 To XpvDispo.Count - 1
-                fieldName = XpvDispo(i)("art_code")
+                fieldName = XpvDispo(i)("art_code")?.art_code
                 Diagnostics.Debug.Print(fieldName)
                 ' A zero net quantity skips the row, so its weight stays at zero even if the
                 ' weights do not cancel.
@@ -76,7 +76,7 @@ Module ModTraitement
             Dim fieldNameAppro As String
             Dim iAppro As Integer
             For iAppro = 0 To XpvApprov.Count - 1
-                fieldNameAppro = XpvApprov(iAppro)("art_code")
+                fieldNameAppro = XpvApprov(iAppro)("art_code")?.art_code
                 Diagnostics.Debug.Print(fieldNameAppro)
                 If Not CDbl(XpvApprov(iAppro)("QteAppro")) = 0 Then
                     xpcArticles.Filter = New BinaryOperator("art_code", XpvApprov(iAppro)("art_code"))
@@ -99,7 +99,7 @@ Module ModTraitement
             Dim fieldNameVente As String
             Dim iVente As Integer
             For iVente = 0 To xpvVente.Count - 1
-                fieldNameVente = xpvVente(iVente)("art_code")
+                fieldNameVente = xpvVente(iVente)("art_code")?.art_code
                 Debug.Print(fieldNameVente)
                 If Not CDbl(xpvVente(iVente)("QteVente")) = 0 Then
                     xpcArticles.Filter = New BinaryOperator("art_code", xpvVente(iVente)("art_code"))

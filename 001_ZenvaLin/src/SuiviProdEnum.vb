@@ -62,12 +62,12 @@ Module SuiviProdEnum
     End Enum
 
     ''' <summary>
-    ''' Étapes du circuit des pièces de vente dans la fiche commande (comparées à m_typedoc, un dot_code).
-    ''' CommandeActe et FactureAcompte ont leurs propres codes, distincts des commandes et factures simples.
+    ''' Étapes du circuit des pièces dans la fiche commande (comparées à m_typedoc, un dot_code).
+    ''' Commande est la commande fournisseur (envoi EDI), CommandeActe la commande client.
     ''' </summary>
     Public Enum DOCWKF
-        Commande = 20
-        CommandeActe = 21
+        Commande = 10
+        CommandeActe = 20
         Facture = 100
         FactureAcompte = 103
         Avoir = 110

@@ -130,6 +130,13 @@ Public Class XProfilUtilisateur
     End Sub
 
     Private Sub GrdVwProfil_FocusedRowChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles GrdVwProfil.FocusedRowChanged
+        ' The code and name are unlocked for every row, the new item row included; the profile 99
+        ' branch below locks them again.
+        colCodeProfil.OptionsColumn.AllowEdit = True
+        colCodeProfil.OptionsColumn.ReadOnly = False
+        colNomProfil.OptionsColumn.AllowEdit = True
+        colNomProfil.OptionsColumn.ReadOnly = False
+
         ' The auto-filter row and the new item row hold no saved profile, so the rights grid keeps
         ' its current filter.
         If e.FocusedRowHandle = GridControl.AutoFilterRowHandle Then

@@ -256,11 +256,11 @@ Partial Class XRUClientFiche
             If IsNothing(clientCurrent) Then
                 XtraMessageBox.Show("Le client n'est pas enregistré", "Règlement", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
-                GrvReglement.SetFocusedRowCellValue("cli_code", clientCurrent.cli_code)
+                GrvReglement.SetFocusedRowCellValue("cli_code!Key", clientCurrent.cli_code)
                 ' New payment rows start with solde ticked and condition "N" until a model
                 ' overwrites them.
                 GrvReglement.SetFocusedRowCellValue("ccr_solde", True)
-                GrvReglement.SetFocusedRowCellValue("cte_code", "N")
+                GrvReglement.SetFocusedRowCellValue("cte_code!Key", "N")
             End If
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)

@@ -79,11 +79,10 @@ Partial Public Class XRUCommande
         '*****************************
 
         'gestion du mode de chargement 
-        If m_typedoc = 20 Or m_typedoc = 10 Or m_typedoc = 70 Then
-            ' Orders (purchase, sales, supply) list only documents not closed, and invoices and
-            ' credit notes only those not yet transferred to accounting. Both are ANDed with
-            ' filtreSite. Quotes and other types get no criteria here and keep the collection's
-            ' own.
+        If m_typedoc = 20 Or m_typedoc = 10 Or m_typedoc = 70 Or m_typedoc = 30 Then
+            ' Orders (purchase, sales, supply) and quotes list only documents not closed, and
+            ' invoices and credit notes only those not yet transferred to accounting. Both are
+            ' ANDed with filtreSite.
             barCheckAfficheAllCde.Caption = "Toutes les commandes"
             XpCollCommande.Criteria = CriteriaOperator.And(New BinaryOperator("dot_code", m_typedoc),
                                                              New BinaryOperator("doe_cloture", False),
@@ -219,7 +218,7 @@ Partial Public Class XRUCommande
 
                 ' This fixed user code alone gets the unlock button and multi-selection on
                 ' invoices.
-                If GlobCodeUtilisateur = "AdminRALNONO" Then
+                If GlobCodeUtilisateur = "AdminRalnono" Then
 
                     BarBtnDeverouiller.Visibility = BarItemVisibility.Always
 
@@ -267,7 +266,7 @@ Partial Public Class XRUCommande
 
                 ' Same rule as for invoices: only this user code gets the unlock button and
                 ' multi-selection on credit notes.
-                If GlobCodeUtilisateur = "AdminRALNONO" Then
+                If GlobCodeUtilisateur = "AdminRalnono" Then
 
                     BarBtnDeverouiller.Visibility = BarItemVisibility.Always
 
@@ -619,8 +618,8 @@ Partial Public Class XRUCommande
 
                 waitForm.ShowWait(Me, String.Empty)
 
-                ' Only 10, 20, 70, 100 and 110 open a form. Quotes and any other type fall
-                ' through, so the wait form just shows and closes.
+                ' Only 10, 20, 70, 30, 100 and 110 open a form. Any other type falls through,
+                ' so the wait form just shows and closes.
                 Select Case m_typedoc
 
                     Case 10 'achats
@@ -643,9 +642,9 @@ Partial Public Class XRUCommande
 
                         End If
 
-                    ' Supply transfers (70) follow the "Vente" touch-screen setting, not one of
-                    ' their own.
-                    Case 20, 70 'ventes, appros
+                    ' Supply transfers (70) and quotes (30) follow the "Vente" touch-screen
+                    ' setting, not one of their own.
+                    Case 20, 70, 30 'ventes, appros, devis
 
                         If dos.ecranTactil(UnitOfWork1, "Vente") Then
 

@@ -218,7 +218,7 @@ Partial Public Class XRUCommande
             If CType(BarCheckAfficheAllCde.EditValue, Boolean) = True Then
                 XpCollCommande.Criteria = CriteriaOperator.And(New BinaryOperator("dot_code", m_typedoc), filtreSite)
 
-                If m_typedoc = 20 Or m_typedoc = 10 Or m_typedoc = 70 Then
+                If m_typedoc = 20 Or m_typedoc = 10 Or m_typedoc = 70 Or m_typedoc = 30 Then
                     BarCheckAfficheAllCde.Caption = "Toutes les commandes"
                 ElseIf m_typedoc = 100 Then
                     BarCheckAfficheAllCde.Caption = "Toutes les factures"

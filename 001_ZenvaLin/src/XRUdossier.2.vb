@@ -74,7 +74,7 @@ Partial Public Class XRUdossier
         End If
 
         ' The billing option and the Prestashop switch are shown to one user code only.
-        If GlobCodeUtilisateur = "AdminRALNONO" Then
+        If GlobCodeUtilisateur = "AdminRalnono" Then
             ItemForsoc_optFacturation.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             ItemForsoc_activePrestashop.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
         Else

@@ -41,7 +41,7 @@ Partial Public Class XRUdossier
                 If soc_mailAvecSignatureCheckEdit.Checked = True Then
                     ' CInt throws if the port field is empty or not numeric. The Catch below then
                     ' logs the error without a message to the user.
-                    If EnvoiEMail(soc_hoteTextEdit.Text, CInt(soc_portTextEdit.Text), CBool(soc_authentificationCheckEdit.EditValue), CBool(soc_envoiSecuriseCheckEdit.EditValue), soc_smptUserTextEdit.Text, soc_smptMdpTextEdit.Text, corpsMsg, sujet, soc_mailTextEdit.Text, cc, Nothing, Nothing, Nothing, oDoss.soc_signature, erreur) Then
+                    If EnvoiEMail(soc_hoteTextEdit.Text, CInt(soc_portTextEdit.Text), CBool(soc_authentificationCheckEdit.EditValue), CBool(soc_envoiSecuriseCheckEdit.EditValue), soc_smptUserTextEdit.Text, soc_smptMdpTextEdit.Text, sujet, corpsMsg, soc_mailTextEdit.Text, cc, Nothing, Nothing, Nothing, oDoss.soc_signature, erreur) Then
                         waitForm.CloseWait(Me)
                         ' A message shows only when the call returns True. A non-empty erreur is
                         ' shown instead of the success text.
@@ -58,7 +58,7 @@ Partial Public Class XRUdossier
                     cc2.Add(My.Application.Info.DirectoryPath & "\ZenvaLin.pdb")
 
                     If Ralnono.Core.MailKit.STMailKit.SendMail(soc_hoteTextEdit.Text, CInt(soc_portTextEdit.Text), CBool(soc_authentificationCheckEdit.EditValue), CBool(soc_envoiSecuriseCheckEdit.EditValue), soc_smptUserTextEdit.Text, soc_smptMdpTextEdit.Text, soc_clientIdTextEdit.Text, soc_cleSecretTextEdit.Text, CBool(soc_optOauth2CheckEdit.EditValue),
-                                                             corpsMsg, sujet, soc_mailTextEdit.Text, cc, Nothing, Nothing, cc2,
+                                                             sujet, corpsMsg, soc_mailTextEdit.Text, cc, Nothing, Nothing, cc2,
                                                              oDoss.soc_signature, "", CBool(soc_sansOptSecuriteCheckEdit.EditValue), erreur) Then
                         waitForm.CloseWait(Me)
                         If Not String.IsNullOrEmpty(erreur) Then

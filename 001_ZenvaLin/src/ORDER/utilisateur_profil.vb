@@ -95,12 +95,13 @@ Public Class UTILISATEUR_PROFIL
                             uniqueMenu.creerMenuProfil(uow, Me.CodeProfil)
                         End If
                     Next
+
+                    ' The stamp is set only after every menu was processed, and only once there were
+                    ' menus. If the loop throws, the old stamp stays, and the next call runs again.
+                    If allmenus.Count > 0 Then Me.versionMajProfil = My.Application.Info.Version.ToString
                 End Using
             End Using
 
-            ' The stamp is set only after every menu was processed. If the loop throws, the old
-            ' stamp stays, and the next call runs again.
-            Me.versionMajProfil = My.Application.Info.Version.ToString
             uow.CommitChanges()
 
         Catch ex As Exception

@@ -1,0 +1,167 @@
+Imports System.IO
+Imports DevExpress.Data.Filtering
+Imports DevExpress.Xpo
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Views.Grid
+Imports DevExpress.XtraLayout
+Imports DevExpress.XtraNavBar
+Imports ZenvaLin.ORDER
+
+''' <summary>
+''' Les travaux d'une base neuve, écrans ouverts comme leur entrée de la fenêtre principale les crée, par
+''' l'administrateur que MajAdmin crée et que l'identification connecte.
+''' </summary>
+<Collection("XpoDefault")>
+Public Class CorrectifsTests
+    Inherits BaseDeTest
+
+    ''' <summary>Dossier 1 (options données), administrateur connecté et client C001.</summary>
+    Private Function Preparer(Optional exportFournisseur As Boolean = False) As CLIENT
+        Principale.MajAdmin(False)
+        Dim uow As New UnitOfWork()
+        Dim dos As New DOSSIER(uow) With {.dos_code = 1, .soc_optExportCdeFourn = exportFournisseur,
+            .soc_dateDebStock = New Date(2026, 1, 1), .soc_dateFinStock = New Date(2026, 12, 31)}
+        Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
+        Dim net As New CONDITION_TYPE(uow) With {.cte_code = "N", .cte_libelle = "Net"}
+        uow.CommitChanges()
+        ModMain.GlobCodeUtilisateur = uow.FindObject(Of UTILISATEUR)(New BinaryOperator("login", "AdminRALNONO")).CodeUtilisateur
+        Return cli
+    End Function
+
+    ''' <summary>Une pièce du type donné, d'une ligne de l'article A1.</summary>
+    Private Shared Function Piece(cli As CLIENT, typeDoc As Integer, numero As String, quantite As Decimal) As DOCENTETE
+        Dim uow As UnitOfWork = CType(cli.Session, UnitOfWork)
+        Dim art As ARTICLE = If(uow.GetObjectByKey(Of ARTICLE)("A1"), New ARTICLE(uow) With {.art_code = "A1", .art_libelle = "Tarte"})
+        Dim doc As New DOCENTETE(uow) With {.doe_piece = numero, .doe_tiers = cli, .dot_code = typeDoc, .doe_date = New Date(2026, 12, 14),
+            .doe_datelivraison = New Date(2026, 12, 15), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
+        Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = typeDoc, .art_code = art, .dol_quantite = quantite,
+            .dol_quantitesigne = If(typeDoc = 20, -quantite, quantite), .dol_imprimer = True}
+        uow.CommitChanges()
+        Return doc
+    End Function
+
+    <Fact>
+    Public Sub BaseNeuve_AuSecondDemarrage_LAdministrateurVoitTousLesGroupes()
+        Preparer()
+        Principale.MajAdmin(True)
+        Using accueil As New Xaccueil(Principale.NavBarControl1)
+            accueil.Show()
+        End Using
+
+        Using second As New XMdi()
+            second.MajAdmin(True)
+            second.OpenAdmin()
+            Assert.All(second.NavBarControl1.Groups.Cast(Of NavBarGroup)(), Sub(g) Assert.True(g.Visible, g.Caption))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Administrateur_VoitLaFacturationDansLeDossier()
+        Preparer()
+        Using fiche As New XRUdossier()
+            fiche.Show()
+            Assert.Equal(Utils.LayoutVisibility.Always, Champ(Of LayoutControlItem)(fiche, "ItemForsoc_optFacturation").Visibility)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NouveauProfil_AjouteAvecSesDroits()
+        Preparer()
+        Using ecran As New XProfilUtilisateur(Principale.NavBarControl1)
+            ecran.Show()
+            Dim grille = Champ(Of GridView)(ecran, "GrdVwProfil")
+            grille.AddNewRow()
+            Assert.True(Champ(Of GridColumn)(ecran, "colCodeProfil").OptionsColumn.AllowEdit)
+            grille.SetFocusedRowCellValue("CodeProfil", 2)
+            grille.SetFocusedRowCellValue("NomProfil", "Vendeur")
+            grille.UpdateCurrentRow()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.NotEmpty(New XPCollection(Of MENU_PROFIL)(uow, New BinaryOperator("codeProfil", 2)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RegleDeReglementDuClient_EnregistreeAvecSonClient()
+        Preparer()
+        Using fiche As New XRUClientFiche("C001", "CLIENT")
+            fiche.Show()
+            Dim grille = Champ(Of GridView)(fiche, "GrvReglement")
+            grille.AddNewRow()
+            Assert.Equal("C001", grille.GetFocusedRowCellValue("cli_code!Key"))
+            Assert.Equal("N", grille.GetFocusedRowCellValue("cte_code!Key"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnalyseDesDisponibilites_ApresUnAchatEtUneVente()
+        Dim cli = Preparer()
+        Piece(cli, 10, "CA0001", 8)
+        Piece(cli, 20, "CV0001", 5)
+        Using ecran As New XRUAnalyseDispo()
+            ecran.Show()
+            Dim art As ARTICLE = Champ(Of XPCollection)(ecran, "XpCollArticle").Cast(Of ARTICLE)().Single()
+            Assert.Equal(3D, art.art_quantiteDispo)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListeDesDevis_MontreLesSeulsDevisEtOuvreLeDevis()
+        Dim cli = Preparer()
+        Piece(cli, 20, "CV0001", 5)
+        Piece(cli, 30, "DV0001", 2)
+        Dim liste As New XRUCommande(30)
+        liste.Show()
+        Assert.Equal({"DV0001"}, Champ(Of XPCollection)(liste, "XpCollCommande").Cast(Of DOCENTETE)().Select(Function(d) d.doe_piece))
+
+        Dim grille = Champ(Of GridView)(liste, "GrvCommande")
+        grille.FocusedRowHandle = 0
+        Dim clic As New RowClickEventArgs(New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0), 0)
+        liste.GetType().GetMethod("GrvCommande_RowClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(liste, New Object() {grille, clic})
+        Assert.StartsWith("Devis DV0001", Application.OpenForms.OfType(Of XRUCommandeFiche)().Single().Text)
+        liste.Dispose()
+        Application.OpenForms.OfType(Of XRUCommandeFiche)().Single().Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub EtiquetteDeCommande_105x57_ImprimeeDansUnFichier()
+        Dim doc = Piece(Preparer(), 20, "CV0001", 5)
+        Dim pdf As String = Path.Combine(Dossier, "etiquette.pdf")
+        Using uow As New UnitOfWork()
+            Assert.True(Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, 40, doc.doe_code, False, New ArrayList From {doc.doe_code}, "Etiquette - 105mm-57mm", Nothing, pdf))
+        End Using
+        Assert.Contains("CV0001", File.ReadAllText(pdf))
+    End Sub
+
+    <Fact>
+    Public Sub CommandeAchat_EnvoyeeAuFtpDuFournisseur()
+        Dim uow = CType(Preparer(True).Session, UnitOfWork)
+        Using serveur As PairLocal = PairLocal.Ftp("fournisseur", "secret"), reponses As New Timer With {.Interval = 100}
+            Dim fou As New CLIENT(uow) With {.cli_code = "F001", .cli_facintitule = "Minoterie", .cli_type = "FOURNISSEUR",
+                .EDI_GLNClient = "3010000000001", .EDI_GLNFournisseur = "3020000000002", .EDI_CommandePar = "3030000000003", .EDI_LivrePar = "3040000000004"}
+            Dim ftp As New FTP(uow) With {.ftp_fournisseur = fou, .ftp_hote = "127.0.0.1", .ftp_port = serveur.Port, .ftp_user = "fournisseur",
+                .ftp_mdp = "secret", .ftp_repertoireFtpExport = "/", .ftp_repertoireLocal = Path.Combine(Dossier, "local") & Path.DirectorySeparatorChar, .ftp_nomRepertoireBackup = "sauvegarde"}
+            Dim jour As New CLIENT_JOUR_LIVRAISON(uow) With {.cli_code = fou, .clj_numSemaine = Ralnono.Core.FonctionsDate.NumSemaine(New Date(2026, 12, 15)), .clj_numJour = 2, .clj_jour = "Mardi"}
+            Dim cde = Piece(fou, 10, "CA0001", 8)
+            Dim artFou As New ARTICLE_FOURNISSEUR(uow) With {.art_code = cde.DOCLIGNEs(0).art_code, .codeFournisseur = "F001", .Ean13 = "3012345678901", .Pcb = "4", .Duan14 = "13012345678908"}
+            uow.CommitChanges()
+
+            ' Répond Oui à la confirmation d'envoi, OK au message de fin.
+            AddHandler reponses.Tick, Sub()
+                                          For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name.Contains("MessageBox")).ToList()
+                                              f.DialogResult = If(f.Text = "Envoyer commande", DialogResult.Yes, DialogResult.OK)
+                                          Next
+                                      End Sub
+            reponses.Start()
+            Using fiche As New XRUCommandeFiche(cde.doe_code, 10)
+                fiche.Show()
+                Assert.True(Champ(Of DevExpress.XtraBars.Ribbon.RibbonPageGroup)(fiche, "RibbonGpeExport").Visible)
+                Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnEnvoiFournisseur").PerformClick()
+            End Using
+
+            Assert.Contains("LIN+1++3012345678901:EN::9'", File.ReadAllText(Directory.GetFiles(serveur.Dossier, "export_CA0001_*.edi").Single()))
+        End Using
+    End Sub
+
+End Class

@@ -549,7 +549,11 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then _editTimer.Dispose()
+            If disposing Then
+                _editTimer.Dispose()
+                ' The rows cleared on disposal are no change of the view's selection.
+                _view = Nothing
+            End If
             MyBase.Dispose(disposing)
         End Sub
 

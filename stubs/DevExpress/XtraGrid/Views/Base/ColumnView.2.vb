@@ -101,6 +101,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
             _dataVersion += 1
             If rowHandle = FocusedRowHandle Then _rowModified = True
+            ' The editor open in the cell shows the new value (it writes its value back when it closes).
+            If _activeEditor IsNot Nothing AndAlso rowHandle = FocusedRowHandle AndAlso column Is FocusedColumn Then _activeEditor.EditValue = value
             If GridControl IsNot Nothing Then GridControl.RefreshView(Me, False)
             RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(rowHandle, column, GetRowCellValue(rowHandle, column)))
         End Sub

@@ -233,6 +233,8 @@ Namespace DevExpress.XtraGrid
             _newSlot = _view.IsNewRowEditing OrElse (pos <> NewItemRowPosition.None AndAlso _view.OptionsBehavior.Editable AndAlso _cols.Count > 0)
             _newSlotTop = pos = NewItemRowPosition.Top
             Dim n = _view.RowCount + If(_newSlot, 1, 0)
+            ' A view without visible columns shows no rows (Mono's DataGridView can't take rows without columns).
+            If ColumnCount = 0 Then n = 0
             If RowCount <> n Then
                 If n = 0 Then
                     Rows.Clear()

@@ -394,7 +394,9 @@ Namespace DevExpress.XtraGrid
                 MessageBox.Show("Valeur incorrecte : " & Convert.ToString(e.Value), "Saisie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Return
             End Try
-            If Object.Equals(value, _view.GetRowCellValue(h, col)) Then Return
+            Dim current = _view.GetRowCellValue(h, col)
+            ' An editor left empty on an empty cell changes nothing.
+            If Object.Equals(value, current) OrElse (Convert.ToString(e.Value) = "" AndAlso (current Is Nothing OrElse TypeOf current Is DBNull)) Then Return
             _view.SetRowCellValue(h, col, value)
         End Sub
 
@@ -542,6 +544,13 @@ Namespace DevExpress.XtraGrid
                 If IsPlaceholder(rowIndex) Then
                     _view.AddNewRow()
                     h = GridControl.NewItemRowHandle
+                End If
+                If TypeOf col.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit Then
+                    ' The column's check editor takes the click: its events come out of the repository item.
+                    HostEditor(rowIndex, columnIndex)
+                    Dim chk = TryCast(_hosted, DevExpress.XtraEditors.CheckEdit)
+                    If chk IsNot Nothing Then chk.Toggle()
+                    Return
                 End If
                 Dim v = _view.GetRowCellValue(h, col)
                 Dim now = v IsNot Nothing AndAlso Not TypeOf v Is DBNull AndAlso Convert.ToBoolean(v)

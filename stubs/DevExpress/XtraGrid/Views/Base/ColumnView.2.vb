@@ -262,6 +262,11 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Function UpdateCurrentRow() As Boolean
             If GridControl IsNot Nothing Then GridControl.CloseCellEditor(Me, True)
             If Not _rowModified AndAlso _newRowIndex < 0 Then Return True
+            ' A new row left as it was added is dropped, not saved.
+            If Not _rowModified Then
+                CancelUpdateCurrentRow()
+                Return True
+            End If
             Dim handle = FocusedRowHandle
             Dim row = GetRow(handle)
             If row Is Nothing Then
@@ -352,6 +357,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         ''' <summary>Starts a new row (IBindingList.AddNew, or a new item added to the list), focuses it as
         ''' GridControl.NewItemRowHandle and raises InitNewRow.</summary>
         Public Sub AddNewRow()
+            ' The new row nothing was typed in yet stays the one being added.
+            If _newRowIndex >= 0 AndAlso Not _rowModified AndAlso _focused = GridControl.NewItemRowHandle Then Return
             If Not UpdateCurrentRow() Then Return
             EnsureList()
             If _list Is Nothing Then Return
@@ -376,9 +383,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             _dataVersion += 1
             Dim prev = _focused
             _focused = GridControl.NewItemRowHandle
-            _rowModified = True
             If GridControl IsNot Nothing Then GridControl.RefreshView(Me, True)
             RaiseEvent InitNewRow(Me, New DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs(GridControl.NewItemRowHandle))
+            ' The values InitNewRow gives are no change made by the user.
+            _rowModified = False
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, _focused))
             If GridControl IsNot Nothing Then GridControl.OnViewFocusChanged(Me)
         End Sub

@@ -207,6 +207,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                     _rowsDirty = True
                 Case Else
                     If _newRowIndex >= 0 AndAlso (_newRowIndex >= _list.Count) Then _newRowIndex = -1
+                    ' The rows move under the open cell editor: it closes without writing to another row.
+                    If GridControl IsNot Nothing AndAlso e.ListChangedType <> ListChangedType.ItemAdded Then GridControl.CloseCellEditor(Me, False)
                     _rowsDirty = True
             End Select
             Dim focusedRow = before

@@ -233,6 +233,8 @@ Namespace DevExpress.XtraGrid
             _newSlot = _view.IsNewRowEditing OrElse (pos <> NewItemRowPosition.None AndAlso _view.OptionsBehavior.Editable AndAlso _cols.Count > 0)
             _newSlotTop = pos = NewItemRowPosition.Top
             Dim n = _view.RowCount + If(_newSlot, 1, 0)
+            ' A view without visible columns shows no rows (Mono's DataGridView can't take rows without columns).
+            If ColumnCount = 0 Then n = 0
             If RowCount <> n Then
                 If n = 0 Then
                     Rows.Clear()
@@ -392,7 +394,9 @@ Namespace DevExpress.XtraGrid
                 MessageBox.Show("Valeur incorrecte : " & Convert.ToString(e.Value), "Saisie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Return
             End Try
-            If Object.Equals(value, _view.GetRowCellValue(h, col)) Then Return
+            Dim current = _view.GetRowCellValue(h, col)
+            ' An editor left empty on an empty cell changes nothing.
+            If Object.Equals(value, current) OrElse (Convert.ToString(e.Value) = "" AndAlso (current Is Nothing OrElse TypeOf current Is DBNull)) Then Return
             _view.SetRowCellValue(h, col, value)
         End Sub
 
@@ -541,6 +545,13 @@ Namespace DevExpress.XtraGrid
                     _view.AddNewRow()
                     h = GridControl.NewItemRowHandle
                 End If
+                If TypeOf col.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit Then
+                    ' The column's check editor takes the click: its events come out of the repository item.
+                    HostEditor(rowIndex, columnIndex)
+                    Dim chk = TryCast(_hosted, DevExpress.XtraEditors.CheckEdit)
+                    If chk IsNot Nothing Then chk.Toggle()
+                    Return
+                End If
                 Dim v = _view.GetRowCellValue(h, col)
                 Dim now = v IsNot Nothing AndAlso Not TypeOf v Is DBNull AndAlso Convert.ToBoolean(v)
                 _view.SetRowCellValue(h, col, Not now)
@@ -549,7 +560,11 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then _editTimer.Dispose()
+            If disposing Then
+                _editTimer.Dispose()
+                ' The rows cleared on disposal are no change of the view's selection.
+                _view = Nothing
+            End If
             MyBase.Dispose(disposing)
         End Sub
 

@@ -207,6 +207,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                     _rowsDirty = True
                 Case Else
                     If _newRowIndex >= 0 AndAlso (_newRowIndex >= _list.Count) Then _newRowIndex = -1
+                    ' The rows move under the open cell editor: it closes without writing to another row.
+                    If GridControl IsNot Nothing AndAlso e.ListChangedType <> ListChangedType.ItemAdded Then GridControl.CloseCellEditor(Me, False)
                     _rowsDirty = True
             End Select
             Dim focusedRow = before
@@ -637,7 +639,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Dim ctx = grid.BindingContext
                 If ctx Is Nothing Then Return
                 Dim cm = TryCast(ctx(DataSource, If(grid.DataMember, "")), CurrencyManager)
-                If cm IsNot Nothing AndAlso idx < cm.Count AndAlso cm.Position <> idx Then cm.Position = idx
+                ' Mono's CurrencyManager keeps its position when a reset shrinks the list; moving it from there throws.
+                If cm IsNot Nothing AndAlso idx < cm.Count AndAlso cm.Position < cm.Count AndAlso cm.Position <> idx Then cm.Position = idx
             Catch ex As ArgumentException
             End Try
         End Sub

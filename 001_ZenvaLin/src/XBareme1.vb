@@ -12,6 +12,10 @@ Public Class XBareme1
         UnitOfWork1.CommitChanges()
     End Sub
 
+    Private Sub GridView1_InitNewRow(sender As Object, e As DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs) Handles GridView1.InitNewRow
+        GridView1.SetRowCellValue(e.RowHandle, "ope_code", LkpOperation.EditValue)
+    End Sub
+
     Private Sub LkpOperation_Properties_EditValueChanged(sender As Object, e As EventArgs) Handles LkpOperation.Properties.EditValueChanged
         ' The grid starts hidden and only appears once an operation is picked.
         GridControl1.Visible = True

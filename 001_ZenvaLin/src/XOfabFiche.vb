@@ -31,6 +31,8 @@ Public Class XOfabFiche
     Private Sub SplValider_Click(sender As Object, e As EventArgs) Handles SplValider.Click
         Try
             Me.UnitOfWork1.CommitChanges()
+            ' The lines' time is then spread over the weeks before the due date.
+            CType(Me.BindingContext(XpCollOFfab).Current, ORDER.OFAB).CalculCharge(UnitOfWork1, "")
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
         End Try
@@ -43,7 +45,7 @@ Public Class XOfabFiche
     End Sub
 
     Private Sub GrvLignes_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GrvLignes.CellValueChanged
-        If e.Column.FieldName = "ope_code" Then
+        If e.Column.FieldName = "ope_code!Key" Then
             Dim mOperation As ORDER.OPERATION = UnitOfWork1.FindObject(Of ORDER.OPERATION)(New DevExpress.Data.Filtering.BinaryOperator("ope_code", e.Value))
 
             ' An unknown operation code leaves the row's other cells as they were.
@@ -56,7 +58,7 @@ Public Class XOfabFiche
     End Sub
 
     Private Sub GrvLignes_InitNewRow(sender As Object, e As DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs) Handles GrvLignes.InitNewRow
-        Me.GrvLignes.SetFocusedRowCellValue("of_code", Me.of_codeTextEdit.EditValue)
+        Me.GrvLignes.SetFocusedRowCellValue("of_code!Key", Me.of_codeTextEdit.EditValue)
     End Sub
 
     Private Sub GrvLignes_RowUpdated(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles GrvLignes.RowUpdated

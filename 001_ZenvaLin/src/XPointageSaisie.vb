@@ -92,8 +92,8 @@ Public Class XPointageSaisie
         ' Saves the row before the order is looked up by its key and its production time is
         ' updated.
         UnitOfWork1.CommitChanges()
-        Dim ofkey As Integer
-        ofkey = CInt(GrvProd.GetRowCellValue(e.RowHandle, "of_code!Key"))
+        Dim ofkey As String
+        ofkey = CStr(GrvProd.GetRowCellValue(e.RowHandle, "of_code!Key"))
         Dim OfFound As ZenvaLin.ORDER.OFAB
 
         OfFound = UnitOfWork1.FindObject(Of ZenvaLin.ORDER.OFAB)(New DevExpress.Data.Filtering.BinaryOperator("of_code", ofkey))

@@ -155,13 +155,13 @@ Public Class OFAB_LIGNE_CHARGE
 
 
     ''' <summary>
-    ''' This requires of_code and its cli_code to be set. For order OF12, client Dupont and 7.5
-    ''' hours, it gives "OF12 - Dupont - 7.50 H". The n format follows the current culture, so under
+    ''' This requires of_code to be set; an order without client leaves the name empty. For order
+    ''' OF12, client Dupont and 7.5 hours, it gives "OF12 - Dupont - 7.50 H". The n format follows the current culture, so under
     ''' French settings the value shows as 7,50.
     ''' </summary>
     Public ReadOnly Property LabelGant As String
         Get
-            Return $"{of_code.of_code} - {of_code.cli_code.cli_facintitule} - {ofc_temps:n} H"
+            Return $"{of_code.of_code} - {of_code.cli_code?.cli_facintitule} - {ofc_temps:n} H"
         End Get
     End Property
 

@@ -630,7 +630,9 @@ Namespace DevExpress.XtraGrid.Views.Base
         ''' <summary>Moves the form's CurrencyManager of the data source to the focused row.</summary>
         Private Sub SyncCurrency()
             Dim grid = GridControl
-            If grid Is Nothing OrElse _ownDataSource IsNot Nothing OrElse DataSource Is Nothing Then Return
+            ' Not before the grid is created: Mono keeps the BindingContext read here on every parent, and then binds no
+            ' editor beside the grid when the form is created (a record form filling its grid in Load).
+            If grid Is Nothing OrElse Not grid.Created OrElse _ownDataSource IsNot Nothing OrElse DataSource Is Nothing Then Return
             Dim idx = GetDataSourceRowIndex(_focused)
             If idx < 0 Then Return
             Try

@@ -639,7 +639,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Dim ctx = grid.BindingContext
                 If ctx Is Nothing Then Return
                 Dim cm = TryCast(ctx(DataSource, If(grid.DataMember, "")), CurrencyManager)
-                If cm IsNot Nothing AndAlso idx < cm.Count AndAlso cm.Position <> idx Then cm.Position = idx
+                ' Mono's CurrencyManager keeps its position when a reset shrinks the list; moving it from there throws.
+                If cm IsNot Nothing AndAlso idx < cm.Count AndAlso cm.Position < cm.Count AndAlso cm.Position <> idx Then cm.Position = idx
             Catch ex As ArgumentException
             End Try
         End Sub

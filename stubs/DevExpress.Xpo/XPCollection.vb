@@ -10,7 +10,7 @@ Namespace DevExpress.Xpo
     <DesignerCategory("Component"), ToolboxItem(True)>
     Public Class XPCollection
         Inherits Component
-        Implements IBindingList, ITypedList, ISupportInitialize
+        Implements IBindingList, ITypedList, ISupportInitialize, ICancelAddNew
 
         Private _session As Session
         Private _objectType As Type
@@ -411,8 +411,24 @@ Namespace DevExpress.Xpo
         Public Function AddNew() As Object Implements IBindingList.AddNew
             Dim o As Object = Activator.CreateInstance(_objectType, Session)
             Add(o)
+            _addedNew = o
             Return o
         End Function
+
+        Private _addedNew As Object
+
+        ''' <summary>A new row given up: the object leaves the list and its session, never saved.</summary>
+        Public Sub CancelNew(ByVal itemIndex As Integer) Implements ICancelAddNew.CancelNew
+            If _addedNew Is Nothing OrElse IndexOf(_addedNew) <> itemIndex Then Return
+            Dim o As XPBaseObject = DirectCast(_addedNew, XPBaseObject)
+            _addedNew = Nothing
+            Remove(o)
+            If Not o.IsDeleted Then o.Delete()
+        End Sub
+
+        Public Sub EndNew(ByVal itemIndex As Integer) Implements ICancelAddNew.EndNew
+            If _addedNew IsNot Nothing AndAlso IndexOf(_addedNew) = itemIndex Then _addedNew = Nothing
+        End Sub
 
         Public ReadOnly Property AllowNew As Boolean Implements IBindingList.AllowNew
             Get

@@ -77,7 +77,8 @@ Namespace DevExpress.XtraGrid
 
         Private Sub OnButton(sender As Object, e As EventArgs)
             Dim b = DirectCast(DirectCast(sender, Control).Tag, NavigatorButton)
-            PerformClick(b)
+            ' Once the click is over: the action may rebuild these buttons, the clicked one with them.
+            BeginInvoke(New MethodInvoker(Sub() PerformClick(b)))
         End Sub
 
         ''' <summary>Raises ButtonClick for the button, then does its action unless the handler set Handled.</summary>

@@ -30,11 +30,7 @@ Namespace DevExpress.Utils
             End Set
         End Property
 
-        Public ReadOnly Property Images As ImageList.ImageCollection
-            Get
-                Return _list.Images
-            End Get
-        End Property
+        Public ReadOnly Property Images As New Images(_list)
 
         ''' <summary>The WinForms list holding the images.</summary>
         Public ReadOnly Property ImageList As ImageList

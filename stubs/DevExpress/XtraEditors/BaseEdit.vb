@@ -123,7 +123,7 @@ Namespace DevExpress.XtraEditors
         Private Function Validate() As Boolean
             Dim e As New CancelEventArgs()
             OnValidating(e)
-            If Not e.Cancel Then OnValidated(EventArgs.Empty)
+            If Not e.Cancel Then MyBase.OnValidated(EventArgs.Empty)
             Return Not e.Cancel
         End Function
 
@@ -200,6 +200,14 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnLeave(e As EventArgs)
             FlushEditValueChanged()
             MyBase.OnLeave(e)
+        End Sub
+
+        ''' <summary>Validated belongs to leaving the editor: Mono also validates the form's active control when it
+        ''' activates the form again, while that control stays in the editor.</summary>
+        Protected Overrides Sub OnValidated(e As EventArgs)
+            Dim active = If(FindForm() IsNot Nothing, FindForm().ActiveControl, Nothing)
+            If active IsNot Nothing AndAlso (active Is Me OrElse Contains(active)) Then Return
+            MyBase.OnValidated(e)
         End Sub
 
         Protected Overrides Sub OnValidating(e As CancelEventArgs)

@@ -21,6 +21,13 @@ Namespace DevExpress.XtraEditors
             WrapContents = True
             AutoScroll = True
             Padding = New Padding(20)
+            SetStyle(ControlStyles.Selectable, True)
+        End Sub
+
+        ''' <summary>A click on the control gives it the focus, so its keys raise KeyUp.</summary>
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            Focus()
+            MyBase.OnMouseDown(e)
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
@@ -109,7 +116,11 @@ Namespace DevExpress.XtraEditors
             Dim img = If(it.Image, it.ImageOptions.Image)
             If img Is Nothing Then img = it.Elements.Select(Function(e) If(e.Image, e.ImageOptions.Image)).FirstOrDefault(Function(i) i IsNot Nothing)
             If img IsNot Nothing Then b.Image = img : b.ImageAlign = ContentAlignment.MiddleCenter
-            AddHandler b.Click, Sub(s, e) PerformItemClick(it)
+            AddHandler b.Click, Sub(s, e)
+                                    Focus()
+                                    PerformItemClick(it)
+                                End Sub
+            AddHandler b.KeyUp, Sub(s, e) OnKeyUp(e)
             Return b
         End Function
 

@@ -91,8 +91,11 @@ Namespace DevExpress.XtraTabbedMdi
             _bar.BringToFront()
             _syncing = True
             Try
+                ' A tab control takes the focus when its tab changes (Mono): the child's control keeps it.
+                _strip.Enabled = False
                 _strip.SelectedTab = page.Tab
             Finally
+                _strip.Enabled = True
                 _syncing = False
             End Try
             If child.WindowState <> FormWindowState.Maximized Then child.WindowState = FormWindowState.Maximized

@@ -173,22 +173,22 @@ Namespace DevExpress.XtraEditors.Repository
             RaiseEvent EditValueChanging(sender, e)
         End Sub
 
-        Private _loadCount As Integer
+        Private _loading As Boolean
 
         ''' <summary>True between the designer's BeginInit and EndInit: the editor then raises no value events.</summary>
         Public ReadOnly Property IsLoading As Boolean
             Get
-                Return _loadCount > 0
+                Return _loading
             End Get
         End Property
 
         Private Sub ISupportInitialize_BeginInit() Implements ISupportInitialize.BeginInit
-            _loadCount += 1
+            _loading = True
         End Sub
 
         Private Sub ISupportInitialize_EndInit() Implements ISupportInitialize.EndInit
-            If _loadCount > 0 Then _loadCount -= 1
-            If _loadCount = 0 Then OnPropertiesChanged()
+            _loading = False
+            OnPropertiesChanged()
         End Sub
     End Class
 

@@ -44,9 +44,9 @@ Namespace DevExpress.XtraGrid.Export
         End Function
 
         ''' <summary>Writes a header line and rows to a workbook: numbers, dates and booleans as such, the rest as
-        ''' text. NPOI is bound when the export runs, so the stand-in builds without the package.</summary>
+        ''' text.</summary>
         Public Shared Sub WriteTable(headers As IList(Of String), rows As IEnumerable(Of Object()), stream As Stream, xlsx As Boolean)
-            Dim wb As Object = CreateWorkbook(xlsx)
+            Dim wb As NPOI.SS.UserModel.IWorkbook = CreateWorkbook(xlsx)
             Dim sheet As Object = wb.CreateSheet("Feuil1")
             Dim dateStyle As Object = wb.CreateCellStyle()
             dateStyle.DataFormat = wb.CreateDataFormat().GetFormat("dd/mm/yyyy hh:mm")
@@ -77,7 +77,7 @@ Namespace DevExpress.XtraGrid.Export
                 Next
                 r += 1
             Next
-            wb.Write(stream)
+            wb.Write(stream, True)
         End Sub
 
         Private Shared Function CreateWorkbook(xlsx As Boolean) As Object

@@ -16,8 +16,18 @@ Namespace DevExpress.XtraReports.UI
             Dim src As Object = ResolveList(dataSource, dataMember)
             If src Is Nothing Then Return rows
             If TypeOf src Is IEnumerable AndAlso Not TypeOf src Is String Then
+                Dim props As PropertyDescriptorCollection = If(TypeOf src Is ITypedList, DirectCast(src, ITypedList).GetItemProperties(Nothing), Nothing)
                 For Each item As Object In DirectCast(src, IEnumerable)
-                    rows.Add(item)
+                    If props Is Nothing OrElse props.Count = 0 OrElse item Is Nothing OrElse TypeDescriptor.GetProperties(item).Find(props(0).Name, True) IsNot Nothing Then
+                        rows.Add(item)
+                        Continue For
+                    End If
+                    ' Only the list describes its rows (an XPView's records): their values through its descriptors.
+                    Dim values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+                    For Each p As PropertyDescriptor In props
+                        values(p.Name) = p.GetValue(item)
+                    Next
+                    rows.Add(values)
                 Next
             Else
                 rows.Add(src)

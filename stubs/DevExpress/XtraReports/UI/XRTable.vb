@@ -6,6 +6,7 @@ Namespace DevExpress.XtraReports.UI
     ''' <summary>A table of rows and cells, printed one text line per row.</summary>
     Public Class XRTable
         Inherits XRControl
+        Implements ISupportInitialize
 
         Private _rows As XRTableRowCollection
 
@@ -20,10 +21,10 @@ Namespace DevExpress.XtraReports.UI
             End Get
         End Property
 
-        Public Sub BeginInit()
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
-        Public Sub EndInit()
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

@@ -70,7 +70,7 @@ Namespace DevExpress.XtraBars
             End Try
         End Sub
 
-        ''' <summary>The editor shown for this item (a caption label and the in-place editor).</summary>
+        ''' <summary>The in-place editor shown for this item; a check editor shows the item's caption beside its box.</summary>
         Public Overrides Function CreateToolStripItem(link As BarItemLink, inMenu As Boolean) As ToolStripItem
             Dim editor As BaseEdit = If(_edit Is Nothing, New TextEdit(), _edit.CreateEditor())
             editor.Width = If(link IsNot Nothing AndAlso link.Width > 0, link.Width, If(EditWidth > 0, EditWidth, 100))
@@ -82,6 +82,17 @@ Namespace DevExpress.XtraBars
             _editors.Add(editor)
             Dim host As New ToolStripControlHost(editor) With {.AutoSize = False, .Width = editor.Width, .Margin = New Padding(2, 1, 2, 1)}
             host.Height = 22
+            Dim check = TryCast(editor, CheckEdit)
+            If check IsNot Nothing Then
+                check.BarCaption = Caption
+                check.RefreshDisplay()
+                ' Wide enough for the caption in the font the strip gives it.
+                AddHandler host.OwnerChanged, Sub(s, e)
+                                                  If host.Owner Is Nothing Then Return
+                                                  host.Width = Math.Max(host.Width, TextRenderer.MeasureText(If(Caption, ""), host.Owner.Font).Width + 30)
+                                                  check.Width = host.Width
+                                              End Sub
+            End If
             Return host
         End Function
 

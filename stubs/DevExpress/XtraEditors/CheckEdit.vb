@@ -95,8 +95,11 @@ Namespace DevExpress.XtraEditors
                                  If(Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.Center, System.Drawing.ContentAlignment.MiddleCenter, System.Drawing.ContentAlignment.MiddleLeft))
         End Sub
 
+        ''' <summary>The caption of the bar or ribbon item hosting this editor, shown beside the box.</summary>
+        Friend Property BarCaption As String
+
         Protected Overridable Function DisplayCaption() As String
-            Return Properties.Caption
+            Return If(BarCaption, Properties.Caption)
         End Function
     End Class
 

@@ -230,7 +230,7 @@ Namespace DevExpress.XtraLayout
                 If g.TextVisible AndAlso Not String.IsNullOrEmpty(g.Text) Then
                     Dim cap As New Rectangle(r.X + 1, r.Y + 1, r.Width - 1, 17)
                     e.Graphics.FillRectangle(SystemBrushes.ControlLight, cap)
-                    TextRenderer.DrawText(e.Graphics, g.Text, If(g.AppearanceGroup.HasFont, g.AppearanceGroup.Font, Font), cap, SystemColors.ControlText, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter)
+                    TextRenderer.DrawText(e.Graphics, If(g.ExpandButtonVisible, If(g.Expanded, "[-] ", "[+] "), "") & g.Text, If(g.AppearanceGroup.HasFont, g.AppearanceGroup.Font, Font), cap, SystemColors.ControlText, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter)
                 End If
             Next
         End Sub
@@ -246,7 +246,11 @@ Namespace DevExpress.XtraLayout
         Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
             MyBase.OnMouseClick(e)
             Dim g = GroupAt(e.Location)
-            If g IsNot Nothing Then g.RaiseClick()
+            If g Is Nothing Then Return
+            ' The caption of a group with an expand button expands or collapses the group.
+            Dim r = _groupFrames.First(Function(kv) kv.Key Is g).Value
+            If g.ExpandButtonVisible AndAlso g.TextVisible AndAlso e.Y - AutoScrollPosition.Y < r.Top + 18 Then g.Expanded = Not g.Expanded
+            g.RaiseClick()
         End Sub
 
         Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)

@@ -1,0 +1,33 @@
+Imports System.IO
+Imports System.Text
+Imports DevExpress.Xpo
+Imports ZenvaLin.ORDER
+
+''' <summary>
+''' Préparation des commandes enregistrée en PDF au démarrage (DOSSIER.sauvegarderPrepaCde, appelée
+''' par XMdi quand soc_sauvegarderPrepaCde est coché) : l'état de préparation par commande liste les
+''' lignes à livrer.
+''' </summary>
+<Collection("XpoDefault")>
+Public Class PreparationPdfTests
+    Inherits BaseDeTest
+
+    <Fact>
+    Public Sub PreparationAuDemarrage_EcritLePdfDesLignesALivrer()
+        Using uow As New UnitOfWork()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1, .dos_gestionPoids = True, .soc_sauvegarderPrepaCde = True,
+                                              .soc_repertoirePrepaCde = Dossier & Path.DirectorySeparatorChar}
+            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
+            Dim art As New ARTICLE(uow) With {.art_code = "PL00001", .art_libelle = "Plateau"}
+            Dim doc As New DOCENTETE(uow) With {.doe_piece = "CDE0001", .doe_tiers = cli, .dot_code = 20, .doe_datelivraison = Today.AddDays(1)}
+            Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = 20, .art_code = art, .dol_designation = "Plateau", .dol_quantite = 2}
+            uow.CommitChanges()
+            dos.sauvegarderPrepaCde(uow, Today, Today.AddMonths(2))
+        End Using
+
+        Dim texte = File.ReadAllText(Path.Combine(Dossier, "Preparations de commande " & Today.ToString("yyyy_MM_dd_") & ".pdf"), Encoding.GetEncoding(28591))
+        Assert.Contains("CDE0001", texte)
+        Assert.Contains("Plateau", texte)
+    End Sub
+
+End Class

@@ -15,6 +15,16 @@ Namespace DevExpress.XtraEditors.Mask
 
         Public ReadOnly Property OwnerEdit As BaseEdit
 
+        ''' <summary>A press of the left button moves the focus once, as a Windows text box does: Mono's TextBox moves it on
+        ''' the press and Control's handler again, taking it back from wherever a Validated handler had just put it.</summary>
+        Protected Overrides Sub WndProc(ByRef m As Message)
+            If m.Msg = &H201 AndAlso Not Focused Then
+                Focus()
+                If Not Focused Then Return
+            End If
+            MyBase.WndProc(m)
+        End Sub
+
         Public Property MaskBoxText As String
             Get
                 Return Text

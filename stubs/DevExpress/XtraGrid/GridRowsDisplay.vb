@@ -719,6 +719,14 @@ Namespace DevExpress.XtraGrid
         Friend Sub ShowEditor()
             If _view Is Nothing OrElse CurrentCell Is Nothing Then Return
             If IsCurrentCellInEditMode OrElse _hosted IsNot Nothing Then Return
+            If IsPlaceholder(CurrentCell.RowIndex) Then
+                ' The new item row takes the focus (FocusedRowChanged) before its editor opens, so the columns
+                ' take the editability its handlers give.
+                _view.AddNewRow()
+                If Not _view.IsNewRowEditing Then Return
+                Rebuild(_view)
+                If CurrentCell Is Nothing Then Return
+            End If
             _editRequested = True
             Try
                 BeginEdit(True)

@@ -38,7 +38,7 @@ Namespace DevExpress.XtraGrid
             Controls.Clear()
             For Each b In Buttons.All
                 If Not b.Visible Then Continue For
-                Dim btn As New Button() With {.Width = 28, .Height = 22, .Margin = New Padding(1), .Tag = b, .FlatStyle = FlatStyle.Flat, .Enabled = b.Enabled}
+                Dim btn As New NavButton() With {.Width = 28, .Height = 22, .Margin = New Padding(1), .Tag = b, .FlatStyle = FlatStyle.Flat, .Enabled = b.Enabled}
                 btn.Text = Glyph(b.ButtonType)
                 Dim img = ButtonImage(b.ImageIndex)
                 If img IsNot Nothing Then
@@ -74,6 +74,15 @@ Namespace DevExpress.XtraGrid
             End Select
             Return "?"
         End Function
+
+        ''' <summary>A navigator button takes no focus: its mouse-down leaves the grid's cell editor and row as they
+        ''' are (no row update that rebuilds these buttons under the click) until its action runs.</summary>
+        Private Class NavButton
+            Inherits Button
+            Public Sub New()
+                SetStyle(ControlStyles.Selectable, False)
+            End Sub
+        End Class
 
         Private Sub OnButton(sender As Object, e As EventArgs)
             Dim b = DirectCast(DirectCast(sender, Control).Tag, NavigatorButton)

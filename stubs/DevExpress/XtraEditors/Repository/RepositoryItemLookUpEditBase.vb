@@ -24,9 +24,16 @@ Namespace DevExpress.XtraEditors.Repository
                 Return _dataSource
             End Get
             Set(value As Object)
+                If TypeOf _dataSource Is IBindingList Then RemoveHandler DirectCast(_dataSource, IBindingList).ListChanged, AddressOf OnListChanged
                 _dataSource = value : NotifyChanged()
+                If TypeOf value Is IBindingList Then AddHandler DirectCast(value, IBindingList).ListChanged, AddressOf OnListChanged
             End Set
         End Property
+
+        ''' <summary>A change of the list (reload, new criteria) changes the text shown for the value.</summary>
+        Private Sub OnListChanged(sender As Object, e As ListChangedEventArgs)
+            NotifyChanged()
+        End Sub
 
         Public Property DisplayMember As String
             Get

@@ -239,6 +239,7 @@ Partial Public Class XRUClientFiche
             ' work and releases the lock, and in billing mode it applies the default payment term.
             If Not String.IsNullOrEmpty(cli_facintituleTextEdit.Text) Then
                 UnitOfWork1.CommitChanges()
+                m_new = False
                 Verrouillage.supprimerVerrou(CStr(60) & "_" & m_codeclient)
                 If ModMain.globModeFacturation Then
                     ReglementParDefaut()

@@ -153,6 +153,17 @@ Namespace DevExpress.XtraBars
                 Dim f = Form.ActiveForm
                 If f IsNot Nothing Then f.Validate()
             End If
+            ' The item takes no focus, and .NET's EndCurrentEdit (unlike Mono's) first pulls the bound controls' values:
+            ' the editor still focused on the item's form writes its value now, before a handler ends the edit.
+            Dim c As Control = If(TypeOf _manager Is RibbonBarManager, DirectCast(_manager, RibbonBarManager).Ribbon, If(_manager Is Nothing, Nothing, _manager.Form))
+            c = If(c Is Nothing, Nothing, c.FindForm())
+            While TypeOf c Is ContainerControl AndAlso DirectCast(c, ContainerControl).ActiveControl IsNot Nothing
+                c = DirectCast(c, ContainerControl).ActiveControl
+            End While
+            While c IsNot Nothing AndAlso Not TypeOf c Is DevExpress.XtraEditors.BaseEdit
+                c = c.Parent
+            End While
+            If c IsNot Nothing Then c.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
             Dim e As New ItemClickEventArgs(Me, link)
             RaiseEvent ItemPress(Me, e)
             RaiseEvent ItemClick(Me, e)

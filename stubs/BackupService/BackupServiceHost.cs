@@ -49,9 +49,16 @@ namespace BackupServiceStandIn
         }
 
         /// <summary>
-        /// Stops the service at once, dropping the open connections.
+        /// Stops the service at once, dropping the open connections. The listeners are closed first:
+        /// Mono's net.tcp listener, aborted while still open, restarts its pending accept on the stopped
+        /// socket from a pool thread, and the unhandled "Not listening" ends the process.
         /// </summary>
-        public void Kill() => _host.Abort();
+        public void Kill()
+        {
+            foreach (var dispatcher in _host.ChannelDispatchers)
+                dispatcher.Listener.Close(TimeSpan.FromSeconds(2));
+            _host.Abort();
+        }
 
         private static int FreePort()
         {

@@ -39,9 +39,9 @@ Public Class XRUArticleEtape
             If (objResult = DialogResult.Yes) Then
                 ' Suppression 
                 Dim coArticles = New DevExpress.Xpo.XPCollection(Of ORDER.ARTICLE_COMPOSANT)(UnitOfWork1)
-                ' Only composed articles whose arte_code reference points to this step's key are
+                ' Only composed articles whose artc_etape reference points to this step's key are
                 ' counted; any match blocks the deletion.
-                coArticles.Criteria = New DevExpress.Data.Filtering.BinaryOperator("arte_code!Key", myEtape.arte_code)
+                coArticles.Criteria = New DevExpress.Data.Filtering.BinaryOperator("artc_etape!Key", myEtape.arte_code)
                 If coArticles.Count > 0 Then
                     XtraMessageBox.Show("Cet élément est lié à un ou plusieurs article de type composé", "Suppression impossible", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Else

@@ -1241,9 +1241,14 @@ Public Class ARTICLE
                         For Each item As XPMemberInfo In m_classMetadata.PersistentProperties
 
                             If item.Name = "art_code" Then
-                                ' Only the owner reference is redirected. All other line values,
-                                ' including art_composant, are copied as stored.
+                                ' The owner reference is redirected and the step is fetched again
+                                ' through uow. All other line values, including art_composant, are
+                                ' copied as stored.
                                 m_newLigne.SetMemberValue(item.Name, newARTICLE)
+                            ElseIf item.Name = "artc_etape" Then
+                                If IsNothing(linComp.artc_etape) = False Then
+                                    m_newLigne.SetMemberValue(item.Name, uow.FindObject(Of ARTICLE_ETAPE)(New BinaryOperator("arte_code", linComp.artc_etape.arte_code)))
+                                End If
                             Else
                                 m_newLigne.SetMemberValue(item.Name, linComp.GetMemberValue(item.Name))
                             End If

@@ -104,10 +104,10 @@ Partial Public Class CLIENT : Inherits XPBaseObject
             iNumJour = dateLiv.DayOfWeek
             'trouver le client_jour_liv avec ce num semaine et ce num jour
             parametrage = uow.FindObject(Of CLIENT_JOUR_LIVRAISON)(CriteriaOperator.And(New BinaryOperator("cli_code!Key", Me), New BinaryOperator("clj_numSemaine", iNumSemaine), New BinaryOperator("clj_numJour", iNumJour)))
-            ' With no client row for this week and weekday, the default week type (ts_codeDratetix
+            ' With no client row for this week and weekday, the default week type (ts_codeScavo
             ' = 0) applies.
             If IsNothing(parametrage) Then
-                tsCode = uow.FindObject(Of SEMAINE_TYPE)(New BinaryOperator("ts_codeDratetix", 0)) 'cherche semaine par défaut
+                tsCode = uow.FindObject(Of SEMAINE_TYPE)(New BinaryOperator("ts_codeScavo", 0)) 'cherche semaine par défaut
             Else
                 tsCode = parametrage.ts_code
 

@@ -169,6 +169,14 @@ Namespace Bukimedia.PrestaSharp.Factories
         Inherits GenericFactory(Of category)
         Public Sub New(baseUrl As String, account As String, password As String)
             MyBase.New(baseUrl, account, password, "categories")
+            ' A shop always holds its root category (1) and, under it, its home category (2).
+            If GetAll().Count = 0 Then
+                Dim root As New category With {.active = 1, .id_parent = 0, .id_shop_default = 1}
+                root.AddName(New AuxEntities.language(1, "Root"))
+                Dim home As New category With {.active = 1, .id_parent = Add(root).id, .is_root_category = 1, .id_shop_default = 1}
+                home.AddName(New AuxEntities.language(1, "Home"))
+                Add(home)
+            End If
         End Sub
     End Class
 

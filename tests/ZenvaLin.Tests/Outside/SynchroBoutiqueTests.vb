@@ -51,6 +51,8 @@ Public Class SynchroBoutiqueTests
             Dim famille As category = categories.Single(Function(c) c.name(0).Value = "Plateaux")
             Dim sousFamille As category = categories.Single(Function(c) c.name(0).Value = "Plateaux repas")
             Assert.Equal(famille.id, sousFamille.id_parent)
+            ' La famille sous l'accueil (2), l'accueil sous la racine (1), la racine sans parent : pas de boucle.
+            Assert.Equal(New Long?() {2, 1, 0}, {famille.id_parent, categories.Single(Function(c) c.id = 2).id_parent, categories.Single(Function(c) c.id = 1).id_parent})
             Dim produit As product = New ProductFactory(_boutique, "CLE", "").GetAll().Single()
             Assert.Equal("A1", produit.reference)
             Assert.Equal("plateau-saumon", produit.link_rewrite(0).Value)

@@ -164,4 +164,74 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    ''' <summary>L'article composé P1 dont le composant C1 passe par l'étape Cuisson.</summary>
+    Private Shared Function Pizza(uow As UnitOfWork) As ARTICLE
+        Pizza = New ARTICLE(uow) With {.art_code = "P1", .art_libelle = "Pizza", .art_type = "COMPOSE"}
+        Dim pate As New ARTICLE_COMPOSANT(uow) With {.art_code = Pizza, .art_composant = "C1", .artc_etape = New ARTICLE_ETAPE(uow) With {.arte_etape = "Cuisson"}}
+    End Function
+
+    <Fact>
+    Public Sub EtapeDesComposants_UtiliseeRefusee_InutiliseeSupprimee()
+        Preparer()
+        Dim uow As New UnitOfWork()
+        Dim dressage As New ARTICLE_ETAPE(uow) With {.arte_etape = "Dressage"}
+        Pizza(uow)
+        uow.CommitChanges()
+        Dim titres As New List(Of String)
+        Using reponses As New Timer With {.Interval = 100}, ecran As New XRUArticleEtape()
+            ' Oui à la confirmation, OK au refus ; les titres des boîtes sont gardés.
+            AddHandler reponses.Tick, Sub()
+                                          For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name.Contains("MessageBox")).ToList()
+                                              titres.Add(f.Text)
+                                              f.DialogResult = If(f.Text = "Confirmation", DialogResult.Yes, DialogResult.OK)
+                                          Next
+                                      End Sub
+            reponses.Start()
+            ecran.Show()
+            Dim grille = Champ(Of GridView)(ecran, "GrvEtape")
+            For Each etape In {"Dressage", "Cuisson"}
+                grille.FocusedRowHandle = grille.LocateByValue("arte_etape", etape)
+                Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarBtnSupprimer").PerformClick()
+            Next
+        End Using
+
+        Assert.Equal({"Confirmation", "Confirmation", "Suppression impossible"}, titres)
+        Assert.Equal({"Cuisson"}, New XPCollection(Of ARTICLE_ETAPE)(New UnitOfWork()).Select(Function(x) x.arte_etape))
+    End Sub
+
+    <Fact>
+    Public Sub ArticleCompose_DupliqueAvecSesComposantsEtapesEtValeursNutritionnelles()
+        Preparer()
+        Dim uow As New UnitOfWork()
+        Dim p1 = Pizza(uow)
+        Dim sauce As New ARTICLE_COMPOSANT(uow) With {.art_code = p1, .art_composant = "C2"}
+        Dim valeur As New ARTICLE_ELEMNUTRITIONNEL(uow) With {.art_code = p1, .elem_code = New ELEMENTNUTRITIONNEL(uow) With {.elem_libelle = "Energie"}, .artelem_quantite = 250}
+        uow.CommitChanges()
+
+        Using boites As New BoitesDeMessage(), dupl As New XRUArticle_Dupliquer(p1)
+            dupl.Show()
+            Champ(Of DevExpress.XtraEditors.TextEdit)(dupl, "TextCodeArt").Text = "P2"
+            Champ(Of DevExpress.XtraEditors.TextEdit)(dupl, "TextLibArt").Text = "Pizza bis"
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(dupl, "BarBtnValider").PerformClick()
+            Assert.Empty(boites.Textes)
+        End Using
+
+        Dim copie As ARTICLE = New UnitOfWork().GetObjectByKey(Of ARTICLE)("P2")
+        Assert.Equal({"C1 Cuisson", "C2 "}, copie.ARTICLE_COMPOSANTs.Select(Function(c) c.art_composant & " " & c.artc_etape?.arte_etape).OrderBy(Function(x) x))
+        Assert.Equal(250D, copie.ARTICLE_ELEMNUTRITIONNELs.Single().artelem_quantite)
+    End Sub
+
+    <Fact>
+    Public Sub CommandeAchat_SansJourDeLivraisonCetteSemaine_SeulLeRefusDeLaDate()
+        Dim uow = CType(Preparer(True).Session, UnitOfWork)
+        Dim normale As New SEMAINE_TYPE(uow) With {.ts_libelle = "Semaine normale", .ts_codeScavo = 0}
+        Dim fou As New CLIENT(uow) With {.cli_code = "F001", .cli_facintitule = "Minoterie", .cli_type = "FOURNISSEUR",
+            .EDI_GLNClient = "3010000000001", .EDI_GLNFournisseur = "3020000000002", .EDI_CommandePar = "3030000000003", .EDI_LivrePar = "3040000000004"}
+        Dim cde = Piece(fou, 10, "CA0001", 8)
+        Using boites As New BoitesDeMessage()
+            Assert.Equal("La date de livraison est érronnée. Vos jours de livraison sont le(s) " & vbCrLf, cde.isValideEnvoiFournisseur(uow))
+            Assert.Empty(boites.Textes)
+        End Using
+    End Sub
+
 End Class

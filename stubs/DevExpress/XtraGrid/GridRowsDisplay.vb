@@ -672,6 +672,10 @@ Namespace DevExpress.XtraGrid
                     e.Handled = True
                     Return
                 End If
+                If e.KeyData = Keys.Enter AndAlso ProcessEnter() Then
+                    e.Handled = True
+                    Return
+                End If
                 If e.KeyCode = Keys.Escape AndAlso _view.IsRowModified AndAlso Not IsCurrentCellInEditMode Then
                     _view.CancelUpdateCurrentRow()
                     e.Handled = True
@@ -804,7 +808,10 @@ Namespace DevExpress.XtraGrid
             If editor Is Nothing Then Return
             _hostedHandle = HandleOf(rowIndex)
             _hostedColumn = col
+            ' Loading the cell's value into the editor is no change: the repository item raises no value events meanwhile.
+            CType(col.ColumnEdit, ISupportInitialize).BeginInit()
             editor.EditValue = _view.GetRowCellValue(_hostedHandle, col)
+            CType(col.ColumnEdit, ISupportInitialize).EndInit()
             editor.Bounds = GetCellDisplayRectangle(columnIndex, rowIndex, False)
             _hosted = editor
             Controls.Add(editor)
@@ -819,6 +826,32 @@ Namespace DevExpress.XtraGrid
         Private Sub OnHostedLeave(sender As Object, e As EventArgs)
             If sender Is _hosted Then BeginInvoke(New MethodInvoker(Sub() If sender Is _hosted AndAlso Not _hosted.ContainsFocus Then CloseHosted(True)))
         End Sub
+
+        ''' <summary>Enter in the open editor comes as a dialog key (its text box doesn't take it).</summary>
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            If keyData = Keys.Enter AndAlso ProcessEnter() Then Return True
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
+        ''' <summary>Enter closes the open editor, posting its value; on the new item row it goes on to the next cell, and
+        ''' in the last cell it saves the row. False when Enter is left to the grid.</summary>
+        Private Function ProcessEnter() As Boolean
+            If _view Is Nothing Then Return False
+            Dim newRow = _view.FocusedRowHandle = GridControl.NewItemRowHandle
+            If _hosted IsNot Nothing AndAlso _hosted.ContainsFocus Then
+                OnHostedKeyDown(_hosted, New KeyEventArgs(Keys.Enter))
+            ElseIf Not newRow Then
+                Return False
+            ElseIf IsCurrentCellInEditMode Then
+                EndEdit()
+            End If
+            If newRow Then
+                Dim vis = _view.VisibleColumns
+                Dim i = vis.IndexOf(_view.FocusedColumn)
+                If i < vis.Count - 1 Then _view.FocusedColumn = vis(i + 1) Else _view.UpdateCurrentRow()
+            End If
+            Return True
+        End Function
 
         Private Sub OnHostedKeyDown(sender As Object, e As KeyEventArgs)
             If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Tab Then

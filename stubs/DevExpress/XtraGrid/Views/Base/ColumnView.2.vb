@@ -27,7 +27,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
             Dim col = ColumnOf(fieldName)
             If col IsNot Nothing Then Return GetRowCellValue(rowHandle, col)
-            Return DataFieldAccessor.GetValue(GetRow(rowHandle), fieldName, _props)
+            Return SourceValue(GetRow(rowHandle), fieldName)
         End Function
 
         Public Function GetFocusedRowCellValue(column As GridColumn) As Object
@@ -45,7 +45,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             If _list Is Nothing OrElse listSourceRowIndex < 0 OrElse listSourceRowIndex >= _list.Count Then Return Nothing
             Dim row = _list(listSourceRowIndex)
             If column.IsUnbound Then Return GetUnboundValue(column, listSourceRowIndex, row)
-            Return DataFieldAccessor.GetValue(row, column.FieldName, _props)
+            Return SourceValue(row, column.FieldName)
         End Function
 
         Public Function GetListSourceRowCellValue(listSourceRowIndex As Integer, fieldName As String) As Object
@@ -53,7 +53,15 @@ Namespace DevExpress.XtraGrid.Views.Base
             If col IsNot Nothing Then Return GetListSourceRowCellValue(listSourceRowIndex, col)
             EnsureList()
             If _list Is Nothing OrElse listSourceRowIndex < 0 OrElse listSourceRowIndex >= _list.Count Then Return Nothing
-            Return DataFieldAccessor.GetValue(_list(listSourceRowIndex), fieldName, _props)
+            Return SourceValue(_list(listSourceRowIndex), fieldName)
+        End Function
+
+        ''' <summary>A field of a row read through the data source's properties: Nothing when the source doesn't expose
+        ''' the field (or the first member of its path).</summary>
+        Private Function SourceValue(row As Object, fieldName As String) As Object
+            If _props.Count > 0 AndAlso Not String.IsNullOrEmpty(fieldName) AndAlso _props.Find(fieldName, True) Is Nothing AndAlso
+                _props.Find(fieldName.Split("."c, "!"c)(0), True) Is Nothing Then Return Nothing
+            Return DataFieldAccessor.GetValue(row, fieldName, _props)
         End Function
 
         Private Function GetUnboundValue(column As GridColumn, listIndex As Integer, row As Object) As Object

@@ -1,0 +1,150 @@
+Imports System.Windows.Forms
+Imports DevExpress.Data.Filtering
+Imports DevExpress.Xpo
+Imports DevExpress.XtraGrid.Views.Grid
+Imports ZenvaLin.ORDER
+
+''' <summary>
+''' Saisie dans les grilles, comme l'utilisateur la fait : tuiles de la commande tactile, cellule Type des unités, touche
+''' Entrée dans une cellule ouverte. Un minuteur valide le pavé tactile et ferme les boîtes de message en les notant.
+''' </summary>
+<Collection("XpoDefault")>
+Public Class SaisieGrillesTests
+    Inherits BaseDeTest
+
+    Private ReadOnly _boites As New List(Of String)
+
+    ''' <summary>Minuteur (à fermer avec l'écran) qui valide le pavé tactile et ferme les boîtes de message en les notant.</summary>
+    Private Function Repondeur() As Timer
+        Dim minuteur As New Timer With {.Interval = 100}
+        AddHandler minuteur.Tick, Sub()
+                                      For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                          If TypeOf f Is XPaveTactil Then
+                                              DirectCast(f, XPaveTactil).valider()
+                                          ElseIf f.GetType().Name.Contains("MessageBox") Then
+                                              _boites.Add(f.Text)
+                                              f.DialogResult = DialogResult.OK
+                                          End If
+                                      Next
+                                  End Sub
+        minuteur.Start()
+        Return minuteur
+    End Function
+
+    ''' <summary>Dossier 1, administrateur connecté, client C001, unité Kilo et deux articles de la famille Boulangerie.</summary>
+    Private Sub Preparer()
+        Principale.MajAdmin(False)
+        Using uow As New UnitOfWork()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1}
+            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
+            Dim kilo As New ARTICLE_UNITE(uow) With {.aru_libelle = "Kilo", .art_type = "STANDARD"}
+            Dim fam As New ARTICLE_FAMILLE(uow) With {.fam_libelle = "Boulangerie"}
+            uow.CommitChanges()
+            Dim sfm As New ARTICLE_FAMILLE_SSFAM(uow) With {.sfm_designation = "Pains", .fam_code = fam.fam_code}
+            For Each a In {New With {.code = "BAG", .nom = "Baguette", .prix = 1.2D}, New With {.code = "CRO", .nom = "Croissant", .prix = 0.9D}}
+                Dim art As New ARTICLE(uow) With {.art_code = a.code, .art_libelle = a.nom, .art_prixVente = a.prix, .art_type = "STANDARD",
+                    .art_unite = kilo, .fam_code = fam, .sfm_code = sfm}
+            Next
+            uow.CommitChanges()
+            ModMain.GlobCodeUtilisateur = uow.FindObject(Of UTILISATEUR)(New BinaryOperator("login", "AdminRALNONO")).CodeUtilisateur
+        End Using
+    End Sub
+
+    ''' <summary>La touche Entrée, telle que le contrôle qui a le focus la reçoit.</summary>
+    Private Shared Sub Entree(fenetre As Form)
+        Dim cible As Control = fenetre
+        While TypeOf cible Is ContainerControl AndAlso DirectCast(cible, ContainerControl).ActiveControl IsNot Nothing
+            cible = DirectCast(cible, ContainerControl).ActiveControl
+        End While
+        Dim touche = Message.Create(cible.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
+        cible.PreProcessMessage(touche)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Ouvre l'éditeur d'une cellule de la première ligne d'une grille de l'écran.</summary>
+    Private Shared Function OuvrirCellule(ecran As Form, grille As String, colonne As String) As GridView
+        Dim vue = Champ(Of GridView)(ecran, grille)
+        vue.FocusedRowHandle = 0
+        vue.FocusedColumn = Champ(Of DevExpress.XtraGrid.Columns.GridColumn)(ecran, colonne)
+        vue.ShowEditor()
+        Application.DoEvents()
+        Return vue
+    End Function
+
+    <Fact>
+    Public Sub CommandeTactile_DeuxTuilesArticle_EnregistreesAvecLeTotal()
+        Preparer()
+        Using fiche As New XRUCommandeFicheTactileV3(0, 20), minuteur = Repondeur()
+            fiche.Show()
+            Champ(Of DevExpress.XtraEditors.LookUpEdit)(fiche, "LkpClient").EditValue = "C001"
+            For Each tuile In {0, 1}
+                Champ(Of DevExpress.XtraEditors.SimpleButton)(fiche, "Spl_Article").PerformClick()
+                Application.DoEvents()
+                Dim tuiles = Champ(Of DevExpress.XtraGrid.GridControl)(fiche, "GrdCtlArticle").Controls.Cast(Of Control)() _
+                    .SelectMany(Function(c) c.Controls.Cast(Of Control)()).OfType(Of Button)().ToList()
+                tuiles(tuile).PerformClick()
+            Next
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnValider").PerformClick()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Dim cde = uow.FindObject(Of DOCENTETE)(New BinaryOperator("dot_code", 20))
+            Assert.Equal({"BAG", "CRO"}, cde.DOCLIGNEs.Select(Function(l) l.art_code.art_code).OrderBy(Function(c) c))
+            Assert.Equal(2.1D, cde.doe_montantHT)
+        End Using
+        Assert.Empty(_boites)
+    End Sub
+
+    <Fact>
+    Public Sub Unites_LaCelluleTypeSOuvreSansMessage()
+        Preparer()
+        Using ecran As New XRUArticle_Unite(), minuteur = Repondeur()
+            ecran.Show()
+            Assert.Equal("STANDARD", OuvrirCellule(ecran, "GrvArticleUnite", "colart_type").ActiveEditor.EditValue)
+        End Using
+        Assert.Empty(_boites)
+    End Sub
+
+    <Fact>
+    Public Sub LigneDeCommande_QuantiteSaisieEtEntree_GardeeALaValidation()
+        Preparer()
+        Dim code As Integer
+        Using uow As New UnitOfWork()
+            Dim cde As New DOCENTETE(uow) With {.doe_piece = "CDE2600001", .doe_tiers = uow.GetObjectByKey(Of CLIENT)("C001"), .dot_code = 20,
+                .doe_date = New Date(2026, 12, 14), .doe_datelivraison = New Date(2026, 12, 15), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
+            Dim ligne As New DOCLIGNE(uow) With {.doe_code = cde, .doe_type = 20, .art_code = uow.GetObjectByKey(Of ARTICLE)("BAG"), .dol_quantite = 1, .dol_imprimer = True}
+            uow.CommitChanges()
+            code = cde.doe_code
+        End Using
+        Using fiche As New XRUCommandeFiche(code, 20), minuteur = Repondeur()
+            fiche.Show()
+            OuvrirCellule(fiche, "GrvLigne", "coldol_quantite").ActiveEditor.Text = "2"
+            Entree(fiche)
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnValider").PerformClick()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal(2D, uow.GetObjectByKey(Of DOCENTETE)(code).DOCLIGNEs.Single().dol_quantite)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NouvelleEdition_EntreeDansLaDerniereCellule_Enregistree()
+        Preparer()
+        Using liste As New XRUListeEditions(False, New ArrayList From {0}, False), minuteur = Repondeur()
+            liste.Show()
+            Dim grille = Champ(Of GridView)(liste, "GrvEdition")
+            grille.AddNewRow()
+            grille.SetFocusedRowCellValue("edi_nomEdition", "Bon de commande")
+            grille.FocusedColumn = Champ(Of DevExpress.XtraGrid.Columns.GridColumn)(liste, "colfic_code1")
+            grille.ShowEditor()
+            Application.DoEvents()
+            Entree(liste)
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.NotNull(uow.FindObject(Of EDITION)(New BinaryOperator("edi_nomEdition", "Bon de commande")))
+        End Using
+    End Sub
+
+End Class

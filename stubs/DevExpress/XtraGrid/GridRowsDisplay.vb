@@ -519,7 +519,9 @@ Namespace DevExpress.XtraGrid
             If _view Is Nothing OrElse e.RowIndex < 0 Then Return
             RaiseClicks(e, 1)
             If e.Button = MouseButtons.Left AndAlso e.ColumnIndex >= 0 AndAlso TypeOf Columns(e.ColumnIndex) Is CheckColumn Then
-                ToggleCheck(e.RowIndex, e.ColumnIndex)
+                ' The toggle runs once the click is over: its handlers may take the row out of the list.
+                Dim rowIndex = e.RowIndex, columnIndex = e.ColumnIndex
+                BeginInvoke(New MethodInvoker(Sub() ToggleCheck(rowIndex, columnIndex)))
                 Return
             End If
             If e.Button <> MouseButtons.Left Then Return
@@ -532,6 +534,7 @@ Namespace DevExpress.XtraGrid
 
         ''' <summary>A click on a check box: selects/unselects the row (selector column) or flips the cell's value.</summary>
         Private Sub ToggleCheck(rowIndex As Integer, columnIndex As Integer)
+            If _view Is Nothing OrElse rowIndex >= RowCount Then Return
             Dim h = HandleOf(rowIndex)
             If HasSelector AndAlso columnIndex = 0 Then
                 If _view.IsRowSelected(h) Then _view.UnselectRow(h) Else _view.SelectRow(h)
@@ -544,6 +547,9 @@ Namespace DevExpress.XtraGrid
                 If IsPlaceholder(rowIndex) Then
                     _view.AddNewRow()
                     h = GridControl.NewItemRowHandle
+                ElseIf Not _view.SetFocusedRowHandleCore(h) Then
+                    ' The clicked row takes the focus before its editor toggles; no toggle while the row left can't be saved.
+                    Return
                 End If
                 If TypeOf col.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit Then
                     ' The column's check editor takes the click: its events come out of the repository item.
@@ -814,6 +820,19 @@ Namespace DevExpress.XtraGrid
             _view.SetActiveEditor(editor)
             editor.Focus()
             _view.RaiseShownEditor()
+            For Each c In editor.Controls.Cast(Of Control)().Concat({editor})
+                AddHandler c.LostFocus, Sub() OnHostedLostFocus(editor)
+            Next
+        End Sub
+
+        ''' <summary>The grid loses the focus to another window (a dialog): the editor closes and posts its value, as
+        ''' on leaving the cell; its own drop-down keeps it open.</summary>
+        Private Sub OnHostedLostFocus(editor As DevExpress.XtraEditors.BaseEdit)
+            BeginInvoke(New MethodInvoker(Sub()
+                                              If editor IsNot _hosted OrElse editor.ContainsFocus Then Return
+                                              Dim popup = TryCast(editor, DevExpress.XtraEditors.PopupBaseEdit)
+                                              If popup Is Nothing OrElse Not popup.IsPopupOpen Then CloseHosted(True)
+                                          End Sub))
         End Sub
 
         Private Sub OnHostedLeave(sender As Object, e As EventArgs)

@@ -94,6 +94,71 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    ''' <summary>Répond aux messages (Oui, Non ou OK) et valide la date de facture que le programme demande.</summary>
+    Private Shared Function Repondre(reponse As DialogResult) As Timer
+        Dim reponses As New Timer With {.Interval = 100}
+        AddHandler reponses.Tick, Sub()
+                                      For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                          If TypeOf f Is XInputDateDoc Then Champ(Of DevExpress.XtraBars.BarButtonItem)(f, "BarBtnOk").PerformClick() Else f.DialogResult = reponse
+                                      Next
+                                  End Sub
+        reponses.Start()
+        Return reponses
+    End Function
+
+    ''' <summary>Clic de la souris au milieu d'une case de la grille, sa colonne nommée par son en-tête.</summary>
+    Private Shared Sub Cliquer(grille As DevExpress.XtraGrid.GridControl, ligne As Integer, entete As String)
+        Dim tableau = grille.Controls.OfType(Of DataGridView)().Single()
+        Dim colonne = tableau.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = entete).Index
+        tableau.FirstDisplayedScrollingColumnIndex = colonne
+        Dim r = tableau.GetCellDisplayRectangle(colonne, ligne, False)
+        Dim clic As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(tableau, {clic})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Coche « facture » sur la seconde commande de la liste, la première étant la ligne en cours, et répond
+    ''' à la question ; rend le numéro de la commande cochée.</summary>
+    Private Function CocherFacture(reponse As DialogResult) As String
+        Dim cli = Preparer()
+        Piece(cli, 20, "CV0001", 5)
+        Piece(cli, 20, "CV0002", 3)
+        ModMain.globModeFacturation = True
+        Try
+            Using liste As New XRUCommande(20), reponses = Repondre(reponse)
+                ' Fille de la fenêtre principale dans le programme, la liste en a le contexte de liaison.
+                liste.BindingContext = Principale.BindingContext
+                liste.Show()
+                Dim grille = Champ(Of GridView)(liste, "GrvCommande")
+                Dim cochee = CStr(grille.GetRowCellValue(1, "doe_piece"))
+                Cliquer(Champ(Of DevExpress.XtraGrid.GridControl)(liste, "GrdCtlCommande"), 1, "Facturevente")
+                If Not liste.IsDisposed Then grille.FocusedRowHandle = 0
+                Return cochee
+            End Using
+        Finally
+            ModMain.globModeFacturation = False
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub FactureCocheeSurUneAutreCommande_OuiFactureCetteCommande()
+        Dim cochee = CocherFacture(DialogResult.Yes)
+        Application.OpenForms.OfType(Of XRUCommandeFiche)().Single().Dispose()
+        Using uow As New UnitOfWork()
+            Assert.Equal({cochee}, New XPCollection(Of DOCENTETE)(uow, New BinaryOperator("doe_factureVente", True)) _
+                .Where(Function(d) d.dot_code = 20).Select(Function(d) d.doe_piece))
+            Assert.Single(New XPCollection(Of DOCENTETE)(uow, New BinaryOperator("dot_code", 100)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FactureCocheeSurUneAutreCommande_NonLaLaisseNonFacturee()
+        CocherFacture(DialogResult.No)
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of DOCENTETE)(uow, New BinaryOperator("doe_factureVente", True)))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AnalyseDesDisponibilites_ApresUnAchatEtUneVente()
         Dim cli = Preparer()

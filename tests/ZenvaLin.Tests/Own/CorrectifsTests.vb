@@ -25,6 +25,7 @@ Public Class CorrectifsTests
         Dim net As New CONDITION_TYPE(uow) With {.cte_code = "N", .cte_libelle = "Net"}
         uow.CommitChanges()
         ModMain.GlobCodeUtilisateur = uow.FindObject(Of UTILISATEUR)(New BinaryOperator("login", "AdminRALNONO")).CodeUtilisateur
+        ModMain.GlobFichierParamLog = configUser.GetCheminJson(configUser.typePref.prefLogin)
         Return cli
     End Function
 
@@ -156,6 +157,28 @@ Public Class CorrectifsTests
         CocherFacture(DialogResult.No)
         Using uow As New UnitOfWork()
             Assert.Empty(New XPCollection(Of DOCENTETE)(uow, New BinaryOperator("doe_factureVente", True)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NouvelUtilisateur_MoinsSupprimeLaLigneEnCours()
+        Preparer()
+        Using liste As New XUtilisateursListe(False), reponses = Repondre(DialogResult.Yes)
+            liste.Show()
+            Dim grille = Champ(Of GridView)(liste, "GrdVwUser")
+            For Each code In {"VEND2", "VEND3"}
+                grille.AddNewRow()
+                grille.SetFocusedRowCellValue("CodeUtilisateur", code)
+                grille.SetFocusedRowCellValue("Nom", "Nom " & code)
+                grille.SetFocusedRowCellValue("Prenom", "Prenom")
+                grille.SetFocusedRowCellValue("CodeProfil", 99)
+                grille.UpdateCurrentRow()
+            Next
+            Dim navigateur = Champ(Of DevExpress.XtraGrid.GridControl)(liste, "GrdCtlUser").EmbeddedNavigator
+            navigateur.PerformClick(navigateur.Buttons.Remove)
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal({"AdminRalnono", "VEND2"}, New XPCollection(Of UTILISATEUR)(uow).Select(Function(u) u.CodeUtilisateur).OrderBy(Function(c) c))
         End Using
     End Sub
 

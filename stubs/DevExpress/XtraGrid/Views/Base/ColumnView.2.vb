@@ -296,6 +296,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     Dim h = GetRowHandleOfObject(row)
                     _focused = If(h >= 0, h, If(_rows.Count > 0, _rows.Count - 1, GridControl.InvalidRowHandle))
                     handle = _focused
+                    SyncCurrency()
                 End If
                 Dim ed = TryCast(row, IEditableObject)
                 If ed IsNot Nothing AndAlso TypeOf row Is DataRowView Then ed.EndEdit()

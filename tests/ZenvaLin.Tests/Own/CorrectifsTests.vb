@@ -183,6 +183,24 @@ Public Class CorrectifsTests
     End Sub
 
     <Fact>
+    Public Sub DeuxArticlesCochesSupprimes_AucunAutreNeResteCoche()
+        Dim uow = CType(Preparer().Session, UnitOfWork)
+        For Each code In {"A1", "A2", "A3", "A4"}
+            Dim art As New ARTICLE(uow) With {.art_code = code, .art_libelle = "Article " & code}
+        Next
+        uow.CommitChanges()
+        Using liste As New XRUArticle("STANDARD"), reponses = Repondre(DialogResult.Yes)
+            liste.Show()
+            Dim grille = Champ(Of GridView)(liste, "GrvArticle")
+            grille.SelectRow(0)
+            grille.SelectRow(1)
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(liste, "BarBtnSupp").PerformClick()
+            Assert.Equal(2, grille.RowCount)
+            Assert.Empty(grille.GetSelectedRows())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnalyseDesDisponibilites_ApresUnAchatEtUneVente()
         Dim cli = Preparer()
         Piece(cli, 10, "CA0001", 8)

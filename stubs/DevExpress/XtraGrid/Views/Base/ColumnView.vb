@@ -198,6 +198,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             ' The focused object as the rows stood before the change, to find it again afterwards.
             Dim before As Object = Nothing
             If Not _rowsDirty AndAlso _focused >= 0 AndAlso _focused < _rows.Count AndAlso _rows(_focused) < _list.Count Then before = _list(_rows(_focused))
+            ' The ticked rows as list indices, moved with the change, to tick the same rows afterwards.
+            Dim ticked = If(_rowsDirty, Nothing, _selected.Where(Function(x) x >= 0 AndAlso x < _rows.Count).Select(Function(x) _rows(x)).ToList())
+            If ticked IsNot Nothing AndAlso e.ListChangedType = ListChangedType.ItemDeleted Then ticked = ticked.Where(Function(i) i <> e.NewIndex).Select(Function(i) If(i > e.NewIndex, i - 1, i)).ToList()
+            If ticked IsNot Nothing AndAlso e.ListChangedType = ListChangedType.ItemAdded Then ticked = ticked.Select(Function(i) If(i >= e.NewIndex, i + 1, i)).ToList()
             _dataVersion += 1
             Select Case e.ListChangedType
                 Case ListChangedType.ItemChanged
@@ -224,7 +228,12 @@ Namespace DevExpress.XtraGrid.Views.Base
                     Else
                         _focused = Math.Max(0, Math.Min(_focused, _rows.Count - 1))
                     End If
-                    _selected.RemoveAll(Function(x) x >= _rows.Count)
+                    If ticked Is Nothing Then
+                        _selected.RemoveAll(Function(x) x >= _rows.Count)
+                    Else
+                        _selected.Clear()
+                        _selected.AddRange(ticked.Select(Function(i) _rows.IndexOf(i)).Where(Function(x) x >= 0))
+                    End If
                     If prev <> _focused Then
                         SyncCurrency()
                         RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, _focused))
@@ -305,6 +314,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Overrides Sub RefreshData()
             Dim row = GetRow(_focused)
+            Dim tickedRows = _selected.Select(Function(x) GetRow(x)).ToList()
             _props = PropertyDescriptorCollection.Empty
             Unbind()
             EnsureList()
@@ -319,7 +329,9 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Else
                     _focused = If(_rows.Count = 0, GridControl.InvalidRowHandle, Math.Max(0, Math.Min(_focused, _rows.Count - 1)))
                 End If
-                _selected.RemoveAll(Function(x) x >= _rows.Count)
+                ' The ticked rows stay with their objects, not on their old row numbers.
+                _selected.Clear()
+                _selected.AddRange(tickedRows.Select(Function(r) GetRowHandleOfObject(r)).Where(Function(x) x >= 0))
                 If prev <> _focused Then
                     SyncCurrency()
                     RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, _focused))

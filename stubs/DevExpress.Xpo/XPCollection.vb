@@ -255,10 +255,9 @@ Namespace DevExpress.Xpo
                 RemoveFromAssociation(sender)
                 Return
             End If
-            ' Mono's CurrencyManager hands an item change to its bound editors only while it edits that row: a value
-            ' set in code (not the one an editor writes) reaches them through a reset
+            ' A value set in code (not the one an editor writes) names its property: the editors bound to it read it again
             Dim i As Integer = _visible.IndexOf(sender)
-            If i >= 0 Then RaiseEvent ListChanged(Me, New ListChangedEventArgs(If(e.PropertyName = XPPathDescriptor.Writing, ListChangedType.ItemChanged, ListChangedType.Reset), i))
+            If i >= 0 Then RaiseEvent ListChanged(Me, New ListChangedEventArgs(ListChangedType.ItemChanged, i, If(e.PropertyName = XPPathDescriptor.Writing, Nothing, GetItemProperties(Nothing).Find(e.PropertyName, False))))
         End Sub
 
         Private Sub ApplyFilter()

@@ -153,21 +153,23 @@ Namespace DevExpress.XtraBars
                 Dim f = Form.ActiveForm
                 If f IsNot Nothing Then f.Validate()
             End If
-            ' The item takes no focus, and .NET's EndCurrentEdit (unlike Mono's) first pulls the bound controls' values:
-            ' the editor still focused on the item's form writes its value now, before a handler ends the edit.
+            ' The item takes no focus, and .NET's EndCurrentEdit (unlike Mono's) first pulls the bound controls' values
+            ' changed since they were last pushed: the editors of the item's form so changed (the one still focused, one
+            ' set in code) write their value now, before a handler ends the edit.
             Dim c As Control = If(TypeOf _manager Is RibbonBarManager, DirectCast(_manager, RibbonBarManager).Ribbon, If(_manager Is Nothing, Nothing, _manager.Form))
-            c = If(c Is Nothing, Nothing, c.FindForm())
-            While TypeOf c Is ContainerControl AndAlso DirectCast(c, ContainerControl).ActiveControl IsNot Nothing
-                c = DirectCast(c, ContainerControl).ActiveControl
-            End While
-            While c IsNot Nothing AndAlso Not TypeOf c Is DevExpress.XtraEditors.BaseEdit
-                c = c.Parent
-            End While
-            If c IsNot Nothing Then c.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
+            If c IsNot Nothing AndAlso c.FindForm() IsNot Nothing Then WriteModifiedValues(c.FindForm())
             Dim e As New ItemClickEventArgs(Me, link)
             RaiseEvent ItemPress(Me, e)
             RaiseEvent ItemClick(Me, e)
             If _manager IsNot Nothing Then _manager.RaiseItemClick(e)
+        End Sub
+
+        Private Shared Sub WriteModifiedValues(c As Control)
+            For Each child As Control In c.Controls
+                Dim edit = TryCast(child, DevExpress.XtraEditors.BaseEdit)
+                If edit IsNot Nothing AndAlso edit.IsModified Then edit.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
+                WriteModifiedValues(child)
+            Next
         End Sub
 
         Protected Overridable Sub OnChanged()

@@ -37,7 +37,23 @@ Namespace DevExpress.XtraEditors
         ''' </summary>
         Private Sub OnDataBindingsChanged(sender As Object, e As CollectionChangeEventArgs)
             Dim b = TryCast(e.Element, Binding)
-            If e.Action = CollectionChangeAction.Add AndAlso b IsNot Nothing Then AddHandler b.Parse, AddressOf ParseEmptyValue
+            If e.Action <> CollectionChangeAction.Add OrElse b Is Nothing Then Return
+            AddHandler b.Parse, AddressOf ParseEmptyValue
+            ' Mono's Binding drops the formattingEnabled its constructor is given (the designer's bindings pass True): with
+            ' it, as in .NET, an exception thrown while a value is pushed into the editor ends in BindingComplete
+            b.FormattingEnabled = True
+            ' a value pushed or pulled leaves the editor unmodified (a bar item writes the modified ones, see BarItem.OnClick)
+            AddHandler b.BindingComplete, Sub(s, a) IsModified = False
+            If TypeOf b.DataSource Is IBindingList Then AddHandler DirectCast(b.DataSource, IBindingList).ListChanged, Sub(s, a) ReadChangedMember(b, a)
+        End Sub
+
+        ''' <summary>
+        ''' A value set in code on the current item reaches the editor bound to that member, as .NET's Binding reads its
+        ''' own member again (Mono's CurrencyManager passes an item change on only while it edits the item).
+        ''' </summary>
+        Private Sub ReadChangedMember(b As Binding, e As ListChangedEventArgs)
+            If IsDisposed OrElse e.ListChangedType <> ListChangedType.ItemChanged OrElse e.PropertyDescriptor Is Nothing OrElse b.BindingManagerBase Is Nothing Then Return
+            If String.Equals(b.BindingMemberInfo.BindingMember.Split("."c, "!"c)(0), e.PropertyDescriptor.Name, StringComparison.OrdinalIgnoreCase) AndAlso BindingContext(b.DataSource).Position = e.NewIndex Then b.ReadValue()
         End Sub
 
         Private Shared Sub ParseEmptyValue(sender As Object, e As ConvertEventArgs)
@@ -202,11 +218,19 @@ Namespace DevExpress.XtraEditors
             MyBase.OnLeave(e)
         End Sub
 
-        ''' <summary>Validated belongs to leaving the editor: Mono also validates the form's active control when it
-        ''' activates the form again, while that control stays in the editor.</summary>
+        Private _entered As Boolean
+
+        Protected Overrides Sub OnEnter(e As EventArgs)
+            _entered = True
+            MyBase.OnEnter(e)
+        End Sub
+
+        ''' <summary>Validated belongs to leaving the editor entered: Mono also validates the form's active control when it
+        ''' activates the form again, while that control stays in the editor, and every control when the form closes.</summary>
         Protected Overrides Sub OnValidated(e As EventArgs)
             Dim active = If(FindForm() IsNot Nothing, FindForm().ActiveControl, Nothing)
-            If active IsNot Nothing AndAlso (active Is Me OrElse Contains(active)) Then Return
+            If Not _entered OrElse (active IsNot Nothing AndAlso (active Is Me OrElse Contains(active))) Then Return
+            _entered = False
             MyBase.OnValidated(e)
         End Sub
 

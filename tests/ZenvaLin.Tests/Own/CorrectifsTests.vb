@@ -164,4 +164,67 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Facturation_UnClicPuisValider_EnregistreeEtLeDossierSeRouvre()
+        Preparer()
+        Using boites As New BoitesDeMessage()
+            CocherPuisValider("soc_optFacturationCheckEdit")
+            Using encore As New XRUdossier()
+                encore.Show()
+                Assert.True(Champ(Of DevExpress.XtraEditors.CheckEdit)(encore, "soc_optFacturationCheckEdit").Checked)
+                Assert.Equal(Utils.LayoutVisibility.Always, Champ(Of LayoutControlItem)(encore, "ItemForsoc_optFacturation").Visibility)
+            End Using
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.True(uow.FindObject(Of DOSSIER)(New BinaryOperator("dos_code", 1)).soc_optFacturation)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ApproParSite_CocheEtValide_EnregistreAussiLAffichageDesSites()
+        Preparer()
+        CocherPuisValider("soc_afficheApproParSiteCheckEdit")
+        Using uow As New UnitOfWork()
+            Dim dos = uow.FindObject(Of DOSSIER)(New BinaryOperator("dos_code", 1))
+            Assert.Equal({True, True}, {dos.soc_afficheApproParSite, dos.soc_afficheSite})
+        End Using
+    End Sub
+
+    ''' <summary>Le dossier ouvert dans une fenêtre principale, une case des paramètres logiciel cochée, puis Valider.</summary>
+    Private Shared Sub CocherPuisValider(caseACocher As String)
+        Using principale As New Form With {.IsMdiContainer = True}, fiche As New XRUdossier With {.MdiParent = principale}
+            principale.Show()
+            fiche.Show()
+            Champ(Of TabbedControlGroup)(fiche, "TabAnalyse").SelectedTabPage = Champ(Of LayoutControlGroup)(fiche, "TabOption")
+            Application.DoEvents()
+            Champ(Of DevExpress.XtraEditors.CheckEdit)(fiche, caseACocher).Checked = True
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnValider").PerformClick()
+            Assert.True(fiche.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NouvelApproTactile_Annuler_FermeSansRienEnregistrer()
+        Preparer()
+        Dim messages As New List(Of String)
+        Using reponses As New Timer With {.Interval = 100}
+            ' Oui à la confirmation d'annulation ; toute autre boîte est notée.
+            AddHandler reponses.Tick, Sub()
+                                          For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name.Contains("MessageBox")).ToList()
+                                              If f.Text <> "Confirmation" Then messages.Add(f.Text)
+                                              f.DialogResult = If(f.Text = "Confirmation", DialogResult.Yes, DialogResult.OK)
+                                          Next
+                                      End Sub
+            reponses.Start()
+            Dim fiche As New XRUCommandeFicheTactileV3(0, 70)
+            fiche.Show()
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnAnnuler").PerformClick()
+            Assert.True(fiche.IsDisposed)
+        End Using
+        Assert.Empty(messages)
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of DOCENTETE)(uow))
+        End Using
+    End Sub
+
 End Class

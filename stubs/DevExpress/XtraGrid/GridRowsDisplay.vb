@@ -685,14 +685,21 @@ Namespace DevExpress.XtraGrid
             MyBase.OnKeyDown(e)
         End Sub
 
+        Private _typing As Boolean
+
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             If _view IsNot Nothing Then _view.RaiseKeyPress(e)
             If e.Handled Then Return
-            ' A typed character opens the cell's text editor and starts it with that character.
+            ' A typed character opens the cell's editor (text or repository editor) and goes into it in place of the cell's text.
             If Not Char.IsControl(e.KeyChar) AndAlso Not IsCurrentCellInEditMode AndAlso _hosted Is Nothing AndAlso CurrentCell IsNot Nothing Then
-                ShowEditor()
-                Dim box = TryCast(EditingControl, TextBox)
-                If box IsNot Nothing Then
+                _typing = True
+                Try
+                    ShowEditor()
+                Finally
+                    _typing = False
+                End Try
+                Dim box = If(TryCast(EditingControl, TextBox), TryCast(_hosted, DevExpress.XtraEditors.TextEdit)?.MaskBox)
+                If box IsNot Nothing AndAlso Not box.ReadOnly Then
                     box.Text = e.KeyChar.ToString()
                     box.SelectionStart = box.Text.Length
                     e.Handled = True
@@ -773,7 +780,8 @@ Namespace DevExpress.XtraGrid
             End If
             If col.ColumnEdit IsNot Nothing Then
                 e.Cancel = True
-                BeginInvoke(New MethodInvoker(Sub() HostEditor(e.RowIndex, e.ColumnIndex)))
+                ' Opened by a typed key, the editor is there at once to take that key and the next ones.
+                If _typing Then HostEditor(e.RowIndex, e.ColumnIndex) Else BeginInvoke(New MethodInvoker(Sub() HostEditor(e.RowIndex, e.ColumnIndex)))
                 Return
             End If
             _rawEditCell = New Point(e.ColumnIndex, e.RowIndex)
@@ -783,7 +791,7 @@ Namespace DevExpress.XtraGrid
         Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
             MyBase.OnEditingControlShowing(e)
             Dim box = TryCast(e.Control, TextBox)
-            If box IsNot Nothing Then BeginInvoke(New MethodInvoker(AddressOf box.SelectAll))
+            If box IsNot Nothing AndAlso Not _typing Then BeginInvoke(New MethodInvoker(AddressOf box.SelectAll))
             If _view IsNot Nothing Then _view.RaiseShownEditor()
         End Sub
 

@@ -6,7 +6,8 @@ Imports ZenvaLin.ORDER
 
 ''' <summary>
 ''' Saisie dans les grilles, comme l'utilisateur la fait : tuiles de la commande tactile, cellule Type des unités, touche
-''' Entrée dans une cellule ouverte. Un minuteur valide le pavé tactile et ferme les boîtes de message en les notant.
+''' Entrée dans une cellule ouverte, chiffres tapés sur une cellule fermée. Un minuteur valide le pavé tactile et ferme les
+''' boîtes de message en les notant.
 ''' </summary>
 <Collection("XpoDefault")>
 Public Class SaisieGrillesTests
@@ -50,22 +51,45 @@ Public Class SaisieGrillesTests
         End Using
     End Sub
 
-    ''' <summary>La touche Entrée, telle que le contrôle qui a le focus la reçoit.</summary>
-    Private Shared Sub Entree(fenetre As Form)
+    ''' <summary>Le contrôle qui a le focus dans l'écran.</summary>
+    Private Shared Function Focalise(fenetre As Form) As Control
         Dim cible As Control = fenetre
         While TypeOf cible Is ContainerControl AndAlso DirectCast(cible, ContainerControl).ActiveControl IsNot Nothing
             cible = DirectCast(cible, ContainerControl).ActiveControl
         End While
+        Return cible
+    End Function
+
+    ''' <summary>La touche Entrée, telle que le contrôle qui a le focus la reçoit.</summary>
+    Private Shared Sub Entree(fenetre As Form)
+        Dim cible = Focalise(fenetre)
         Dim touche = Message.Create(cible.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
         cible.PreProcessMessage(touche)
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Ouvre l'éditeur d'une cellule de la première ligne d'une grille de l'écran.</summary>
-    Private Shared Function OuvrirCellule(ecran As Form, grille As String, colonne As String) As GridView
+    ''' <summary>Des caractères tapés, tels que le contrôle qui a le focus les reçoit (WM_CHAR).</summary>
+    Private Shared Sub Tape(fenetre As Form, texte As String)
+        For Each c In texte
+            Dim cible = Focalise(fenetre)
+            Dim touche = Message.Create(cible.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(cible, {touche})
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>Met le focus de la grille de l'écran sur une cellule de sa première ligne.</summary>
+    Private Shared Function Cellule(ecran As Form, grille As String, colonne As String) As GridView
+        Application.DoEvents()
         Dim vue = Champ(Of GridView)(ecran, grille)
         vue.FocusedRowHandle = 0
         vue.FocusedColumn = Champ(Of DevExpress.XtraGrid.Columns.GridColumn)(ecran, colonne)
+        Return vue
+    End Function
+
+    ''' <summary>Ouvre l'éditeur d'une cellule de la première ligne d'une grille de l'écran.</summary>
+    Private Shared Function OuvrirCellule(ecran As Form, grille As String, colonne As String) As GridView
+        Dim vue = Cellule(ecran, grille, colonne)
         vue.ShowEditor()
         Application.DoEvents()
         Return vue
@@ -105,8 +129,8 @@ Public Class SaisieGrillesTests
         Assert.Empty(_boites)
     End Sub
 
-    <Fact>
-    Public Sub LigneDeCommande_QuantiteSaisieEtEntree_GardeeALaValidation()
+    ''' <summary>Quantité enregistrée de la ligne d'une baguette (commande de C001) après la saisie donnée, Entrée et Valider.</summary>
+    Private Function QuantiteValidee(saisie As Action(Of Form)) As Decimal
         Preparer()
         Dim code As Integer
         Using uow As New UnitOfWork()
@@ -118,14 +142,27 @@ Public Class SaisieGrillesTests
         End Using
         Using fiche As New XRUCommandeFiche(code, 20), minuteur = Repondeur()
             fiche.Show()
-            OuvrirCellule(fiche, "GrvLigne", "coldol_quantite").ActiveEditor.Text = "2"
+            saisie(fiche)
             Entree(fiche)
             Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnValider").PerformClick()
         End Using
 
         Using uow As New UnitOfWork()
-            Assert.Equal(2D, uow.GetObjectByKey(Of DOCENTETE)(code).DOCLIGNEs.Single().dol_quantite)
+            Return uow.GetObjectByKey(Of DOCENTETE)(code).DOCLIGNEs.Single().dol_quantite
         End Using
+    End Function
+
+    <Fact>
+    Public Sub LigneDeCommande_QuantiteSaisieEtEntree_GardeeALaValidation()
+        Assert.Equal(2D, QuantiteValidee(Sub(fiche) OuvrirCellule(fiche, "GrvLigne", "coldol_quantite").ActiveEditor.Text = "2"))
+    End Sub
+
+    <Fact>
+    Public Sub LigneDeCommande_QuantiteTapeeSurLaCelluleFermee_GardeeALaValidation()
+        Assert.Equal(12D, QuantiteValidee(Sub(fiche)
+                                              Cellule(fiche, "GrvLigne", "coldol_quantite").GridControl.Focus()
+                                              Tape(fiche, "12")
+                                          End Sub))
     End Sub
 
     <Fact>

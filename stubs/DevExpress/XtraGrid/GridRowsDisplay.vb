@@ -854,10 +854,33 @@ Namespace DevExpress.XtraGrid
             If sender Is _hosted Then BeginInvoke(New MethodInvoker(Sub() If sender Is _hosted AndAlso Not _hosted.ContainsFocus Then CloseHosted(True)))
         End Sub
 
-        ''' <summary>Enter in the open editor comes as a dialog key (its text box doesn't take it).</summary>
+        ''' <summary>Enter and Tab come as dialog keys (the open editor's text box doesn't take them).</summary>
         Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
             If keyData = Keys.Enter AndAlso ProcessEnter() Then Return True
+            If (keyData = Keys.Tab OrElse keyData = (Keys.Tab Or Keys.Shift)) AndAlso ProcessTab(keyData = Keys.Tab) Then Return True
             Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
+        ''' <summary>Tab (Shift+Tab) closes the open editor, posting its value, and goes to the next (previous) cell that takes
+        ''' the focus, past the row's end to the next (previous) row; past the new item row's last cell it saves the row and
+        ''' offers the new item row again. False when no cell is left that way (the focus goes on to the next control).</summary>
+        Private Function ProcessTab(forward As Boolean) As Boolean
+            If _view Is Nothing OrElse CurrentCell Is Nothing OrElse Not _cols.Any(Function(c) c.OptionsColumn.AllowFocus AndAlso c.OptionsColumn.TabStop) Then Return False
+            Dim r = CurrentCell.RowIndex, ci = CurrentCell.ColumnIndex, saveNew = False
+            Do
+                ci += If(forward, 1, -1)
+                If ci >= ColumnCount OrElse ci < _offset Then
+                    ci = If(forward, _offset, ColumnCount - 1)
+                    saveNew = forward AndAlso HandleOf(r) = GridControl.NewItemRowHandle
+                    If Not saveNew Then r += If(forward, 1, -1)
+                End If
+            Loop Until ColumnAt(ci).OptionsColumn.AllowFocus AndAlso ColumnAt(ci).OptionsColumn.TabStop
+            If r < 0 OrElse r >= RowCount Then Return False
+            CloseEditor(True)
+            Focus()
+            If saveNew AndAlso _view.UpdateCurrentRow() Then r = DisplayRowOf(GridControl.NewItemRowHandle)
+            If r >= 0 AndAlso r < RowCount Then CurrentCell = Rows(r).Cells(ci)
+            Return True
         End Function
 
         ''' <summary>Enter closes the open editor, posting its value; on the new item row it goes on to the next cell, and

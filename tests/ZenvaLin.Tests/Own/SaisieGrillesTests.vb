@@ -6,8 +6,8 @@ Imports ZenvaLin.ORDER
 
 ''' <summary>
 ''' Saisie dans les grilles, comme l'utilisateur la fait : tuiles de la commande tactile, cellule Type des unités, touche
-''' Entrée dans une cellule ouverte, chiffres tapés sur une cellule fermée. Un minuteur valide le pavé tactile et ferme les
-''' boîtes de message en les notant.
+''' Entrée dans une cellule ouverte, chiffres tapés sur une cellule fermée, Tab vers la cellule suivante. Un minuteur
+''' valide le pavé tactile et ferme les boîtes de message en les notant.
 ''' </summary>
 <Collection("XpoDefault")>
 Public Class SaisieGrillesTests
@@ -60,10 +60,10 @@ Public Class SaisieGrillesTests
         Return cible
     End Function
 
-    ''' <summary>La touche Entrée, telle que le contrôle qui a le focus la reçoit.</summary>
-    Private Shared Sub Entree(fenetre As Form)
+    ''' <summary>La touche Entrée (ou une autre touche), telle que le contrôle qui a le focus la reçoit.</summary>
+    Private Shared Sub Entree(fenetre As Form, Optional code As Keys = Keys.Enter)
         Dim cible = Focalise(fenetre)
-        Dim touche = Message.Create(cible.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
+        Dim touche = Message.Create(cible.Handle, &H100, New IntPtr(code), IntPtr.Zero)
         cible.PreProcessMessage(touche)
         Application.DoEvents()
     End Sub
@@ -163,6 +163,15 @@ Public Class SaisieGrillesTests
                                               Cellule(fiche, "GrvLigne", "coldol_quantite").GridControl.Focus()
                                               Tape(fiche, "12")
                                           End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub LigneDeCommande_TabDuCommentaireALaQuantite_GardeeALaValidation()
+        Assert.Equal(4D, QuantiteValidee(Sub(fiche)
+                                             OuvrirCellule(fiche, "GrvLigne", "coldol_commentaire")
+                                             Entree(fiche, Keys.Tab)
+                                             Tape(fiche, "4")
+                                         End Sub))
     End Sub
 
     <Fact>

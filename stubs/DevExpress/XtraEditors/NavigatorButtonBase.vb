@@ -11,8 +11,32 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Public ReadOnly Property ButtonType As NavigatorButtonType
-        Public Property Enabled As Boolean = True
-        Public Property Visible As Boolean = True
+
+        ''' <summary>Enabled or Visible changed: the navigator shows the button so at once.</summary>
+        Friend Event Changed As EventHandler
+        Private _enabled As Boolean = True
+        Private _visible As Boolean = True
+
+        Public Property Enabled As Boolean
+            Get
+                Return _enabled
+            End Get
+            Set(value As Boolean)
+                _enabled = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(value As Boolean)
+                _visible = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
+
         Public Property Hint As String
         Public Property ImageIndex As Integer = -1
         Public Property Tag As Object

@@ -22,6 +22,9 @@ Namespace DevExpress.XtraGrid
             Dock = DockStyle.Bottom
             WrapContents = False
             Padding = New Padding(0)
+            For Each b In Buttons.All
+                AddHandler b.Changed, Sub() If _grid.UseEmbeddedNavigator Then Rebuild()
+            Next
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>

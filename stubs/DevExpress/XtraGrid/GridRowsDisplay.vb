@@ -494,6 +494,17 @@ Namespace DevExpress.XtraGrid
             If col IsNot Nothing Then _view.SetFocusedColumnFromDisplay(col)
         End Sub
 
+        ''' <summary>A new binding context makes Mono's grid rebind and put its current cell on the first row: no move of the
+        ''' user's (the grid control then puts it back on the focused row).</summary>
+        Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+            _syncing += 1
+            Try
+                MyBase.OnBindingContextChanged(e)
+            Finally
+                _syncing -= 1
+            End Try
+        End Sub
+
         Protected Overrides Sub OnSelectionChanged(e As EventArgs)
             MyBase.OnSelectionChanged(e)
             If _syncing > 0 OrElse _view Is Nothing OrElse Not MultiSelect Then Return

@@ -183,6 +183,28 @@ Public Class CorrectifsTests
     End Sub
 
     <Fact>
+    Public Sub ModeleDeReglement_SeulMoinsAffiche_MoinsApresUneLigneAjouteeLaSupprime()
+        Dim uow = CType(Preparer().Session, UnitOfWork)
+        Dim modele As New CONDITION_MODELE(uow) With {.cmd_libelle = "Trente jours"}
+        Dim trente As New CONDITION_MODELE_REGLEMENT(uow) With {.cmd_code = modele, .cre_nbJour = 30, .cre_solde = True}
+        uow.CommitChanges()
+        Using ecran As New XRUModeleReglement()
+            ecran.Show()
+            Dim navigateur = Champ(Of DevExpress.XtraGrid.GridControl)(ecran, "GrdCtlModeleRegl").EmbeddedNavigator
+            Assert.Equal(1, navigateur.Controls.Count)
+            Dim grille = Champ(Of GridView)(ecran, "GrvModeleRegl")
+            grille.AddNewRow()
+            grille.SetFocusedRowCellValue("cre_nbJour", 45)
+            grille.UpdateCurrentRow()
+            Assert.Equal(45, grille.GetFocusedRowCellValue("cre_nbJour"))
+            navigateur.PerformClick(navigateur.Buttons.Remove)
+        End Using
+        Using lecture As New UnitOfWork()
+            Assert.Equal({30}, New XPCollection(Of CONDITION_MODELE_REGLEMENT)(lecture).Select(Function(l) l.cre_nbJour))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DeuxArticlesCochesSupprimes_AucunAutreNeResteCoche()
         Dim uow = CType(Preparer().Session, UnitOfWork)
         For Each code In {"A1", "A2", "A3", "A4"}

@@ -304,6 +304,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                     Dim h = GetRowHandleOfObject(row)
                     _focused = If(h >= 0, h, If(_rows.Count > 0, _rows.Count - 1, GridControl.InvalidRowHandle))
                     handle = _focused
+                    ' The row selected while it was being added stays selected under its new handle.
+                    If _selected.Remove(GridControl.NewItemRowHandle) Then _selected.Add(_focused)
                     SyncCurrency()
                 End If
                 Dim ed = TryCast(row, IEditableObject)

@@ -850,8 +850,10 @@ Namespace DevExpress.XtraGrid
                                           End Sub))
         End Sub
 
+        ''' <summary>The focus goes to another control of the form: the editor closes and posts its value to its row at once,
+        ''' before that control takes the click (a click on another grid's row may reload this grid's rows).</summary>
         Private Sub OnHostedLeave(sender As Object, e As EventArgs)
-            If sender Is _hosted Then BeginInvoke(New MethodInvoker(Sub() If sender Is _hosted AndAlso Not _hosted.ContainsFocus Then CloseHosted(True)))
+            If sender Is _hosted Then CloseHosted(True)
         End Sub
 
         ''' <summary>Enter and Tab come as dialog keys (the open editor's text box doesn't take them).</summary>

@@ -161,6 +161,32 @@ Public Class CorrectifsTests
     End Sub
 
     <Fact>
+    Public Sub SousFamilleCocheePuisAutreFamille_ValiderEnregistreLaCoche()
+        Dim uow = CType(Preparer().Session, UnitOfWork)
+        Dim fruits As New ARTICLE_FAMILLE(uow) With {.fam_libelle = "Fruits"}
+        Dim legumes As New ARTICLE_FAMILLE(uow) With {.fam_libelle = "Legumes"}
+        uow.CommitChanges()
+        Dim pommes As New ARTICLE_FAMILLE_SSFAM(uow) With {.sfm_designation = "Pommes", .fam_code = fruits.fam_code}
+        uow.CommitChanges()
+        ModMain.globPrestashop = True
+        Try
+            Using ecran As New XRUArticleFamille()
+                ecran.Show()
+                Cliquer(Champ(Of DevExpress.XtraGrid.GridControl)(ecran, "GrdSsFam"), 0, "Publicationweb")
+                ' Le clic sur une autre famille : sa grille prend le focus, puis la ligne cliquée.
+                Champ(Of DevExpress.XtraGrid.GridControl)(ecran, "GrdCtlFam").Controls.OfType(Of DataGridView)().Single().Focus()
+                Champ(Of GridView)(ecran, "GrvFam").FocusedRowHandle = 1
+                Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarBtnValider").PerformClick()
+            End Using
+        Finally
+            ModMain.globPrestashop = False
+        End Try
+        Using lecture As New UnitOfWork()
+            Assert.True(lecture.GetObjectByKey(Of ARTICLE_FAMILLE_SSFAM)(pommes.sfm_code).sfm_publicationWeb)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NouvelUtilisateur_MoinsSupprimeLaLigneEnCours()
         Preparer()
         Using liste As New XUtilisateursListe(False), reponses = Repondre(DialogResult.Yes)

@@ -16,6 +16,7 @@ Namespace DevExpress.XtraEditors.Repository
         Implements ISupportInitialize
 
         Private _readOnly As Boolean
+        Private _nullText As String = ""
         Private _ownerEdit As BaseEdit
         Private _updateCount As Integer
 
@@ -44,7 +45,16 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property EditValueChangedDelay As Integer
         Public Property ExportMode As Integer
         Public Property Tag As Object
-        Public Property NullText As String = ""
+        Public Property NullText As String
+            Get
+                Return _nullText
+            End Get
+            Set(value As String)
+                If _nullText = value Then Return
+                _nullText = value
+                OnPropertiesChanged()
+            End Set
+        End Property
         Public Property AllowHtmlDraw As DefaultBoolean = DefaultBoolean.Default
 
         Public Property [ReadOnly] As Boolean

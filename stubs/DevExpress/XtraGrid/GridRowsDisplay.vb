@@ -894,17 +894,17 @@ Namespace DevExpress.XtraGrid
             Return True
         End Function
 
-        ''' <summary>Enter closes the open editor, posting its value; on the new item row it goes on to the next cell, and
-        ''' in the last cell it saves the row. False when Enter is left to the grid.</summary>
+        ''' <summary>Enter closes the open editor, posting its value, and opens the closed cell's editor; on the new item row
+        ''' it goes on to the next cell instead, and in the last cell it saves the row. False when Enter is left to the grid.</summary>
         Private Function ProcessEnter() As Boolean
             If _view Is Nothing Then Return False
             Dim newRow = _view.FocusedRowHandle = GridControl.NewItemRowHandle
             If _hosted IsNot Nothing AndAlso _hosted.ContainsFocus Then
                 OnHostedKeyDown(_hosted, New KeyEventArgs(Keys.Enter))
-            ElseIf Not newRow Then
-                Return False
             ElseIf IsCurrentCellInEditMode Then
                 EndEdit()
+            ElseIf Not newRow Then
+                ShowEditor()
             End If
             If newRow Then
                 Dim vis = _view.VisibleColumns

@@ -64,7 +64,7 @@ Public Class SaisieGrillesTests
     Private Shared Sub Entree(fenetre As Form, Optional code As Keys = Keys.Enter)
         Dim cible = Focalise(fenetre)
         Dim touche = Message.Create(cible.Handle, &H100, New IntPtr(code), IntPtr.Zero)
-        cible.PreProcessMessage(touche)
+        If Not cible.PreProcessMessage(touche) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(cible, {touche})
         Application.DoEvents()
     End Sub
 
@@ -172,6 +172,25 @@ Public Class SaisieGrillesTests
                                              Entree(fiche, Keys.Tab)
                                              Tape(fiche, "4")
                                          End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub LigneDeCommande_EntreeOuvreLaCelluleFermee_QuantiteGardeeALaValidation()
+        Assert.Equal(3D, QuantiteValidee(Sub(fiche)
+                                             Cellule(fiche, "GrvLigne", "coldol_quantite").GridControl.Focus()
+                                             Entree(fiche)
+                                             Tape(fiche, "3")
+                                         End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub Editions_GrilleFichier_SansLigneDAjout()
+        Preparer()
+        Using liste As New XRUListeEditions(False, New ArrayList From {0}, False), minuteur = Repondeur()
+            liste.Show()
+            Application.DoEvents()
+            Assert.Equal(0, Champ(Of DevExpress.XtraGrid.GridControl)(liste, "GrdCtlFichier").Controls.OfType(Of DataGridView)().Single().RowCount)
+        End Using
     End Sub
 
     <Fact>

@@ -15,7 +15,21 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property ShowGroupedColumns As Boolean
         Public Property ShowHorizontalLines As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
         Public Property ShowVerticalLines As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
-        Public Property NewItemRowPosition As NewItemRowPosition = NewItemRowPosition.None
+
+        ''' <summary>NewItemRowPosition changed: the view shows or hides its new item row at once.</summary>
+        Friend Event Changed As EventHandler
+        Private _newItemRowPosition As NewItemRowPosition = NewItemRowPosition.None
+
+        Public Property NewItemRowPosition As NewItemRowPosition
+            Get
+                Return _newItemRowPosition
+            End Get
+            Set(value As NewItemRowPosition)
+                _newItemRowPosition = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
+
         Public Property GroupFooterShowMode As GroupFooterShowMode = GroupFooterShowMode.VisibleIfExpanded
         Public Property EnableAppearanceOddRow As Boolean
         Public Property EnableAppearanceEvenRow As Boolean

@@ -19,6 +19,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Public Sub New()
             GroupSummary = New GridGroupSummaryItemCollection(Me)
+            AddHandler OptionsView.Changed, Sub() OnLayoutChanged()
         End Sub
 
         Public Sub New(ownerGrid As GridControl)

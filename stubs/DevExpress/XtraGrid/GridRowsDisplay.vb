@@ -485,7 +485,7 @@ Namespace DevExpress.XtraGrid
             Dim r = CurrentCell.RowIndex
             Dim col = ColumnAt(CurrentCell.ColumnIndex)
             Dim h = HandleOf(r)
-            If Not IsPlaceholder(r) AndAlso h <> _view.FocusedRowHandle Then
+            If (Not IsPlaceholder(r) OrElse _view.FocusedRowHandle >= 0) AndAlso h <> _view.FocusedRowHandle Then
                 If Not _view.SetFocusedRowHandleCore(h) Then
                     BeginInvoke(New MethodInvoker(AddressOf SyncFocus))
                     Return
@@ -900,7 +900,7 @@ Namespace DevExpress.XtraGrid
         ''' it goes on to the next cell instead, and in the last cell it saves the row. False when Enter is left to the grid.</summary>
         Private Function ProcessEnter() As Boolean
             If _view Is Nothing Then Return False
-            Dim newRow = _view.FocusedRowHandle = GridControl.NewItemRowHandle
+            Dim newRow = _view.IsNewRowEditing
             If _hosted IsNot Nothing AndAlso _hosted.ContainsFocus Then
                 OnHostedKeyDown(_hosted, New KeyEventArgs(Keys.Enter))
             ElseIf IsCurrentCellInEditMode Then

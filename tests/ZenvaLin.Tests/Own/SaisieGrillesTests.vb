@@ -129,6 +129,20 @@ Public Class SaisieGrillesTests
         Assert.Empty(_boites)
     End Sub
 
+    <Fact>
+    Public Sub Unites_LibelleModifieEtFlecheBasSurLaLigneDAjout_Enregistre()
+        Preparer()
+        Using ecran As New XRUArticle_Unite(), minuteur = Repondeur()
+            ecran.Show()
+            Cellule(ecran, "GrvArticleUnite", "colaru_libelle").GridControl.Focus()
+            Tape(ecran, "Kilogramme")
+            Entree(ecran, Keys.Down)
+            Using uow As New UnitOfWork()
+                Assert.Equal("Kilogramme", uow.FindObject(Of ARTICLE_UNITE)(Nothing).aru_libelle)
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>Quantité enregistrée de la ligne d'une baguette (commande de C001) après la saisie donnée, Entrée et Valider.</summary>
     Private Function QuantiteValidee(saisie As Action(Of Form)) As Decimal
         Preparer()

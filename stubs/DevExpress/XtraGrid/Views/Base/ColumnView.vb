@@ -620,14 +620,12 @@ Namespace DevExpress.XtraGrid.Views.Base
                 ElseIf value < 0 AndAlso value <> GridControl.InvalidRowHandle Then
                     value = 0
                 End If
-            ElseIf _newRowIndex < 0 Then
-                Return False
             End If
             If value = _focused Then Return True
-            Dim leavingRow = GetRow(_focused)
+            Dim leavingRow = GetRow(_focused), leavingNew = _newRowIndex >= 0
             If Not UpdateCurrentRow() Then Return False
             ' Saving a new row gives it a data-row handle; a request for the row being added then means that row.
-            If value = GridControl.NewItemRowHandle AndAlso _newRowIndex < 0 Then
+            If value = GridControl.NewItemRowHandle AndAlso leavingNew AndAlso _newRowIndex < 0 Then
                 value = GetRowHandleOfObject(leavingRow)
                 If value < 0 Then value = If(_rows.Count > 0, _rows.Count - 1, GridControl.InvalidRowHandle)
             End If

@@ -632,7 +632,16 @@ Namespace DevExpress.XtraGrid
 
         Protected Overrides Sub OnColumnWidthChanged(e As DataGridViewColumnEventArgs)
             MyBase.OnColumnWidthChanged(e)
-            If _syncing > 0 OrElse AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill Then Return
+            If AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill Then
+                ' Mono rounds each filled width on its own, so the columns can end a few pixels wider than the view, which
+                ' then scrolls sideways; the last column gives those pixels back, as the real auto width grid always fits.
+                Dim over = Columns.Cast(Of DataGridViewColumn)().Sum(Function(c) c.Width) + If(RowHeadersVisible, RowHeadersWidth, 0) -
+                           ClientSize.Width + If(VerticalScrollBar.Visible, VerticalScrollBar.Width, 0)
+                Dim last = Columns(Columns.Count - 1)
+                If over > 0 Then last.Width = Math.Max(last.MinimumWidth, last.Width - over)
+                Return
+            End If
+            If _syncing > 0 Then Return
             Dim col = ColumnAt(e.Column.Index)
             If col Is Nothing Then Return
             _syncing += 1

@@ -143,6 +143,20 @@ Public Class SaisieGrillesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Unites_LibelleTapeEtTab_LesDeuxColonnesRestentEnVue()
+        Preparer()
+        Using ecran As New XRUArticle_Unite(), minuteur = Repondeur()
+            ecran.Show()
+            Dim vue = Cellule(ecran, "GrvArticleUnite", "colaru_libelle")
+            vue.GridControl.Focus()
+            Tape(ecran, "Kilogramme")
+            Entree(ecran, Keys.Tab)
+            Assert.Equal("colart_type", vue.FocusedColumn.Name)
+            Assert.Equal(0, vue.LeftCoord)
+        End Using
+    End Sub
+
     ''' <summary>Quantité enregistrée de la ligne d'une baguette (commande de C001) après la saisie donnée, Entrée et Valider.</summary>
     Private Function QuantiteValidee(saisie As Action(Of Form)) As Decimal
         Preparer()

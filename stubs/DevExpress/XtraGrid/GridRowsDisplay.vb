@@ -1,4 +1,4 @@
-' Helper of the DevExpress stand-in (no DevExpress type of this name): the WinForms DataGridView that draws a
+﻿' Helper of the DevExpress stand-in (no DevExpress type of this name): the WinForms DataGridView that draws a
 ' GridControl's table view in virtual mode and hands the user's clicks and edits back to the view.
 Imports System.ComponentModel
 Imports System.Drawing
@@ -492,6 +492,8 @@ Namespace DevExpress.XtraGrid
                 End If
             End If
             If col IsNot Nothing Then _view.SetFocusedColumnFromDisplay(col)
+            ' Moving the row put the current cell on the view's old column: back to the clicked one.
+            If CurrentCell Is Nothing OrElse ColumnAt(CurrentCell.ColumnIndex) IsNot _view.FocusedColumn Then SyncFocus()
         End Sub
 
         ''' <summary>A new binding context makes Mono's grid rebind and put its current cell on the first row: no move of the
@@ -881,6 +883,20 @@ Namespace DevExpress.XtraGrid
             If keyData = Keys.Enter AndAlso ProcessEnter() Then Return True
             If (keyData = Keys.Tab OrElse keyData = (Keys.Tab Or Keys.Shift)) AndAlso ProcessTab(keyData = Keys.Tab) Then Return True
             Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
+        ''' <summary>Up/Down in a single-line text editor close it, posting its value, and go to the previous/next row; a
+        ''' drop-down, spin or memo editor keeps its own use of the arrows.</summary>
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+            If (keyData = Keys.Up OrElse keyData = Keys.Down) AndAlso _hosted IsNot Nothing AndAlso _hosted.ContainsFocus AndAlso
+               TypeOf _hosted Is DevExpress.XtraEditors.TextEdit AndAlso Not TypeOf _hosted Is DevExpress.XtraEditors.MemoEdit AndAlso
+               Not TypeOf _hosted Is DevExpress.XtraEditors.PopupBaseEdit AndAlso Not TypeOf _hosted Is DevExpress.XtraEditors.SpinEdit Then
+                CloseHosted(True)
+                Focus()
+                If keyData = Keys.Up Then ProcessUpKey(keyData) Else ProcessDownKey(keyData)
+                Return True
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End Function
 
         ''' <summary>Tab (Shift+Tab) closes the open editor, posting its value, and goes to the next (previous) cell that takes

@@ -1,4 +1,4 @@
-Imports System.Windows.Forms
+﻿Imports System.Windows.Forms
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports DevExpress.XtraGrid.Views.Grid
@@ -157,14 +157,34 @@ Public Class SaisieGrillesTests
         End Using
     End Sub
 
+    ''' <summary>Un clic sur la cellule d'une ligne de la grille, tel que la grille le reçoit de la souris.</summary>
+    Private Shared Sub Clic(vue As GridView, ligne As Integer, colonne As String)
+        Dim grille = vue.GridControl.Controls.OfType(Of DataGridView)().Single()
+        Dim visibles = vue.VisibleColumns
+        Dim zone = grille.GetCellDisplayRectangle(grille.ColumnCount - visibles.Count + visibles.IndexOf(vue.Columns.ColumnByName(colonne)), ligne, False)
+        Dim point = New IntPtr((zone.Y + zone.Height \ 2) << 16 Or (zone.X + zone.Width \ 2))
+        For Each code In {&H201, &H202}
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grille, {Message.Create(grille.Handle, code, New IntPtr(1), point)})
+        Next
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Quantité enregistrée de la ligne d'une baguette (commande de C001) après la saisie donnée, Entrée et Valider.</summary>
     Private Function QuantiteValidee(saisie As Action(Of Form)) As Decimal
+        Return QuantitesValidees(saisie, "BAG").Single()
+    End Function
+
+    ''' <summary>Quantités enregistrées des lignes des articles donnés (commande de C001, une ligne chacun à 1) après la
+    ''' saisie donnée, Entrée et Valider.</summary>
+    Private Function QuantitesValidees(saisie As Action(Of Form), ParamArray articles As String()) As Decimal()
         Preparer()
         Dim code As Integer
         Using uow As New UnitOfWork()
             Dim cde As New DOCENTETE(uow) With {.doe_piece = "CDE2600001", .doe_tiers = uow.GetObjectByKey(Of CLIENT)("C001"), .dot_code = 20,
                 .doe_date = New Date(2026, 12, 14), .doe_datelivraison = New Date(2026, 12, 15), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
-            Dim ligne As New DOCLIGNE(uow) With {.doe_code = cde, .doe_type = 20, .art_code = uow.GetObjectByKey(Of ARTICLE)("BAG"), .dol_quantite = 1, .dol_imprimer = True}
+            For Each article In articles
+                Dim ligne As New DOCLIGNE(uow) With {.doe_code = cde, .doe_type = 20, .art_code = uow.GetObjectByKey(Of ARTICLE)(article), .dol_quantite = 1, .dol_imprimer = True}
+            Next
             uow.CommitChanges()
             code = cde.doe_code
         End Using
@@ -176,7 +196,7 @@ Public Class SaisieGrillesTests
         End Using
 
         Using uow As New UnitOfWork()
-            Return uow.GetObjectByKey(Of DOCENTETE)(code).DOCLIGNEs.Single().dol_quantite
+            Return uow.GetObjectByKey(Of DOCENTETE)(code).DOCLIGNEs.OrderBy(Function(l) l.art_code.art_code).Select(Function(l) l.dol_quantite).ToArray()
         End Using
     End Function
 
@@ -209,6 +229,46 @@ Public Class SaisieGrillesTests
                                              Entree(fiche)
                                              Tape(fiche, "3")
                                          End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub LigneDeCommande_UnClicSurLaQuantiteDUneAutreLigne_QuantiteTapeeGardeeSurCetteLigne()
+        Assert.Equal({1D, 4D}, QuantitesValidees(Sub(fiche)
+                                                     Dim vue = Cellule(fiche, "GrvLigne", "coldol_commentaire")
+                                                     Clic(vue, 1, "coldol_quantite")
+                                                     Tape(fiche, "4")
+                                                 End Sub, "BAG", "CRO"))
+    End Sub
+
+    <Fact>
+    Public Sub LigneDeCommande_QuantiteEtFlecheBas_GardeeSurSaLigneEtLaSuivanteSaisie()
+        Assert.Equal({3D, 5D}, QuantitesValidees(Sub(fiche)
+                                                     Cellule(fiche, "GrvLigne", "coldol_quantite").GridControl.Focus()
+                                                     Tape(fiche, "3")
+                                                     Entree(fiche, Keys.Down)
+                                                     Tape(fiche, "5")
+                                                 End Sub, "BAG", "CRO"))
+    End Sub
+
+    <Fact>
+    Public Sub Operations_UnClicSurLeLibelleDUneAutreLigne_LibelleTapeEnregistre()
+        Using uow As New UnitOfWork()
+            Dim mel As New OPERATION(uow) With {.ope_code = "MEL", .ope_libelle = "Melange"}
+            Dim dec As New OPERATION(uow) With {.ope_code = "DEC", .ope_libelle = "Coupe"}
+            uow.CommitChanges()
+        End Using
+        Using ecran As New XOperation()
+            ecran.Show()
+            Dim vue = Cellule(ecran, "GrvOperation", "colope_code")
+            Clic(vue, Enumerable.Range(0, vue.RowCount).First(Function(l) "DEC".Equals(vue.GetRowCellValue(l, "ope_code"))), "colope_libelle")
+            Tape(ecran, "Decoupe")
+            Entree(ecran)
+            vue.FocusedRowHandle = 1 - vue.FocusedRowHandle
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({"DEC Decoupe", "MEL Melange"}, New XPCollection(Of OPERATION)(uow).Select(Function(o) o.ope_code & " " & o.ope_libelle).OrderBy(Function(o) o))
+        End Using
     End Sub
 
     <Fact>

@@ -6,8 +6,8 @@ Imports ZenvaLin.ORDER
 
 ''' <summary>
 ''' Saisie dans les grilles, comme l'utilisateur la fait : tuiles de la commande tactile, cellule Type des unités, touche
-''' Entrée dans une cellule ouverte, chiffres tapés sur une cellule fermée, Tab vers la cellule suivante. Un minuteur
-''' valide le pavé tactile et ferme les boîtes de message en les notant.
+''' Entrée dans une cellule ouverte, chiffres tapés sur une cellule fermée, Tab vers la cellule suivante, un clic sur la
+''' cellule d'une autre ligne, flèche bas dans une cellule ouverte. Un minuteur valide le pavé tactile et ferme les boîtes de message en les notant.
 ''' </summary>
 <Collection("XpoDefault")>
 Public Class SaisieGrillesTests
@@ -248,6 +248,29 @@ Public Class SaisieGrillesTests
                                                      Entree(fiche, Keys.Down)
                                                      Tape(fiche, "5")
                                                  End Sub, "BAG", "CRO"))
+    End Sub
+
+    <Fact>
+    Public Sub ValeursNutritionnelles_ValeurEtFlecheBas_GardeeSurSaLigneEtLaSuivanteSaisie()
+        Preparer()
+        Using uow As New UnitOfWork()
+            Dim energie As New ELEMENTNUTRITIONNEL(uow) With {.elem_libelle = "Energie"}
+            Dim sel As New ELEMENTNUTRITIONNEL(uow) With {.elem_libelle = "Sel"}
+            uow.CommitChanges()
+        End Using
+        Using fiche As New XRUArticleFiche("BAG"), minuteur = Repondeur()
+            fiche.Show()
+            Champ(Of DevExpress.XtraLayout.TabbedControlGroup)(fiche, "TabbedControlGroup1").SelectedTabPage = Champ(Of DevExpress.XtraLayout.LayoutControlGroup)(fiche, "OngletValeurNutri")
+            Cellule(fiche, "GrvNutritionnelle", "colartelem_quantite").GridControl.Focus()
+            Tape(fiche, "320")
+            Entree(fiche, Keys.Down)
+            Tape(fiche, "2")
+            fiche.Valider()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({320D, 2D}, New XPCollection(Of ARTICLE_ELEMNUTRITIONNEL)(uow).OrderBy(Function(v) v.elem_code.elem_code).Select(Function(v) v.artelem_quantite))
+        End Using
     End Sub
 
     <Fact>

@@ -7,7 +7,8 @@ Imports ZenvaLin.ORDER
 ''' <summary>
 ''' Saisie dans les grilles, comme l'utilisateur la fait : tuiles de la commande tactile, cellule Type des unités, touche
 ''' Entrée dans une cellule ouverte, chiffres tapés sur une cellule fermée, Tab vers la cellule suivante, un clic sur la
-''' cellule d'une autre ligne, flèche bas dans une cellule ouverte. Un minuteur valide le pavé tactile et ferme les boîtes de message en les notant.
+''' cellule d'une autre ligne, flèche bas dans une cellule ouverte. Un minuteur valide le pavé tactile et ferme les
+''' boîtes de message en les notant.
 ''' </summary>
 <Collection("XpoDefault")>
 Public Class SaisieGrillesTests

@@ -1,4 +1,4 @@
-﻿' Helper of the DevExpress stand-in (no DevExpress type of this name): the WinForms DataGridView that draws a
+' Helper of the DevExpress stand-in (no DevExpress type of this name): the WinForms DataGridView that draws a
 ' GridControl's table view in virtual mode and hands the user's clicks and edits back to the view.
 Imports System.ComponentModel
 Imports System.Drawing

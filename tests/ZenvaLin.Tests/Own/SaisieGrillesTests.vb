@@ -1,4 +1,4 @@
-﻿Imports System.Windows.Forms
+Imports System.Windows.Forms
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports DevExpress.XtraGrid.Views.Grid

@@ -52,6 +52,9 @@ Public Class SaisieGrillesTests
         End Using
     End Sub
 
+    ''' <summary>La procédure de fenêtre d'un contrôle, qui reçoit les messages du clavier et de la souris.</summary>
+    Private Shared ReadOnly WndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+
     ''' <summary>Le contrôle qui a le focus dans l'écran.</summary>
     Private Shared Function Focalise(fenetre As Form) As Control
         Dim cible As Control = fenetre
@@ -65,7 +68,7 @@ Public Class SaisieGrillesTests
     Private Shared Sub Entree(fenetre As Form, Optional code As Keys = Keys.Enter)
         Dim cible = Focalise(fenetre)
         Dim touche = Message.Create(cible.Handle, &H100, New IntPtr(code), IntPtr.Zero)
-        If Not cible.PreProcessMessage(touche) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(cible, {touche})
+        If Not cible.PreProcessMessage(touche) Then WndProc.Invoke(cible, {touche})
         Application.DoEvents()
     End Sub
 
@@ -74,7 +77,7 @@ Public Class SaisieGrillesTests
         For Each c In texte
             Dim cible = Focalise(fenetre)
             Dim touche = Message.Create(cible.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
-            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(cible, {touche})
+            WndProc.Invoke(cible, {touche})
             Application.DoEvents()
         Next
     End Sub
@@ -165,7 +168,7 @@ Public Class SaisieGrillesTests
         Dim zone = grille.GetCellDisplayRectangle(grille.ColumnCount - visibles.Count + visibles.IndexOf(vue.Columns.ColumnByName(colonne)), ligne, False)
         Dim point = New IntPtr((zone.Y + zone.Height \ 2) << 16 Or (zone.X + zone.Width \ 2))
         For Each code In {&H201, &H202}
-            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grille, {Message.Create(grille.Handle, code, New IntPtr(1), point)})
+            WndProc.Invoke(grille, {Message.Create(grille.Handle, code, New IntPtr(1), point)})
         Next
         Application.DoEvents()
     End Sub

@@ -491,8 +491,10 @@ Namespace DevExpress.XtraGrid
                     Return
                 End If
             End If
-            If col IsNot Nothing Then _view.SetFocusedColumnFromDisplay(col)
-            ' Moving the row put the current cell on the view's old column: back to the clicked one.
+            ' A column that takes no focus leaves the view's focused column as it was (the click only moves the row).
+            If col IsNot Nothing AndAlso col.OptionsColumn.AllowFocus Then _view.SetFocusedColumnFromDisplay(col)
+            ' Moving the row put the current cell on the view's old column, or the clicked column takes no focus: back to
+            ' the view's focused one.
             If CurrentCell Is Nothing OrElse ColumnAt(CurrentCell.ColumnIndex) IsNot _view.FocusedColumn Then SyncFocus()
         End Sub
 

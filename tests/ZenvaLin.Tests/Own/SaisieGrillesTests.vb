@@ -254,8 +254,9 @@ Public Class SaisieGrillesTests
                                                  End Sub, "BAG", "CRO"))
     End Sub
 
-    <Fact>
-    Public Sub ValeursNutritionnelles_ValeurEtFlecheBas_GardeeSurSaLigneEtLaSuivanteSaisie()
+    ''' <summary>Valeurs enregistrées (Energie, Sel) des valeurs nutritionnelles de la baguette après la saisie donnée dans
+    ''' la grille, focalisée sur la quantité de la première ligne, et Valider.</summary>
+    Private Function ValeursNutritionnelles(saisie As Action(Of Form, GridView)) As Decimal()
         Preparer()
         Using uow As New UnitOfWork()
             Dim energie As New ELEMENTNUTRITIONNEL(uow) With {.elem_libelle = "Energie"}
@@ -265,16 +266,33 @@ Public Class SaisieGrillesTests
         Using fiche As New XRUArticleFiche("BAG"), minuteur = Repondeur()
             fiche.Show()
             Champ(Of DevExpress.XtraLayout.TabbedControlGroup)(fiche, "TabbedControlGroup1").SelectedTabPage = Champ(Of DevExpress.XtraLayout.LayoutControlGroup)(fiche, "OngletValeurNutri")
-            Cellule(fiche, "GrvNutritionnelle", "colartelem_quantite").GridControl.Focus()
-            Tape(fiche, "320")
-            Entree(fiche, Keys.Down)
-            Tape(fiche, "2")
+            Dim vue = Cellule(fiche, "GrvNutritionnelle", "colartelem_quantite")
+            vue.GridControl.Focus()
+            saisie(fiche, vue)
             fiche.Valider()
         End Using
 
         Using uow As New UnitOfWork()
-            Assert.Equal({320D, 2D}, New XPCollection(Of ARTICLE_ELEMNUTRITIONNEL)(uow).OrderBy(Function(v) v.elem_code.elem_code).Select(Function(v) v.artelem_quantite))
+            Return New XPCollection(Of ARTICLE_ELEMNUTRITIONNEL)(uow).OrderBy(Function(v) v.elem_code.elem_code).Select(Function(v) v.artelem_quantite).ToArray()
         End Using
+    End Function
+
+    <Fact>
+    Public Sub ValeursNutritionnelles_ValeurEtFlecheBas_GardeeSurSaLigneEtLaSuivanteSaisie()
+        Assert.Equal({320D, 2D}, ValeursNutritionnelles(Sub(fiche, vue)
+                                                            Tape(fiche, "320")
+                                                            Entree(fiche, Keys.Down)
+                                                            Tape(fiche, "2")
+                                                        End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub ValeursNutritionnelles_UnClicSurLeNomDUneAutreLigne_ValeurTapeeSurCetteLigne()
+        Assert.Equal({0D, 3D}, ValeursNutritionnelles(Sub(fiche, vue)
+                                                          Clic(vue, 1, "colelemcode")
+                                                          Tape(fiche, "3")
+                                                          Entree(fiche)
+                                                      End Sub))
     End Sub
 
     <Fact>

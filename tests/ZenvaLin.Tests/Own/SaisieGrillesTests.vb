@@ -255,7 +255,7 @@ Public Class SaisieGrillesTests
     End Sub
 
     ''' <summary>Valeurs enregistrées (Energie, Sel) des valeurs nutritionnelles de la baguette après la saisie donnée dans
-    ''' la grille, focalisée sur la quantité de la première ligne, et Valider.</summary>
+    ''' la grille, telle que l'écran l'ouvre, et Valider.</summary>
     Private Function ValeursNutritionnelles(saisie As Action(Of Form, GridView)) As Decimal()
         Preparer()
         Using uow As New UnitOfWork()
@@ -266,7 +266,8 @@ Public Class SaisieGrillesTests
         Using fiche As New XRUArticleFiche("BAG"), minuteur = Repondeur()
             fiche.Show()
             Champ(Of DevExpress.XtraLayout.TabbedControlGroup)(fiche, "TabbedControlGroup1").SelectedTabPage = Champ(Of DevExpress.XtraLayout.LayoutControlGroup)(fiche, "OngletValeurNutri")
-            Dim vue = Cellule(fiche, "GrvNutritionnelle", "colartelem_quantite")
+            Application.DoEvents()
+            Dim vue = Champ(Of GridView)(fiche, "GrvNutritionnelle")
             vue.GridControl.Focus()
             saisie(fiche, vue)
             fiche.Valider()

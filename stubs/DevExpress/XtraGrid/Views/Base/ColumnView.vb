@@ -661,8 +661,9 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property FocusedColumn As GridColumn
             Get
                 If _focusedColumn Is Nothing OrElse _focusedColumn.View IsNot Me OrElse Not _focusedColumn.Visible Then
+                    ' The first visible column that takes the focus (the first one when none does).
                     Dim vis = VisibleColumns
-                    Return If(vis.Count > 0, vis(0), Nothing)
+                    Return If(vis.FirstOrDefault(Function(c) c.OptionsColumn.AllowFocus), vis.FirstOrDefault())
                 End If
                 Return _focusedColumn
             End Get

@@ -100,6 +100,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 e.Value = value
                 RaiseEvent CustomUnboundColumnData(Me, e)
             Else
+                KeepOldValue(rowHandle, row, column.FieldName)
                 _suppressListChanged = True
                 Try
                     DataFieldAccessor.SetValue(row, column.FieldName, value, _props)
@@ -123,6 +124,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
             Dim row = GetRow(rowHandle)
             If row Is Nothing Then Return
+            KeepOldValue(rowHandle, row, fieldName)
             _suppressListChanged = True
             Try
                 DataFieldAccessor.SetValue(row, fieldName, value, _props)
@@ -132,6 +134,17 @@ Namespace DevExpress.XtraGrid.Views.Base
             _dataVersion += 1
             If rowHandle = FocusedRowHandle Then _rowModified = True
             If GridControl IsNot Nothing Then GridControl.RefreshView(Me, False)
+        End Sub
+
+        ''' <summary>Keeps a field's value of the focused existing row from before the row's first change, for
+        ''' CancelUpdateCurrentRow to put back.</summary>
+        Private Sub KeepOldValue(rowHandle As Integer, row As Object, fieldName As String)
+            If rowHandle <> FocusedRowHandle OrElse rowHandle = GridControl.NewItemRowHandle Then Return
+            If Not _rowModified OrElse _oldValuesRow IsNot row Then
+                _oldValues.Clear()
+                _oldValuesRow = row
+            End If
+            If Not _oldValues.ContainsKey(fieldName) Then _oldValues(fieldName) = DataFieldAccessor.GetValue(row, fieldName, _props)
         End Sub
 
         Public Sub SetFocusedRowCellValue(column As GridColumn, value As Object)
@@ -333,7 +346,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Select
         End Function
 
-        ''' <summary>Drops the row being added, or cancels the focused row's pending edit where the row supports it.</summary>
+        ''' <summary>Drops the row being added, or cancels the focused row's pending edit: a DataRowView cancels its own,
+        ''' another row gets back the values it had before its first change.</summary>
         Public Sub CancelUpdateCurrentRow()
             If GridControl IsNot Nothing Then GridControl.CloseCellEditor(Me, False)
             If _newRowIndex >= 0 Then
@@ -359,8 +373,20 @@ Namespace DevExpress.XtraGrid.Views.Base
                 RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, _focused))
                 Return
             End If
-            Dim ed = TryCast(GetRow(FocusedRowHandle), IEditableObject)
-            If ed IsNot Nothing AndAlso TypeOf ed Is DataRowView Then ed.CancelEdit()
+            Dim row = GetRow(FocusedRowHandle)
+            If TypeOf row Is DataRowView Then
+                DirectCast(row, IEditableObject).CancelEdit()
+            ElseIf _rowModified AndAlso row IsNot Nothing AndAlso row Is _oldValuesRow Then
+                _suppressListChanged = True
+                Try
+                    For Each kv In _oldValues
+                        DataFieldAccessor.SetValue(row, kv.Key, kv.Value, _props)
+                    Next
+                Finally
+                    _suppressListChanged = False
+                End Try
+                _dataVersion += 1
+            End If
             _rowModified = False
             If GridControl IsNot Nothing Then GridControl.RefreshView(Me, False)
         End Sub

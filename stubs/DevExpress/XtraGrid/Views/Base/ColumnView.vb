@@ -25,6 +25,9 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private ReadOnly _selected As New List(Of Integer)()
         Private _newRowIndex As Integer = -1
         Private _rowModified As Boolean
+        ' The focused existing row's values from before its first change (field name -> value), and that row.
+        Private ReadOnly _oldValues As New Dictionary(Of String, Object)()
+        Private _oldValuesRow As Object
         Private _suppressListChanged As Boolean
         Private _findFilterText As String = ""
         Private _viewFilterString As String = ""

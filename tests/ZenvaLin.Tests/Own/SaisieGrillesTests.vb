@@ -255,6 +255,38 @@ Public Class SaisieGrillesTests
     End Sub
 
     <Fact>
+    Public Sub CommandeAchat_QuantiteRefuseeParLeColisage_RevientALaPrecedenteEtEnregistree()
+        Preparer()
+        Dim code As Integer
+        Using uow As New UnitOfWork()
+            uow.FindObject(Of DOSSIER)(Nothing).soc_optExportCdeFourn = True
+            Dim fou As New CLIENT(uow) With {.cli_code = "F001", .cli_facintitule = "Minoterie", .cli_type = "FOURNISSEUR"}
+            Dim cde As New DOCENTETE(uow) With {.doe_piece = "ACHAT2600001", .doe_tiers = fou, .dot_code = 10,
+                .doe_date = New Date(2026, 12, 14), .doe_datelivraison = New Date(2026, 12, 15), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
+            ' Sans unité au kilo, la quantité se saisit.
+            Dim farine As New ARTICLE(uow) With {.art_code = "FAR", .art_libelle = "Farine", .art_prixAchat = 2D, .art_type = "STANDARD"}
+            Dim ligne As New DOCLIGNE(uow) With {.doe_code = cde, .doe_type = 10, .art_code = farine, .dol_quantite = 12, .dol_pcb = "6", .dol_imprimer = True}
+            uow.CommitChanges()
+            code = cde.doe_code
+        End Using
+        Using fiche As New XRUCommandeFiche(code, 10), minuteur = Repondeur()
+            fiche.Show()
+            Dim vue = Cellule(fiche, "GrvLigne", "coldol_quantite")
+            vue.GridControl.Focus()
+            Tape(fiche, "10")
+            ' Le colisage refuse 10 en quittant la ligne : la grille reprend 12.
+            Clic(vue, 1, "coldol_commentaire")
+            Assert.Equal(12D, vue.GetRowCellValue(0, "dol_quantite"))
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnValider").PerformClick()
+        End Using
+
+        Assert.Equal({"Validation"}, _boites)
+        Using uow As New UnitOfWork()
+            Assert.Equal({12D}, uow.GetObjectByKey(Of DOCENTETE)(code).DOCLIGNEs.Select(Function(l) l.dol_quantite))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ValeursNutritionnelles_ValeurEtFlecheBas_GardeeSurSaLigneEtLaSuivanteSaisie()
         Preparer()
         Using uow As New UnitOfWork()

@@ -39,6 +39,13 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
+        ''' <summary>True when the open drop-down window holds the keyboard focus.</summary>
+        Friend ReadOnly Property IsPopupFocused As Boolean
+            Get
+                Return _popup IsNot Nothing AndAlso _popup.ContainsFocus
+            End Get
+        End Property
+
         ''' <summary>The drop-down window; Nothing when this editor has none.</summary>
         Protected Overridable Function CreatePopupForm() As PopupBaseForm
             Return Nothing
@@ -65,15 +72,18 @@ Namespace DevExpress.XtraEditors
             If _popup IsNot Nothing Then _popup.ClosePopup(False)
         End Sub
 
+        ''' <summary>The drop-down closed: the editor takes the value when accepted, and the keyboard focus when its
+        ''' drop-down held it.</summary>
         Friend Sub OnPopupClosed(form As PopupBaseForm, accept As Boolean)
             If form IsNot _popup Then Return
             _popup = Nothing
+            Dim focused = form.ContainsFocus
             Dim e As New CloseUpEventArgs(form.ResultValue, accept)
             RaiseEvent CloseUp(Me, e)
             Properties.RaiseCloseUp(Me, e)
             If e.AcceptValue Then EditValue = e.Value
             RaiseEvent Closed(Me, EventArgs.Empty)
-            If MaskBox.CanFocus Then MaskBox.Focus()
+            If focused AndAlso MaskBox.CanFocus Then MaskBox.Focus()
         End Sub
 
         Protected Overrides Sub OnClickButton(button As EditorButton)

@@ -873,9 +873,10 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         ''' <summary>The focus goes to another control of the form: the editor closes and posts its value to its row at once,
-        ''' before that control takes the click (a click on another grid's row may reload this grid's rows).</summary>
+        ''' before that control takes the click (a click on another grid's row may reload this grid's rows). The editor goes once
+        ''' that control has the focus: Mono moves the focus after Leave, and a focus left in a removed editor goes nowhere.</summary>
         Private Sub OnHostedLeave(sender As Object, e As EventArgs)
-            If sender Is _hosted Then CloseHosted(True)
+            If sender Is _hosted Then CloseHosted(True, True)
         End Sub
 
         ''' <summary>Enter and Tab come as dialog keys (the open editor's text box doesn't take them).</summary>
@@ -953,8 +954,9 @@ Namespace DevExpress.XtraGrid
             End If
         End Sub
 
-        ''' <summary>Closes the hosted editor, writing its value to the cell when post is True.</summary>
-        Private Sub CloseHosted(post As Boolean)
+        ''' <summary>Closes the hosted editor, writing its value to the cell when post is True, and removes it (once the
+        ''' current message is handled when later is True).</summary>
+        Private Sub CloseHosted(post As Boolean, Optional later As Boolean = False)
             Dim editor = _hosted
             If editor Is Nothing Then Return
             _hosted = Nothing
@@ -969,10 +971,19 @@ Namespace DevExpress.XtraGrid
                 End If
             Finally
                 If _view IsNot Nothing Then _view.SetActiveEditor(Nothing)
-                Controls.Remove(editor)
-                editor.Dispose()
+                If later AndAlso IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() RemoveHosted(editor))) Else RemoveHosted(editor)
                 If _view IsNot Nothing Then _view.RaiseHiddenEditor()
             End Try
+        End Sub
+
+        ''' <summary>Removes a closed editor; its open drop-down list closes without a value. When the editor or its list holds
+        ''' the keyboard focus, the grid takes it back.</summary>
+        Private Sub RemoveHosted(editor As DevExpress.XtraEditors.BaseEdit)
+            Dim popup = TryCast(editor, DevExpress.XtraEditors.PopupBaseEdit)
+            If editor.ContainsFocus OrElse (popup IsNot Nothing AndAlso popup.IsPopupFocused) Then Focus()
+            popup?.CancelPopup()
+            Controls.Remove(editor)
+            editor.Dispose()
         End Sub
     End Class
 

@@ -7,8 +7,8 @@ Imports ZenvaLin.ORDER
 ''' <summary>
 ''' Saisie dans les grilles, comme l'utilisateur la fait : tuiles de la commande tactile, cellule Type des unités, touche
 ''' Entrée dans une cellule ouverte, chiffres tapés sur une cellule fermée, Tab vers la cellule suivante, un clic sur la
-''' cellule d'une autre ligne, flèche bas dans une cellule ouverte. Un minuteur valide le pavé tactile et ferme les
-''' boîtes de message en les notant.
+''' cellule d'une autre ligne (même avec la liste d'une cellule ouverte), flèche bas dans une cellule ouverte. Un minuteur
+''' valide le pavé tactile et ferme les boîtes de message en les notant.
 ''' </summary>
 <Collection("XpoDefault")>
 Public Class SaisieGrillesTests
@@ -158,6 +158,23 @@ Public Class SaisieGrillesTests
             Entree(ecran, Keys.Tab)
             Assert.Equal("colart_type", vue.FocusedColumn.Name)
             Assert.Equal(0, vue.LeftCoord)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Unites_ListeDuTypeOuverteEtClicSurUneAutreLigne_LaListeSeFerme()
+        Preparer()
+        Using uow As New UnitOfWork()
+            Dim piece As New ARTICLE_UNITE(uow) With {.aru_libelle = "Piece", .art_type = "STANDARD"}
+            uow.CommitChanges()
+        End Using
+        Using ecran As New XRUArticle_Unite(), minuteur = Repondeur()
+            ecran.Show()
+            Dim vue = OuvrirCellule(ecran, "GrvArticleUnite", "colart_type")
+            DirectCast(vue.ActiveEditor, DevExpress.XtraEditors.PopupBaseEdit).ShowPopup()
+            Application.DoEvents()
+            Clic(vue, 1, "colaru_libelle")
+            Assert.Empty(Application.OpenForms.OfType(Of DevExpress.XtraEditors.Popup.PopupBaseForm)())
         End Using
     End Sub
 

@@ -889,7 +889,8 @@ Namespace DevExpress.XtraGrid
         End Function
 
         ''' <summary>Up/Down in a single-line text editor close it, posting its value, and go to the previous/next row; a
-        ''' drop-down, spin or memo editor keeps its own use of the arrows.</summary>
+        ''' drop-down, spin or memo editor keeps its own use of the arrows. Left/Right out of an editor pass over the columns
+        ''' that take no focus.</summary>
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
             If (keyData = Keys.Up OrElse keyData = Keys.Down) AndAlso _hosted IsNot Nothing AndAlso _hosted.ContainsFocus AndAlso
                TypeOf _hosted Is DevExpress.XtraEditors.TextEdit AndAlso Not TypeOf _hosted Is DevExpress.XtraEditors.MemoEdit AndAlso
@@ -897,6 +898,16 @@ Namespace DevExpress.XtraGrid
                 CloseHosted(True)
                 Focus()
                 If keyData = Keys.Up Then ProcessUpKey(keyData) Else ProcessDownKey(keyData)
+                Return True
+            End If
+            If (keyData = Keys.Left OrElse keyData = Keys.Right) AndAlso _view IsNot Nothing AndAlso _hosted Is Nothing AndAlso
+               Not IsCurrentCellInEditMode AndAlso CurrentCell IsNot Nothing Then
+                ' Left/Right go to the previous/next cell of the row that takes the focus.
+                Dim ci = CurrentCell.ColumnIndex
+                Do
+                    ci += If(keyData = Keys.Right, 1, -1)
+                Loop While ci >= _offset AndAlso ci < ColumnCount AndAlso Not ColumnAt(ci).OptionsColumn.AllowFocus
+                If ci >= _offset AndAlso ci < ColumnCount Then CurrentCell = Rows(CurrentCell.RowIndex).Cells(ci)
                 Return True
             End If
             Return MyBase.ProcessCmdKey(msg, keyData)

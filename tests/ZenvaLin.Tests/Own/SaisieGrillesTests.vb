@@ -7,8 +7,8 @@ Imports ZenvaLin.ORDER
 ''' <summary>
 ''' Saisie dans les grilles, comme l'utilisateur la fait : tuiles de la commande tactile, cellule Type des unités, touche
 ''' Entrée dans une cellule ouverte, chiffres tapés sur une cellule fermée, Tab vers la cellule suivante, un clic sur la
-''' cellule d'une autre ligne (même avec la liste d'une cellule ouverte), flèche bas dans une cellule ouverte. Un minuteur
-''' valide le pavé tactile et ferme les boîtes de message en les notant.
+''' cellule d'une autre ligne (même avec la liste d'une cellule ouverte), flèche bas dans une cellule ouverte, flèche droite
+''' vers la cellule suivante. Un minuteur valide le pavé tactile et ferme les boîtes de message en les notant.
 ''' </summary>
 <Collection("XpoDefault")>
 Public Class SaisieGrillesTests
@@ -392,6 +392,31 @@ Public Class SaisieGrillesTests
 
         Using uow As New UnitOfWork()
             Assert.NotNull(uow.FindObject(Of EDITION)(New BinaryOperator("edi_nomEdition", "Bon de commande")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Composants_FlecheDroiteJusquALaQuantite_QuantiteTapeeEnregistree()
+        Preparer()
+        Using uow As New UnitOfWork()
+            uow.GetObjectByKey(Of ARTICLE)("CRO").art_type = "COMPOSE"
+            Dim composant As New ARTICLE_COMPOSANT(uow) With {.art_code = uow.GetObjectByKey(Of ARTICLE)("CRO"), .art_composant = "BAG", .art_composantQte = 1}
+            uow.CommitChanges()
+        End Using
+        Using fiche As New XRUArticleFiche("CRO"), minuteur = Repondeur()
+            fiche.Show()
+            Champ(Of DevExpress.XtraLayout.TabbedControlGroup)(fiche, "TabbedControlGroup1").SelectedTabPage = Champ(Of DevExpress.XtraLayout.LayoutControlGroup)(fiche, "OngletComposants")
+            Cellule(fiche, "GrvArticleComposant", "colart_composant").GridControl.Focus()
+            ' Unité, puis la quantité : la colonne allergène, sans focus, est passée.
+            Entree(fiche, Keys.Right)
+            Entree(fiche, Keys.Right)
+            Tape(fiche, "3")
+            Entree(fiche)
+            fiche.Valider()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({3D}, New XPCollection(Of ARTICLE_COMPOSANT)(uow).Select(Function(c) c.art_composantQte))
         End Using
     End Sub
 

@@ -337,7 +337,7 @@ Namespace DevExpress.XtraGrid
                 Dim gv = Me.Gv
                 If TypeOf Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
                     e.Value = Blank
-                ElseIf e.ColumnIndex = _offset AndAlso gv IsNot Nothing Then
+                ElseIf e.ColumnIndex = _offset AndAlso gv IsNot Nothing AndAlso _rawEditCell <> New Point(e.ColumnIndex, e.RowIndex) Then
                     e.Value = gv.NewItemRowText
                 End If
                 Return
@@ -383,10 +383,6 @@ Namespace DevExpress.XtraGrid
             Dim h = HandleOf(e.RowIndex)
             Dim col = ColumnAt(e.ColumnIndex)
             If col Is Nothing OrElse TypeOf Columns(e.ColumnIndex) Is CheckColumn Then Return
-            If IsPlaceholder(e.RowIndex) Then
-                _view.AddNewRow()
-                h = GridControl.NewItemRowHandle
-            End If
             Dim value = e.Value
             Try
                 If TypeOf value Is String Then value = DevExpress.Data.DataFieldAccessor.ConvertTo(value, col.ColumnType)
@@ -397,6 +393,11 @@ Namespace DevExpress.XtraGrid
             Dim current = _view.GetRowCellValue(h, col)
             ' An editor left empty on an empty cell changes nothing.
             If Object.Equals(value, current) OrElse (Convert.ToString(e.Value) = "" AndAlso (current Is Nothing OrElse TypeOf current Is DBNull)) Then Return
+            If IsPlaceholder(e.RowIndex) Then
+                ' The first change on the new item row adds its data row (InitNewRow); the value goes onto it after.
+                _view.AddNewRow()
+                If Not _view.IsNewRowEditing Then Return
+            End If
             _view.SetRowCellValue(h, col, value)
         End Sub
 
@@ -762,9 +763,8 @@ Namespace DevExpress.XtraGrid
             If IsCurrentCellInEditMode OrElse _hosted IsNot Nothing Then Return
             If IsPlaceholder(CurrentCell.RowIndex) Then
                 ' The new item row takes the focus (FocusedRowChanged) before its editor opens, so the columns
-                ' take the editability its handlers give.
-                _view.AddNewRow()
-                If Not _view.IsNewRowEditing Then Return
+                ' take the editability its handlers give. Its data row comes with the first change in it.
+                If Not _view.SetFocusedRowHandleCore(GridControl.NewItemRowHandle) Then Return
                 Rebuild(_view)
                 If CurrentCell Is Nothing Then Return
             End If
@@ -796,13 +796,6 @@ Namespace DevExpress.XtraGrid
             If col Is Nothing OrElse Not _view.CanEditColumn(col) Then
                 e.Cancel = True
                 Return
-            End If
-            If IsPlaceholder(e.RowIndex) Then
-                _view.AddNewRow()
-                If Not _view.IsNewRowEditing Then
-                    e.Cancel = True
-                    Return
-                End If
             End If
             If Not _view.RaiseShowingEditor() Then
                 e.Cancel = True
@@ -942,8 +935,10 @@ Namespace DevExpress.XtraGrid
             Dim newRow = _view.IsNewRowEditing
             If _hosted IsNot Nothing AndAlso _hosted.ContainsFocus Then
                 OnHostedKeyDown(_hosted, New KeyEventArgs(Keys.Enter))
+                newRow = _view.FocusedRowHandle = GridControl.NewItemRowHandle
             ElseIf IsCurrentCellInEditMode Then
                 EndEdit()
+                newRow = _view.FocusedRowHandle = GridControl.NewItemRowHandle
             ElseIf Not newRow Then
                 ShowEditor()
             End If
@@ -976,10 +971,12 @@ Namespace DevExpress.XtraGrid
             RemoveHandler editor.Leave, AddressOf OnHostedLeave
             RemoveHandler editor.KeyDown, AddressOf OnHostedKeyDown
             Try
-                If post AndAlso _view IsNot Nothing AndAlso _view.IsValidRowHandle(_hostedHandle) Then
+                If post AndAlso _view IsNot Nothing Then
                     Dim value = editor.EditValue
                     If Not DevExpress.XtraEditors.BaseEdit.ValuesEqual(value, _view.GetRowCellValue(_hostedHandle, _hostedColumn)) Then
-                        _view.SetRowCellValue(_hostedHandle, _hostedColumn, value)
+                        ' The first change on the new item row adds its data row (InitNewRow); the value goes onto it after.
+                        If _hostedHandle = GridControl.NewItemRowHandle AndAlso Not _view.IsNewRowEditing AndAlso Convert.ToString(value) <> "" Then _view.AddNewRow()
+                        If _view.IsValidRowHandle(_hostedHandle) Then _view.SetRowCellValue(_hostedHandle, _hostedColumn, value)
                     End If
                 End If
             Finally

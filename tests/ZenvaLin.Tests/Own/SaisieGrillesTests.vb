@@ -217,7 +217,7 @@ Public Class SaisieGrillesTests
         End Using
 
         Using uow As New UnitOfWork()
-            Return uow.GetObjectByKey(Of DOCENTETE)(code).DOCLIGNEs.OrderBy(Function(l) l.art_code.art_code).Select(Function(l) l.dol_quantite).ToArray()
+            Return uow.GetObjectByKey(Of DOCENTETE)(code).DOCLIGNEs.OrderBy(Function(l) If(l.art_code Is Nothing, "", l.art_code.art_code)).Select(Function(l) l.dol_quantite).ToArray()
         End Using
     End Function
 
@@ -269,6 +269,39 @@ Public Class SaisieGrillesTests
                                                      Entree(fiche, Keys.Down)
                                                      Tape(fiche, "5")
                                                  End Sub, "BAG", "CRO"))
+    End Sub
+
+    ''' <summary>Laisse passer le délai du double clic, après lequel la grille ouvre l'éditeur de la cellule cliquée.</summary>
+    Private Shared Sub AttendreLEditeur()
+        Dim fin = Date.Now.AddMilliseconds(SystemInformation.DoubleClickTime + 300)
+        While Date.Now < fin
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    <Fact>
+    Public Sub LigneDeCommande_UnClicSurLaLigneDAjoutSansRienTaper_AucuneLigneAjoutee()
+        Assert.Equal({3D}, QuantitesValidees(Sub(fiche)
+                                                 Dim vue = Cellule(fiche, "GrvLigne", "coldol_quantite")
+                                                 vue.GridControl.Focus()
+                                                 Tape(fiche, "3")
+                                                 Clic(vue, 1, "coldol_quantite")
+                                                 AttendreLEditeur()
+                                             End Sub, "BAG"))
+    End Sub
+
+    <Fact>
+    Public Sub LigneDeCommande_ArticleTapeSurLaLigneDAjout_LigneEnregistreeAvecSaQuantite()
+        Assert.Equal({1D, 4D}, QuantitesValidees(Sub(fiche)
+                                                     Dim vue = Cellule(fiche, "GrvLigne", "coldol_quantite")
+                                                     Clic(vue, 1, "colart_code")
+                                                     AttendreLEditeur()
+                                                     Tape(fiche, "Croissant")
+                                                     Entree(fiche)
+                                                     Clic(vue, 1, "coldol_quantite")
+                                                     Tape(fiche, "4")
+                                                 End Sub, "BAG"))
     End Sub
 
     <Fact>

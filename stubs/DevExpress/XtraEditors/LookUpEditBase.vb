@@ -39,11 +39,37 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        ''' <summary>Text typed that is no entry's display text, taken on Enter, Tab or leaving (see TakeTypedText).</summary>
+        Private _typed As String
+
         Protected Overrides Function ParseEditorText(text As String) As Object
+            _typed = Nothing
             If String.IsNullOrEmpty(text) Then Return Nothing
             Dim row = Properties.GetDataSourceRowByDisplayValue(text)
             If row IsNot Nothing Then Return DataSourceReader.GetValue(row, Properties.ValueMember)
+            _typed = text
             Return EditValue
+        End Function
+
+        ''' <summary>The typed text takes the first entry (data source order) whose display text starts with it, case
+        ''' ignored, as the real lookup's default search does on Enter or on leaving; text that starts none keeps the value.</summary>
+        Private Sub TakeTypedText()
+            Dim row = If(_typed Is Nothing, Nothing, Properties.GetDataSourceRowByDisplayTextStart(_typed))
+            _typed = Nothing
+            If row Is Nothing Then Return
+            SetEditValueFromUser(DataSourceReader.GetValue(row, Properties.ValueMember))
+            RefreshDisplay()
+        End Sub
+
+        Protected Overrides Sub OnEditValueChanged()
+            _typed = Nothing
+            MyBase.OnEditValueChanged()
+        End Sub
+
+        ''' <summary>Enter and Tab come as dialog keys: the typed text is taken before the grid hosting this editor or the form acts on them.</summary>
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            If keyData = Keys.Enter OrElse (keyData And Not Keys.Shift) = Keys.Tab Then TakeTypedText()
+            Return MyBase.ProcessDialogKey(keyData)
         End Function
 
         Protected Overrides Function EditTextOf(value As Object) As String
@@ -52,6 +78,7 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overrides Sub OnLeave(e As EventArgs)
+            TakeTypedText()
             MyBase.OnLeave(e)
             RefreshDisplay()
         End Sub

@@ -79,6 +79,14 @@ Namespace DevExpress.XtraEditors.Repository
             Return Nothing
         End Function
 
+        ''' <summary>The first row whose display text starts with the text, case ignored.</summary>
+        Friend Function GetDataSourceRowByDisplayTextStart(text As String) As Object
+            For Each row In GetRows()
+                If Convert.ToString(DataSourceReader.GetValue(row, DisplayMember)).StartsWith(text, StringComparison.CurrentCultureIgnoreCase) Then Return row
+            Next
+            Return Nothing
+        End Function
+
         Public Function GetKeyValueByDisplayText(displayText As String) As Object
             Dim row = GetDataSourceRowByDisplayValue(displayText)
             Return If(row Is Nothing, Nothing, DataSourceReader.GetValue(row, ValueMember))

@@ -8,7 +8,8 @@ Imports ZenvaLin.ORDER
 ''' Saisie dans les grilles, comme l'utilisateur la fait : tuiles de la commande tactile, cellule Type des unités, touche
 ''' Entrée dans une cellule ouverte, chiffres tapés sur une cellule fermée, Tab vers la cellule suivante, un clic sur la
 ''' cellule d'une autre ligne (même avec la liste d'une cellule ouverte), flèche bas dans une cellule ouverte, flèche droite
-''' vers la cellule suivante. Un minuteur valide le pavé tactile et ferme les boîtes de message en les notant.
+''' vers la cellule suivante, les premières lettres tapées dans une liste (article d'un composant, client d'une commande).
+''' Un minuteur valide le pavé tactile et ferme les boîtes de message en les notant.
 ''' </summary>
 <Collection("XpoDefault")>
 Public Class SaisieGrillesTests
@@ -417,6 +418,49 @@ Public Class SaisieGrillesTests
 
         Using uow As New UnitOfWork()
             Assert.Equal({3D}, New XPCollection(Of ARTICLE_COMPOSANT)(uow).Select(Function(c) c.art_composantQte))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Composants_DebutDuLibelleTapeEtEntree_ArticleEtQuantiteEnregistres()
+        Preparer()
+        Using uow As New UnitOfWork()
+            uow.GetObjectByKey(Of ARTICLE)("CRO").art_type = "COMPOSE"
+            uow.CommitChanges()
+        End Using
+        Using fiche As New XRUArticleFiche("CRO"), minuteur = Repondeur()
+            fiche.Show()
+            Champ(Of DevExpress.XtraLayout.TabbedControlGroup)(fiche, "TabbedControlGroup1").SelectedTabPage = Champ(Of DevExpress.XtraLayout.LayoutControlGroup)(fiche, "OngletComposants")
+            Application.DoEvents()
+            ' Le bouton d'ajout ouvre la liste des articles de la nouvelle ligne, où l'on tape les premières lettres du libellé.
+            Champ(Of DevExpress.XtraEditors.SimpleButton)(fiche, "Spl_AjoutLigne").PerformClick()
+            Application.DoEvents()
+            Tape(fiche, "bag")
+            Entree(fiche)
+            Champ(Of GridView)(fiche, "GrvArticleComposant").FocusedColumn = Champ(Of DevExpress.XtraGrid.Columns.GridColumn)(fiche, "colart_composantQte")
+            Tape(fiche, "3")
+            Entree(fiche)
+            fiche.Valider()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({"BAG 3"}, New XPCollection(Of ARTICLE_COMPOSANT)(uow).Select(Function(c) c.art_composant & " " & c.art_composantQte.ToString("0")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NouvelleCommande_DebutDuNomDuClientTapeEtTab_ClientDeLEntete()
+        Preparer()
+        Using fiche As New XRUCommandeFiche(0, 20), minuteur = Repondeur()
+            fiche.Show()
+            Application.DoEvents()
+            Champ(Of DevExpress.XtraEditors.LookUpEdit)(fiche, "LkpClient").Focus()
+            Tape(fiche, "dup")
+            Entree(fiche, Keys.Tab)
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal("C001", uow.FindObject(Of DOCENTETE)(New BinaryOperator("dot_code", 20)).doe_tiers.cli_code)
         End Using
     End Sub
 

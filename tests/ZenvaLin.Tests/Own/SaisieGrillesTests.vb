@@ -298,7 +298,7 @@ Public Class SaisieGrillesTests
                                                      Dim vue = Cellule(fiche, "GrvLigne", "coldol_quantite")
                                                      Clic(vue, 1, "colart_code")
                                                      AttendreLEditeur()
-                                                     Tape(fiche, "Croissant")
+                                                     Tape(fiche, "cro")
                                                      Entree(fiche)
                                                      Clic(vue, 1, "coldol_quantite")
                                                      Tape(fiche, "4")

@@ -55,6 +55,7 @@ Namespace DevExpress.XtraGrid
         Private _currentBeforeClick As Point = New Point(-1, -1)
         Private _signature As String
         Private _editRequested As Boolean
+        Private _pushing As Boolean
         Private WithEvents _editTimer As New Timer()
 
         Public Sub New(grid As GridControl)
@@ -394,8 +395,14 @@ Namespace DevExpress.XtraGrid
             ' An editor left empty on an empty cell changes nothing.
             If Object.Equals(value, current) OrElse (Convert.ToString(e.Value) = "" AndAlso (current Is Nothing OrElse TypeOf current Is DBNull)) Then Return
             If IsPlaceholder(e.RowIndex) Then
-                ' The first change on the new item row adds its data row (InitNewRow); the value goes onto it after.
-                _view.AddNewRow()
+                ' The first change on the new item row adds its data row (InitNewRow); the value goes onto it after. The
+                ' cell's editor, whose value this is, is not closed again meanwhile.
+                _pushing = True
+                Try
+                    _view.AddNewRow()
+                Finally
+                    _pushing = False
+                End Try
                 If Not _view.IsNewRowEditing Then Return
             End If
             _view.SetRowCellValue(h, col, value)
@@ -778,7 +785,7 @@ Namespace DevExpress.XtraGrid
 
         Friend Sub CloseEditor(post As Boolean)
             If _hosted IsNot Nothing Then CloseHosted(post)
-            If IsCurrentCellInEditMode Then
+            If IsCurrentCellInEditMode AndAlso Not _pushing Then
                 If post Then EndEdit() Else CancelEdit()
             End If
         End Sub

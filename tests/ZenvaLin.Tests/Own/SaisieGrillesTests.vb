@@ -162,6 +162,25 @@ Public Class SaisieGrillesTests
     End Sub
 
     <Fact>
+    Public Sub Unites_LibelleTapeSurLaLigneDAjoutEtEntree_EnregistreAvecLeTypeStandard()
+        Preparer()
+        Using ecran As New XRUArticle_Unite(), minuteur = Repondeur()
+            ecran.Show()
+            Dim vue = Cellule(ecran, "GrvArticleUnite", "colaru_libelle")
+            vue.FocusedRowHandle = DevExpress.XtraGrid.GridControl.NewItemRowHandle
+            vue.GridControl.Focus()
+            Tape(ecran, "Piece")
+            Entree(ecran)
+            Entree(ecran)
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal("STANDARD", uow.FindObject(Of ARTICLE_UNITE)(New BinaryOperator("aru_libelle", "Piece")).art_type)
+            Assert.Equal(2, New XPCollection(Of ARTICLE_UNITE)(uow).Count)
+        End Using
+        Assert.Empty(_boites)
+    End Sub
+
+    <Fact>
     Public Sub Unites_ListeDuTypeOuverteEtClicSurUneAutreLigne_LaListeSeFerme()
         Preparer()
         Using uow As New UnitOfWork()

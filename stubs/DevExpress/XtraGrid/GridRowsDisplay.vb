@@ -338,7 +338,7 @@ Namespace DevExpress.XtraGrid
                 Dim gv = Me.Gv
                 If TypeOf Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
                     e.Value = Blank
-                ElseIf e.ColumnIndex = _offset AndAlso gv IsNot Nothing AndAlso _rawEditCell <> New Point(e.ColumnIndex, e.RowIndex) Then
+                ElseIf e.ColumnIndex = _offset AndAlso gv IsNot Nothing AndAlso Not (IsCurrentCellInEditMode AndAlso _rawEditCell = New Point(e.ColumnIndex, e.RowIndex)) Then
                     e.Value = gv.NewItemRowText
                 End If
                 Return
@@ -355,7 +355,7 @@ Namespace DevExpress.XtraGrid
                 e.Value = CheckColumn.Glyph(isChecked)
             ElseIf TypeOf dc Is DataGridViewImageColumn Then
                 e.Value = If(ToImage(value), Blank)
-            ElseIf _rawEditCell = New Point(e.ColumnIndex, e.RowIndex) Then
+            ElseIf IsCurrentCellInEditMode AndAlso _rawEditCell = New Point(e.ColumnIndex, e.RowIndex) Then
                 e.Value = If(value Is Nothing, "", Convert.ToString(value))
             Else
                 e.Value = _view.GetDisplayTextCore(col, value, _view.GetDataSourceRowIndex(h), h)

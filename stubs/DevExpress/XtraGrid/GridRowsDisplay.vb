@@ -394,19 +394,21 @@ Namespace DevExpress.XtraGrid
             Dim current = _view.GetRowCellValue(h, col)
             ' An editor left empty on an empty cell changes nothing.
             If Object.Equals(value, current) OrElse (Convert.ToString(e.Value) = "" AndAlso (current Is Nothing OrElse TypeOf current Is DBNull)) Then Return
-            If IsPlaceholder(e.RowIndex) Then
-                ' The first change on the new item row adds its data row (InitNewRow); the value goes onto it after. The
-                ' cell's editor, whose value this is, is not closed again meanwhile.
-                _pushing = True
-                Try
-                    _view.AddNewRow()
-                Finally
-                    _pushing = False
-                End Try
-                If Not _view.IsNewRowEditing Then Return
-            End If
+            If IsPlaceholder(e.RowIndex) AndAlso Not AddNewRowForChange() Then Return
             _view.SetRowCellValue(h, col, value)
         End Sub
+
+        ''' <summary>The user's first change on the new item row adds its data row (InitNewRow); the value goes onto it after.
+        ''' The editor whose value this is is not closed again meanwhile. False when InitNewRow cancels the row.</summary>
+        Private Function AddNewRowForChange() As Boolean
+            _pushing = True
+            Try
+                _view.AddNewRow()
+            Finally
+                _pushing = False
+            End Try
+            Return _view.IsNewRowEditing
+        End Function
 
         Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
             e.ThrowException = False
@@ -939,17 +941,15 @@ Namespace DevExpress.XtraGrid
         ''' it goes on to the next cell instead, and in the last cell it saves the row. False when Enter is left to the grid.</summary>
         Private Function ProcessEnter() As Boolean
             If _view Is Nothing Then Return False
-            Dim newRow = _view.IsNewRowEditing
             If _hosted IsNot Nothing AndAlso _hosted.ContainsFocus Then
                 OnHostedKeyDown(_hosted, New KeyEventArgs(Keys.Enter))
-                newRow = _view.FocusedRowHandle = GridControl.NewItemRowHandle
             ElseIf IsCurrentCellInEditMode Then
                 EndEdit()
-                newRow = _view.FocusedRowHandle = GridControl.NewItemRowHandle
-            ElseIf Not newRow Then
+            ElseIf Not _view.IsNewRowEditing Then
                 ShowEditor()
+                Return True
             End If
-            If newRow Then
+            If _view.FocusedRowHandle = GridControl.NewItemRowHandle Then
                 Dim vis = _view.VisibleColumns
                 Dim i = vis.IndexOf(_view.FocusedColumn)
                 If i < vis.Count - 1 Then _view.FocusedColumn = vis(i + 1) Else _view.UpdateCurrentRow()
@@ -981,8 +981,7 @@ Namespace DevExpress.XtraGrid
                 If post AndAlso _view IsNot Nothing Then
                     Dim value = editor.EditValue
                     If Not DevExpress.XtraEditors.BaseEdit.ValuesEqual(value, _view.GetRowCellValue(_hostedHandle, _hostedColumn)) Then
-                        ' The first change on the new item row adds its data row (InitNewRow); the value goes onto it after.
-                        If _hostedHandle = GridControl.NewItemRowHandle AndAlso Not _view.IsNewRowEditing AndAlso Convert.ToString(value) <> "" Then _view.AddNewRow()
+                        If _hostedHandle = GridControl.NewItemRowHandle AndAlso Not _view.IsNewRowEditing AndAlso Convert.ToString(value) <> "" Then AddNewRowForChange()
                         If _view.IsValidRowHandle(_hostedHandle) Then _view.SetRowCellValue(_hostedHandle, _hostedColumn, value)
                     End If
                 End If

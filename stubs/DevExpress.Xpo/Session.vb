@@ -199,16 +199,9 @@ Namespace DevExpress.Xpo
             Next
         End Sub
 
-        ''' <summary>Objects of a type this session holds in memory (loaded or new).</summary>
+        ''' <summary>Objects of a type made or changed in this session and not yet saved.</summary>
         Friend Function InMemoryObjects(ByVal t As Type) As IEnumerable(Of XPBaseObject)
-            Dim result As New List(Of XPBaseObject)
-            For Each kv As KeyValuePair(Of Type, Dictionary(Of Object, XPBaseObject)) In _identity
-                If t.IsAssignableFrom(kv.Key) Then result.AddRange(kv.Value.Values)
-            Next
-            For Each o As XPBaseObject In Dirty
-                If t.IsInstanceOfType(o) AndAlso Not result.Contains(o) Then result.Add(o)
-            Next
-            Return result
+            Return Dirty.Where(Function(o) t.IsInstanceOfType(o)).ToList()
         End Function
 #End Region
 

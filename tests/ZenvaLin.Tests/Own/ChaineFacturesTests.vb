@@ -57,4 +57,48 @@ Public Class ChaineFacturesTests
         Assert.Equal({False, False}, Controler())
     End Sub
 
+    ''' <summary>Facturation active : l'échéancier d'une commande ouverte refait dans son écran (sa propre unité de
+    ''' travail), la fiche se valide sans message et se ferme.</summary>
+    <Fact>
+    Public Sub EcheancierRefaitDansSonEcran_LaCommandeOuverteSeValideSansMessage()
+        Principale.MajAdmin(False)
+        Dim code As Integer
+        Using uow As New UnitOfWork()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1}
+            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
+            Dim modele As New CLIENT_MODELE_REGLEMENT(uow) With {.cli_code = cli, .ccr_pardefaut = True, .ccr_solde = True}
+            Dim cde As New DOCENTETE(uow) With {.doe_piece = "CDE2600001", .doe_tiers = cli, .dot_code = 20, .doe_date = New Date(2026, 12, 14),
+                .doe_datelivraison = New Date(2026, 12, 15), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
+            Dim ligne As New DOCLIGNE(uow) With {.doe_code = cde, .doe_type = 20, .dol_designation = "Plateau", .dol_quantite = 1, .dol_montantHT = 30, .dol_imprimer = True}
+            uow.CommitChanges()
+            ModMain.GlobCodeUtilisateur = uow.FindObject(Of UTILISATEUR)(New BinaryOperator("login", "AdminRALNONO")).CodeUtilisateur
+            code = cde.doe_code
+        End Using
+        Dim titres As New List(Of String)
+        ModMain.globModeFacturation = True
+        Try
+            Using reponses As New Timer With {.Interval = 100}, fiche As New XRUCommandeFiche(code, 20)
+                AddHandler reponses.Tick, Sub()
+                                              For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name.Contains("MessageBox")).ToList()
+                                                  titres.Add(f.Text)
+                                                  f.DialogResult = DialogResult.Yes
+                                              Next
+                                          End Sub
+                reponses.Start()
+                fiche.Show()
+                ' L'échéance supprimée, l'écran la refait d'après le modèle du client.
+                Using ecran As New XRUEcheancier(code)
+                    ecran.Show()
+                    Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarBtnSupprimer").PerformClick()
+                    Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarBtnValider").PerformClick()
+                End Using
+                Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnValider").PerformClick()
+                Assert.Equal({"Demande de confirmation"}, titres)
+                Assert.True(fiche.IsDisposed)
+            End Using
+        Finally
+            ModMain.globModeFacturation = False
+        End Try
+    End Sub
+
 End Class

@@ -516,4 +516,28 @@ Public Class SaisieGrillesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ModeleDeReglement_NombreDeJoursTapeSurLaLigneDAjoutPuisMoins_SeuleLaLigneEnCoursEstOtee()
+        Preparer()
+        Using uow As New UnitOfWork()
+            Dim modele As New CONDITION_MODELE(uow) With {.cmd_libelle = "Trente jours"}
+            Dim trente As New CONDITION_MODELE_REGLEMENT(uow) With {.cmd_code = modele, .cre_nbJour = 30, .cre_solde = True}
+            uow.CommitChanges()
+        End Using
+        Using ecran As New XRUModeleReglement(), minuteur = Repondeur()
+            ecran.Show()
+            Dim vue = Cellule(ecran, "GrvModeleRegl", "colcre_nbJour")
+            Clic(vue, 1, "colcre_nbJour")
+            AttendreLEditeur()
+            Tape(ecran, "45")
+            Entree(ecran, Keys.Tab)
+            Dim navigateur = Champ(Of DevExpress.XtraGrid.GridControl)(ecran, "GrdCtlModeleRegl").EmbeddedNavigator
+            navigateur.PerformClick(navigateur.Buttons.Remove)
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({30}, New XPCollection(Of CONDITION_MODELE_REGLEMENT)(uow).Select(Function(l) l.cre_nbJour))
+        End Using
+    End Sub
+
 End Class

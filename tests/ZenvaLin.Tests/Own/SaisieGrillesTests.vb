@@ -17,8 +17,8 @@ Public Class SaisieGrillesTests
 
     Private ReadOnly _boites As New List(Of String)
 
-    ''' <summary>Minuteur (à fermer avec l'écran) qui valide le pavé tactile et ferme les boîtes de message en les notant.</summary>
-    Private Function Repondeur() As Timer
+    ''' <summary>Minuteur (à fermer avec l'écran) qui valide le pavé tactile et ferme les boîtes de message en les notant (OK, ou la réponse donnée).</summary>
+    Private Function Repondeur(Optional reponse As DialogResult = DialogResult.OK) As Timer
         Dim minuteur As New Timer With {.Interval = 100}
         AddHandler minuteur.Tick, Sub()
                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
@@ -26,7 +26,7 @@ Public Class SaisieGrillesTests
                                               DirectCast(f, XPaveTactil).valider()
                                           ElseIf f.GetType().Name.Contains("MessageBox") Then
                                               _boites.Add(f.Text)
-                                              f.DialogResult = DialogResult.OK
+                                              f.DialogResult = reponse
                                           End If
                                       Next
                                   End Sub
@@ -537,6 +537,41 @@ Public Class SaisieGrillesTests
 
         Using uow As New UnitOfWork()
             Assert.Equal({30}, New XPCollection(Of CONDITION_MODELE_REGLEMENT)(uow).Select(Function(l) l.cre_nbJour))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Echeancier_LignesSupprimeesPuisUnClicSurLeCode_EcheanceDuModeleTape()
+        Preparer()
+        Dim code As Integer
+        Using uow As New UnitOfWork()
+            Dim virement As New MODE_REGLEMENT(uow) With {.mre_libelle = "Virement"}
+            Dim modele As New CONDITION_MODELE(uow) With {.cmd_libelle = "30 Jours Fin de mois"}
+            Dim regle As New CONDITION_MODELE_REGLEMENT(uow) With {.cmd_code = modele, .mre_code = virement, .cre_nbJour = 30, .cre_solde = True,
+                .cte_code = New CONDITION_TYPE(uow) With {.cte_code = "F", .cte_libelle = "Fin de mois"}}
+            Dim cde As New DOCENTETE(uow) With {.doe_piece = "CDE2600001", .doe_tiers = uow.GetObjectByKey(Of CLIENT)("C001"), .dot_code = 20,
+                .doe_date = New Date(2026, 12, 14), .doe_montantHT = 12}
+            For Each jours In {0, 60}
+                Dim ech As New DOCECHEANCIER(uow) With {.doe_code = cde, .doe_tiers = "C001", .dot_code = 20, .mre_code = virement, .deh_type = "F",
+                    .deh_NbJour = jours, .deh_montantEcheance = 6}
+            Next
+            uow.CommitChanges()
+            code = cde.doe_code
+        End Using
+        Using ecran As New XRUEcheancier(code), minuteur = Repondeur(DialogResult.Yes)
+            ecran.Show()
+            Dim vue = Cellule(ecran, "GrvEcheancier", "coldeh_montantEcheance")
+            For Each ligne In {0, 1}
+                Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarBtnSupprimer").PerformClick()
+            Next
+            Clic(vue, 0, "colcmd_code")
+            AttendreLEditeur()
+            Tape(ecran, "30")
+            Entree(ecran, Keys.Tab)
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({30}, New XPCollection(Of DOCECHEANCIER)(uow).Select(Function(l) l.deh_NbJour))
         End Using
     End Sub
 

@@ -13,14 +13,16 @@ Namespace DevExpress.XtraEditors
 
         Private ReadOnly _box As TextBoxMaskBox
         Private _fromBox As Boolean
+        ''' <summary>True from the box's Enter to its Leave (under Mono, Focused is not yet True on Enter and still True on Leave).</summary>
+        Private _boxEntered As Boolean
 
         Public Sub New()
             _box = New TextBoxMaskBox(Me) With {.Dock = DockStyle.Fill, .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle}
             Controls.Add(_box)
             ForwardEvents(_box)
             AddHandler _box.TextChanged, AddressOf BoxTextChanged
-            AddHandler _box.Enter, Sub(s, e) ShowEditText()
-            AddHandler _box.Leave, Sub(s, e) RefreshDisplay()
+            AddHandler _box.Enter, Sub(s, e) ShowBoxText(True)
+            AddHandler _box.Leave, Sub(s, e) ShowBoxText(False)
             Size = New System.Drawing.Size(100, 20)
         End Sub
 
@@ -127,7 +129,7 @@ Namespace DevExpress.XtraEditors
                                 If(Not p.Appearance.BackColor.IsEmpty, p.Appearance.BackColor, If(BackColor = DefaultBackColor, System.Drawing.SystemColors.Window, BackColor)))
             If Not p.Appearance.ForeColor.IsEmpty Then _box.ForeColor = p.Appearance.ForeColor Else _box.ForeColor = ForeColor
             If _fromBox Then Return
-            Dim t = If(_box.Focused, EditTextOf(EditValue), Properties.GetDisplayText(EditValue))
+            Dim t = If(_boxEntered, EditTextOf(EditValue), Properties.GetDisplayText(EditValue))
             If _box.Text <> t Then _box.Text = t
         End Sub
 
@@ -135,7 +137,9 @@ Namespace DevExpress.XtraEditors
             Return Properties.GetEditText(value)
         End Function
 
-        Private Sub ShowEditText()
+        ''' <summary>The box shows the edit text while entered, else the display text (NullText for no value).</summary>
+        Private Sub ShowBoxText(entered As Boolean)
+            _boxEntered = entered
             If IsUpdatingDisplay Then Return
             RefreshDisplay()
         End Sub

@@ -30,14 +30,7 @@ Namespace DevExpress.XtraEditors
             Next
             If cols.Count = 0 Then cols.Add(New LookUpColumnInfo(p.DisplayMember, p.DisplayMember))
             Dim f As New PopupListForm(Me, cols.Select(Function(c) c.Caption).ToArray(), p.ShowHeader)
-            Dim rows = p.GetRows()
-            Dim sortCol = cols.FirstOrDefault(Function(c) c.SortOrder <> DevExpress.Data.ColumnSortOrder.None)
-            Dim ordered As IEnumerable(Of Object) = rows.Cast(Of Object)()
-            If sortCol IsNot Nothing Then
-                Dim key As Func(Of Object, Object) = Function(r) DataSourceReader.GetValue(r, sortCol.FieldName)
-                ordered = If(sortCol.SortOrder = DevExpress.Data.ColumnSortOrder.Descending, ordered.OrderByDescending(key, New ValueComparer()), ordered.OrderBy(key, New ValueComparer()))
-            End If
-            For Each r In ordered
+            For Each r In p.GetListRows()
                 Dim key = DataSourceReader.GetValue(r, p.ValueMember)
                 Dim texts = cols.Select(Function(c) FormatCell(DataSourceReader.GetValue(r, c.FieldName), c)).ToArray()
                 f.AddRow(key, texts, DataSourceReader.KeysEqual(key, EditValue))
@@ -59,18 +52,6 @@ Namespace DevExpress.XtraEditors
             End If
             Return v.ToString()
         End Function
-
-        ''' <summary>Orders mixed values: Nothing first, then by IComparable, else by text.</summary>
-        Private Class ValueComparer
-            Implements IComparer(Of Object)
-
-            Public Function Compare(x As Object, y As Object) As Integer Implements IComparer(Of Object).Compare
-                If x Is Nothing OrElse TypeOf x Is DBNull Then Return If(y Is Nothing OrElse TypeOf y Is DBNull, 0, -1)
-                If y Is Nothing OrElse TypeOf y Is DBNull Then Return 1
-                If x.GetType() Is y.GetType() AndAlso TypeOf x Is IComparable Then Return DirectCast(x, IComparable).CompareTo(y)
-                Return String.Compare(x.ToString(), y.ToString(), StringComparison.CurrentCultureIgnoreCase)
-            End Function
-        End Class
     End Class
 
 End Namespace

@@ -51,7 +51,7 @@ Namespace DevExpress.XtraEditors
             Return EditValue
         End Function
 
-        ''' <summary>The typed text takes the first entry (data source order) whose display text starts with it, case
+        ''' <summary>The typed text takes the first entry (as the drop-down lists them) whose display text starts with it, case
         ''' ignored, as the real lookup's default search does on Enter or on leaving; text that starts none keeps the value.</summary>
         Private Sub TakeTypedText()
             Dim row = If(_typed Is Nothing, Nothing, Properties.GetDataSourceRowByDisplayTextStart(_typed))

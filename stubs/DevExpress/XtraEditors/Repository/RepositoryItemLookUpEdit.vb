@@ -36,6 +36,15 @@ Namespace DevExpress.XtraEditors.Repository
             Return New LookUpEdit()
         End Function
 
+        ''' <summary>The rows as the drop-down lists them: sorted by the first visible column with a SortOrder.</summary>
+        Friend Overrides Function GetListRows() As IEnumerable(Of Object)
+            Dim ordered = MyBase.GetListRows()
+            Dim sortCol = Columns.FirstOrDefault(Function(c) c.Visible AndAlso c.SortOrder <> DevExpress.Data.ColumnSortOrder.None)
+            If sortCol Is Nothing Then Return ordered
+            Dim key As Func(Of Object, Object) = Function(r) DataSourceReader.GetValue(r, sortCol.FieldName)
+            Return If(sortCol.SortOrder = DevExpress.Data.ColumnSortOrder.Descending, ordered.OrderByDescending(key, New ValueComparer()), ordered.OrderBy(key, New ValueComparer()))
+        End Function
+
         ''' <summary>Fills Columns with the data source's fields.</summary>
         Public Sub PopulateColumns()
             Columns.Clear()
@@ -57,6 +66,18 @@ Namespace DevExpress.XtraEditors.Repository
                 Columns.Add(c)
             Next
         End Sub
+
+        ''' <summary>Orders mixed values: Nothing first, then by IComparable, else by text.</summary>
+        Private Class ValueComparer
+            Implements IComparer(Of Object)
+
+            Public Function Compare(x As Object, y As Object) As Integer Implements IComparer(Of Object).Compare
+                If x Is Nothing OrElse TypeOf x Is DBNull Then Return If(y Is Nothing OrElse TypeOf y Is DBNull, 0, -1)
+                If y Is Nothing OrElse TypeOf y Is DBNull Then Return 1
+                If x.GetType() Is y.GetType() AndAlso TypeOf x Is IComparable Then Return DirectCast(x, IComparable).CompareTo(y)
+                Return String.Compare(x.ToString(), y.ToString(), StringComparison.CurrentCultureIgnoreCase)
+            End Function
+        End Class
     End Class
 
 End Namespace

@@ -63,6 +63,11 @@ Namespace DevExpress.XtraEditors.Repository
             Return DataSourceReader.GetRows(DataSource)
         End Function
 
+        ''' <summary>The rows in the order the drop-down lists them (data source order).</summary>
+        Friend Overridable Function GetListRows() As IEnumerable(Of Object)
+            Return GetRows().Cast(Of Object)()
+        End Function
+
         ''' <summary>The row whose ValueMember equals the key (the row itself when no ValueMember is set).</summary>
         Public Overridable Function GetDataSourceRowByKeyValue(keyValue As Object) As Object
             If keyValue Is Nothing OrElse TypeOf keyValue Is DBNull Then Return Nothing
@@ -79,9 +84,9 @@ Namespace DevExpress.XtraEditors.Repository
             Return Nothing
         End Function
 
-        ''' <summary>The first row whose display text starts with the text, case ignored.</summary>
+        ''' <summary>The first row, as the drop-down lists them, whose display text starts with the text, case ignored.</summary>
         Friend Function GetDataSourceRowByDisplayTextStart(text As String) As Object
-            For Each row In GetRows()
+            For Each row In GetListRows()
                 If Convert.ToString(DataSourceReader.GetValue(row, DisplayMember)).StartsWith(text, StringComparison.CurrentCultureIgnoreCase) Then Return row
             Next
             Return Nothing

@@ -1,0 +1,74 @@
+Imports System.Windows.Forms
+Imports DevExpress.Xpo
+Imports DevExpress.XtraGrid.Views.Grid
+Imports ZenvaLin.ORDER
+
+''' <summary>
+''' Les premières lettres tapées dans une liste : celle de l'année des capacités, vide (elle montre son texte nul tant
+''' qu'elle n'a pas le focus), et celle du modèle des règles de règlement, dont la liste est triée par modèle.
+''' </summary>
+Partial Public Class SaisieGrillesTests
+
+    <Fact>
+    Public Sub Capacites_DebutDeLAnneeTapeEtTab_CapacitesInitialiseesPourCetteAnnee()
+        Preparer()
+        Using uow As New UnitOfWork()
+            For Each annee In {2026, 2027}
+                Dim an As New P_ANNEE(uow) With {.can_annee = annee, .can_premierlundi = New Date(annee, 1, 5)}
+                Dim semaine As New P_ANNEESEMAINE(uow) With {.cas_annee = annee, .cas_semaine = 1, .cas_premierjour = New Date(annee, 1, 5), .cas_dernierjour = New Date(annee, 1, 11)}
+            Next
+            Dim ope As New OPERATION(uow) With {.ope_code = "CUI", .ope_libelle = "Cuisson", .ope_ordre = 1}
+            uow.CommitChanges()
+        End Using
+        Using ecran As New Xcapacite(), minuteur = Repondeur()
+            ecran.Show()
+            Application.DoEvents()
+            ' Un clic dans la liste de l'année, vide, puis les premières lettres.
+            Dim annee = Champ(Of DevExpress.XtraEditors.LookUpEdit)(ecran, "LkpAnnee").MaskBox
+            For Each code In {&H201, &H202}
+                WndProc.Invoke(annee, {Message.Create(annee.Handle, code, New IntPtr(1), New IntPtr(10 << 16 Or 100))})
+            Next
+            Tape(ecran, "20")
+            Entree(ecran, Keys.Tab)
+            Champ(Of DevExpress.XtraEditors.SimpleButton)(ecran, "SplInitAnnee").PerformClick()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({2026}, New XPCollection(Of CAPACITE)(uow).Select(Function(c) c.cap_annee))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RegleDeReglement_DebutDuModeleTapeEtEntree_PremierModeleDeLaListe()
+        Preparer()
+        Dim carte As Integer
+        Using uow As New UnitOfWork()
+            Dim fin As New CONDITION_TYPE(uow) With {.cte_code = "F", .cte_libelle = "Fin de mois"}
+            For Each mode In {"Virement", "Carte bancaire"}
+                Dim modele As New CONDITION_MODELE(uow) With {.cmd_libelle = "30 Jours Fin de mois: Par : " & mode}
+                Dim ligne As New CONDITION_MODELE_REGLEMENT(uow) With {.cmd_code = modele, .mre_code = New MODE_REGLEMENT(uow) With {.mre_libelle = mode},
+                    .cte_code = fin, .cre_nbJour = 30, .cre_solde = True}
+                uow.CommitChanges()
+                carte = modele.cmd_code
+            Next
+        End Using
+        ModMain.globModeFacturation = True
+        Using fiche As New XRUClientFiche("C001", "CLIENT"), minuteur = Repondeur()
+            fiche.Show()
+            ModMain.globModeFacturation = False
+            Champ(Of DevExpress.XtraLayout.TabbedControlGroup)(fiche, "TabbedControlGroup1").SelectedTabPage = Champ(Of DevExpress.XtraLayout.LayoutControlGroup)(fiche, "OngletReglement")
+            Application.DoEvents()
+            ' La liste montre « … Carte bancaire » avant « … Virement » : les premières lettres prennent la première.
+            Clic(Champ(Of GridView)(fiche, "GrvReglement"), 0, "colcmd_code")
+            AttendreLEditeur()
+            Tape(fiche, "30")
+            Entree(fiche)
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnValider").PerformClick()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({carte}, New XPCollection(Of CLIENT_MODELE_REGLEMENT)(uow).Select(Function(r) r.cmd_code))
+        End Using
+    End Sub
+
+End Class

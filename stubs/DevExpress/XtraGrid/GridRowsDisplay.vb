@@ -672,7 +672,7 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         Protected Overrides Sub OnScroll(e As ScrollEventArgs)
-            CloseHosted(True)
+            CloseEditor(True)
             MyBase.OnScroll(e)
             Parent?.Invalidate(True)
         End Sub

@@ -71,4 +71,34 @@ Partial Public Class SaisieGrillesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Lexique_ChampTapePuisMolette_ValeurEnregistreeSurSaLigne()
+        Preparer()
+        Using uow As New UnitOfWork()
+            For i = 1 To 60
+                Dim lex As New LEXIQUE(uow) With {.lex_champ = "CHAMP_" & i, .lex_LibelleClair = "-", .lex_Description = "-", .lex_typechamp = "-"}
+            Next
+            uow.CommitChanges()
+        End Using
+        Using ecran As New XLexique(), minuteur = Repondeur()
+            ecran.Show()
+            Dim vue = Cellule(ecran, "GrvLexique", "collex_champ")
+            Clic(vue, 2, "collex_champ")
+            Clic(vue, 2, "collex_champ")
+            AttendreLEditeur()
+            Tape(ecran, "X")
+            ' La molette fait défiler les lignes : l'éditeur ouvert se ferme sur sa valeur.
+            Dim grille = vue.GridControl.Controls.OfType(Of DataGridView)().Single()
+            For i = 1 To 5
+                WndProc.Invoke(grille, {Message.Create(grille.Handle, &H20A, New IntPtr(-120 << 16), IntPtr.Zero)})
+            Next
+            Application.DoEvents()
+            Champ(Of DevExpress.XtraEditors.SimpleButton)(ecran, "SplValider").PerformClick()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({"CHAMP_1", "CHAMP_2", "X", "CHAMP_4"}, New XPCollection(Of LEXIQUE)(uow).OrderBy(Function(l) l.lex_code).Take(4).Select(Function(l) l.lex_champ))
+        End Using
+    End Sub
+
 End Class

@@ -5,7 +5,8 @@ Imports ZenvaLin.ORDER
 
 ''' <summary>
 ''' Les premières lettres tapées dans une liste : celle de l'année des capacités, vide (elle montre son texte nul tant
-''' qu'elle n'a pas le focus), et celle du modèle des règles de règlement, dont la liste est triée par modèle.
+''' qu'elle n'a pas le focus), et celle du modèle des règles de règlement, dont la liste est triée par modèle ; puis une
+''' cellule tapée avant que la molette fasse défiler les lignes.
 ''' </summary>
 Partial Public Class SaisieGrillesTests
 

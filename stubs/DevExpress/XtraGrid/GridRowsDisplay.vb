@@ -942,7 +942,7 @@ Namespace DevExpress.XtraGrid
         End Function
 
         ''' <summary>Enter closes the open editor, posting its value, and opens the closed cell's editor; on the new item row
-        ''' it goes on to the next cell instead, and in the last cell it saves the row. False when Enter is left to the grid.</summary>
+        ''' it goes on to the next cell that takes the focus instead, and in the last one it saves the row. False when Enter is left to the grid.</summary>
         Private Function ProcessEnter() As Boolean
             If _view Is Nothing Then Return False
             If _hosted IsNot Nothing AndAlso _hosted.ContainsFocus Then
@@ -954,7 +954,7 @@ Namespace DevExpress.XtraGrid
                 Return True
             End If
             If _view.FocusedRowHandle = GridControl.NewItemRowHandle Then
-                Dim vis = _view.VisibleColumns
+                Dim vis = _view.VisibleColumns.Where(Function(c) c.OptionsColumn.AllowFocus).ToList()
                 Dim i = vis.IndexOf(_view.FocusedColumn)
                 If i < vis.Count - 1 Then _view.FocusedColumn = vis(i + 1) Else _view.UpdateCurrentRow()
             End If

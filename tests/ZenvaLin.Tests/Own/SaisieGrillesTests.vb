@@ -325,6 +325,25 @@ Public Class SaisieGrillesTests
     End Sub
 
     <Fact>
+    Public Sub LigneDeCommande_EntreeJusquAuBoutDeLaLigneDAjout_PasseLesColonnesSansFocus()
+        Dim quantites = QuantitesValidees(Sub(fiche)
+                                              Dim vue = Cellule(fiche, "GrvLigne", "coldol_quantite")
+                                              Clic(vue, 1, "colart_code")
+                                              AttendreLEditeur()
+                                              Tape(fiche, "cro")
+                                              ' Entrée de cellule en cellule : l'allergène, le type et l'unité de l'article ne prennent pas le focus.
+                                              For i = 1 To 6
+                                                  Entree(fiche)
+                                              Next
+                                              Tape(fiche, "Sac")
+                                          End Sub, "BAG")
+        Assert.Equal({1D, 1D}, quantites)
+        Using uow As New UnitOfWork()
+            Assert.Equal({"Kilo"}, New XPCollection(Of ARTICLE_UNITE)(uow).Select(Function(u) u.aru_libelle))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CommandeAchat_QuantiteRefuseeParLeColisage_RevientALaPrecedenteEtEnregistree()
         Preparer()
         Dim code As Integer

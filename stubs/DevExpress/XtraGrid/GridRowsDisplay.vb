@@ -903,7 +903,7 @@ Namespace DevExpress.XtraGrid
                Not TypeOf _hosted Is DevExpress.XtraEditors.PopupBaseEdit AndAlso Not TypeOf _hosted Is DevExpress.XtraEditors.SpinEdit Then
                 CloseHosted(True)
                 Focus()
-                If keyData = Keys.Up Then ProcessUpKey(keyData) Else ProcessDownKey(keyData)
+                ProcessDataGridViewKey(New KeyEventArgs(keyData))
                 Return True
             End If
             If (keyData = Keys.Left OrElse keyData = Keys.Right) AndAlso _view IsNot Nothing AndAlso _hosted Is Nothing AndAlso
@@ -917,6 +917,18 @@ Namespace DevExpress.XtraGrid
                 Return True
             End If
             Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
+
+        ''' <summary>Down on the new item row at the bottom closes its editor, posting its value, saves the row being added and
+        ''' offers the new item row again, as Enter and Tab past its last cell do.</summary>
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If e.KeyData = Keys.Down AndAlso _view IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = RowCount - 1 AndAlso
+               HandleOf(CurrentCell.RowIndex) = GridControl.NewItemRowHandle Then
+                CloseEditor(True)
+                If _view.UpdateCurrentRow() Then CurrentCell = Rows(DisplayRowOf(GridControl.NewItemRowHandle)).Cells(CurrentCell.ColumnIndex)
+                Return True
+            End If
+            Return MyBase.ProcessDataGridViewKey(e)
         End Function
 
         ''' <summary>Tab (Shift+Tab) closes the open editor, posting its value, and goes to the next (previous) cell that takes

@@ -6,7 +6,7 @@ Imports ZenvaLin.ORDER
 ''' <summary>
 ''' Les premières lettres tapées dans une liste : celle de l'année des capacités, vide (elle montre son texte nul tant
 ''' qu'elle n'a pas le focus), et celle du modèle des règles de règlement, dont la liste est triée par modèle ; puis une
-''' cellule tapée avant que la molette fasse défiler les lignes.
+''' cellule tapée avant que la molette fasse défiler les lignes, et la flèche bas dans la nouvelle ligne du lexique.
 ''' </summary>
 Partial Public Class SaisieGrillesTests
 
@@ -99,6 +99,27 @@ Partial Public Class SaisieGrillesTests
 
         Using uow As New UnitOfWork()
             Assert.Equal({"CHAMP_1", "CHAMP_2", "X", "CHAMP_4"}, New XPCollection(Of LEXIQUE)(uow).OrderBy(Function(l) l.lex_code).Take(4).Select(Function(l) l.lex_champ))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Lexique_ChampTapePuisFlecheBasSurLaNouvelleLigne_LigneEnregistreeEtNouvelleLigneSuivante()
+        Preparer()
+        Using ecran As New XLexique(), minuteur = Repondeur()
+            ecran.Show()
+            Dim vue = Cellule(ecran, "GrvLexique", "collex_champ")
+            Clic(vue, vue.RowCount, "collex_champ")
+            AttendreLEditeur()
+            Tape(ecran, "AAA")
+            ' Flèche bas, l'éditeur encore ouvert : la ligne est enregistrée et la nouvelle ligne, offerte dessous, a le focus.
+            Entree(ecran, Keys.Down)
+            Tape(ecran, "BBB")
+            Entree(ecran, Keys.Down)
+
+            Using uow As New UnitOfWork()
+                Dim champs = New XPCollection(Of LEXIQUE)(uow).OrderBy(Function(l) l.lex_code).Select(Function(l) l.lex_champ).ToList()
+                Assert.Equal({"AAA", "BBB"}, champs.Skip(champs.Count - 2))
+            End Using
         End Using
     End Sub
 

@@ -552,9 +552,9 @@ Namespace DevExpress.XtraGrid
             If e.Button <> MouseButtons.Left Then Return
             ' A click on the current cell changes no current cell: its column becomes the view's focused one here (after a
             ' reload the view may still have another).
-            Dim col = ColumnAt(e.ColumnIndex)
-            If _currentBeforeClick = New Point(e.ColumnIndex, e.RowIndex) AndAlso col IsNot Nothing AndAlso col.OptionsColumn.AllowFocus Then _view.SetFocusedColumnFromDisplay(col)
-            If _currentBeforeClick = New Point(e.ColumnIndex, e.RowIndex) OrElse IsPlaceholder(e.RowIndex) Then
+            Dim col = ColumnAt(e.ColumnIndex), onCurrent = _currentBeforeClick = New Point(e.ColumnIndex, e.RowIndex)
+            If onCurrent AndAlso col IsNot Nothing AndAlso col.OptionsColumn.AllowFocus Then _view.SetFocusedColumnFromDisplay(col)
+            If onCurrent OrElse IsPlaceholder(e.RowIndex) Then
                 ' The editor opens once it is clear the click is not the first half of a double click.
                 _editTimer.Interval = Math.Max(100, SystemInformation.DoubleClickTime)
                 _editTimer.Start()

@@ -13,7 +13,8 @@ Namespace DevExpress.XtraEditors
 
         Private ReadOnly _box As TextBoxMaskBox
         Private _fromBox As Boolean
-        ''' <summary>True from the box's Enter to its Leave (under Mono, Focused is not yet True on Enter and still True on Leave).</summary>
+        ''' <summary>True from the box's Enter, or its GotFocus (Mono sends no Enter for the first focus a form gives), to its Leave
+        ''' (under Mono, Focused is not yet True on Enter and still True on Leave).</summary>
         Private _boxEntered As Boolean
 
         Public Sub New()
@@ -22,6 +23,7 @@ Namespace DevExpress.XtraEditors
             ForwardEvents(_box)
             AddHandler _box.TextChanged, AddressOf BoxTextChanged
             AddHandler _box.Enter, Sub(s, e) ShowBoxText(True)
+            AddHandler _box.GotFocus, Sub(s, e) ShowBoxText(True)
             AddHandler _box.Leave, Sub(s, e) ShowBoxText(False)
             Size = New System.Drawing.Size(100, 20)
         End Sub

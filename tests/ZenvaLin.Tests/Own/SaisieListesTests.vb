@@ -5,8 +5,9 @@ Imports ZenvaLin.ORDER
 
 ''' <summary>
 ''' Les premières lettres tapées dans une liste : celle de l'année des capacités, vide (elle montre son texte nul tant
-''' qu'elle n'a pas le focus), et celle du modèle des règles de règlement, dont la liste est triée par modèle ; puis une
-''' cellule tapée avant que la molette fasse défiler les lignes, et la flèche bas dans la nouvelle ligne du lexique.
+''' qu'elle n'a pas le focus), celle de l'opération des barèmes, focalisée dès l'ouverture, et celle du modèle des règles
+''' de règlement, dont la liste est triée par modèle ; puis une cellule tapée avant que la molette fasse défiler les
+''' lignes, et la flèche bas dans la nouvelle ligne du lexique.
 ''' </summary>
 Partial Public Class SaisieGrillesTests
 
@@ -36,6 +37,29 @@ Partial Public Class SaisieGrillesTests
 
         Using uow As New UnitOfWork()
             Assert.Equal({2026}, New XPCollection(Of CAPACITE)(uow).Select(Function(c) c.cap_annee))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Bareme_UnClicDansLOperationFocaliseeALOuvertureEtDebutTape_OperationChoisieEtBaremeAffiche()
+        Preparer()
+        Using uow As New UnitOfWork()
+            Dim ope As New OPERATION(uow) With {.ope_code = "CUI", .ope_libelle = "Cuisson", .ope_applicationBareme = True}
+            uow.CommitChanges()
+        End Using
+        Using principale As New Form With {.IsMdiContainer = True}, ecran As New XBareme1 With {.MdiParent = principale}
+            principale.Show()
+            ecran.Show()
+            Application.DoEvents()
+            ' La liste de l'opération, vide, a le focus dès l'ouverture : un clic dedans, puis les premières lettres.
+            Dim operation = Champ(Of DevExpress.XtraEditors.LookUpEdit)(ecran, "LkpOperation")
+            For Each code In {&H201, &H202}
+                WndProc.Invoke(operation.MaskBox, {Message.Create(operation.MaskBox.Handle, code, New IntPtr(1), New IntPtr(10 << 16 Or 100))})
+            Next
+            Tape(ecran, "cu")
+            Entree(ecran, Keys.Tab)
+            Assert.Equal("CUI", operation.EditValue)
+            Assert.True(Champ(Of DevExpress.XtraGrid.GridControl)(ecran, "GridControl1").Visible)
         End Using
     End Sub
 

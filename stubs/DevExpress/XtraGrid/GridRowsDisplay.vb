@@ -887,10 +887,17 @@ Namespace DevExpress.XtraGrid
             If sender Is _hosted Then CloseHosted(True, True)
         End Sub
 
-        ''' <summary>Enter and Tab come as dialog keys (the open editor's text box doesn't take them).</summary>
+        ''' <summary>Enter and Tab come as dialog keys (the open editor's text box doesn't take them). Escape in the grid's text
+        ''' editor drops its text and gives the focus back to the grid (Mono's own cancel leaves it to no control), so that a
+        ''' second Escape cancels the row being added.</summary>
         Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
             If keyData = Keys.Enter AndAlso ProcessEnter() Then Return True
             If (keyData = Keys.Tab OrElse keyData = (Keys.Tab Or Keys.Shift)) AndAlso ProcessTab(keyData = Keys.Tab) Then Return True
+            If keyData = Keys.Escape AndAlso IsCurrentCellInEditMode Then
+                CloseEditor(False)
+                Focus()
+                Return True
+            End If
             Return MyBase.ProcessDialogKey(keyData)
         End Function
 

@@ -56,13 +56,13 @@ Public Class SaisieGrillesTests
     ''' <summary>La procédure de fenêtre d'un contrôle, qui reçoit les messages du clavier et de la souris.</summary>
     Private Shared ReadOnly WndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
 
-    ''' <summary>Le contrôle qui a le focus dans l'écran.</summary>
+    ''' <summary>Le contrôle qui a le focus dans l'écran (l'écran lui-même quand aucun ne l'a).</summary>
     Private Shared Function Focalise(fenetre As Form) As Control
         Dim cible As Control = fenetre
         While TypeOf cible Is ContainerControl AndAlso DirectCast(cible, ContainerControl).ActiveControl IsNot Nothing
             cible = DirectCast(cible, ContainerControl).ActiveControl
         End While
-        Return cible
+        Return If(cible.Focused, cible, fenetre)
     End Function
 
     ''' <summary>La touche Entrée (ou une autre touche), telle que le contrôle qui a le focus la reçoit.</summary>
@@ -435,6 +435,31 @@ Public Class SaisieGrillesTests
 
         Using uow As New UnitOfWork()
             Assert.Equal({"DEC Decoupe", "MEL Melange"}, New XPCollection(Of OPERATION)(uow).Select(Function(o) o.ope_code & " " & o.ope_libelle).OrderBy(Function(o) o))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Operations_CodeEtTabPuisLibelleEtDeuxFoisEchap_RienEnregistre()
+        Using uow As New UnitOfWork()
+            Dim mel As New OPERATION(uow) With {.ope_code = "MEL", .ope_libelle = "Melange"}
+            uow.CommitChanges()
+        End Using
+        Using ecran As New XOperation()
+            ecran.Show()
+            Dim vue = Cellule(ecran, "GrvOperation", "colope_code")
+            Clic(vue, vue.RowCount, "colope_code")
+            AttendreLEditeur()
+            Tape(ecran, "ZZ")
+            Entree(ecran, Keys.Tab)
+            Tape(ecran, "Zed")
+            ' Le premier Echap vide l'éditeur du libellé, le second abandonne la ligne en cours d'ajout.
+            Entree(ecran, Keys.Escape)
+            Entree(ecran, Keys.Escape)
+            Clic(vue, 0, "colope_libelle")
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({"MEL"}, New XPCollection(Of OPERATION)(uow).Select(Function(o) o.ope_code))
         End Using
     End Sub
 

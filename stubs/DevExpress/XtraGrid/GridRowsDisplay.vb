@@ -509,8 +509,10 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         ''' <summary>A new binding context makes Mono's grid rebind and put its current cell on the first row: no move of the
-        ''' user's (the grid control then puts it back on the focused row).</summary>
+        ''' user's (the grid control then puts it back on the focused row). Nor does its rebind end the edit whose first change
+        ''' adds the new row (the form's binding context may be made then, when that row becomes the current one).</summary>
         Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+            If _pushing Then Return
             _syncing += 1
             Try
                 MyBase.OnBindingContextChanged(e)
@@ -790,8 +792,9 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         Friend Sub CloseEditor(post As Boolean)
+            If _pushing Then Return
             If _hosted IsNot Nothing Then CloseHosted(post)
-            If IsCurrentCellInEditMode AndAlso Not _pushing Then
+            If IsCurrentCellInEditMode Then
                 If post Then EndEdit() Else CancelEdit()
             End If
         End Sub
@@ -828,7 +831,16 @@ Namespace DevExpress.XtraGrid
             MyBase.OnEditingControlShowing(e)
             Dim box = TryCast(e.Control, TextBox)
             If box IsNot Nothing AndAlso Not _typing Then BeginInvoke(New MethodInvoker(AddressOf box.SelectAll))
+            ' Mono shows the same text box for each edit: its handler is attached once.
+            RemoveHandler e.Control.TextChanged, AddressOf OnEditorTextChanged
+            AddHandler e.Control.TextChanged, AddressOf OnEditorTextChanged
             If _view IsNot Nothing Then _view.RaiseShownEditor()
+        End Sub
+
+        ''' <summary>The user's first change in an editor open on the new item row adds its data row (InitNewRow) while the
+        ''' editor stays open: the row being typed is then the current row (what the navigator's "-" deletes).</summary>
+        Private Sub OnEditorTextChanged(sender As Object, e As EventArgs)
+            If CurrentCell IsNot Nothing AndAlso IsPlaceholder(CurrentCell.RowIndex) AndAlso DirectCast(sender, Control).Text <> "" Then AddNewRowForChange()
         End Sub
 
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
@@ -862,6 +874,7 @@ Namespace DevExpress.XtraGrid
             editor.BringToFront()
             AddHandler editor.Leave, AddressOf OnHostedLeave
             AddHandler editor.KeyDown, AddressOf OnHostedKeyDown
+            AddHandler editor.TextChanged, AddressOf OnEditorTextChanged
             _view.SetActiveEditor(editor)
             editor.Focus()
             _view.RaiseShownEditor()
@@ -993,6 +1006,7 @@ Namespace DevExpress.XtraGrid
             _hosted = Nothing
             RemoveHandler editor.Leave, AddressOf OnHostedLeave
             RemoveHandler editor.KeyDown, AddressOf OnHostedKeyDown
+            RemoveHandler editor.TextChanged, AddressOf OnEditorTextChanged
             Try
                 If post AndAlso _view IsNot Nothing Then
                     Dim value = editor.EditValue

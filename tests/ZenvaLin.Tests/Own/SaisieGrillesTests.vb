@@ -560,6 +560,33 @@ Public Class SaisieGrillesTests
     End Sub
 
     <Fact>
+    Public Sub ModeleDeReglement_ModeTapeSurLaLigneDAjoutPuisMoins_LaLigneSelectionneeReste()
+        Preparer()
+        Using uow As New UnitOfWork()
+            Dim modele As New CONDITION_MODELE(uow) With {.cmd_libelle = "Trente jours"}
+            For Each jours In {30, 60}
+                Dim ligne As New CONDITION_MODELE_REGLEMENT(uow) With {.cmd_code = modele, .cre_nbJour = jours, .cre_solde = True}
+            Next
+            uow.CommitChanges()
+        End Using
+        Using ecran As New XRUModeleReglement(), minuteur = Repondeur()
+            ecran.Show()
+            ' La ligne de 60 jours sélectionnée, puis le début d'un mode tapé dans la liste de la ligne d'ajout, sans Tab, et « - ».
+            Dim vue = Cellule(ecran, "GrvModeleRegl", "GridColumn4")
+            Clic(vue, 1, "GridColumn4")
+            Clic(vue, 2, "GridColumn4")
+            AttendreLEditeur()
+            Tape(ecran, "es")
+            Dim navigateur = Champ(Of DevExpress.XtraGrid.GridControl)(ecran, "GrdCtlModeleRegl").EmbeddedNavigator
+            navigateur.PerformClick(navigateur.Buttons.Remove)
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({30, 60}, New XPCollection(Of CONDITION_MODELE_REGLEMENT)(uow).Select(Function(l) l.cre_nbJour))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Echeancier_LignesSupprimeesPuisUnClicSurLeCode_EcheanceDuModeleTape()
         Preparer()
         Dim code As Integer

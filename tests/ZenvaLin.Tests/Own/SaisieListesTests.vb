@@ -6,7 +6,8 @@ Imports ZenvaLin.ORDER
 ''' <summary>
 ''' Les premières lettres tapées dans une liste : celle de l'année des capacités, vide (elle montre son texte nul tant
 ''' qu'elle n'a pas le focus), et celle du modèle des règles de règlement, dont la liste est triée par modèle ; puis une
-''' cellule tapée avant que la molette fasse défiler les lignes, et la flèche bas dans la nouvelle ligne du lexique.
+''' cellule tapée avant que la molette fasse défiler les lignes, la flèche bas dans la nouvelle ligne du lexique, et « - »
+''' pendant qu'on y tape.
 ''' </summary>
 Partial Public Class SaisieGrillesTests
 
@@ -120,6 +121,36 @@ Partial Public Class SaisieGrillesTests
                 Dim champs = New XPCollection(Of LEXIQUE)(uow).OrderBy(Function(l) l.lex_code).Select(Function(l) l.lex_champ).ToList()
                 Assert.Equal({"AAA", "BBB"}, champs.Skip(champs.Count - 2))
             End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Lexique_ChampTapeSurLaNouvelleLignePuisMoins_LaLigneSelectionneeResteEtRienNEstAjoute()
+        Preparer()
+        Using uow As New UnitOfWork()
+            For Each nom In {"AUTRE", "GARDE"}
+                Dim lex As New LEXIQUE(uow) With {.lex_champ = nom, .lex_LibelleClair = "-", .lex_Description = "-", .lex_typechamp = "-"}
+            Next
+            uow.CommitChanges()
+        End Using
+        Using ecran As New XLexique(), minuteur = Repondeur(DialogResult.Yes)
+            ecran.Show()
+            ' La ligne GARDE sélectionnée, puis un clic sur la nouvelle ligne et un texte tapé.
+            Dim vue = Cellule(ecran, "GrvLexique", "collex_champ")
+            Clic(vue, 1, "collex_champ")
+            Clic(vue, vue.RowCount, "collex_champ")
+            AttendreLEditeur()
+            Tape(ecran, "NEW2")
+            ' « - », le texte encore dans l'éditeur : la ligne en cours d'ajout est la ligne courante, c'est elle qui est ôtée.
+            Dim navigateur = Champ(Of DevExpress.XtraGrid.GridControl)(ecran, "GrdLexique").EmbeddedNavigator
+            navigateur.PerformClick(navigateur.Buttons.Remove)
+            Champ(Of DevExpress.XtraEditors.SimpleButton)(ecran, "SplValider").PerformClick()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Dim champs = New XPCollection(Of LEXIQUE)(uow).Select(Function(l) l.lex_champ).ToList()
+            Assert.Contains("GARDE", champs)
+            Assert.DoesNotContain("NEW2", champs)
         End Using
     End Sub
 

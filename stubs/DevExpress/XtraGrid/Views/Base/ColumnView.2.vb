@@ -422,11 +422,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             _focused = GridControl.NewItemRowHandle
             If GridControl IsNot Nothing Then GridControl.RefreshView(Me, True)
             RaiseEvent InitNewRow(Me, New DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs(GridControl.NewItemRowHandle))
-            ' The values InitNewRow gives are no change made by the user.
-            _rowModified = False
             ' The row being added is the current one of the form's CurrencyManager (what 001 deletes on "-").
             SyncCurrency()
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, _focused))
+            ' The values InitNewRow and the focused row's handlers give are no change made by the user.
+            _rowModified = False
             If GridControl IsNot Nothing Then GridControl.OnViewFocusChanged(Me)
         End Sub
 

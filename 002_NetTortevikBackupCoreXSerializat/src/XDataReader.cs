@@ -78,11 +78,17 @@ namespace Net.Tortevik.BackupCore.XSerialization
                         ReaderObjectProxy current = reader.Depth == 0 ? parent : CreateObjectAsProperty(parent, reader);
                         // An element that maps to no property and no array item is skipped whole,
                         // along with its subtree. The next sibling is then tried, until one maps
-                        // or the document ends.
+                        // or the parent or the document ends.
                         while (current == null)
                         {
                             reader.Skip();
                             if (reader.EOF) break;
+                            if (reader.NodeType == XmlNodeType.EndElement)
+                            {
+                                SerializerHelper.CallAfterLoadFromXml(list[list.Count - 1].Data);
+                                list.RemoveAt(list.Count - 1);
+                                break;
+                            }
                             current = CreateObjectAsProperty(parent, reader);
                         }
 
@@ -187,6 +193,12 @@ namespace Net.Tortevik.BackupCore.XSerialization
                             {
                                 var propType = GetPropertyType(propInfo);
                                 object val = ValueDeserializer.DeserializeValue(reader.Value, propType, propInfo);
+                                if (propInfo.GetCustomAttributes(typeof(XmlEncryptionAttribute), true).FirstOrDefault() is XmlEncryptionAttribute)
+                                {
+                                    var protector = Serializer.PropertyProtector;
+                                    protector.EncryptedValue = reader.Value;
+                                    val = protector.Value;
+                                }
                                 propInfo.SetValue(proxyText.Parent.Data, val, null);
                             }
                         }
@@ -249,6 +261,12 @@ namespace Net.Tortevik.BackupCore.XSerialization
                         {
                             reader.Skip();
                             if (reader.EOF) break;
+                            if (reader.NodeType == XmlNodeType.EndElement)
+                            {
+                                SerializerHelper.CallAfterLoadFromXml(list[list.Count - 1].Data);
+                                list.RemoveAt(list.Count - 1);
+                                break;
+                            }
                             current = CreateObjectAsProperty(parent, reader);
                         }
 
@@ -331,6 +349,12 @@ namespace Net.Tortevik.BackupCore.XSerialization
                             {
                                 var propType = GetPropertyType(propInfo);
                                 object val = ValueDeserializer.DeserializeValue(reader.Value, propType, propInfo);
+                                if (propInfo.GetCustomAttributes(typeof(XmlEncryptionAttribute), true).FirstOrDefault() is XmlEncryptionAttribute)
+                                {
+                                    var protector = Serializer.PropertyProtector;
+                                    protector.EncryptedValue = reader.Value;
+                                    val = protector.Value;
+                                }
                                 propInfo.SetValue(proxyText.Parent.Data, val, null);
                             }
                         }

@@ -142,7 +142,18 @@ namespace Net.Tortevik.BackupCore.XSerialization
             if (Equals(value, null))
                 value = Activator.CreateInstance<T>();
             object obj = value;
-            Reader.ReadObject_v2(xElement, ref obj);
+            using (XmlReader elementReader = xElement.CreateReader())
+            {
+                ArrayItemTypeEventArgs = new ReaderEventArgs<Type>(elementReader);
+                try
+                {
+                    Reader.ReadObject_v2(xElement, ref obj);
+                }
+                finally
+                {
+                    ArrayItemTypeEventArgs = null;
+                }
+            }
             value = (T)obj;
         }
 

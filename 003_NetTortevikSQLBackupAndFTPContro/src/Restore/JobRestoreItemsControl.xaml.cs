@@ -19,21 +19,22 @@ public partial class JobRestoreItemsControl
     }
 
     /// <summary>
-    /// Only acts while the row has no restore point chosen, so an existing choice is never
-    /// overwritten by a database change.
+    /// Updates the row's restore point when another database is chosen, keeping the same
+    /// timestamp when the new database has a point for it.
     /// </summary>
     private void DbNameComboBox_SelectionChanged(object sender, SelectionChangedEventArgs e)
     {
         var restoreItem = (sender as FrameworkElement).DataContext as RestoreObjectItemDbModel;
-        if (restoreItem == null || restoreItem.RestoreObjectPoint != null)
+        if (restoreItem == null)
         {
             return;
         }
 
         var oldItem = e.RemovedItems.Cast<RestoreObjectSourceModel>().FirstOrDefault();
         var newItem = e.AddedItems.Cast<RestoreObjectSourceModel>().FirstOrDefault();
-        // Reselecting the same entry or clearing the selection keeps the current state.
-        if (newItem == oldItem || newItem == null)
+        // Reselecting the same entry, clearing the selection, or the first selection of a row that
+        // already has a restore point (a loaded job's row) keeps the current state.
+        if (newItem == oldItem || newItem == null || oldItem == null && restoreItem.RestoreObjectPoint != null)
         {
             return;
         }

@@ -81,7 +81,7 @@ public partial class SqlJobBackupOptionsControl
         {
             // The returned Process (null when no new process starts) is disposed straight away;
             // only the launch matters.
-            using (Process.Start(url))
+            using (Process.Start(new ProcessStartInfo(url) { UseShellExecute = true }))
             {
             }
         }

@@ -13,7 +13,7 @@ namespace Tortevik.SqlServerMeta
         /// The default value of the enum. It has no feature set, so GetFeatures throws for it.
         /// </summary>
         [EnumMember]
-        NotSet = 0,
+        Undefined = 0,
         [EnumMember]
         LocalSqlServer = 1,
         [EnumMember]

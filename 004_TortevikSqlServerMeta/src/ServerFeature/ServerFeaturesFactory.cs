@@ -11,7 +11,7 @@ namespace Tortevik.SqlServerMeta.ServerFeature
     public static class ServerFeaturesFactory
     {
         /// <summary>
-        /// Every ServerType except NotSet needs a case here. An unhandled value throws
+        /// Every ServerType except Undefined needs a case here. An unhandled value throws
         /// InvalidOperationException.
         /// </summary>
         public static ISqlServerFeatures GetServerFeatures(ServerType serverType)
@@ -43,10 +43,10 @@ namespace Tortevik.SqlServerMeta.ServerFeature
         /// </summary>
         public static IEnumerable<ISqlServerFeatures> GetAllServerFeatureses()
         {
-            // NotSet is skipped because GetServerFeatures has no case for it and would throw.
+            // Undefined is skipped because GetServerFeatures has no case for it and would throw.
             var values = Enum.GetValues(typeof(ServerType))
                             .Cast<ServerType>()
-                .Where(x => x != ServerType.NotSet);
+                .Where(x => x != ServerType.Undefined);
             foreach (var serverType in values)
             {
                 yield return GetServerFeatures(serverType);

@@ -24,7 +24,7 @@ namespace Tortevik.SqlServerMeta.SqlServerInstanseFeature
                     return new AzureSqlServerFeatures();
                 case ServerType.AmazonRdsSqlServer:
                     return new AmazonRdsSqlServerFeatures();
-                // Covers NotSet and every non-SQL Server type. Adding a SQL Server kind to
+                // Covers Undefined and every non-SQL Server type. Adding a SQL Server kind to
                 // ServerType needs a case here, or callers get this exception.
                 default:
                     throw new InvalidOperationException($"SQL Server type is not supported: \"{serverType}\".");

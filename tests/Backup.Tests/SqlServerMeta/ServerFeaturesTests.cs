@@ -39,16 +39,16 @@ namespace Backup.Tests.SqlServerMeta
         }
 
         [Fact]
-        public void GetAllServerFeaturesesSkipsNotSet()
+        public void GetAllServerFeaturesesSkipsUndefined()
         {
             Assert.Equal(Enum.GetValues(typeof(ServerType)).Length - 1, ServerFeaturesFactory.GetAllServerFeatureses().Count());
         }
 
         [Fact]
-        public void NotSetHasNoFeatures()
+        public void UndefinedHasNoFeatures()
         {
-            Assert.Throws<InvalidOperationException>(() => ServerType.NotSet.GetFeatures());
-            Assert.Throws<InvalidOperationException>(() => ServerFeaturesFactory.GetServerFeatures(ServerType.NotSet));
+            Assert.Throws<InvalidOperationException>(() => ServerType.Undefined.GetFeatures());
+            Assert.Throws<InvalidOperationException>(() => ServerFeaturesFactory.GetServerFeatures(ServerType.Undefined));
             Assert.Throws<InvalidOperationException>(() => ((ServerType)200).GetFeatures());
         }
 

@@ -27,7 +27,7 @@ namespace Tortevik.SqlServerMeta.ServerFeature.Ext
                     return new PhpMyAdminServerFeatures();
                 case ServerType.PostgreSql:
                     return new PostgreSqlServerFeatures();
-                // NotSet and any value not listed above end up here. This includes a byte cast
+                // Undefined and any value not listed above end up here. This includes a byte cast
                 // to ServerType that has no matching member. Adding a member to ServerType
                 // therefore needs a case here too, or the call will throw.
                 default:

@@ -79,7 +79,7 @@ namespace Net.Tortevik.SQLBackupAndFTP
                     var query = builder.Query.TrimStart('?');
                     builder.Query = string.IsNullOrEmpty(query) ? utm : query + "&" + utm;
                 }
-                using (Process.Start(builder.Uri.AbsoluteUri))
+                using (Process.Start(new ProcessStartInfo(builder.Uri.AbsoluteUri) { UseShellExecute = true }))
                 {
                 }
             }

@@ -48,7 +48,9 @@ namespace Net.Tortevik.BackupCore.XSerialization
             set
             {
                 _encryptedValue = value;
-                _value = value == null || !EncryptProtectedProperties ? value : Unprotect(value);
+                // Empty stored text carries no prefix and reads as empty; the reader also passes
+                // the empty placeholder of an element property through here before its text.
+                _value = string.IsNullOrEmpty(value) || !EncryptProtectedProperties ? value : Unprotect(value);
             }
         }
 

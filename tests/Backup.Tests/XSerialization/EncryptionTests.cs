@@ -1,5 +1,7 @@
 using System;
+using System.IO;
 using System.Linq;
+using System.Xml;
 using System.Xml.Linq;
 using Net.Tortevik.BackupCore.XSerialization;
 using Xunit;
@@ -82,6 +84,27 @@ namespace Backup.Tests.XSerialization
                     read = serializer.ReadXml<Account>(reader);
                 Assert.Equal("legacy", read.Password);
             }
+        }
+
+        [Fact]
+        public void LegacyReaderDecryptsAnElementsText()
+        {
+            using (XdSerializer serializer = NewSerializer(true, "k1:", ("k1:", Key1)))
+            {
+                string stored = XElement.Parse(XmlText.Write(serializer, new Account { Password = "in text" })).Attribute("password").Value;
+                string xml = new XElement("login", new XElement("password", stored)).ToString();
+
+                using (var reader = XmlReader.Create(new StringReader(xml)))
+                    Assert.Equal("in text", ((Login)serializer.ReadXml(reader, typeof(Login))).Password);
+                using (var reader = XmlReader.Create(new StringReader(xml)))
+                    Assert.Equal("in text", serializer.ReadXml<Login>(reader).Password);
+            }
+        }
+
+        public class Login
+        {
+            [System.Xml.Serialization.XmlElement("password"), XmlEncryption("password")]
+            public string Password { get; set; }
         }
 
         [Fact]

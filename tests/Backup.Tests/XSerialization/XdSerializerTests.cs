@@ -84,6 +84,17 @@ namespace Backup.Tests.XSerialization
         }
 
         [Fact]
+        public void ReadXmlV2FromAnXElementTakesTheItemTypeFromTheHandler()
+        {
+            var serializer = new XdSerializer(false);
+            serializer.GetArrayItemType += (sender, e) => e.Result = typeof(SecureTarget);
+            var read = new JobSettings();
+            serializer.ReadXml_v2(XElement.Parse("<job><targets><target path=\"a\" /></targets></job>"), ref read);
+
+            Assert.Equal("a", Assert.IsType<SecureTarget>(Assert.Single(read.Targets)).Path);
+        }
+
+        [Fact]
         public void LegacyWriteXmlThenReadXmlRoundTrips()
         {
             var serializer = new XdSerializer(false);
@@ -121,6 +132,18 @@ namespace Backup.Tests.XSerialization
         }
 
         [Fact]
+        public void LegacyReadXmlSkipsAnUnknownLastChildAndReadsTheNextSibling()
+        {
+            var serializer = new XdSerializer(false);
+            // <future> is the last child of <target>, so <databases> after it belongs to the job again.
+            const string xml = "<job><target path=\"/t\"><future>x</future></target><databases><db>one</db></databases></job>";
+            using (XmlReader reader = XmlReader.Create(new StringReader(xml)))
+                Assert.Equal(new[] { "one" }, ((JobSettings)serializer.ReadXml(reader, typeof(JobSettings))).Databases);
+            using (XmlReader reader = XmlReader.Create(new StringReader(xml)))
+                Assert.Equal(new[] { "one" }, serializer.ReadXml<JobSettings>(reader).Databases);
+        }
+
+        [Fact]
         public void ArrayWithoutItemNameIsRejected()
         {
             var serializer = new XdSerializer(false);
@@ -132,6 +155,10 @@ namespace Backup.Tests.XSerialization
         {
             [System.Xml.Serialization.XmlArray("values")]
             public List<string> Values { get; set; }
+        }
+
+        public class SecureTarget : Target
+        {
         }
     }
 }

@@ -745,6 +745,12 @@ namespace Net.Tortevik.BackupCore.XSerialization
 						// An empty element is passed as null instead of an empty string, so the
 						// converter can apply its default values.
 						val = ValueDeserializer.DeserializeValue(xElmnt.IsEmpty ? null : xElmnt.Value, propertyInfo.PropertyType, (IEnumerable<object>)propertyInfo.DefaultValues);
+						if (propertyInfo.EncryptionAttribute != null && val is string)
+						{
+							var protector = Serializer.PropertyProtector;
+							protector.EncryptedValue = (string)val;
+							val = protector.Value;
+						}
 					}
 					else if (typeof(XElement).IsAssignableFrom(propertyInfo.PropertyType))
 					{

@@ -87,7 +87,7 @@ namespace Backup.Tests.XSerialization
         }
 
         [Fact]
-        public void LegacyReaderDecryptsAnElementsText()
+        public void ReadersDecryptAnElementsText()
         {
             using (XdSerializer serializer = NewSerializer(true, "k1:", ("k1:", Key1)))
             {
@@ -98,6 +98,8 @@ namespace Backup.Tests.XSerialization
                     Assert.Equal("in text", ((Login)serializer.ReadXml(reader, typeof(Login))).Password);
                 using (var reader = XmlReader.Create(new StringReader(xml)))
                     Assert.Equal("in text", serializer.ReadXml<Login>(reader).Password);
+                using (var reader = XmlReader.Create(new StringReader(xml)))
+                    Assert.Equal("in text", serializer.ReadXml_v2<Login>(reader).Password);
             }
         }
 

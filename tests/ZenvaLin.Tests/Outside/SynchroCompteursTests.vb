@@ -3,7 +3,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports ZenvaLin.ORDER
 
 ''' <summary>
-''' Écran de synchronisation web (J-A04) : une fois une commande web reprise, le compteur par jour et la date de la
+''' Écran de synchronisation web : une fois une commande web reprise, le compteur par jour et la date de la
 ''' dernière commande s'affichent, sans boîte d'erreur.
 ''' </summary>
 <Collection("XpoDefault")>

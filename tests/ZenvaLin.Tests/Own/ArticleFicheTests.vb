@@ -2,7 +2,7 @@ Imports DevExpress.Xpo
 Imports DevExpress.XtraEditors
 Imports ZenvaLin.ORDER
 
-''' <summary>La fiche d'un article existant, ouverte comme la liste des articles l'ouvre (J-N21).</summary>
+''' <summary>La fiche d'un article existant, ouverte comme la liste des articles l'ouvre.</summary>
 <Collection("XpoDefault")>
 Public Class ArticleFicheTests
     Inherits BaseDeTest

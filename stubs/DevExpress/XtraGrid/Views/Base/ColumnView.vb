@@ -572,8 +572,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             If _list Is Nothing OrElse row Is Nothing Then Return -1
             Dim idx = _list.IndexOf(row)
             If idx < 0 Then Return -1
-            Dim h = _rows.IndexOf(idx)
-            Return h
+            Return _rows.IndexOf(idx)
         End Function
 
         ''' <summary>The data object of a row (a DataRowView for tables).</summary>

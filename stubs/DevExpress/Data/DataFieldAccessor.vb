@@ -79,9 +79,9 @@ Namespace DevExpress.Data
             Dim parts = fieldName.Split("."c)
             Dim cur As Object = row
             For i = 0 To parts.Length - 2
-                Dim pd0 = FindProperty(cur, StripBang(parts(i)), If(i = 0, props, Nothing))
-                If pd0 Is Nothing Then Return
-                cur = Clean(pd0.GetValue(cur))
+                Dim link = FindProperty(cur, StripBang(parts(i)), If(i = 0, props, Nothing))
+                If link Is Nothing Then Return
+                cur = Clean(link.GetValue(cur))
                 If cur Is Nothing Then Return
             Next
             Dim last = parts(parts.Length - 1)

@@ -41,7 +41,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
         internal void WriteXml<T>(XmlWriter writer, T obj, string root = null)
         {
             if (string.IsNullOrWhiteSpace(root))
-                root = ((object)obj)?.GetType().GetCustomAttributes<XmlRootAttribute>(true).
+                root = obj?.GetType().GetCustomAttributes<XmlRootAttribute>(true).
                     FirstOrDefault()?.ElementName;
             if (string.IsNullOrWhiteSpace(root))
                 root = typeof(T).Name;
@@ -74,13 +74,13 @@ namespace Net.Tortevik.BackupCore.XSerialization
         internal void WriteXml_v2<T>(XmlWriter writer, T obj, string root = null)
         {
             if (string.IsNullOrWhiteSpace(root))
-                root = ((object)obj)?.GetType().GetCustomAttributes<XmlRootAttribute>(true).
+                root = obj?.GetType().GetCustomAttributes<XmlRootAttribute>(true).
                     FirstOrDefault()?.ElementName;
             if (string.IsNullOrWhiteSpace(root))
                 root = typeof(T).Name;
             writer.WriteStartDocument();
             writer.WriteStartElement(root);
-            if ((object)obj != null)
+            if (obj != null)
             {
                 writer.WriteAttributeString("xmlns", "xsi", string.Empty, "http://www.w3.org/2001/XMLSchema-instance");
                 writer.WriteAttributeString("xmlns", "xsd", string.Empty, "http://www.w3.org/2001/XMLSchema");
@@ -268,7 +268,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
 
             // For an XElement, child elements not claimed by an element or array property are
             // copied through unchanged, so unknown content survives a round trip.
-            if ((object) obj is XElement e)
+            if (obj is XElement e)
                 foreach (XElement element in e.Elements().
                     Where(x => !propertyInfos.
                         Where(p => p.ElementAttribute != null).
@@ -386,7 +386,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                 // collection type has no serializable properties of its own, since those would
                 // otherwise be lost.
                 if ((!SerializerHelper.GetPropertyInfos(value.GetType()).Any() &&
-                     (object)propertyInfoEx.ArrayAttribute is XmlArrayExAttribute arrayEx && arrayEx.SkipEmpty &&
+                     propertyInfoEx.ArrayAttribute is XmlArrayExAttribute arrayEx && arrayEx.SkipEmpty &&
                      IsEmptyEnumerable(enumerable)))
                     continue;
 

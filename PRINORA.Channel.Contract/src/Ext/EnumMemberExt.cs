@@ -1,5 +1,4 @@
 using System;
-using System.Collections;
 using System.Globalization;
 using System.Linq;
 using System.Reflection;
@@ -51,7 +50,7 @@ namespace PRINORA.Channel.Contract.DataContract.Ext
 				throw new ArgumentException( "T must be an enumerated type." );
 			}
 
-			return ( (IEnumerable)System.Enum.GetValues( enumType ) )
+			return System.Enum.GetValues( enumType )
 				.Cast<T>( )
 				.FirstOrDefault( x => enumType
 					.GetMember( x.ToString( CultureInfo.InvariantCulture ) )

@@ -115,9 +115,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                 return defaultValues.First();
             else
             {
-                Type stringType = typeof(string);
-
-                if (type == stringType)
+                if (type == typeof(string))
                     return HttpUtility.HtmlDecode(value);
                 else if (type.IsEnum)
                     return string.IsNullOrEmpty(value) ? 0 : Enum.Parse(type, value, true);

@@ -35,9 +35,8 @@ namespace Net.Tortevik.BackupCore.XSerialization
 				String result;
 
 				Type type = value.GetType();
-				Type stringType = typeof(string);
 
-				if (type == stringType)
+				if (type == typeof(string))
 				{
 					result = value as String;
 

@@ -219,7 +219,6 @@ namespace Net.Tortevik.BackupCore.XSerialization
                     var attri = attrs[0] as XmlArrayItemAttribute;
                     if (attri != null)
                     {
-                        XdSerializer serializer = Serializer;
                         foreach (object o in e)
                         {
                             writer.WriteStartElement(attri.ElementName);
@@ -227,7 +226,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                             // positions when read back.
                             if (o != null)
                             {
-                                serializer.RaiseWriteArrayItemObj(o);
+                                Serializer.RaiseWriteArrayItemObj(o);
                                 Type t = o.GetType();
                                 // Unlike WriteElements, non-enum value types here are walked as
                                 // objects, not passed to ValueSerializer.
@@ -396,13 +395,12 @@ namespace Net.Tortevik.BackupCore.XSerialization
                 WriteObject_v2(writer, value);
                 if (enumerable != null)
                 {
-                    XdSerializer serializer = Serializer;
                     foreach (object item in enumerable)
                     {
                         writer.WriteStartElement(propertyInfoEx.ArrayItemNodeName);
                         if (item != null)
                         {
-                            serializer.RaiseWriteArrayItemObj(item);
+                            Serializer.RaiseWriteArrayItemObj(item);
 
                             if (ValueSerializer.CanSerialize(item.GetType()))
                             {

@@ -79,9 +79,6 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job {
         /// instead of the whole log.
         /// </summary>
         private void OnUpdatedJobLogDetailes(object sender, BackupRoutedEventArgs e) {
-            // Written inside the background task after Dispatcher.Invoke has already returned, so
-            // nothing later in this method sees its value.
-            var needScrool = false;
             Dispatcher.Invoke(new Action(
                 delegate () {
 
@@ -97,7 +94,6 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job {
                                         var jobLogDet = x as JobLogDetailsModel;
                                         if (jobLogDet != null) {
                                             jobLogDet.LoadDeltaJobDetailLogCommand.Execute(null);
-                                            needScrool = jobLogDet.PaginationItems.IsLastPage();
                                         }
                                     }
                                 }, jobLogDetailes
@@ -164,7 +160,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job {
 
         private void DownloadButton_Click(object sender, RoutedEventArgs e) {
             if (DataContext is JobLogDetailsModel jobLogDetailes) {
-                var win = DownloadWindowsController.OpenWinow(
+                DownloadWindowsController.OpenWinow(
                     jobLogDetailes.BackupId,
                     () =>
                         new DownloadObjectsWindow
@@ -178,7 +174,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job {
 
         private void RestoreButton_Click(object sender, RoutedEventArgs e) {
             if (DataContext is JobLogDetailsModel jobLogDetailes) {
-                var win = RestoreWindowsController.OpenWinow(
+                RestoreWindowsController.OpenWinow(
                     jobLogDetailes.BackupId,
                     () =>
                         new RestoreObjectsWindow

@@ -51,9 +51,9 @@ namespace Net.Tortevik.BackupCore.XSerialization
             // runtime, so this path suits only such types; the v2 writer checks for null instead.
             if (Comparer<T>.Default.Compare(obj, default(T)) != 0)
             {
-                writer.WriteAttributeString("xmlns", "xsi", string.Empty, "http://www.w3.org/2001/XMLSchema-instance");
-                writer.WriteAttributeString("xmlns", "xsd", string.Empty, "http://www.w3.org/2001/XMLSchema");
-                writer.WriteAttributeString("xmlns", "tortevik", string.Empty, "http://www.tortevik.net/2012/XMLSchema");
+                writer.WriteAttributeString("xmlns", XdSerializer.XsiNamespace, string.Empty, XdSerializer.XsiSpace);
+                writer.WriteAttributeString("xmlns", XdSerializer.XsdNamespace, string.Empty, XdSerializer.XsdSpace);
+                writer.WriteAttributeString("xmlns", XdSerializer.TortevikNamespace, string.Empty, XdSerializer.TortevikSpace);
                 IDocumentTransformer dt = Serializer.DocumentTransformer;
                 // The version attribute is written only when a transformer is set, and in
                 // invariant culture so the reader can parse it on any locale and pick the upgrade
@@ -82,9 +82,9 @@ namespace Net.Tortevik.BackupCore.XSerialization
             writer.WriteStartElement(root);
             if (obj != null)
             {
-                writer.WriteAttributeString("xmlns", "xsi", string.Empty, "http://www.w3.org/2001/XMLSchema-instance");
-                writer.WriteAttributeString("xmlns", "xsd", string.Empty, "http://www.w3.org/2001/XMLSchema");
-                writer.WriteAttributeString("xmlns", "tortevik", string.Empty, "http://www.tortevik.net/2012/XMLSchema");
+                writer.WriteAttributeString("xmlns", XdSerializer.XsiNamespace, string.Empty, XdSerializer.XsiSpace);
+                writer.WriteAttributeString("xmlns", XdSerializer.XsdNamespace, string.Empty, XdSerializer.XsdSpace);
+                writer.WriteAttributeString("xmlns", XdSerializer.TortevikNamespace, string.Empty, XdSerializer.TortevikSpace);
                 IDocumentTransformer dt = Serializer.DocumentTransformer;
                 if (dt != null)
                     writer.WriteAttributeString(dt.RootAttributeNamespace, dt.VersionAttributeName, dt.RootAttributeNamespaceValue,

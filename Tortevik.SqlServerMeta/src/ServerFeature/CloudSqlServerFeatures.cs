@@ -1,4 +1,5 @@
 using System.Collections.Generic;
+using Tortevik.SqlServerMeta.ArchiverFeature;
 
 namespace Tortevik.SqlServerMeta.ServerFeature
 {
@@ -27,12 +28,12 @@ namespace Tortevik.SqlServerMeta.ServerFeature
         /// </summary>
         public IEnumerable<string> GetBackupFileExtensions()
         {
-            yield return ".7z";
-            yield return ".zip.\\d";
-            yield return ".7z.\\d";
-            yield return ".zip";
-            yield return ".z\\d";
-            yield return ".exe";
+            yield return ArchiverFeatures.FileExtension7Zip;
+            yield return ArchiverFeatures.FileExtension7ZipVolumeZip;
+            yield return ArchiverFeatures.FileExtension7ZipVolume7Zip;
+            yield return ArchiverFeatures.FileExtensionZip;
+            yield return ArchiverFeatures.FileExtensionZipVolume;
+            yield return ArchiverFeatures.FileExtensionExe;
             yield return BackupAzureFileExtension;
             yield return DacpacAzureFileExtension;
         }

@@ -12,7 +12,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job {
         /// <summary>
         /// Static, so log windows are tracked across every instance of this control.
         /// </summary>
-        private static WindowManager<JobLogWindow> _jobLog;
+        private static WindowManager<JobLogWindow> _jobLogWindowsController;
 
         public JobExecLogItemsControl() {
             this.InitializeComponent();
@@ -21,7 +21,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job {
         private void ShowJobExecLogWindow(JobLogDetailsModel model) {
             // Keyed by BackupId; OpenWinow receives a factory, so a window is built only through
             // that factory.
-            JobLog.OpenWinow(model.BackupId, () => new JobLogWindow(model));
+            JobLogWindowsController.OpenWinow(model.BackupId, () => new JobLogWindow(model));
         }
 
         private void ShowJobExecDownloadWindow(long backupId) {
@@ -71,7 +71,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job {
             this.ShowJobExecRestoreWindow(item.ExecId);
         }
 
-        public static WindowManager<JobLogWindow> JobLog => _jobLog ?? (_jobLog = new WindowManager<JobLogWindow>());
+        public static WindowManager<JobLogWindow> JobLogWindowsController => _jobLogWindowsController ?? (_jobLogWindowsController = new WindowManager<JobLogWindow>());
 
         private void LogItemMoreButton_OnClick(object sender, RoutedEventArgs e) {
             // The More button is a CheckBox whose checked state mirrors whether its context menu

@@ -705,14 +705,14 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job
             var settingModel = DataContext as RestoreJobSettingModel;
             if (settingModel != null)
             {
-                System.Windows.Forms.OpenFileDialog save = new System.Windows.Forms.OpenFileDialog();
-                var result = save.ShowDialog();
+                System.Windows.Forms.OpenFileDialog openFileDialog = new System.Windows.Forms.OpenFileDialog();
+                var result = openFileDialog.ShowDialog();
                 // Yes is accepted along with OK as a confirmed choice. Any other result leaves the
                 // job unchanged.
                 if ((result == System.Windows.Forms.DialogResult.OK) ||
                     (result == System.Windows.Forms.DialogResult.Yes))
                 {
-                    string backupObjectName = save.FileName;
+                    string backupObjectName = openFileDialog.FileName;
                     // A single-file restore needs a saved job. If the job has no JobId yet, its
                     // meta info is saved first, and the second check below skips the rest when
                     // that save did not assign one.

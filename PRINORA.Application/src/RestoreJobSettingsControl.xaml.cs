@@ -33,7 +33,6 @@ using NLog;
 using PRINORA.Channel.Contract.Tools;
 using Xceed.Wpf.AvalonDock.Controls;
 using MessageBox = System.Windows.MessageBox;
-using NLogger = NLog.Logger;
 using Task = System.Threading.Tasks.Task;
 
 namespace Net.Tortevik.SQLBackupAndFTP.Control.Job

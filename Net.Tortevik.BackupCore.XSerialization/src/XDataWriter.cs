@@ -41,7 +41,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
         internal void WriteXml<T>(XmlWriter writer, T obj, string root = null)
         {
             if (string.IsNullOrWhiteSpace(root))
-                root = ((object)obj)?.GetType().GetCustomAttributes<XmlRootAttribute>(true).
+                root = obj?.GetType().GetCustomAttributes<XmlRootAttribute>(true).
                     FirstOrDefault()?.ElementName;
             if (string.IsNullOrWhiteSpace(root))
                 root = typeof(T).Name;
@@ -51,9 +51,9 @@ namespace Net.Tortevik.BackupCore.XSerialization
             // runtime, so this path suits only such types; the v2 writer checks for null instead.
             if (Comparer<T>.Default.Compare(obj, default(T)) != 0)
             {
-                writer.WriteAttributeString("xmlns", "xsi", string.Empty, "http://www.w3.org/2001/XMLSchema-instance");
-                writer.WriteAttributeString("xmlns", "xsd", string.Empty, "http://www.w3.org/2001/XMLSchema");
-                writer.WriteAttributeString("xmlns", "tortevik", string.Empty, "http://www.tortevik.net/2012/XMLSchema");
+                writer.WriteAttributeString("xmlns", XdSerializer.XsiNamespace, string.Empty, XdSerializer.XsiSpace);
+                writer.WriteAttributeString("xmlns", XdSerializer.XsdNamespace, string.Empty, XdSerializer.XsdSpace);
+                writer.WriteAttributeString("xmlns", XdSerializer.TortevikNamespace, string.Empty, XdSerializer.TortevikSpace);
                 IDocumentTransformer dt = Serializer.DocumentTransformer;
                 // The version attribute is written only when a transformer is set, and in
                 // invariant culture so the reader can parse it on any locale and pick the upgrade
@@ -74,17 +74,17 @@ namespace Net.Tortevik.BackupCore.XSerialization
         internal void WriteXml_v2<T>(XmlWriter writer, T obj, string root = null)
         {
             if (string.IsNullOrWhiteSpace(root))
-                root = ((object)obj)?.GetType().GetCustomAttributes<XmlRootAttribute>(true).
+                root = obj?.GetType().GetCustomAttributes<XmlRootAttribute>(true).
                     FirstOrDefault()?.ElementName;
             if (string.IsNullOrWhiteSpace(root))
                 root = typeof(T).Name;
             writer.WriteStartDocument();
             writer.WriteStartElement(root);
-            if ((object)obj != null)
+            if (obj != null)
             {
-                writer.WriteAttributeString("xmlns", "xsi", string.Empty, "http://www.w3.org/2001/XMLSchema-instance");
-                writer.WriteAttributeString("xmlns", "xsd", string.Empty, "http://www.w3.org/2001/XMLSchema");
-                writer.WriteAttributeString("xmlns", "tortevik", string.Empty, "http://www.tortevik.net/2012/XMLSchema");
+                writer.WriteAttributeString("xmlns", XdSerializer.XsiNamespace, string.Empty, XdSerializer.XsiSpace);
+                writer.WriteAttributeString("xmlns", XdSerializer.XsdNamespace, string.Empty, XdSerializer.XsdSpace);
+                writer.WriteAttributeString("xmlns", XdSerializer.TortevikNamespace, string.Empty, XdSerializer.TortevikSpace);
                 IDocumentTransformer dt = Serializer.DocumentTransformer;
                 if (dt != null)
                     writer.WriteAttributeString(dt.RootAttributeNamespace, dt.VersionAttributeName, dt.RootAttributeNamespaceValue,
@@ -219,7 +219,6 @@ namespace Net.Tortevik.BackupCore.XSerialization
                     var attri = attrs[0] as XmlArrayItemAttribute;
                     if (attri != null)
                     {
-                        XdSerializer serializer = Serializer;
                         foreach (object o in e)
                         {
                             writer.WriteStartElement(attri.ElementName);
@@ -227,7 +226,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                             // positions when read back.
                             if (o != null)
                             {
-                                serializer.RaiseWriteArrayItemObj(o);
+                                Serializer.RaiseWriteArrayItemObj(o);
                                 Type t = o.GetType();
                                 // Unlike WriteElements, non-enum value types here are walked as
                                 // objects, not passed to ValueSerializer.
@@ -268,7 +267,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
 
             // For an XElement, child elements not claimed by an element or array property are
             // copied through unchanged, so unknown content survives a round trip.
-            if ((object) obj is XElement e)
+            if (obj is XElement e)
                 foreach (XElement element in e.Elements().
                     Where(x => !propertyInfos.
                         Where(p => p.ElementAttribute != null).
@@ -386,7 +385,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                 // collection type has no serializable properties of its own, since those would
                 // otherwise be lost.
                 if ((!SerializerHelper.GetPropertyInfos(value.GetType()).Any() &&
-                     (object)propertyInfoEx.ArrayAttribute is XmlArrayExAttribute arrayEx && arrayEx.SkipEmpty &&
+                     propertyInfoEx.ArrayAttribute is XmlArrayExAttribute arrayEx && arrayEx.SkipEmpty &&
                      IsEmptyEnumerable(enumerable)))
                     continue;
 
@@ -396,13 +395,12 @@ namespace Net.Tortevik.BackupCore.XSerialization
                 WriteObject_v2(writer, value);
                 if (enumerable != null)
                 {
-                    XdSerializer serializer = Serializer;
                     foreach (object item in enumerable)
                     {
                         writer.WriteStartElement(propertyInfoEx.ArrayItemNodeName);
                         if (item != null)
                         {
-                            serializer.RaiseWriteArrayItemObj(item);
+                            Serializer.RaiseWriteArrayItemObj(item);
 
                             if (ValueSerializer.CanSerialize(item.GetType()))
                             {

@@ -45,7 +45,6 @@ namespace Net.Tortevik.BackupCore.XSerialization
             if (reader == null)
                 throw new ArgumentNullException("reader", "The argument cannot be null");
 
-            XDataReader r = Reader;
             object value = XDataReader.GetDefault(type);
             // The event args exist only for the duration of the read; RaiseGetArrayItemType
             // returns null outside it.
@@ -53,7 +52,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
             try
             {
                 SerializerHelper.CallBeforeLoadFromXml(value);
-                r.ReadValue(reader, type, ref value);
+                Reader.ReadValue(reader, type, ref value);
                 SerializerHelper.CallAfterLoadFromXml(value);
             }
             finally
@@ -76,12 +75,11 @@ namespace Net.Tortevik.BackupCore.XSerialization
             if (reader == null)
                 throw new ArgumentNullException("reader", "The argument cannot be null");
 
-            XDataReader r = Reader;
             ArrayItemTypeEventArgs = new ReaderEventArgs<Type>(reader);
             try
             {
                 SerializerHelper.CallBeforeLoadFromXml(value);
-                r.ReadValue(reader, ref value);
+                Reader.ReadValue(reader, ref value);
                 SerializerHelper.CallAfterLoadFromXml(value);
             }
             finally
@@ -194,11 +192,10 @@ namespace Net.Tortevik.BackupCore.XSerialization
             if (writer == null)
                 throw new ArgumentNullException("writer", "The argument cannot be null");
 
-            XDataWriter w = Writer;
             WriterEventArgs = new WriterEventArgs(writer);
             try
             {
-                w.WriteXml(writer, obj, root);
+                Writer.WriteXml(writer, obj, root);
             }
             finally
             {
@@ -213,11 +210,10 @@ namespace Net.Tortevik.BackupCore.XSerialization
             if (writer == null)
                 throw new ArgumentNullException("writer", "The argument cannot be null");
 
-            XDataWriter w = Writer;
             WriterEventArgs = new WriterEventArgs(writer);
             try
             {
-                w.WriteXml_v2(writer, obj, root);
+                Writer.WriteXml_v2(writer, obj, root);
             }
             finally
             {

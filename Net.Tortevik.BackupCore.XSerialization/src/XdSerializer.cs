@@ -315,14 +315,14 @@ namespace Net.Tortevik.BackupCore.XSerialization
         protected List<PropertyProtectorKeyInfo> RaiseCreatePropertyProtectors()
         {
             List<PropertyProtectorKeyInfo> protectorKeyInfos;
-            EventHandler<CreatePropertyProtectorsEventArgs> backupRequest = CreatePropertyProtectors;
+            EventHandler<CreatePropertyProtectorsEventArgs> handler = CreatePropertyProtectors;
             // With no handler this returns null, which leaves the protector with no keyed
             // protectors.
-            if (backupRequest != null)
+            if (handler != null)
             {
                 protectorKeyInfos = new List<PropertyProtectorKeyInfo>();
                 var e = new CreatePropertyProtectorsEventArgs(protectorKeyInfos);
-                backupRequest(this, e);
+                handler(this, e);
             }
             else
                 protectorKeyInfos = null;

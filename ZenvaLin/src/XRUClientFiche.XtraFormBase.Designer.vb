@@ -1,4 +1,0 @@
-Partial Class XRUClientFiche
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class XRUCommandeFiche
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

@@ -93,7 +93,7 @@ Partial Public Class XRUArticle
                 Dim art_code = GrvArticle.GetFocusedRowCellValue("art_code").ToString()
                 ' In PICK mode the chosen code goes into the focused row of m_grv through its
                 ' art_code key column, then this form closes.
-                CType(m_grv, DevExpress.XtraGrid.Views.Base.ColumnView).SetFocusedRowCellValue("art_code!Key", art_code)
+                m_grv.SetFocusedRowCellValue("art_code!Key", art_code)
                 Me.Close()
             Else
                 Dim oFiche = New XRUArticleFiche(GrvArticle.GetFocusedRowCellValue("art_code").ToString())

@@ -21,7 +21,7 @@ Public Class XRUArticleFamille
 
         ' Takes the first dossier with dos_code of 1 or more. Its soc_ flags decide which columns
         ' and buttons appear below, and the unbound image handlers read it as well.
-        oDossier = CType(UnitOfWork1, Session).FindObject(Of ORDER.DOSSIER)(New BinaryOperator("dos_code", 1, BinaryOperatorType.GreaterOrEqual))
+        oDossier = UnitOfWork1.FindObject(Of ORDER.DOSSIER)(New BinaryOperator("dos_code", 1, BinaryOperatorType.GreaterOrEqual))
         If oDossier.soc_ActiveCouleurTuile Then
             Me.colfam_couleur.Visible = True
             Me.colfam_couleurPolice.Visible = True
@@ -174,7 +174,7 @@ Public Class XRUArticleFamille
                     If (myStream IsNot Nothing) Then
 
                         Dim oFamille As ORDER.ARTICLE_FAMILLE
-                        oFamille = CType(UnitOfWork1, Session).FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_code", GrvFam.GetFocusedRowCellValue(colfam_code)))
+                        oFamille = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_code", GrvFam.GetFocusedRowCellValue(colfam_code)))
                         If Not IsNothing(oFamille) Then
                             Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
                             oFamille.saveRepxSql(UnitOfWork1, form1.FileName)
@@ -216,7 +216,7 @@ Public Class XRUArticleFamille
                 ' is logged and leaves the cell without an image.
                 Dim fam_code As Integer = Convert.ToInt16(view.GetListSourceRowCellValue(sourceRowIndex, "fam_code"))
                 If e.Column.FieldName = colFamImage.FieldName Then
-                    Dim oFamille As ORDER.ARTICLE_FAMILLE = CType(uow, Session).FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_code", fam_code))
+                    Dim oFamille As ORDER.ARTICLE_FAMILLE = uow.FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_code", fam_code))
                     If Not IsNothing(oFamille) Then
                         If Not IsNothing(oFamille.fam_image) Then
                             Dim memstream As New MemoryStream(oFamille.fam_image)
@@ -240,7 +240,7 @@ Public Class XRUArticleFamille
     Private Sub GrdCtlFam_EmbeddedNavigator_ButtonClick(sender As Object, e As NavigatorButtonClickEventArgs) Handles GrdCtlFam.EmbeddedNavigator.ButtonClick
         If e.Button.ButtonType = NavigatorButtonType.Remove Then
             If Me.GrvFam.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
-                Dim oFamille As ORDER.ARTICLE_FAMILLE = CType(UnitOfWork1, Session).FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_code", GrvFam.GetFocusedRowCellValue("fam_code")))
+                Dim oFamille As ORDER.ARTICLE_FAMILLE = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_code", GrvFam.GetFocusedRowCellValue("fam_code")))
                 If oFamille IsNot Nothing Then
                     If XtraMessageBox.Show("Voulez-vous supprimer la famille " & oFamille.fam_libelle & "?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                         If XpCollSsFam.Count > 0 Then
@@ -249,8 +249,8 @@ Public Class XRUArticleFamille
                             Exit Sub
                         End If
                         Try
-                            CType(UnitOfWork1, Session).Delete(oFamille)
-                            CType(UnitOfWork1, Session).PurgeDeletedObjects()
+                            UnitOfWork1.Delete(oFamille)
+                            UnitOfWork1.PurgeDeletedObjects()
                             UnitOfWork1.CommitChanges()
                         Catch ex As Exception
                             LogMsg(ex)
@@ -296,7 +296,7 @@ Public Class XRUArticleFamille
             Select Case e.Column.FieldName
                 Case colLabo.FieldName
                     If Not IsNothing(GrvSsFam.GetFocusedRowCellValue("lab_code!Key")) Then
-                        Dim oLabo As ORDER.LABO = CType(UnitOfWork1, Session).FindObject(Of ORDER.LABO)(New DevExpress.Data.Filtering.BinaryOperator("lab_code", GrvSsFam.GetFocusedRowCellValue("lab_code!Key")))
+                        Dim oLabo As ORDER.LABO = UnitOfWork1.FindObject(Of ORDER.LABO)(New DevExpress.Data.Filtering.BinaryOperator("lab_code", GrvSsFam.GetFocusedRowCellValue("lab_code!Key")))
                         If Not IsNothing(oLabo) Then
                             Dim xpColl As New XPCollection(Of ORDER.ARTICLE)(UnitOfWork1)
                             ' "sfm_code!Key" compares the key of the article's sub-family
@@ -352,7 +352,7 @@ Public Class XRUArticleFamille
 
             If globPrestashop Then
                 If Not IsNothing(oSsFamille.fam_code) Then
-                    Dim oFamille As ORDER.ARTICLE_FAMILLE = CType(UnitOfWork1, Session).FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_code", oSsFamille.fam_code))
+                    Dim oFamille As ORDER.ARTICLE_FAMILLE = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_code", oSsFamille.fam_code))
                     If Not IsNothing(oFamille) Then
                         oFamille.fam_dateModif = Now()
                         UnitOfWork1.CommitChanges()
@@ -372,19 +372,19 @@ Public Class XRUArticleFamille
     Private Sub GrdSsFam_EmbeddedNavigator_ButtonClick(sender As Object, e As NavigatorButtonClickEventArgs) Handles GrdSsFam.EmbeddedNavigator.ButtonClick
         If e.Button.ButtonType = NavigatorButtonType.Remove Then
             If Me.GrvSsFam.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
-                Dim oSsFamille As ORDER.ARTICLE_FAMILLE_SSFAM = CType(UnitOfWork1, Session).FindObject(Of ORDER.ARTICLE_FAMILLE_SSFAM)(New BinaryOperator("sfm_code", GrvSsFam.GetFocusedRowCellValue("sfm_code")))
+                Dim oSsFamille As ORDER.ARTICLE_FAMILLE_SSFAM = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FAMILLE_SSFAM)(New BinaryOperator("sfm_code", GrvSsFam.GetFocusedRowCellValue("sfm_code")))
                 If oSsFamille IsNot Nothing Then
                     If XtraMessageBox.Show("Voulez-vous supprimer la sous-famille " & oSsFamille.sfm_designation & "?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
 
-                        Dim oArticle As ORDER.ARTICLE = CType(UnitOfWork1, Session).FindObject(Of ORDER.ARTICLE)(New BinaryOperator("sfm_code", oSsFamille.sfm_code))
+                        Dim oArticle As ORDER.ARTICLE = UnitOfWork1.FindObject(Of ORDER.ARTICLE)(New BinaryOperator("sfm_code", oSsFamille.sfm_code))
                         If Not IsNothing(oArticle) Then
                             XtraMessageBox.Show("Suppression impossible, la sous-famille est utilisée dans au moins un article:  " & oArticle.art_libelle, "Confirmation", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             e.Handled = True
                             Exit Sub
                         End If
                         Try
-                            CType(UnitOfWork1, Session).Delete(oSsFamille)
-                            CType(UnitOfWork1, Session).PurgeDeletedObjects()
+                            UnitOfWork1.Delete(oSsFamille)
+                            UnitOfWork1.PurgeDeletedObjects()
                             UnitOfWork1.CommitChanges()
                         Catch ex As Exception
                             LogMsg(ex)
@@ -423,7 +423,7 @@ Public Class XRUArticleFamille
                     myStream = form1.OpenFile
                     If (myStream IsNot Nothing) Then
                         Dim oSSFamille As ORDER.ARTICLE_FAMILLE_SSFAM
-                        oSSFamille = CType(UnitOfWork1, Session).FindObject(Of ORDER.ARTICLE_FAMILLE_SSFAM)(New BinaryOperator("sfm_code", GrvSsFam.GetFocusedRowCellValue(colsfm_code)))
+                        oSSFamille = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FAMILLE_SSFAM)(New BinaryOperator("sfm_code", GrvSsFam.GetFocusedRowCellValue(colsfm_code)))
                         If Not IsNothing(oSSFamille) Then
                             Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
                             oSSFamille.saveRepxSql(UnitOfWork1, form1.FileName)
@@ -460,7 +460,7 @@ Public Class XRUArticleFamille
                 Dim sourceRowIndex As Integer = e.ListSourceRowIndex
                 Dim sfm_code As Integer = Convert.ToInt16(view.GetListSourceRowCellValue(sourceRowIndex, "sfm_code"))
                 If e.Column.FieldName = colsfmImage.FieldName Then
-                    Dim oSSFamille As ORDER.ARTICLE_FAMILLE_SSFAM = CType(uow, Session).FindObject(Of ORDER.ARTICLE_FAMILLE_SSFAM)(New BinaryOperator("sfm_code", sfm_code))
+                    Dim oSSFamille As ORDER.ARTICLE_FAMILLE_SSFAM = uow.FindObject(Of ORDER.ARTICLE_FAMILLE_SSFAM)(New BinaryOperator("sfm_code", sfm_code))
                     If Not IsNothing(oSSFamille) Then
                         If Not IsNothing(oSSFamille.sfm_image) Then
                             Dim memstream As New MemoryStream(oSSFamille.sfm_image)
@@ -538,7 +538,7 @@ Public Class XRUArticleFamille
                                 If Not String.IsNullOrEmpty(data(0)) Then
 
 
-                                    oFamille = CType(UnitOfWork1, Session).FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_libelle", Ralnono.Core.Chaine.tronquer(data(0), 50)))
+                                    oFamille = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_libelle", Ralnono.Core.Chaine.tronquer(data(0), 50)))
                                     If (oFamille Is Nothing) Then
                                         oFamille = New ORDER.ARTICLE_FAMILLE(UnitOfWork1)
                                         oFamille.fam_Libelle = Ralnono.Core.Chaine.tronquer(data(0), 50)
@@ -558,7 +558,7 @@ Public Class XRUArticleFamille
                                         End Try
                                     End If
                                     If Not String.IsNullOrEmpty(data(1)) Then
-                                        oSsfamille = CType(UnitOfWork1, Session).FindObject(Of ORDER.ARTICLE_FAMILLE_SSFAM)(CriteriaOperator.And(New BinaryOperator("fam_code", oFamille.fam_code), New BinaryOperator("sfm_designation", Ralnono.Core.Chaine.tronquer(data(1), 50))))
+                                        oSsfamille = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FAMILLE_SSFAM)(CriteriaOperator.And(New BinaryOperator("fam_code", oFamille.fam_code), New BinaryOperator("sfm_designation", Ralnono.Core.Chaine.tronquer(data(1), 50))))
                                         If (oSsfamille Is Nothing) Then
                                             oSsfamille = New ORDER.ARTICLE_FAMILLE_SSFAM(UnitOfWork1)
                                             oSsfamille.sfm_designation = Ralnono.Core.Chaine.tronquer(data(1), 50)

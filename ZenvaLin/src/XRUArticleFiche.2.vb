@@ -311,7 +311,7 @@ Partial Public Class XRUArticleFiche
 
                             Dim bitMap As New System.Drawing.Bitmap(oart.art_photo)
 
-                            art_photoPictureEdit.Image = CType(bitMap, System.Drawing.Image)
+                            art_photoPictureEdit.Image = bitMap
                         End If
                     End If
                 End If

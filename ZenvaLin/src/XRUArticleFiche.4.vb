@@ -288,7 +288,7 @@ Partial Public Class XRUArticleFiche
         If e.Button.ButtonType = NavigatorButtonType.Remove Then
 
             ' The auto filter row holds no record.
-            If GrvVisuCateg.FocusedRowHandle = CInt(GridControl.AutoFilterRowHandle) Then Return ' Skip AutoFilterRow.
+            If GrvVisuCateg.FocusedRowHandle = GridControl.AutoFilterRowHandle Then Return ' Skip AutoFilterRow.
             Dim visu As ORDER.CATEGORIE_COMPTABLE_VISU = UnitOfWork1.FindObject(Of ORDER.CATEGORIE_COMPTABLE_VISU)(New BinaryOperator("ccv_code", GrvVisuCateg.GetFocusedRowCellValue("ccv_code")))
             If visu IsNot Nothing AndAlso XtraMessageBox.Show("Voulez-vous supprimer cet élément ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 Try
@@ -411,7 +411,7 @@ Partial Public Class XRUArticleFiche
 
     Private Sub SplSuppFou_Click(sender As Object, e As EventArgs) Handles SplSuppFou.Click
         ' The auto filter row holds no record, so nothing is deleted from it.
-        If GrvArtFourn.FocusedRowHandle <> CInt(GridControl.AutoFilterRowHandle) Then
+        If GrvArtFourn.FocusedRowHandle <> GridControl.AutoFilterRowHandle Then
             Dim visu As ORDER.ARTICLE_FOURNISSEUR = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FOURNISSEUR)(New BinaryOperator("code", GrvArtFourn.GetFocusedRowCellValue("code")))
             If visu IsNot Nothing AndAlso XtraMessageBox.Show("Voulez-vous supprimer cet élément ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 Try

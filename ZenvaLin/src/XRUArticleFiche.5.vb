@@ -524,7 +524,7 @@ Partial Public Class XRUArticleFiche
 
         ' The item value is converted to Integer through its string form. m_listAllerg never holds
         ' the same allergen twice.
-        Dim id_allergene As Integer = CType(CType(Me.CheckedListAllergene.GetItemValue(e.Index), Object).ToString, Integer)
+        Dim id_allergene As Integer = CType(Me.CheckedListAllergene.GetItemValue(e.Index).ToString, Integer)
 
         If e.State = CheckState.Checked Then
             If Not m_listAllerg.Contains(id_allergene) Then

@@ -113,8 +113,8 @@ Public Class XRUCalculMarge
                             ' art_tauxTVA is held as a fraction and scaled to percent here. For
                             ' example, 0.055 gives 5.5, and a price of 10.55 incl. tax becomes
                             ' 10.55 / 1.055 = 10.00 before tax.
-                            var_tvt = CType(objArticle.art_tauxTVA * 100, Decimal)
-                            Var_prixVenteHT = CType(objArticle.art_prixVente / ((100 + var_tvt) / 100), Decimal)
+                            var_tvt = objArticle.art_tauxTVA * 100
+                            Var_prixVenteHT = objArticle.art_prixVente / ((100 + var_tvt) / 100)
                             objZtmpCalculMarge.prixVenteHT = Var_prixVenteHT
 
                             ' The ratio is zero when the price is zero or the cost is not
@@ -124,7 +124,7 @@ Public Class XRUCalculMarge
                                 objZtmpCalculMarge.coeffMulti = 0
                             Else
                                 If objArticle.art_totaltheoApresPerteHT > 0 Then
-                                    objZtmpCalculMarge.coeffMulti = CType(objArticle.art_prixVente / objArticle.art_totaltheoApresPerteHT, Decimal)
+                                    objZtmpCalculMarge.coeffMulti = objArticle.art_prixVente / objArticle.art_totaltheoApresPerteHT
                                 Else
                                     objZtmpCalculMarge.coeffMulti = 0
                                 End If
@@ -133,16 +133,16 @@ Public Class XRUCalculMarge
                             ' The material-cost ratio uses the price before tax. For example, 4.00
                             ' / 10.00 gives 0.40.
                             If objZtmpCalculMarge.prixVenteHT > 0 Then
-                                objZtmpCalculMarge.coutMatiere = CType(objArticle.art_totaltheoApresPerteHT / objZtmpCalculMarge.prixVenteHT, Decimal)
+                                objZtmpCalculMarge.coutMatiere = objArticle.art_totaltheoApresPerteHT / objZtmpCalculMarge.prixVenteHT
                             Else
                                 objZtmpCalculMarge.coutMatiere = 0
                             End If
 
                             ' art_CMTheoPourc is a percent and is turned into a fraction so it can
                             ' be compared with coutMatiere.
-                            objZtmpCalculMarge.FT = CType(objArticle.art_CMTheoPourc / 100, Decimal)
+                            objZtmpCalculMarge.FT = objArticle.art_CMTheoPourc / 100
 
-                            objZtmpCalculMarge.star = CType(objZtmpCalculMarge.FT - objArticle.art_tauxTVA, Decimal)
+                            objZtmpCalculMarge.star = objZtmpCalculMarge.FT - objArticle.art_tauxTVA
 
                             ' The needed price is filled only when the actual ratio is above the
                             ' target. It is the tax-inclusive price at which cost / price before
@@ -151,7 +151,7 @@ Public Class XRUCalculMarge
                             If objArticle.art_prixVente > 0 Then
                                 If objZtmpCalculMarge.coutMatiere > objZtmpCalculMarge.FT Then
                                     If objZtmpCalculMarge.FT > 0 Then
-                                        objZtmpCalculMarge.pvTTC_necessaire = CType((objArticle.art_totaltheoApresPerteHT / objZtmpCalculMarge.FT) * ((100 + var_tvt) / 100), Decimal)
+                                        objZtmpCalculMarge.pvTTC_necessaire = (objArticle.art_totaltheoApresPerteHT / objZtmpCalculMarge.FT) * ((100 + var_tvt) / 100)
                                     Else
                                         objZtmpCalculMarge.pvTTC_necessaire = 0
                                     End If
@@ -166,7 +166,7 @@ Public Class XRUCalculMarge
                             ' before tax × FT. For example, 10.00 × 0.30 = 3.00.
                             If objZtmpCalculMarge.coutMatiere > objZtmpCalculMarge.FT Then
                                 If objZtmpCalculMarge.coutMatiere > 0 Then
-                                    objZtmpCalculMarge.pxRevientHT_arespecter = CType((objArticle.art_totaltheoApresPerteHT / objZtmpCalculMarge.coutMatiere) * objZtmpCalculMarge.FT, Decimal)
+                                    objZtmpCalculMarge.pxRevientHT_arespecter = (objArticle.art_totaltheoApresPerteHT / objZtmpCalculMarge.coutMatiere) * objZtmpCalculMarge.FT
                                 Else
                                     objZtmpCalculMarge.pxRevientHT_arespecter = 0
                                 End If
@@ -179,7 +179,7 @@ Public Class XRUCalculMarge
                             If objZtmpCalculMarge.pvTTC_necessaire < objArticle.art_prixVente Then
                                 objZtmpCalculMarge.Reduc_pxRevient = 0
                             Else
-                                objZtmpCalculMarge.Reduc_pxRevient = CType(objArticle.art_totaltheoApresPerteHT - objZtmpCalculMarge.pxRevientHT_arespecter, Decimal)
+                                objZtmpCalculMarge.Reduc_pxRevient = objArticle.art_totaltheoApresPerteHT - objZtmpCalculMarge.pxRevientHT_arespecter
                             End If
 
                             If Not IsNothing(ListeLigne(w)("SommeQte")) Then

@@ -94,14 +94,14 @@ Public Class XRUClient
       If Not (GrvwClient.FocusedRowHandle = i) Then
         ' Only a double-click acts. In picker mode it writes the code into m_txt and closes.
         ' Otherwise it opens the customer record as a child of the same MDI parent.
-        If CType(e, MouseEventArgs).Clicks = 2 Then
+        If e.Clicks = 2 Then
           m_txt.EditValue = GrvwClient.GetFocusedRowCellValue("cli_code").ToString()
           Me.Close()
         End If
       End If
     Else
       If Not (GrvwClient.FocusedRowHandle = i) Then
-        If CType(e, MouseEventArgs).Clicks = 2 Then
+        If e.Clicks = 2 Then
           Ralnono.Core.waitForm.ShowWait(Me)
           Dim Cli As New XRUClientFiche(GrvwClient.GetFocusedRowCellValue("cli_code").ToString, "CLIENT")
           Cli.Tag = "Client " & GrvwClient.GetFocusedRowCellValue("cli_code").ToString

@@ -21,7 +21,7 @@ Partial Public Class XRUCommande
     Private Sub BarBtnAjouter_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarBtnAjouter.ItemClick
         Dim ndos As ORDER.DOSSIER
         ' New numbers are drawn against the dossier whose dos_code is "1".
-        ndos = (CType(UnitOfWork1, DevExpress.Xpo.Session)).FindObject(Of ORDER.DOSSIER)(New DevExpress.Data.Filtering.BinaryOperator("dos_code", "1"))
+        ndos = UnitOfWork1.FindObject(Of ORDER.DOSSIER)(New DevExpress.Data.Filtering.BinaryOperator("dos_code", "1"))
 
         Dim NCde As String = ""
         NCde = getNewPiece(ndos, m_typedoc)
@@ -88,7 +88,7 @@ Partial Public Class XRUCommande
         Dim msg As String = ""
         doecode = CInt(GrvCommande.GetFocusedRowCellValue("doe_code").ToString)
 
-        commande = (CType(UnitOfWork1, DevExpress.Xpo.Session)).FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", doecode))
+        commande = UnitOfWork1.FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", doecode))
         If Not commande Is Nothing Then
             If XtraMessageBox.Show("Voulez-vous supprimer la commande " & commande.doe_piece & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
@@ -158,7 +158,7 @@ Partial Public Class XRUCommande
                         ' doe_devis is tested before doe_cde. A document carrying both only resets
                         ' the doe_devis side, and its doe_cde document is left untouched.
                         If commande.doe_devis > 0 Then
-                            commandeC = (CType(UnitOfWork1, DevExpress.Xpo.Session)).FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", commande.doe_devis))
+                            commandeC = UnitOfWork1.FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", commande.doe_devis))
                             If Not commandeC Is Nothing Then
                                 commandeC.doe_cdeVente = False
                                 UnitOfWork1.CommitChanges()
@@ -173,7 +173,7 @@ Partial Public Class XRUCommande
                             ' Its doe_factureVente, doe_estDocValide and doe_cloture are all set
                             ' back to False. For other types that document is not changed.
                             If m_typedoc = 100 Then
-                                CoFTR = (CType(UnitOfWork1, DevExpress.Xpo.Session)).FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", commande.doe_cde))
+                                CoFTR = UnitOfWork1.FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", commande.doe_cde))
                                 If Not CoFTR Is Nothing Then
                                     CoFTR.doe_factureVente = False
                                     CoFTR.doe_estDocValide = False
@@ -277,7 +277,7 @@ Partial Public Class XRUCommande
                         num = ((GrvCommande.GetRowCellValue(Rownum, "doe_tiers.cli_code")).ToString())
                         dateliv = CDate((GrvCommande.GetRowCellValue(Rownum, "doe_datelivraison")))
                         heureliv = CDate((GrvCommande.GetRowCellValue(Rownum, "doe_heurelivraison")))
-                        client = (CType(UnitOfWork1, DevExpress.Xpo.Session)).FindObject(Of ORDER.CLIENT)(New DevExpress.Data.Filtering.BinaryOperator("cli_code", num))
+                        client = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New DevExpress.Data.Filtering.BinaryOperator("cli_code", num))
 
                         ' A customer not found by code is skipped with no SMS and no doe_actionSMS
                         ' update, but Cpt still advances.
@@ -308,7 +308,7 @@ Partial Public Class XRUCommande
                                     libErr = "Echec de l'envoi"
                                 End If
                             End If
-                            Dcde = (CType(UnitOfWork1, DevExpress.Xpo.Session)).FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", codecde))
+                            Dcde = UnitOfWork1.FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", codecde))
 
                             If Not IsNothing(Dcde) Then
                                 ' doe_actionSMS receives the current text of libErr for this row.
@@ -451,7 +451,7 @@ Partial Public Class XRUCommande
             ' editable, and the user is told so.
             If CBool(GrvCommande.GetFocusedRowCellValue(coldoe_estDocValide)) Then
 
-                docFTR = (CType(UnitOfWork1, DevExpress.Xpo.Session)).FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", GrvCommande.GetFocusedRowCellValue(coldoe_code)))
+                docFTR = UnitOfWork1.FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", GrvCommande.GetFocusedRowCellValue(coldoe_code)))
                 If Not IsNothing(docFTR) Then
                     dateDoc = Messaging.displayDateDoc(110, docFTR)
                     ' A returned DateTime.MinValue is taken as no date chosen, and no credit note

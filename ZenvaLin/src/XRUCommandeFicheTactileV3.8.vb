@@ -328,7 +328,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                             If m_AffichageQteDispoComp = True Then objLigneCompo.dol_quantitesigne = coeffSigne * objLigneCompo.dol_quantite
                             objLigneCompo.dol_designation = artCompo.art_libelle
                             If Not IsNothing(compo.artc_etape) Then
-                                objLigneCompo.dol_etapeComposant = CType(compo.artc_etape, ORDER.ARTICLE_ETAPE)
+                                objLigneCompo.dol_etapeComposant = compo.artc_etape
                                 objLigneCompo.dol_etapeOrdre = compo.artc_etape.arte_ordre
                             End If
                             ' Component lines carry no price; the price stays on the parent line.
@@ -404,7 +404,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                                         If m_AffichageQteDispoComp = True Then objLigneCompo.dol_quantitesigne = coeffSigne * objLigneCompo.dol_quantite
                                         objLigneCompo.dol_designation = artCompo.art_libelle
                                         If Not IsNothing(compo2.artc_etape) Then
-                                            objLigneCompo.dol_etapeComposant = CType(compo2.artc_etape, ORDER.ARTICLE_ETAPE)
+                                            objLigneCompo.dol_etapeComposant = compo2.artc_etape
                                             objLigneCompo.dol_etapeOrdre = compo2.artc_etape.arte_ordre
 
                                         End If

@@ -69,7 +69,7 @@ Public Class XSite
     End Sub
     Private Sub SplSupprimer_Click(sender As Object, e As EventArgs) Handles SplSupprimer.Click
 
-        Dim siteSupprime As ORDER.SITE = DirectCast(Me.UnitOfWork1.FindObject(Of ORDER.SITE)(New BinaryOperator("sit_code", CInt(GrvSite.GetFocusedRowCellValue("sit_code").ToString))), ZenvaLin.ORDER.SITE)
+        Dim siteSupprime As ORDER.SITE = Me.UnitOfWork1.FindObject(Of ORDER.SITE)(New BinaryOperator("sit_code", CInt(GrvSite.GetFocusedRowCellValue("sit_code").ToString)))
         If Not IsNothing(siteSupprime) Then
             Dim results As DialogResult = XtraMessageBox.Show("Voulez-vous supprimer le site : " & siteSupprime.sit_libelle & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 

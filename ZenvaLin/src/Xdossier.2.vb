@@ -236,7 +236,7 @@ Partial Public Class Xdossier
   Private Sub soc_nomSMSTextEdit_KeyPress(sender As Object, e As KeyPressEventArgs) Handles soc_nomSMSTextEdit.KeyPress
     ' KeyPress sees typed characters only, so pasted text is not checked. Symbols such as + or $
     ' are not punctuation and pass.
-    If Char.IsPunctuation(CChar(e.KeyChar)) Then
+    If Char.IsPunctuation(e.KeyChar) Then
       XtraMessageBox.Show("Les signes de ponctuation sont interdits dans le Titre du SMS. ", "INFORMATION", MessageBoxButtons.OK, MessageBoxIcon.Information)
       ' Marking the key handled drops the character from the editor.
       e.Handled = True

@@ -13,7 +13,7 @@ Public Class XrptPreparationParClient_sansPoid
 
         ' Replaces the designer's fixed {0:n2} text, so ParamNbrDecimal decides the decimals: 3
         ' prints three, 0 prints none.
-        XrQte.Text = CStr(String.Format("{0:n" & lNbrDecimal & "}", PropStr))
+        XrQte.Text = String.Format("{0:n" & lNbrDecimal & "}", PropStr)
 
     End Sub
 

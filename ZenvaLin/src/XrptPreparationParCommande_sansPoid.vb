@@ -779,7 +779,7 @@ Public Class XrptPreparationParCommande_sansPoid
         Dim xrLab As XRLabel = CType(sender, XRLabel)
         ' Reads the column of the label's first binding, so the quantity binding must stay first
         ' in DataBindings.
-        Dim BindPropertyName As String = CType(xrLab.DataBindings(0).DataMember, String)
+        Dim BindPropertyName As String = xrLab.DataBindings(0).DataMember
         ' A Nothing value converts to 0, so an empty quantity prints as zero.
         Dim res As Double = Convert.ToDouble(GetCurrentColumnValue(BindPropertyName))
 

@@ -183,7 +183,7 @@ Public Class OFAB_LIGNE_CHARGE
     Public ReadOnly Property ofc_pourcentage As Decimal
         Get
             Dim res As Decimal
-            If CDec(ofc_temps) = 0 Then
+            If ofc_temps = 0 Then
                 res = 0
             Else
                 res = ofc_tempsProd / ofc_temps

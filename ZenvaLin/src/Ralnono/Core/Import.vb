@@ -1340,7 +1340,7 @@ Public Class Import
                 Dim countline As Integer = NombreLigne(fichier)
                 ' The header is left out of the maximum. PerformStep runs for every later line,
                 ' blank and rejected ones included, so the bar fills exactly at end of file.
-                progressBarControl1.Properties.Maximum = CInt(countline - 1)
+                progressBarControl1.Properties.Maximum = countline - 1
                 progressBarControl1.Properties.Minimum = 0
                 ligneLue = New StreamReader(fichier, System.Text.Encoding.Default)
                 myLine = ligneLue.ReadLine()

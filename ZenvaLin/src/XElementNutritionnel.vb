@@ -22,9 +22,9 @@ Public Class XElementNutritionnel
 
     Private Sub GrdCtlElement_EmbeddedNavigator_ButtonClick(sender As Object, e As DevExpress.XtraEditors.NavigatorButtonClickEventArgs) Handles GrdCtlElement.EmbeddedNavigator.ButtonClick
         If e.Button.ButtonType = DevExpress.XtraEditors.NavigatorButtonType.Remove Then
-            ' The handle -2147483647 is the grid's new-item row, which has no stored element yet,
+            ' The grid's new-item row has no stored element yet,
             ' so only saved rows are looked up.
-            If GrvElement.FocusedRowHandle <> -2147483647 Then
+            If GrvElement.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 Dim Elnt As ORDER.ELEMENTNUTRITIONNEL = UnitOfWork1.FindObject(Of ORDER.ELEMENTNUTRITIONNEL)(New DevExpress.Data.Filtering.BinaryOperator("elem_code", GrvElement.GetFocusedRowCellValue("elem_code")))
                 If Not Elnt Is Nothing Then
                     If XtraMessageBox.Show("Voulez-vous supprimer l'élément " + Elnt.elem_libelle + "?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then

@@ -193,11 +193,9 @@ Public Class XRUAnalyseCommande
     End Sub
 
     Private Sub GrvPrepa_RowClick(sender As Object, e As RowClickEventArgs) Handles GrvPrepa.RowClick
-        ' -2147483646 is the XtraGrid auto-filter row handle, so clicks in the filter row never
-        ' open an order.
-        Dim m As Integer = -2147483646
+        ' Clicks in the auto-filter row never open an order.
         Dim odossier As ORDER.DOSSIER = Me.UnitOfWork1.FindObject(Of ORDER.DOSSIER)(New BinaryOperator("dos_code", "1"))
-        If Not (Me.GrvPrepa.FocusedRowHandle = m) Then
+        If Not (Me.GrvPrepa.FocusedRowHandle = GridControl.AutoFilterRowHandle) Then
             ' Only a double click opens the order. Type 10 uses the "Achat" touch-screen setting,
             ' and every other type uses "Vente".
             If (e.Clicks = 2) Then

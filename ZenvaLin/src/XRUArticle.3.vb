@@ -29,12 +29,11 @@ Partial Public Class XRUArticle
 
 
     Private Sub BarBtnRecodifier_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarBtnRecodifier.ItemClick
-        Dim selectedRowHandle As Integer = -2147483646
         Dim cptUpdate As Integer
         Try
-            ' The rename is skipped only when the focused row has this handle. Any other handle
+            ' The rename is skipped only when the auto-filter row is focused. Any other handle
             ' reads art_code from the focused row.
-            If GrvArticle.FocusedRowHandle <> selectedRowHandle Then
+            If GrvArticle.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.AutoFilterRowHandle Then
                 Dim code As String = GrvArticle.GetFocusedRowCellValue("art_code").ToString()
                 Dim newcode As String = XtraInputBox.Show("Voulez vous recodifier l'article " & code & " ?", "Confirmation recodification", code)
                 ' The rename runs only if the answer differs from the old code and is not empty. A

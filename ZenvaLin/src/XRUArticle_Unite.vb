@@ -80,7 +80,7 @@ Public Class XRUArticle_Unite
         Dim xArticle = New DevExpress.Xpo.XPCollection(Of ORDER.ARTICLE)(UnitOfWork1)
         Try
             If e.Button.ButtonType = DevExpress.XtraEditors.NavigatorButtonType.Remove Then
-                If GrvArticleUnite.FocusedRowHandle <> -2147483647 Then
+                If GrvArticleUnite.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                     stat = UnitOfWork1.FindObject(Of ORDER.ARTICLE_UNITE)(New DevExpress.Data.Filtering.BinaryOperator("aru_code", GrvArticleUnite.GetFocusedRowCellValue("aru_code")))
                     If IsNothing(stat) = False Then
                         If DevExpress.XtraEditors.XtraMessageBox.Show("Voulez-vous supprimer l'unité " + stat.aru_libelle + "?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then

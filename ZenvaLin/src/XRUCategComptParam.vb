@@ -271,8 +271,8 @@ Public Class XRUCategComptParam
     ''' </summary>
     Private Sub GrdCtlVisuCateg_EmbeddedNavigator_ButtonClick(sender As Object, e As DevExpress.XtraEditors.NavigatorButtonClickEventArgs) Handles GrdCtlVisuCateg.EmbeddedNavigator.ButtonClick
         If e.Button.ButtonType = NavigatorButtonType.Remove Then
-            ' For this one handle the grid's default Remove behaviour is kept.
-            If GrvVisuCateg.FocusedRowHandle <> -2147483647 Then
+            ' For the new-item row the grid's default Remove behaviour is kept.
+            If GrvVisuCateg.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 Dim categV As CATEGORIE_COMPTABLE_VISU = UnitOfWork1.FindObject(Of CATEGORIE_COMPTABLE_VISU)(New DevExpress.Data.Filtering.BinaryOperator("ccv_code", GrvVisuCateg.GetFocusedRowCellValue("ccv_code")))
                 If categV Is Nothing = False Then
                     If DevExpress.XtraEditors.XtraMessageBox.Show("Voulez-vous supprimer cet élément ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then

@@ -87,11 +87,10 @@ Public Class XRUClient
   End Sub
 
   Private Sub GrvwClient_RowClick(sender As Object, e As RowClickEventArgs) Handles GrvwClient.RowClick
-    ' Double-clicks are ignored while the focused row handle equals this value; the test uses the
+    ' Double-clicks are ignored while the auto-filter row has the focus; the test uses the
     ' focused row, not the clicked one.
-    Dim i As Int32 = -2147483646
     If modeSaisie = "CONSULTATION" Then
-      If Not (GrvwClient.FocusedRowHandle = i) Then
+      If Not (GrvwClient.FocusedRowHandle = DevExpress.XtraGrid.GridControl.AutoFilterRowHandle) Then
         ' Only a double-click acts. In picker mode it writes the code into m_txt and closes.
         ' Otherwise it opens the customer record as a child of the same MDI parent.
         If e.Clicks = 2 Then
@@ -100,7 +99,7 @@ Public Class XRUClient
         End If
       End If
     Else
-      If Not (GrvwClient.FocusedRowHandle = i) Then
+      If Not (GrvwClient.FocusedRowHandle = DevExpress.XtraGrid.GridControl.AutoFilterRowHandle) Then
         If e.Clicks = 2 Then
           Ralnono.Core.waitForm.ShowWait(Me)
           Dim Cli As New XRUClientFiche(GrvwClient.GetFocusedRowCellValue("cli_code").ToString, "CLIENT")

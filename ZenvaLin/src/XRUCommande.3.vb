@@ -603,16 +603,12 @@ Partial Public Class XRUCommande
 
     Private Sub GrvCommande_RowClick(sender As Object, e As RowClickEventArgs) Handles GrvCommande.RowClick
 
-        ' The value is GridControl.AutoFilterRowHandle (Int32.MinValue + 2), so a double-click
-        ' while the auto-filter row has focus opens nothing.
-        Dim countChamp As Integer = -2147483646
-
         ' Dossier "1" is looked up on every click. Its ecranTactil result picks the touch form or
         ' the standard form for purchases, sales and supplies, while invoices and credit notes
         ' always use the standard form.
         Dim dos As ORDER.DOSSIER = UnitOfWork1.FindObject(Of ORDER.DOSSIER)(New BinaryOperator("dos_code", "1"))
 
-        If GrvCommande.FocusedRowHandle <> countChamp Then
+        If GrvCommande.FocusedRowHandle <> GridControl.AutoFilterRowHandle Then
 
             If e.Clicks = 2 Then
 

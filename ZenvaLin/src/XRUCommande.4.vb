@@ -378,11 +378,9 @@ Partial Public Class XRUCommande
     End Sub
 
     Private Sub BarBtnRecodifier_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarBtnRecodifier.ItemClick
-        ' No action is taken while this handle is focused. Any other handle, including row 0, goes
+        ' No action is taken while the auto-filter row is focused. Any other handle, including row 0, goes
         ' ahead.
-        Dim rowfocus As Integer = -2147483646
-
-        If Not GrvCommande.FocusedRowHandle = rowfocus Then
+        If Not GrvCommande.FocusedRowHandle = DevExpress.XtraGrid.GridControl.AutoFilterRowHandle Then
             Dim piececde As String = (GrvCommande.GetFocusedRowCellValue("doe_piece")).ToString
             Dim doecode As Integer = CInt(GrvCommande.GetFocusedRowCellValue("doe_code"))
 

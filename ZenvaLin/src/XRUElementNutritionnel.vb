@@ -31,7 +31,7 @@ Public Class XRUElementNutritionnel
         If e.Button.ButtonType = NavigatorButtonType.Remove Then
             ' The new-item row has no saved element behind it, so Remove there is left to the
             ' grid's own handling.
-            If Not GrvElement.FocusedRowHandle = -2147483647 Then 'NewItemRowHandle
+            If Not GrvElement.FocusedRowHandle = GridControl.NewItemRowHandle Then
 
                 Dim elementEnCours = Me.UnitOfWork1.FindObject(Of ELEMENTNUTRITIONNEL)(New BinaryOperator("elem_code", GrvElement.GetFocusedRowCellValue("elem_code")))
 

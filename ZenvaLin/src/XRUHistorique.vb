@@ -69,10 +69,9 @@ Public Class XRUHistorique
     End Sub
 
     Private Sub GrvHisto_RowCellClick(sender As Object, e As RowCellClickEventArgs) Handles GrvHisto.RowCellClick
-        ' In XtraGrid this handle is the auto filter row. Double-clicks there must not open a
+        ' Double-clicks in the auto-filter row must not open a
         ' document.
-        Dim rowHandle As Integer = -2147483646
-        If Not GrvHisto.FocusedRowHandle = rowHandle Then
+        If Not GrvHisto.FocusedRowHandle = DevExpress.XtraGrid.GridControl.AutoFilterRowHandle Then
             If e.Clicks = 2 Then
                 openDoc()
             End If

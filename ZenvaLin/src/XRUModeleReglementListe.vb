@@ -22,7 +22,7 @@ Public Class XRUModeleReglementListe
 
     Private Sub BarBtnValider_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarBtnValider.ItemClick
         Try
-            If GrvModele.RowCount > 0 AndAlso GrvModele.FocusedRowHandle <> -2147483647 Then
+            If GrvModele.RowCount > 0 AndAlso GrvModele.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 Dim Condition As ORDER.CONDITION_MODELE = CType(TryCast(Me.BindingContext(XpCollModele), CurrencyManager).Current, ORDER.CONDITION_MODELE)
             End If
         Catch ex As Exception

@@ -28,8 +28,7 @@ Public Class XRUParametreFTP
     End Sub
 
     Private Sub GrvFtp_RowClick(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs) Handles GrvFtp.RowClick
-        Const FOCUS_NOT_CHANGED As Integer = -2147483646
-        If Me.GrvFtp.FocusedRowHandle <> FOCUS_NOT_CHANGED Then
+        If Me.GrvFtp.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.AutoFilterRowHandle Then
             If e.Clicks = 2 Then
                 Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
                 Dim f As Form = New XRUFicheFTP(CInt(Me.GrvFtp.GetFocusedRowCellValue("ftp_code")))

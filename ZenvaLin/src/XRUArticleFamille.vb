@@ -220,8 +220,7 @@ Public Class XRUArticleFamille
                     If Not IsNothing(oFamille) Then
                         If Not IsNothing(oFamille.fam_image) Then
                             Dim memstream As New MemoryStream(oFamille.fam_image)
-                            Dim img As Image = Image.FromStream(memstream)
-                            e.Value = img
+                            e.Value = Image.FromStream(memstream)
                         End If
                     End If
                 End If
@@ -464,8 +463,7 @@ Public Class XRUArticleFamille
                     If Not IsNothing(oSSFamille) Then
                         If Not IsNothing(oSSFamille.sfm_image) Then
                             Dim memstream As New MemoryStream(oSSFamille.sfm_image)
-                            Dim img As Image = Image.FromStream(memstream)
-                            e.Value = img
+                            e.Value = Image.FromStream(memstream)
                         End If
                     End If
                 End If

@@ -119,8 +119,7 @@ Public Class XRUCommunication
             If m_listeclientRemove.Count >= 2600 Then
                 XtraMessageBox.Show("La liste de client est égale ou supérieur à 2600.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
-                Dim crit As CriteriaOperator = New InOperator("cli_code", m_listeclientRemove)
-                Me.XpCollClientSelec.Criteria = crit
+                Me.XpCollClientSelec.Criteria = New InOperator("cli_code", m_listeclientRemove)
 
                 Dim critInverse As CriteriaOperator = New NotOperator(New InOperator("cli_code", m_listeclientRemove))
                 Dim critSms As CriteriaOperator = New BinaryOperator("telSMS", "", BinaryOperatorType.NotEqual)
@@ -148,8 +147,7 @@ Public Class XRUCommunication
             If Supp() Then
                 ' Both grids are rebuilt from the reduced m_listeClient, the same way as in
                 ' Spl_Ajouter_Click.
-                Dim Critsupp As CriteriaOperator = New InOperator("cli_code", m_listeClient)
-                XpCollClientSelec.Criteria = Critsupp
+                XpCollClientSelec.Criteria = New InOperator("cli_code", m_listeClient)
 
                 Dim critInverse As CriteriaOperator = New NotOperator(New InOperator("cli_code", m_listeClient))
                 Dim critSms As CriteriaOperator = New BinaryOperator("telSMS", "", BinaryOperatorType.NotEqual)

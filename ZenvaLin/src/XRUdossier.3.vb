@@ -132,8 +132,7 @@ Partial Public Class XRUdossier
             Try
                 myStream = openFileDialog1.OpenFile()
                 If (myStream IsNot Nothing) Then
-                    Dim Chemin As String = openFileDialog1.FileName
-                    TxtCheminImage.Text = Chemin
+                    TxtCheminImage.Text = openFileDialog1.FileName
                 End If
             Catch Ex As Exception
                 MessageBox.Show("Le fichier est déjà ouvert : " & Ex.Message)
@@ -164,8 +163,7 @@ Partial Public Class XRUdossier
             Try
                 myStream = openFileDialog1.OpenFile()
                 If (myStream IsNot Nothing) Then
-                    Dim Chemin As String = openFileDialog1.FileName
-                    TextCheminEtiquette.Text = Chemin
+                    TextCheminEtiquette.Text = openFileDialog1.FileName
                 End If
             Catch Ex As Exception
                 MessageBox.Show("Le fichier est déjà ouvert : " & Ex.Message)
@@ -200,8 +198,7 @@ Partial Public Class XRUdossier
 
             If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                Dim Chemin As String = dialog.SelectedPath
-                TxtRepertoireSauv.Text = Chemin & "\"
+                TxtRepertoireSauv.Text = dialog.SelectedPath & "\"
             End If
 
         Catch Ex As Exception
@@ -218,8 +215,7 @@ Partial Public Class XRUdossier
 
             If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                Dim Chemin As String = dialog.SelectedPath
-                soc_repertoirePhotoWebTextEdit.Text = Chemin & "\"
+                soc_repertoirePhotoWebTextEdit.Text = dialog.SelectedPath & "\"
             End If
 
         Catch Ex As Exception
@@ -236,8 +232,7 @@ Partial Public Class XRUdossier
 
             If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                Dim Chemin As String = dialog.SelectedPath
-                soc_repertoireEcritureButtonEdit.Text = Chemin & "\"
+                soc_repertoireEcritureButtonEdit.Text = dialog.SelectedPath & "\"
             End If
 
         Catch Ex As Exception
@@ -253,8 +248,7 @@ Partial Public Class XRUdossier
 
             If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                Dim Chemin As String = dialog.SelectedPath
-                soc_repertoireGrilleButtonEdit.Text = Chemin & "\"
+                soc_repertoireGrilleButtonEdit.Text = dialog.SelectedPath & "\"
             End If
 
         Catch Ex As Exception
@@ -270,8 +264,7 @@ Partial Public Class XRUdossier
 
             If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                Dim Chemin As String = dialog.SelectedPath
-                soc_repertoirePhotoButtonEdit.Text = Chemin & "\"
+                soc_repertoirePhotoButtonEdit.Text = dialog.SelectedPath & "\"
             End If
 
         Catch Ex As Exception
@@ -296,8 +289,7 @@ Partial Public Class XRUdossier
             Try
                 myStream = openFileDialog1.OpenFile()
                 If (myStream IsNot Nothing) Then
-                    Dim Chemin As String = openFileDialog1.FileName
-                    cheminPhotomanquantWebTextEdit.Text = Chemin
+                    cheminPhotomanquantWebTextEdit.Text = openFileDialog1.FileName
                 End If
             Catch Ex As Exception
                 MessageBox.Show("Le fichier est déjà ouvert : " & Ex.Message)
@@ -325,8 +317,7 @@ Partial Public Class XRUdossier
             Try
                 myStream = openFileDialog1.OpenFile()
                 If (myStream IsNot Nothing) Then
-                    Dim Chemin As String = openFileDialog1.FileName
-                    soc_imgSignatureTextEdit.Text = Chemin
+                    soc_imgSignatureTextEdit.Text = openFileDialog1.FileName
                 End If
             Catch Ex As Exception
                 MessageBox.Show("Le fichier est déjà ouvert : " & Ex.Message)
@@ -363,8 +354,7 @@ Partial Public Class XRUdossier
         Try
             If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                Dim Chemin As String = dialog.SelectedPath
-                soc_repertoirePrepaCdeButtonEdit.Text = Chemin & "\"
+                soc_repertoirePrepaCdeButtonEdit.Text = dialog.SelectedPath & "\"
             End If
 
         Catch Ex As Exception

@@ -150,8 +150,7 @@ Public Class EMPLOYE
     Function PointageEnCours(uow1 As UnitOfWork) As PRODUCTION
         ' An open booking is one with no pro_datefin. Returns Nothing when there is none. If
         ' several are open, FindObject returns one of them in no defined order.
-        Dim prod As PRODUCTION = uow1.FindObject(Of PRODUCTION)(CriteriaOperator.And(New BinaryOperator("emp_code", emp_code), New NullOperator("pro_datefin")))
-        Return prod
+        Return uow1.FindObject(Of PRODUCTION)(CriteriaOperator.And(New BinaryOperator("emp_code", emp_code), New NullOperator("pro_datefin")))
     End Function
 
 End Class

@@ -69,8 +69,7 @@ Namespace Ralnono.Core
                 End If
                 ' Weeks start on Monday, and week 1 is the first week with at least four days in
                 ' the new year.
-                Dim week As Integer = DatePart("ww", dat, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
-                Return week
+                Return DatePart("ww", dat, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
             Else
                 Return 0
             End If

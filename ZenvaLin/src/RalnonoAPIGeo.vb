@@ -46,11 +46,11 @@ Public Class RalnonoAPIGeo
                     For index As Integer = 0 To fournisseur.count - 1
                         For i As Integer = 0 To fournisseur(index).codesPostaux.count - 1
                             Debug.Print(fournisseur(index).code & " - " & fournisseur(index).nom & "-" & " - " & fournisseur(index).codesPostaux(i))
-                            Dim cpaiyCommune As New Commune
-                            cpaiyCommune.Nom = fournisseur(index).nom
-                            cpaiyCommune.CodePostal = fournisseur(index).codesPostaux(i)
-                            cpaiyCommune.CodeInsee = fournisseur(index).code
-                            ArrayCommune.Add(cpaiyCommune)
+                            Dim uneCommune As New Commune
+                            uneCommune.Nom = fournisseur(index).nom
+                            uneCommune.CodePostal = fournisseur(index).codesPostaux(i)
+                            uneCommune.CodeInsee = fournisseur(index).code
+                            ArrayCommune.Add(uneCommune)
                         Next
                     Next
                 End If
@@ -93,13 +93,13 @@ Public Class RalnonoAPIGeo
                     ArrayCommune.Clear()
                     For index As Integer = 0 To fournisseur.count - 1
 
-                        Dim cpaiyCommune As New Commune
-                        cpaiyCommune.Nom = fournisseur(index).nom
+                        Dim uneCommune As New Commune
+                        uneCommune.Nom = fournisseur(index).nom
                         ' The postal code stored is the one searched for, not one read from the
                         ' answer.
-                        cpaiyCommune.CodePostal = codepostal
-                        cpaiyCommune.CodeInsee = fournisseur(index).code
-                        ArrayCommune.Add(cpaiyCommune)
+                        uneCommune.CodePostal = codepostal
+                        uneCommune.CodeInsee = fournisseur(index).code
+                        ArrayCommune.Add(uneCommune)
 
                     Next
 

@@ -361,14 +361,14 @@ Partial Public Class XRUArticle
     ''' </summary>
     Private Function sauvDocCloture(ByVal codeArt As String, ByRef ASupp As Boolean) As Boolean
         Dim oLigneDoc As DOCLIGNE
-        Dim qlofflinedoc As XPCollection(Of DOCLIGNE) = New XPCollection(Of DOCLIGNE)(UnitOfWork1)
+        Dim lignesDocCloture As XPCollection(Of DOCLIGNE) = New XPCollection(Of DOCLIGNE)(UnitOfWork1)
 
         'Lecture 
         Try
 
-            qlofflinedoc.Criteria = CriteriaOperator.And(New BinaryOperator("art_code!Key", codeArt), New BinaryOperator("doe_code.doe_cloture", True))
-            If qlofflinedoc.Count > 0 Then
-                For Each oLigneDoc In qlofflinedoc
+            lignesDocCloture.Criteria = CriteriaOperator.And(New BinaryOperator("art_code!Key", codeArt), New BinaryOperator("doe_code.doe_cloture", True))
+            If lignesDocCloture.Count > 0 Then
+                For Each oLigneDoc In lignesDocCloture
                     If codeArt = oLigneDoc.art_code.art_code Then
                         ' traitement sauvegarde
 

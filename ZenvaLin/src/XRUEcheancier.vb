@@ -222,8 +222,8 @@ Public Class XRUEcheancier
 
         If e.Valid Then
             Try
-                Dim eceh = CType(Me.GrvEcheancier.GetRow(e.RowHandle), ORDER.DOCECHEANCIER)
-                eceh.Save()
+                Dim echeance = CType(Me.GrvEcheancier.GetRow(e.RowHandle), ORDER.DOCECHEANCIER)
+                echeance.Save()
                 Me.UnitOfWork1.CommitChanges()
                 ' calculEcheance runs only after the row is committed, so it sees the new values.
                 ' The second commit stores its results, and MajEcheance makes the grid reread
@@ -290,8 +290,8 @@ Public Class XRUEcheancier
         If _return Then
 
             Try
-                Dim eceh = CType(Me.GrvEcheancier.GetRow(rowHandle), ORDER.DOCECHEANCIER)
-                eceh.Save()
+                Dim echeance = CType(Me.GrvEcheancier.GetRow(rowHandle), ORDER.DOCECHEANCIER)
+                echeance.Save()
                 Me.UnitOfWork1.CommitChanges()
                 m_oEntete.calculEcheance(Me.UnitOfWork1)
                 Me.UnitOfWork1.CommitChanges()

@@ -1,5 +1,5 @@
 Imports DevExpress.XtraReports.UI
-Imports Devexpress.Utils
+Imports DevExpress.Utils
 Imports System.Drawing.Printing
 
 

@@ -189,7 +189,7 @@ Partial Public Class XRUCommande
                 'REEDITION 
                 BarBtnRecodifier.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
 
-                'demande #9429 : bouton etiquette grp edti 
+                'bouton etiquette grp edti 
                 BarSubEtiquette.Visibility = BarItemVisibility.Never
 
                 objParameteurEdition = New ParametreurReport(UnitOfWork1,
@@ -245,7 +245,7 @@ Partial Public Class XRUCommande
                 'REEDITION 
                 BarBtnRecodifier.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
 
-                'demande #9034 : bouton de regroupement des étiquettes
+                'bouton de regroupement des étiquettes
                 BarSubEtiquette.Visibility = BarItemVisibility.Never
 
 

@@ -297,7 +297,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                         ' the weight prefix is added.
                         sName = lig.dol_designation
 
-                        '#31117 (20) - Poids sur la fiche tactile
+                        'Poids sur la fiche tactile
                         If m_voirPoidsSurStandard Then
                             ' The weight is rounded to a whole number, so 1250.4 shows as "1,250 -
                             ' " in an English culture. Those 8 characters count toward the

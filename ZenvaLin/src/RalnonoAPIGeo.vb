@@ -36,20 +36,20 @@ Public Class RalnonoAPIGeo
 
             ' Declared as Object so count, code, nom and codesPostaux resolve at run time; a
             ' missing field throws and ends up in the Catch.
-            Dim fournisseur As Object = JsonConvert.DeserializeObject(Of List(Of ExpandoObject))(rep)
+            Dim communes As Object = JsonConvert.DeserializeObject(Of List(Of ExpandoObject))(rep)
 
-            If Not IsNothing(fournisseur) Then
-                If fournisseur.count > 0 Then
+            If Not IsNothing(communes) Then
+                If communes.count > 0 Then
                     ' The list is cleared only when results arrive, so an empty answer still
                     ' returns True and leaves the caller's earlier entries in place.
                     ArrayCommune.Clear()
-                    For index As Integer = 0 To fournisseur.count - 1
-                        For i As Integer = 0 To fournisseur(index).codesPostaux.count - 1
-                            Debug.Print(fournisseur(index).code & " - " & fournisseur(index).nom & "-" & " - " & fournisseur(index).codesPostaux(i))
+                    For index As Integer = 0 To communes.count - 1
+                        For i As Integer = 0 To communes(index).codesPostaux.count - 1
+                            Debug.Print(communes(index).code & " - " & communes(index).nom & "-" & " - " & communes(index).codesPostaux(i))
                             Dim uneCommune As New Commune
-                            uneCommune.Nom = fournisseur(index).nom
-                            uneCommune.CodePostal = fournisseur(index).codesPostaux(i)
-                            uneCommune.CodeInsee = fournisseur(index).code
+                            uneCommune.Nom = communes(index).nom
+                            uneCommune.CodePostal = communes(index).codesPostaux(i)
+                            uneCommune.CodeInsee = communes(index).code
                             ArrayCommune.Add(uneCommune)
                         Next
                     Next
@@ -86,19 +86,19 @@ Public Class RalnonoAPIGeo
             If rep.Contains("502 Bad Gateway") Then
                 Return False
             End If
-            Dim fournisseur As Object = JsonConvert.DeserializeObject(Of List(Of ExpandoObject))(rep)
+            Dim communes As Object = JsonConvert.DeserializeObject(Of List(Of ExpandoObject))(rep)
 
-            If Not IsNothing(fournisseur) Then
-                If fournisseur.count > 0 Then
+            If Not IsNothing(communes) Then
+                If communes.count > 0 Then
                     ArrayCommune.Clear()
-                    For index As Integer = 0 To fournisseur.count - 1
+                    For index As Integer = 0 To communes.count - 1
 
                         Dim uneCommune As New Commune
-                        uneCommune.Nom = fournisseur(index).nom
+                        uneCommune.Nom = communes(index).nom
                         ' The postal code stored is the one searched for, not one read from the
                         ' answer.
                         uneCommune.CodePostal = codepostal
-                        uneCommune.CodeInsee = fournisseur(index).code
+                        uneCommune.CodeInsee = communes(index).code
                         ArrayCommune.Add(uneCommune)
 
                     Next

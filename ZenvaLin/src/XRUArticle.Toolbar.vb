@@ -29,12 +29,11 @@ Partial Public Class XRUArticle
 
 
     Private Sub BarBtnRecodifier_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarBtnRecodifier.ItemClick
-        Dim selectedRowHandle As Integer = -2147483646
         Dim cptUpdate As Integer
         Try
-            ' The rename is skipped only when the focused row has this handle. Any other handle
+            ' The rename is skipped only when the auto-filter row is focused. Any other handle
             ' reads art_code from the focused row.
-            If GrvArticle.FocusedRowHandle <> selectedRowHandle Then
+            If GrvArticle.FocusedRowHandle <> DevExpress.XtraGrid.GridControl.AutoFilterRowHandle Then
                 Dim code As String = GrvArticle.GetFocusedRowCellValue("art_code").ToString()
                 Dim newcode As String = XtraInputBox.Show("Voulez vous recodifier l'article " & code & " ?", "Confirmation recodification", code)
                 ' The rename runs only if the answer differs from the old code and is not empty. A
@@ -362,14 +361,14 @@ Partial Public Class XRUArticle
     ''' </summary>
     Private Function sauvDocCloture(ByVal codeArt As String, ByRef ASupp As Boolean) As Boolean
         Dim oLigneDoc As DOCLIGNE
-        Dim qlofflinedoc As XPCollection(Of DOCLIGNE) = New XPCollection(Of DOCLIGNE)(UnitOfWork1)
+        Dim lignesDocCloture As XPCollection(Of DOCLIGNE) = New XPCollection(Of DOCLIGNE)(UnitOfWork1)
 
         'Lecture 
         Try
 
-            qlofflinedoc.Criteria = CriteriaOperator.And(New BinaryOperator("art_code!Key", codeArt), New BinaryOperator("doe_code.doe_cloture", True))
-            If qlofflinedoc.Count > 0 Then
-                For Each oLigneDoc In qlofflinedoc
+            lignesDocCloture.Criteria = CriteriaOperator.And(New BinaryOperator("art_code!Key", codeArt), New BinaryOperator("doe_code.doe_cloture", True))
+            If lignesDocCloture.Count > 0 Then
+                For Each oLigneDoc In lignesDocCloture
                     If codeArt = oLigneDoc.art_code.art_code Then
                         ' traitement sauvegarde
 

@@ -52,7 +52,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job
         // Хранит токен отмены процесса поиска резервных копий.
         private CancellationTokenSource _searchCommandCancellationTokenSource;
 
-        // Хранит powiązane wyskakujące menu, aby móc go zamknąć
+        // Хранит открытое всплывающее меню, чтобы его можно было закрыть.
         private Popup _openedPopup;
 
         #endregion

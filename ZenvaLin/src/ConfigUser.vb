@@ -77,15 +77,18 @@ Public Class configUser
         ' Reads with the system's default ANSI code page rather than UTF-8. Non-ASCII values must
         ' round-trip through that same encoding.
         Dim stream_reader As New IO.StreamReader(cheminjson, System.Text.Encoding.Default)
-        Dim content As String = stream_reader.ReadToEnd()
+        Try
+            Dim content As String = stream_reader.ReadToEnd()
 
 
-        ' Replaces the empty dictionary with the parsed one. The file must hold a flat JSON object
-        ' whose keys and values are all strings.
-        dic = Newtonsoft.Json.JsonConvert.DeserializeObject(content, GetType(Dictionary(Of String, String)))
+            ' Replaces the empty dictionary with the parsed one. The file must hold a flat JSON object
+            ' whose keys and values are all strings.
+            dic = Newtonsoft.Json.JsonConvert.DeserializeObject(content, GetType(Dictionary(Of String, String)))
 
-        stream_reader.Close()
-        stream_reader.Dispose()
+        Finally
+            stream_reader.Close()
+            stream_reader.Dispose()
+        End Try
 
         Return True
     End Function

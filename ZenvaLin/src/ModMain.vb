@@ -172,7 +172,7 @@ Module ModMain
 
                         Try
                             Dim line As String
-                            Dim sR As New StreamReader(FileName)
+                            Using sR As New StreamReader(FileName)
                             line = sR.ReadLine()
 
                             ' Only the first line of the shortcut file is used, and it replaces
@@ -187,6 +187,7 @@ Module ModMain
 
                                 End If
                             Loop
+                            End Using
                         Catch ex As Exception
                             ' If the file cannot be read, the configured connection string is
                             ' kept.

@@ -11,6 +11,10 @@ Module ModTraitement
     ''' must be a criteria on document lines.
     ''' </summary>
     Sub MajArticleDispo(unitofwork1 As UnitOfWork, filtreglobal As CriteriaOperator, codeArticleStr As String)
+        Dim xpcArticles As XPCollection(Of ARTICLE) = Nothing
+        Dim XpvDispo As DevExpress.Xpo.XPView = Nothing
+        Dim XpvApprov As DevExpress.Xpo.XPView = Nothing
+        Dim xpvVente As DevExpress.Xpo.XPView = Nothing
         Try
             Dim filterTmp As CriteriaOperator = filtreglobal
             If Not String.IsNullOrEmpty(codeArticleStr) Then
@@ -19,7 +23,7 @@ Module ModTraitement
                 filterTmp = CriteriaOperator.And(filtreglobal, New BinaryOperator("art_code.art_code", codeArticleStr))
             End If
 
-            Dim xpcArticles As New XPCollection(Of ARTICLE)(unitofwork1)
+            xpcArticles = New XPCollection(Of ARTICLE)(unitofwork1)
             If Not String.IsNullOrEmpty(codeArticleStr) Then
                 xpcArticles.Criteria = New BinaryOperator("art_code", codeArticleStr)
             End If
@@ -37,7 +41,7 @@ Module ModTraitement
             unitofwork1.CommitChanges()
 
             'Calcul des quantites et poids Dispo
-            Dim XpvDispo As New DevExpress.Xpo.XPView(unitofwork1, GetType(DOCLIGNE))
+            XpvDispo = New DevExpress.Xpo.XPView(unitofwork1, GetType(DOCLIGNE))
             XpvDispo.AddProperty("art_code", "art_code", True, True)
             ' Signed sums over all document types, so the available figure is the net of every
             ' movement.
@@ -64,10 +68,9 @@ Module ModTraitement
                     End If
                 End If
             Next
-            XpvDispo.Dispose()
 
             'Calcul des quantites et poids Appros
-            Dim XpvApprov As New DevExpress.Xpo.XPView(unitofwork1, GetType(DOCLIGNE))
+            XpvApprov = New DevExpress.Xpo.XPView(unitofwork1, GetType(DOCLIGNE))
             XpvApprov.AddProperty("art_code", "art_code", True, True)
             XpvApprov.AddProperty("QteAppro", "Sum(dol_quantitesigne)", False, True)
             XpvApprov.AddProperty("PoidsAppro", "Sum(dol_poidssigne)", False, True)
@@ -87,10 +90,9 @@ Module ModTraitement
                     End If
                 End If
             Next
-            XpvApprov.Dispose()
 
             'Calcul des quantites et poids  de Ventes
-            Dim xpvVente As New DevExpress.Xpo.XPView(unitofwork1, GetType(DOCLIGNE))
+            xpvVente = New DevExpress.Xpo.XPView(unitofwork1, GetType(DOCLIGNE))
             xpvVente.AddProperty("art_code", "art_code", True, True)
             xpvVente.AddProperty("QteVente", "Sum(dol_quantitesigne)", False, True)
             xpvVente.AddProperty("PoidsVente", "Sum(dol_poidssigne)", False, True)
@@ -110,11 +112,14 @@ Module ModTraitement
                     End If
                 End If
             Next
-            xpvVente.Dispose()
-            xpcArticles.Dispose()
         Catch ex As Exception
             ' The error is logged and not rethrown; changes committed before it stay saved.
             Messaging.LogMsg(ex)
+        Finally
+            If XpvDispo IsNot Nothing Then XpvDispo.Dispose()
+            If XpvApprov IsNot Nothing Then XpvApprov.Dispose()
+            If xpvVente IsNot Nothing Then xpvVente.Dispose()
+            If xpcArticles IsNot Nothing Then xpcArticles.Dispose()
         End Try
     End Sub
 End Module

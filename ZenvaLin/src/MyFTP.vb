@@ -94,6 +94,7 @@ Public Class MyFTP
                 If (ftpClient.Connect(sHote, sPort, sUser, sPassword)) Then
                     Return True
                 Else
+                    ftpClient.Dispose()
                     Return False
                 End If
             Else
@@ -223,9 +224,8 @@ Public Class MyFTP
                         If Not ftpClient.GetFile(nomRecentLocal, nomRecentDistant) Then
                             retour = SrcType & " " & SrcFormat & " - " & SrcUser & " : Problème lors de la copie du fichier"
                         Else
-                            ' Nothing means success. The Catch also returns Nothing after its
-                            ' message box, so a Nothing result alone does not prove the file
-                            ' arrived.
+                            ' Nothing means success. The Catch returns an error text after its
+                            ' message box.
                             retour = Nothing
                         End If
 
@@ -247,7 +247,7 @@ Public Class MyFTP
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
-            Return Nothing
+            Return SrcType & " " & SrcFormat & " - " & SrcUser & " : " & ex.Message
         End Try
 
 
@@ -313,7 +313,7 @@ Public Class MyFTP
                         oExtension = Nothing
                     End If
 
-                    If oExtension.Length > 0 Then
+                    If oExtension IsNot Nothing AndAlso oExtension.Length > 0 Then
                         While fExist
 
                             If oFileinfo.IsDirectory And oFileinfo.FileName = oFtp.ftp_nomRepertoireBackup Then
@@ -474,7 +474,7 @@ Public Class MyFTP
                         oExtension = Nothing
                     End If
 
-                    If oExtension.Length > 0 Then
+                    If oExtension IsNot Nothing AndAlso oExtension.Length > 0 Then
                         While fExist
 
                             If oFileinfo.IsDirectory And oFileinfo.FileName = oFtp.ftp_nomRepertoireBackup Then
@@ -641,12 +641,12 @@ Public Class MyFTP
                                     cpt += 1
                                 End If
                             Next
-
-                            'disconnect
-                            ftpClient.Disconnect()
-                            ftpClient.Dispose()
                         End If
                     End If
+
+                    'disconnect
+                    ftpClient.Disconnect()
+                    ftpClient.Dispose()
                 Else
                     'Connexion impossible ou étrange (pb d'autorisation ?!)
                     TxtErreur &= "La connexion au serveur n'a pu aboutir." & vbCrLf
@@ -712,7 +712,7 @@ Public Class MyFTP
                     ' in TxtErreur, and the other files are still processed.
                     RepArchives = oFtp.ftp_repertoireFtp & "archives/"
 
-                    If oExtension.Length > 0 Then
+                    If oExtension IsNot Nothing AndAlso oExtension.Length > 0 Then
                         While fExist
 
                             If oFileinfo.IsDirectory And oFileinfo.FileName = oFtp.ftp_nomRepertoireBackup Then
@@ -811,6 +811,7 @@ Public Class MyFTP
 
                 If Not ftpClient.OpenDirectory() Then
                     ecritureErreur(ftpClient.LastErrorString())
+                    Deconnexion()
                     Return False
                 End If
 
@@ -871,13 +872,13 @@ Public Class MyFTP
     ''' Renommage "en l'état" d'un fichier par son nouveau nom dans le répertoire spécifié lors de la connexion
     ''' </summary>
     Public Function rename(oldName As String, newName As String) As Boolean
-        ' Returns True once connected, whatever RenameFile reports. No ChangeDirectory is done, so
+        ' Returns what RenameFile reports once connected. No ChangeDirectory is done, so
         ' relative names resolve against the server's starting directory after login.
         Try
             If Me.Connexion Then
-                ftpClient.RenameFile(oldName, newName)
+                Dim renomme As Boolean = ftpClient.RenameFile(oldName, newName)
                 Deconnexion()
-                Return True
+                Return renomme
             Else
                 Return False
             End If

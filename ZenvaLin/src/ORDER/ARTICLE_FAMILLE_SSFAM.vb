@@ -256,7 +256,7 @@ Public Class ARTICLE_FAMILLE_SSFAM
                 ' The connection comes from the "dbConnexion" app setting, not from the session's
                 ' data layer.
                 Dim connectionString As String = System.Configuration.ConfigurationManager.AppSettings("dbConnexion")
-                Dim conn As New System.Data.SqlClient.SqlConnection(connectionString)
+                Using conn As New System.Data.SqlClient.SqlConnection(connectionString)
                 Dim sqlCommand As String = ""
                 Dim objET As ARTICLE_FAMILLE_SSFAM = uow.FindObject(Of ARTICLE_FAMILLE_SSFAM)(New BinaryOperator("sfm_code", sfm_code))
                 If IsNothing(objET) Then
@@ -291,6 +291,7 @@ Public Class ARTICLE_FAMILLE_SSFAM
                 conn.Open()
                 SqlCmd.ExecuteNonQuery()
                 conn.Close()
+                End Using
             End If
         Catch ex As Exception
             Messaging.LogMsg(ex)

@@ -142,7 +142,7 @@ Namespace ORDER
                 Return fEan13
             End Get
             Set(ByVal value As String)
-                SetPropertyValue(Of String)("Ean13 ", fEan13, value)
+                SetPropertyValue(Of String)("Ean13", fEan13, value)
             End Set
         End Property
 
@@ -152,7 +152,7 @@ Namespace ORDER
                 Return fPcb
             End Get
             Set(ByVal value As String)
-                SetPropertyValue(Of String)("Pcb ", fPcb, value)
+                SetPropertyValue(Of String)("Pcb", fPcb, value)
             End Set
         End Property
 

@@ -683,9 +683,13 @@ Public Class ARTICLE_FAMILLE
 
                 cmd.Parameters.Add(param_blob)
 
-                _cnxSql.Open()
-                cmd.ExecuteNonQuery()
-                _cnxSql.Close()
+                Try
+                    _cnxSql.Open()
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cmd.Dispose()
+                    _cnxSql.Close()
+                End Try
 
             End If
         Catch ex As Exception

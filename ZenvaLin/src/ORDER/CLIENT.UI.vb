@@ -473,8 +473,8 @@ Partial Public Class CLIENT
         End Get
     End Property
     ''' <summary>
-    ''' GetCollection returns the same instance on every read for a given object. The Criteria set
-    ''' by verifDateLivFournisseur therefore stays in effect for later readers.
+    ''' GetCollection returns the same instance on every read for a given object.
+    ''' verifDateLivFournisseur filters it for one week and puts the previous Criteria back after.
     ''' </summary>
     <Association("CLIENT_JOUR_LIVRAISONReferencesCLIENT", GetType(CLIENT_JOUR_LIVRAISON))>
     Public ReadOnly Property CLIENT_JOUR_LIVRAISONs() As XPCollection(Of CLIENT_JOUR_LIVRAISON)

@@ -54,15 +54,18 @@ Partial Public Class CLIENT : Inherits XPBaseObject
         Dim iCouple As Integer = 0
         Dim isJourliv As Boolean = False
         Dim iNumSemaine As Integer = 0
+        Dim xpc As XPCollection(Of CLIENT_JOUR_LIVRAISON) = Nothing
+        Dim oldCriteria As CriteriaOperator = Nothing
         Try
             ' Stored rows are matched on this week number and on DayOfWeek, which runs from Sunday
             ' 0 to Saturday 6. clj_numSemaine and clj_numJour must use the same numbering.
             iNumSemaine = FonctionsDate.NumSemaine(dateLiv)
             iCouple = dateLiv.DayOfWeek
             Debug.Print(dateLiv.DayOfWeek)
-            Dim xpc = Me.CLIENT_JOUR_LIVRAISONs
+            xpc = Me.CLIENT_JOUR_LIVRAISONs
+            oldCriteria = xpc.Criteria
             ' This filters the cached association collection itself, so the loop below reads only
-            ' this week's rows, and the filter stays on the collection afterwards.
+            ' this week's rows; the previous filter is put back on leaving.
             xpc.Criteria = New BinaryOperator("clj_numSemaine", iNumSemaine)
             If xpc.Count > 0 Then
                 For Each ligne In Me.CLIENT_JOUR_LIVRAISONs
@@ -80,6 +83,10 @@ Partial Public Class CLIENT : Inherits XPBaseObject
         Catch ex As Exception
             LogMsg(ex)
             Return False
+        Finally
+            If xpc IsNot Nothing Then
+                xpc.Criteria = oldCriteria
+            End If
         End Try
     End Function
     ''' <summary>
@@ -293,8 +300,9 @@ Partial Public Class CLIENT : Inherits XPBaseObject
                 Next
             Catch ex As Exception
                 LogMsg(ex)
+                Throw
             End Try
-            ' Reached when no code matches or when the query fails.
+            ' Reached when no code matches.
             Return prefixe & "000001"
         End Using
     End Function

@@ -244,7 +244,7 @@ Public Class DOCECHEANCIER
     End Sub
 
     ''' <summary>
-    ''' Copies this line onto oDocEntete inside uow. Every persistent property is copied, then
+    ''' Copies this line onto oDocEntete inside uow. Every persistent property except the key is copied, then
     ''' doe_piece is taken from the target document and doe_code is repointed at it. doe_date,
     ''' doe_montantTTC and doe_tiers keep the source's values.
     ''' </summary>
@@ -259,7 +259,7 @@ Public Class DOCECHEANCIER
             For Each prop As XPMemberInfo In clsInfo.PersistentProperties
                 If prop.Name = "doe_piece" Then
                     NoDoc.SetMemberValue(prop.Name, oDocEntete.doe_piece)
-                Else
+                ElseIf Not prop.IsKey Then
                     NoDoc.SetMemberValue(prop.Name, Me.GetMemberValue(prop.Name))
                 End If
             Next

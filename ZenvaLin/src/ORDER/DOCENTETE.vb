@@ -801,6 +801,8 @@ Public Class DOCENTETE
                 ' When codeLiv matches no delivery address, clv_code is left unset on the copy.
                 m_liv_code = uow.FindObject(Of CLIENT_LIVRAISON)(New DevExpress.Data.Filtering.BinaryOperator("clv_code", codeLiv))
                 If Not IsNothing(m_liv_code) Then newDoc.SetMemberValue(memberInfo.Name, m_liv_code)
+            ElseIf memberInfo.IsKey Then
+                ' The copy keeps its own generated key.
             Else
                 newDoc.SetMemberValue(memberInfo.Name, Me.GetMemberValue(memberInfo.Name))
             End If
@@ -816,6 +818,11 @@ Public Class DOCENTETE
             .doe_dateModif = Now
             .doe_user = System.Environment.UserName
             .doe_cloture = False
+            .doe_estDocValide = False
+            .doe_estTransfertComptable = False
+            .doe_factureVente = False
+            .doe_facture = 0
+            .doe_facturePiece = Nothing
         End With
 
         Try
@@ -1137,7 +1144,7 @@ Public Class DOCENTETE
     Public Function getCheminPDF(racine As String) As String
         Dim monChemin As String
         If String.IsNullOrEmpty(racine) Then
-            racine = My.Application.Info.DirectoryPath + "PDF\"
+            racine = My.Application.Info.DirectoryPath + "\PDF\"
         End If
 
         monChemin = racine + "\"
@@ -1712,7 +1719,7 @@ Public Class DOCENTETE
                         odhecha.doe_tiers = Me.doe_tiers.cli_code
                     End If
 
-                    If odhecha.cmd_code = 0 Or IsNothing(odhecha.cmd_code) Then
+                    If oC.cmd_code = 0 Or IsNothing(oC.cmd_code) Then
                         If Not IsNothing(odossier) Then
                             odhecha.cmd_code = odossier.soc_echeanceParDefaut
                         End If

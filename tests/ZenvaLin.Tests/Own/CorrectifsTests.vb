@@ -451,4 +451,34 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ConfigFacturation_ChaqueRegleAuModeDeSonLibelle()
+        Using uow As New UnitOfWork(), fenetre As New Form(), reponses = Repondre(DialogResult.OK)
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1}
+            uow.CommitChanges()
+            dos.VerifConfigFacturation(uow, fenetre)
+            Dim regle = Function(libelle As String) uow.FindObject(Of CONDITION_MODELE_REGLEMENT)(New BinaryOperator("cmd_code.cmd_libelle", libelle))
+            Assert.Equal("Virement", regle("30 Jours Fin de mois:  Par : Virement").mre_code.mre_libelle)
+            Assert.Equal("Espèce", regle("30 jours fin de mois: le 15 Par: Espèce").mre_code.mre_libelle)
+            Assert.Equal(15, regle("30 jours fin de mois: le 15 Par: Espèce").cre_leJour)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CommandeFactureeDupliquee_LaCopieNEstNiValideeNiFacturee()
+        Dim cli = Preparer()
+        Dim uow = CType(cli.Session, UnitOfWork)
+        Dim cde = Piece(cli, 20, "CV0001", 5)
+        cde.doe_estDocValide = True
+        cde.doe_factureVente = True
+        cde.doe_facture = 99
+        cde.doe_facturePiece = "FA0001"
+        uow.CommitChanges()
+        Dim code = cde.dupliquer(uow, uow.FindObject(Of DOSSIER)(Nothing), "C001", 0, New Date(2026, 12, 20), New Date(2000, 1, 1, 12, 0, 0))
+        Dim copie = uow.GetObjectByKey(Of DOCENTETE)(code)
+        Assert.Equal({False, False}, {copie.doe_estDocValide, copie.doe_factureVente})
+        Assert.Equal(0, copie.doe_facture)
+        Assert.Null(copie.doe_facturePiece)
+    End Sub
+
 End Class

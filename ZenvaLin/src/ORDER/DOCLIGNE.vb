@@ -147,7 +147,7 @@ Public Class DOCLIGNE
             Return fatd_code
         End Get
         Set(ByVal value As ATTRIBUT_GROUPE_DETAIL)
-            SetPropertyValue("atd_code ", fatd_code, value)
+            SetPropertyValue("atd_code", fatd_code, value)
         End Set
     End Property
 
@@ -527,7 +527,7 @@ Public Class DOCLIGNE
         Next
     End Sub
     ''' <summary>
-    ''' Copies every persistent member into a new line attached to oDocEntete, taking doe_piece from
+    ''' Copies every persistent member but the key into a new line attached to oDocEntete, taking doe_piece from
     ''' that header. It commits twice; an error is logged, not thrown, and earlier commits stay.
     ''' </summary>
     Public Sub dupliquer(uow As UnitOfWork, oDocEntete As DOCENTETE)
@@ -538,6 +538,7 @@ Public Class DOCLIGNE
 
             Dim mynewobj As New DOCLIGNE(uow)
             For Each prop As DevExpress.Xpo.Metadata.XPMemberInfo In oClassInfo.PersistentProperties
+                If prop.IsKey Then Continue For
                 If prop.Name = "doe_piece" Then
                     mynewobj.SetMemberValue(prop.Name, oDocEntete.doe_piece)
                 Else

@@ -141,7 +141,7 @@ Public Class DOCPIED
     End Property
 
     ''' <summary>
-    ''' Copies every persistent member of this footer into a new footer in uow, attaches it to
+    ''' Copies every persistent member but the key of this footer into a new footer in uow, attaches it to
     ''' oDocEntete and commits uow. Errors are only logged, so the caller gets no signal that the
     ''' copy failed.
     ''' </summary>
@@ -150,6 +150,7 @@ Public Class DOCPIED
             Dim classInfo = uow.GetClassInfo(GetType(DOCPIED))
             Dim objCopy = New DOCPIED(uow)
             For Each prop As DevExpress.Xpo.Metadata.XPMemberInfo In classInfo.PersistentProperties
+                If prop.IsKey Then Continue For
 
                 ' A persistent member named doe_piece, if there is one, takes the target header's
                 ' value instead of the source's.

@@ -231,7 +231,7 @@ Public Class DOSSIER
             Return fsoc_type
         End Get
         Set(ByVal value As String)
-            SetPropertyValue("soc_type ", fsoc_type, value)
+            SetPropertyValue("soc_type", fsoc_type, value)
         End Set
     End Property
 
@@ -1429,7 +1429,7 @@ Public Class DOSSIER
             Return fsoc_hauteurTuile
         End Get
         Set(ByVal value As Integer)
-            SetPropertyValue("soc_hauteurTuile ", fsoc_hauteurTuile, value)
+            SetPropertyValue("soc_hauteurTuile", fsoc_hauteurTuile, value)
         End Set
     End Property
 
@@ -1439,7 +1439,7 @@ Public Class DOSSIER
             Return fsoc_ForcerMajusculeClient
         End Get
         Set(ByVal value As Boolean)
-            SetPropertyValue("soc_ForcerMajusculeClient ", fsoc_ForcerMajusculeClient, value)
+            SetPropertyValue("soc_ForcerMajusculeClient", fsoc_ForcerMajusculeClient, value)
         End Set
     End Property
 
@@ -1449,7 +1449,7 @@ Public Class DOSSIER
             Return fsoc_MasqueTelephone
         End Get
         Set(ByVal value As String)
-            SetPropertyValue("soc_MasqueTelephone ", fsoc_MasqueTelephone, value)
+            SetPropertyValue("soc_MasqueTelephone", fsoc_MasqueTelephone, value)
         End Set
     End Property
 
@@ -1459,7 +1459,7 @@ Public Class DOSSIER
             Return fsoc_MajCommInterneDetailLabo
         End Get
         Set(ByVal value As Boolean)
-            SetPropertyValue("soc_MajCommInterneDetailLabo ", fsoc_MajCommInterneDetailLabo, value)
+            SetPropertyValue("soc_MajCommInterneDetailLabo", fsoc_MajCommInterneDetailLabo, value)
         End Set
     End Property
 
@@ -1469,7 +1469,7 @@ Public Class DOSSIER
             Return fsoc_MotCleWebMessagePaiement
         End Get
         Set(ByVal value As String)
-            SetPropertyValue("soc_MotCleWebMessagePaiement ", fsoc_MotCleWebMessagePaiement, value)
+            SetPropertyValue("soc_MotCleWebMessagePaiement", fsoc_MotCleWebMessagePaiement, value)
         End Set
     End Property
 
@@ -1601,7 +1601,7 @@ Public Class DOSSIER
             Return fsoc_activeTypeNomenclature
         End Get
         Set(ByVal value As Boolean)
-            SetPropertyValue("soc_activeTypeNomenclature ", fsoc_activeTypeNomenclature, value)
+            SetPropertyValue("soc_activeTypeNomenclature", fsoc_activeTypeNomenclature, value)
         End Set
     End Property
 
@@ -1611,7 +1611,7 @@ Public Class DOSSIER
             Return fsoc_centralisationFichier
         End Get
         Set(ByVal value As Boolean)
-            SetPropertyValue("soc_centralisationFichier ", fsoc_centralisationFichier, value)
+            SetPropertyValue("soc_centralisationFichier", fsoc_centralisationFichier, value)
         End Set
     End Property
 
@@ -1671,7 +1671,7 @@ Public Class DOSSIER
             Return fsoc_MotCleWebErreurPaiement
         End Get
         Set(ByVal value As String)
-            SetPropertyValue("soc_MotCleWebErreurPaiement ", fsoc_MotCleWebErreurPaiement, value)
+            SetPropertyValue("soc_MotCleWebErreurPaiement", fsoc_MotCleWebErreurPaiement, value)
         End Set
     End Property
 
@@ -1809,7 +1809,7 @@ Public Class DOSSIER
 
                 ' The two branches set up the same controls, parameters and data source. A change
                 ' to one report's setup usually belongs in the other as well.
-                Dim rptLigneDocument As New XrptPreparationParCommande
+                Using rptLigneDocument As New XrptPreparationParCommande
                 ' The criterion 1=1 matches any row. The logo path is therefore read from
                 ' whichever DOSSIER the unit of work returns, not from Me.
                 Dim oDossier As DOSSIER = uow.FindObject(Of DOSSIER)(CriteriaOperator.Parse("1=1"))
@@ -1842,6 +1842,8 @@ Public Class DOSSIER
                 rptLigneDocument.ParamRgpType.Value = False
                 rptLigneDocument.CreateDocument()
                 rptLigneDocument.ExportToPdf(pathFinal)
+                If IsNothing(rptLigneDocument.XrPictureBox1.Image) = False Then rptLigneDocument.XrPictureBox1.Image.Dispose()
+                End Using
             Else
                 Dim rptLigneDocument As New XrptPreparationParCommande_sansPoid
                 If File.Exists(soc_CheminImage) Then rptLigneDocument.XrPictureBox1.Image = Image.FromFile(soc_CheminImage)
@@ -1861,6 +1863,8 @@ Public Class DOSSIER
                 rptLigneDocument.ParamRgpType.Value = False
                 rptLigneDocument.CreateDocument()
                 rptLigneDocument.ExportToPdf(pathFinal)
+                If IsNothing(rptLigneDocument.XrPictureBox1.Image) = False Then rptLigneDocument.XrPictureBox1.Image.Dispose()
+                rptLigneDocument.Dispose()
             End If
         Catch ex As Exception
             Messaging.LogMsg(ex)
@@ -1922,7 +1926,7 @@ Public Class DOSSIER
         Dim collClient As XPCollection(Of CLIENT) = New XPCollection(Of CLIENT)(uow)
         Dim i As Integer = 1
 
-        Dim collTypeCatComptable As XPCollection(Of CATEGORIE_COMPTABLE) = New XPCollection(Of CATEGORIE_COMPTABLE)(uow)
+        Dim collTypeCatComptable As XPCollection(Of TYPE_CATEGORIE_COMPTABLE) = New XPCollection(Of TYPE_CATEGORIE_COMPTABLE)(uow)
         Dim typeCatComptable As TYPE_CATEGORIE_COMPTABLE
 
         Dim collTva As XPCollection(Of TVA) = New XPCollection(Of TVA)(uow)
@@ -2129,8 +2133,6 @@ Public Class DOSSIER
                                 If (condiMod.cmd_libelle.Contains("Espèce")) Then modeReglement = uow.FindObject(Of MODE_REGLEMENT)(New BinaryOperator("mre_libelle", "Espèce"))
                                 If (condiMod.cmd_libelle.Contains("Carte bancaire")) Then modeReglement = uow.FindObject(Of MODE_REGLEMENT)(New BinaryOperator("mre_libelle", "Carte bancaire"))
 
-                                modeReglement = uow.FindObject(Of MODE_REGLEMENT)(New BinaryOperator("mre_libelle", "Chèque"))
-
                                 If IsNothing(modeReglement) = False Then
                                     .mre_code = modeReglement
                                     conditionType = uow.FindObject(Of CONDITION_TYPE)(New BinaryOperator("cte_code", "F"))
@@ -2154,8 +2156,6 @@ Public Class DOSSIER
                                 If (condiMod.cmd_libelle.Contains("Espèce")) Then modeReglement = uow.FindObject(Of MODE_REGLEMENT)(New BinaryOperator("mre_libelle", "Espèce"))
                                 If (condiMod.cmd_libelle.Contains("Carte bancaire")) Then modeReglement = uow.FindObject(Of MODE_REGLEMENT)(New BinaryOperator("mre_libelle", "Carte bancaire"))
 
-                                modeReglement = uow.FindObject(Of MODE_REGLEMENT)(New BinaryOperator("mre_libelle", "Chèque"))
-
                                 If IsNothing(modeReglement) = False Then
                                     .mre_code = modeReglement
                                     conditionType = uow.FindObject(Of CONDITION_TYPE)(New BinaryOperator("cte_code", "N"))
@@ -2178,15 +2178,13 @@ Public Class DOSSIER
                                 If (condiMod.cmd_libelle.Contains("Espèce")) Then modeReglement = uow.FindObject(Of MODE_REGLEMENT)(New BinaryOperator("mre_libelle", "Espèce"))
                                 If (condiMod.cmd_libelle.Contains("Carte bancaire")) Then modeReglement = uow.FindObject(Of MODE_REGLEMENT)(New BinaryOperator("mre_libelle", "Carte bancaire"))
 
-                                modeReglement = uow.FindObject(Of MODE_REGLEMENT)(New BinaryOperator("mre_libelle", "Chèque"))
-
                                 If IsNothing(modeReglement) = False Then
                                     .mre_code = modeReglement
                                     conditionType = uow.FindObject(Of CONDITION_TYPE)(New BinaryOperator("cte_code", "L"))
                                     If IsNothing(conditionType) = False Then .cte_code = conditionType
                                     ' Thirty days with condition type L.
                                     .cre_nbJour = 30
-                                    .cre_leJour = 0
+                                    .cre_leJour = 15
                                     .cre_solde = False
                                     .cre_repartition = 0
                                 End If

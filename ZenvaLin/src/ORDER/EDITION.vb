@@ -203,8 +203,11 @@ Public Class EDITION
                 command.Parameters.Add(Param)
 
                 oConnect.Open()
-                command.ExecuteNonQuery()
-                oConnect.Close()
+                Try
+                    command.ExecuteNonQuery()
+                Finally
+                    oConnect.Close()
+                End Try
             End If
 
             'Enregistrer Version et date

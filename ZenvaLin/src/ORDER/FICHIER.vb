@@ -170,9 +170,12 @@ Public Class FICHIER
             ' A Nothing name is sent as an empty string.
             command.Parameters.AddWithValue("@fic_nom", If(fic_nom, ""))
 
-            oConnect.Open()
-            command.ExecuteNonQuery()
-            oConnect.Close()
+            Try
+                oConnect.Open()
+                command.ExecuteNonQuery()
+            Finally
+                oConnect.Close()
+            End Try
 
             ' After an update, the key found before the write is reused. Only an insert needs a
             ' new lookup.

@@ -368,7 +368,7 @@ Public Class FTP
         ' the CLIENT reference.
         If IsNothing(ftp_fournisseur) Then msg &= "Le champ fournisseur est obligatoire." & vbCrLf
         If String.IsNullOrEmpty(ftp_extension) Then msg &= "Le champ extension est obligatoire." & vbCrLf
-        If String.IsNullOrEmpty(CStr(ftp_numLigne)) Then msg &= "Le champ N° de ligne est obligatoire." & vbCrLf
+        If ftp_numLigne = 0 Then msg &= "Le champ N° de ligne est obligatoire." & vbCrLf
         If String.IsNullOrEmpty(ftp_delimite) Then msg &= "Le champ délimité par est obligatoire." & vbCrLf
         Return msg
     End Function

@@ -66,22 +66,14 @@ Public Class MENU
             If codeProfil = 1 Or codeProfil = 99 Then menuProfil.actif = True
 
 
-            ' A failed commit is only logged, and the unsaved row stays in uow.
-            Try
-                uow.CommitChanges()
-            Catch ex As Exception
-                Messaging.LogMsg(ex)
-            End Try
+            ' A failed commit is passed on to the caller, which logs it.
+            uow.CommitChanges()
 
         Else
             ' Existing rows are reactivated only for profile 99, so an item switched off for
             ' profile 1 stays off.
             If codeProfil = 99 Then menuProfil.actif = True
-            Try
-                uow.CommitChanges()
-            Catch ex As Exception
-                Messaging.LogMsg(ex)
-            End Try
+            uow.CommitChanges()
         End If
 
     End Sub

@@ -115,9 +115,11 @@ Partial Public Class SPOOLER
             Using coll As XPCollection(Of SPOOLER) = New XPCollection(Of SPOOLER)(uow, CriteriaOperator.And(New BinaryOperator("spo_type", enumSpoolerType.IMPRESSION),
                                                                                                      New BinaryOperator("spo_estRealise", False)
                                                                                                      ))
-                ' Limits how many pending entries are loaded in this batch.
-                coll.TopReturnedObjects = nbElementAImprimer
+                ' Only printed entries count towards the batch size, so entries whose document is
+                ' gone cannot fill every batch. 0, as for TopReturnedObjects, means no limit.
+                Dim nbImprime As Integer = 0
                 For Each elemSpool As SPOOLER In coll
+                    If nbElementAImprimer > 0 AndAlso nbImprime >= nbElementAImprimer Then Exit For
                     If Not IsNothing(TxtEditLog) Then
                         TxtEditLog.Text = "Action :" & elemSpool.spo_designation
                         ' Lets the text box repaint during the loop. Other UI events can also run
@@ -134,6 +136,7 @@ Partial Public Class SPOOLER
                         ' Committing after each entry keeps the entries already printed marked as
                         ' done, even if a later one throws.
                         uow.CommitChanges()
+                        nbImprime += 1
                     End If
                 Next
             End Using

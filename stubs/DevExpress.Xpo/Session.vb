@@ -671,6 +671,11 @@ Namespace DevExpress.Xpo
             Deleted.Clear()
         End Sub
 
+        ''' <summary>A unit of work is its own transaction: rolling it back forgets its unsaved changes.</summary>
+        Public Sub RollbackTransaction()
+            DropChanges()
+        End Sub
+
         Public Sub ReloadChangedObjects()
             For Each o As XPBaseObject In Dirty.ToList()
                 If o.StoredKey IsNot Nothing Then Reload(o)

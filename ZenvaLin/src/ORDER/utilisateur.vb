@@ -235,13 +235,14 @@ Public Class UTILISATEUR
                     If Me.CodeProfil = 99 Then
                         usrsit.usi_actif = True
                     End If
-                    ' Each new row is committed on its own. A failed commit is only logged, and
-                    ' the loop goes on with the next site.
+                    ' Each new row is committed on its own. A failed commit is logged, its pending
+                    ' changes are dropped, and the loop goes on with the next site.
                     usrsit.Save()
                     Try
                         uow.CommitChanges()
                     Catch ex As Exception
                         Messaging.LogMsg(ex)
+                        uow.RollbackTransaction()
                     End Try
 
                 End If

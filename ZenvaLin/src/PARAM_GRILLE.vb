@@ -86,11 +86,12 @@ Public Class PARAM_GRILLE
                     If System.IO.File.Exists(filename) Then
                         System.IO.File.Delete(filename)
                     End If
+                    Return True
                 End If
             End If
 
         Catch ex As Exception
-            ' Every failure is logged here and not passed to the caller.
+            ' Every failure is logged here, and the caller only gets False.
             ZenvaLin.Ralnono.Core.Messaging.LogMsg(ex)
         End Try
     End Function
@@ -145,7 +146,7 @@ Public Class PARAM_GRILLE
     ''' of adding to it.
     ''' </summary>
     Public Sub memoriserLignesBase(ByVal uow As DevExpress.Xpo.UnitOfWork)
-        tabLignesBase.Clear()
+        tabLignesBase = New ArrayList
         ' The collection is built without a session argument, so its objects do not belong to uow.
         ' That is why remettreLignesBase looks each line up again by prl_code.
         Using xpColl As New DevExpress.Xpo.XPCollection(Of PARAM_LIGNE)(New DevExpress.Data.Filtering.BinaryOperator("prm_code", Me.prm_code))

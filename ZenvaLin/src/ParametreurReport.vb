@@ -299,7 +299,7 @@ Public Class ParametreurReport
                 If xpviewReport.Count > 0 Then
                     For Each rec As DevExpress.Xpo.ViewRecord In xpviewReport
                         Dim item1 As DevExpress.XtraBars.BarButtonItem = New DevExpress.XtraBars.BarButtonItem(barManager, rec("edi_nomEdition").ToString)
-                        item1.ImageOptions.SvgImage = m_imagecollection(4)
+                        If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                         If Not IsNothing(DDB) Then
                             popupMenu.AddItem(item1)
                         Else
@@ -348,42 +348,42 @@ Public Class ParametreurReport
                     Select Case m_typeDoc
                         Case 30
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Aperçu Devis")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                         Case 20
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Aperçu Bon de commande")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                         Case 10
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Aperçu Bon d'achat")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                         Case 100
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Aperçu Facture")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                         Case 110
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Aperçu Avoir")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                         Case 50
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Ticket")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Ticket"
 
                         Case 90
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Fiche article")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Article"
                         Case 40
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Etiquette par commande et par article")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Etiquette"
                         Case 105
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Préparation par article")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Prepa Art"
                         Case 109
                             ' Barquette and laboratory entries exist only when the matching
                             ' DOSSIER option is on, as in the stored-layout branch.
                             If odossier.soc_optBarquettage Then
                                 item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Préparation par article (Barquette)")
-                                item1.ImageOptions.SvgImage = m_imagecollection(4)
+                                If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                                 item1.Tag = "Prepa Barq"
                             Else
                                 item1 = Nothing
@@ -391,16 +391,16 @@ Public Class ParametreurReport
 
                         Case 106
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Préparation par commande")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Prepa CDE"
                         Case 107
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Préparation par client")
-                            item1.ImageOptions.SvgImage = m_imagecollection(4)
+                            If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Prepa Client"
                         Case 108
                             If odossier.soc_optionLabo Then
                                 item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Préparation par laboratoire")
-                                item1.ImageOptions.SvgImage = m_imagecollection(4)
+                                If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                                 item1.Tag = "Prepa lab"
                             Else
                                 item1 = Nothing
@@ -420,7 +420,7 @@ Public Class ParametreurReport
                     ' Order lists without stored layouts always get a ticket and two label sizes,
                     ' whatever type list was given.
                     item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Ticket")
-                    item1.ImageOptions.SvgImage = m_imagecollection(4)
+                    If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                     ' Matched literally in barManager_ItemClick to send type 50.
                     item1.Tag = "Ticket"
                     If Not IsNothing(DDB) Then
@@ -429,7 +429,7 @@ Public Class ParametreurReport
                         m_BarSubParam.AddItem(item1)
                     End If
                     item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Etiquette - 105mm-57mm")
-                    item1.ImageOptions.SvgImage = m_imagecollection(4)
+                    If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                     ' The tag must match the Select Case in barManager_ItemClick exactly. Both
                     ' label sizes map to type 40 there, and only the caption passed on tells them
                     ' apart.
@@ -440,7 +440,7 @@ Public Class ParametreurReport
                         m_BarSubParam.AddItem(item1)
                     End If
                     item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Etiquette - 100mm-76mm")
-                    item1.ImageOptions.SvgImage = m_imagecollection(4)
+                    If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                     item1.Tag = "Etiquette - 100mm-76mm"
                     If Not IsNothing(DDB) Then
                         popupMenu.AddItem(item1)
@@ -448,14 +448,14 @@ Public Class ParametreurReport
                         m_BarSubParam.AddItem(item1)
                     End If
                     If Not m_EstListeCommande Then
-                        m_BarSubParam.AddItem(item1).BeginGroup = True
+                        item1.Links(0).BeginGroup = True
                     End If
                 End If
             End If
 
             ' Print entry. Its caption is compared by value in the click handler.
             Dim item2 As DevExpress.XtraBars.BarButtonItem = New DevExpress.XtraBars.BarButtonItem(barManager, "Imprimer", 6)
-            item2.ImageOptions.SvgImage = m_imagecollection(6)
+            If Not IsNothing(m_imagecollection) Then item2.ImageOptions.SvgImage = m_imagecollection(6)
             If Not IsNothing(DDB) Then
                 popupMenu.AddItem(item2)
             Else
@@ -467,7 +467,7 @@ Public Class ParametreurReport
             ' therefore hides the entry.
             If Not m_EstListeCommande And IsNothing(m_filtrePrepa) And m_typeDoc <> 90 Then
                 Dim item3 As DevExpress.XtraBars.BarButtonItem = New DevExpress.XtraBars.BarButtonItem(barManager, "Envoi par mail", 5)
-                item3.ImageOptions.SvgImage = m_imagecollection(5)
+                If Not IsNothing(m_imagecollection) Then item3.ImageOptions.SvgImage = m_imagecollection(5)
                 If Not IsNothing(DDB) Then
                     popupMenu.AddItem(item3)
                 Else
@@ -556,7 +556,7 @@ Public Class ParametreurReport
                                             ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, m_typeDoc, m_codePiece, False, m_ListeCodePiece, item.Caption, fenOrigine, "", False)
                                     End Select
                                 Else
-                                    ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, m_typeDoc, m_codePiece, False, m_ListeCodePiece, item.Caption, fenOrigine, "", False)
+                                    ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, m_typeDoc, m_codePiece, False, m_ListeCodePiece, item.Caption, fenOrigine, "", estImprimer)
                                 End If
 
                             End If
@@ -700,6 +700,7 @@ Public Class ParametreurReport
                 liste.StartPosition = FormStartPosition.CenterScreen
                 liste.ShowDialog()
                 oEdition = liste.oEdition
+                liste.Dispose()
             ElseIf ListeEdition.Count = 1 Then
                 ' The record is fetched again through uow by its code, so the caller gets an
                 ' object from the same session it prints with.

@@ -53,6 +53,33 @@ Public Class EchangesFtpTests
         End Using
     End Sub
 
+    ''' <summary>Quantité de 1 200 et article sans unité : nombres EDIFACT sans séparateur de milliers, UNT juste.</summary>
+    <Fact>
+    Public Sub CommandeFournisseur_QuantitesEtNombreDeSegmentsConformes()
+        Using uow As New UnitOfWork(), boites As New BoitesDeMessage()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1}
+            Dim ftp As FTP = Fournisseur(uow, "secret")
+            Dim piece As New ARTICLE_UNITE(uow) With {.aru_libelle = "U", .art_type = "STANDARD"}
+            Dim art As New ARTICLE(uow) With {.art_code = "A1", .art_libelle = "Salade", .art_unite = piece}
+            Dim art2 As New ARTICLE(uow) With {.art_code = "A2", .art_libelle = "Radis"}
+            Dim fou1 As New ARTICLE_FOURNISSEUR(uow) With {.art_code = art, .codeFournisseur = "F001", .Ean13 = "3012345678901", .Pcb = "12", .Duan14 = "13012345678908"}
+            Dim fou2 As New ARTICLE_FOURNISSEUR(uow) With {.art_code = art2, .codeFournisseur = "F001", .Ean13 = "3012345678918", .Pcb = "6", .Duan14 = "13012345678915"}
+            Dim cde As New DOCENTETE(uow) With {.doe_piece = "CA0002", .doe_tiers = ftp.ftp_fournisseur, .dot_code = 10,
+                .doe_date = New Date(2026, 3, 2), .doe_datelivraison = New Date(2026, 3, 4), .doe_heurelivraison = New Date(2026, 3, 4, 8, 30, 0)}
+            Dim ligne As New DOCLIGNE(uow) With {.doe_code = cde, .art_code = art, .dol_quantite = 1200}
+            Dim ligne2 As New DOCLIGNE(uow) With {.doe_code = cde, .art_code = art2, .dol_quantite = 6}
+            uow.CommitChanges()
+
+            Ralnono.Core.Export.exportEnvoiFournisseur(uow, cde, Nothing)
+
+            Dim contenu As String = File.ReadAllText(Directory.GetFiles(_serveur.Dossier, "export_CA0002_*.edi").Single())
+            Assert.Contains("QTY+21:1200:PCE'", contenu)
+            Assert.Contains("PAC+100++CT::9:13012345678908'", contenu)
+            ' UNH, BGM, 2 DTM, 3 NAD ; LIN, QTY+21, QTY+59, PAC ; LIN, QTY+59, PAC ; UNS, UNT.
+            Assert.Contains("UNT+16+1'", contenu)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CatalogueFournisseur_RecupereDuFtpEtImporte()
         File.WriteAllLines(Path.Combine(_serveur.Dossier, "catalogue_F001.csv"), {

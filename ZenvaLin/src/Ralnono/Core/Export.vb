@@ -52,7 +52,6 @@ Namespace Ralnono.Core
                         'nom du ficher
                         strCheminFicErreur = strCheminFic + "export_" + oEntete.doe_piece + "_" + Now.ToString("_yyyyMMdd_hhmmss") + ".edi"
 
-                        Dim fs As New IO.StreamWriter(strCheminFicErreur)
 
                         'Entete UNB
 
@@ -114,16 +113,16 @@ Namespace Ralnono.Core
                                             If Not IsNothing(_detail.art_code.art_unite) Then
                                                 If Not String.IsNullOrEmpty(_detail.art_code.art_unite.aru_libelle) Then
                                                     If _detail.art_code.art_unite.aru_libelle.StartsWith("K") Then
-                                                        contenuFic += "QTY+21:" + _detail.dol_qtepoids.ToString("n3")
+                                                        contenuFic += "QTY+21:" + _detail.dol_qtepoids.ToString("0.000", System.Globalization.CultureInfo.InvariantCulture)
                                                         contenuFic += ":KGM'" + Chr(13) + Chr(10)
                                                     Else
-                                                        contenuFic += "QTY+21:" + dol_qte.ToString("n0")
+                                                        contenuFic += "QTY+21:" + dol_qte.ToString("0", System.Globalization.CultureInfo.InvariantCulture)
                                                         contenuFic += ":PCE'" + Chr(13) + Chr(10)
                                                     End If
+                                                    NbreLIn = NbreLIn + 1
                                                 End If
 
                                             End If
-                                            NbreLIn = NbreLIn + 1
                                             'on exprime la qte en pcb
                                             contenuFic += "QTY+59:" + oArtFou.Pcb + "'" + Chr(13) + Chr(10)
                                             NbreLIn = NbreLIn + 1
@@ -132,7 +131,7 @@ Namespace Ralnono.Core
                                             ' Cartons = quantity / pcb, and any result up to 1
                                             ' becomes 1. Example: 5 units with pcb 12 gives 0.42,
                                             ' sent as 1. 40 units with pcb 12 gives 3.33, printed
-                                            ' "n0" as 3.
+                                            ' as 3.
                                             dol_qtepcb = 0
                                             If pcb > 0 Then
                                                 dol_qtepcb = _detail.dol_quantite / pcb
@@ -141,7 +140,7 @@ Namespace Ralnono.Core
                                                 End If
                                             End If
 
-                                            contenuFic += "PAC+" + dol_qtepcb.ToString("n0") + "++CT::9:" + oArtFou.Duan14 + "'" + Chr(13) + Chr(10)
+                                            contenuFic += "PAC+" + dol_qtepcb.ToString("0", System.Globalization.CultureInfo.InvariantCulture) + "++CT::9:" + oArtFou.Duan14 + "'" + Chr(13) + Chr(10)
                                             NbreLIn = NbreLIn + 1
 
                                             ' n is the LIN line number written into the next LIN
@@ -159,12 +158,13 @@ Namespace Ralnono.Core
                         ' Cloture de fichier
                         contenuFic += "UNS+S'" + Chr(13) + Chr(10)
                         ' The 2 covers UNS and UNT themselves, so UNT holds the count from UNH to
-                        ' UNT inclusive. One article line gives 7 + 4 + 2 = 13.
+                        ' UNT inclusive. One article line with a unit gives 7 + 4 + 2 = 13.
                         NbreLIn = NbreLIn + 2
                         contenuFic += "UNT+" + NbreLIn.ToString + "+1'" + Chr(13) + Chr(10)
                         contenuFic += "UNZ+1+1'" + Chr(13) + Chr(10)
                         ' The file is written and closed before the upload, so it is complete on
                         ' disk when sent.
+                        Dim fs As New IO.StreamWriter(strCheminFicErreur)
                         fs.WriteLine(contenuFic)
                         fs.Close()
                         fs.Dispose()

@@ -34,14 +34,8 @@ Public Class ExportExcel
 
     Public Shared Sub apercuPivotGrid(uow As UnitOfWork, oGrid As PivotGridControl, nomFichier As String)
         Try
-            Dim fileName As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\" + nomFichier
-            Dim opt As New PivotXlsxExportOptions()
-            ' WYSIWYG keeps the pivot layout as shown on screen rather than as raw data.
-            opt.ExportType = DevExpress.Export.ExportType.WYSIWYG
-            ' Opens a preview window instead of writing the file.
+            ' Only a print preview: no file is written or opened (exporterPivotGrid does that).
             oGrid.ShowRibbonPrintPreview()
-
-            Process.Start(fileName, "")
         Catch ex As Exception
             If ex.Message.Contains("used by another process") Or ex.Message.Contains("un autre processus") Then
                 DevExpress.XtraEditors.XtraMessageBox.Show("Le fichier est en cours d'utilisation.", "Export impossible", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)

@@ -52,10 +52,14 @@ Public Class Fichier
     Public Shared Function GetImage(ByVal nomfichier As String) As Image
         If IO.File.Exists(nomfichier) Then
 
-            Dim fs As New System.IO.FileStream(nomfichier, IO.FileMode.Open)
-            Dim returnimage = Image.FromStream(fs)
-            fs.Close()
-            Return returnimage
+            Using fs As New System.IO.FileStream(nomfichier, IO.FileMode.Open)
+                Dim ms As New IO.MemoryStream()
+                fs.CopyTo(ms)
+                ms.Position = 0
+                Dim returnimage = Image.FromStream(ms)
+                fs.Close()
+                Return returnimage
+            End Using
         Else
             Return Nothing
         End If
@@ -106,6 +110,8 @@ Public Class Fichier
         Catch ex As Exception
             Messaging.LogMsg(ex)
             Return ""
+        Finally
+            dialog.Dispose()
         End Try
 
     End Function

@@ -101,4 +101,19 @@ Public Class ChaineFacturesTests
         End Try
     End Sub
 
+    ''' <summary>Échéance à 30 jours net, arrêté au 25 : une facture du 28 compte du 1er du mois suivant.</summary>
+    <Fact>
+    Public Sub EcheanceNetApresLeJourArrete_DateCalculee()
+        Using uow As New UnitOfWork()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1, .soc_mars = 25}
+            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
+            Dim net As New CONDITION_TYPE(uow) With {.cte_code = "N", .cte_libelle = "Net"}
+            Dim modele As New CLIENT_MODELE_REGLEMENT(uow) With {.cli_code = cli, .ccr_pardefaut = True, .ccr_solde = True, .cte_code = net, .ccr_nbJour = 30}
+            Dim facture As New DOCENTETE(uow) With {.doe_piece = "FA0001", .doe_tiers = cli, .dot_code = 100, .doe_date = New Date(2026, 3, 28)}
+            uow.CommitChanges()
+            facture.calculEcheance(uow)
+            Assert.Equal(New Date(2026, 5, 1), New XPCollection(Of DOCECHEANCIER)(uow).Single().deh_dateEcheance)
+        End Using
+    End Sub
+
 End Class

@@ -165,6 +165,9 @@ Namespace Ralnono.Core
                     If MaxJour <> 0 Then
                         If DatePiece.Day <= MaxJour Then
                             MADATE = DatePiece.AddDays(NbJours)
+                        Else
+                            ' Past the cutoff, the days count from the first day of the next month.
+                            MADATE = GetFirstDateOfMonth(DatePiece.AddMonths(1)).AddDays(NbJours)
                         End If
                     Else
                         MADATE = DatePiece

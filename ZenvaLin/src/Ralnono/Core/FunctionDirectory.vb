@@ -18,32 +18,33 @@ Public Class FunctionDirectory
 
         ' A parameterless UnitOfWork goes through XpoDefault's data layer, so the lookup reads
         ' whichever base was last set there.
-        Dim session As New UnitOfWork
-        Dim fichiersocit As SysFichier = session.FindObject(Of SysFichier)(New BinaryOperator("fic_code", codeChemin))
+        Using session As New UnitOfWork
+            Dim fichiersocit As SysFichier = session.FindObject(Of SysFichier)(New BinaryOperator("fic_code", codeChemin))
 
-        If Not IsNothing(fichiersocit) Then
-            If Not String.IsNullOrEmpty(fichiersocit.fic_chemin) Then
-                If Not IO.Directory.Exists(fichiersocit.fic_chemin) Then
-                    IO.Directory.CreateDirectory(fichiersocit.fic_chemin)
+            If Not IsNothing(fichiersocit) Then
+                If Not String.IsNullOrEmpty(fichiersocit.fic_chemin) Then
+                    If Not IO.Directory.Exists(fichiersocit.fic_chemin) Then
+                        IO.Directory.CreateDirectory(fichiersocit.fic_chemin)
+                    End If
+                    Return fichiersocit.fic_chemin
                 End If
-                Return fichiersocit.fic_chemin
+                Exit Function
             End If
-            Exit Function
-        End If
 
-        Select Case codeChemin
+            Select Case codeChemin
 
-            Case "REPLOG"
+                Case "REPLOG"
 
-                ' The folder is created under the user's Documents when no SysFichier record
-                ' exists.
-                Dim repso = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Lumis Traiteur\Log\"
-                If Not IO.Directory.Exists(repso) Then
-                    IO.Directory.CreateDirectory(repso)
-                End If
-                Return repso
+                    ' The folder is created under the user's Documents when no SysFichier record
+                    ' exists.
+                    Dim repso = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Lumis Traiteur\Log\"
+                    If Not IO.Directory.Exists(repso) Then
+                        IO.Directory.CreateDirectory(repso)
+                    End If
+                    Return repso
 
-        End Select
+            End Select
+        End Using
     End Function
 
     ''' <summary>

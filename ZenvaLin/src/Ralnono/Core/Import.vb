@@ -220,6 +220,7 @@ Public Class Import
                     For Each oFtp In oXPCollectionFtp
                         If Not IsNothing(oFtp) Then
                             clientFtp = New MyFTP(oFtp.ftp_hote, oFtp.ftp_port, oFtp.ftp_user, oFtp.ftp_mdp, oFtp.ftp_ttl, oFtp.ftp_ssh)
+                            CodeClientCadencier = ""
                             If Not IsNothing(oFtp.ftp_fournisseur) Then
                                 CodeClientCadencier = oFtp.ftp_fournisseur.EDI_codeCadencier
                             End If
@@ -294,7 +295,9 @@ Public Class Import
                                                                     If Not String.IsNullOrEmpty(tableauString(0)) Then
                                                                         ' Rows for any other client code are skipped
                                                                         ' silently and produce no error line.
-                                                                        If CodeClientCadencier = tableauString(0) Then
+                                                                        If CodeClientCadencier = tableauString(0) AndAlso tableauString.Length < 16 Then
+                                                                            erreurs &= vbTab & " -ligne " & numLigne & " :  la ligne n'est pas conforme" & vbNewLine
+                                                                        ElseIf CodeClientCadencier = tableauString(0) Then
                                                                             ' Matching rows need at least 16 fields, since
                                                                             ' indexes up to 15 are read below. Column 5 holds
                                                                             ' the article label.
@@ -332,7 +335,7 @@ Public Class Import
 
 
                                                                                             If Not String.IsNullOrEmpty(tableauString(3)) Then
-                                                                                                oArticle = uow.FindObject(Of ARTICLE)(New BinaryOperator("art_code", tableauString(3)))
+                                                                                                oArticle = uow.FindObject(Of ARTICLE)(New BinaryOperator("art_code", Chaine.tronquer(tableauString(3), 30)))
                                                                                                 If oArticle Is Nothing Then
                                                                                                     oArticle = New ARTICLE(uow)
                                                                                                     oArticle.art_code = Chaine.tronquer(tableauString(3), 30)
@@ -908,7 +911,7 @@ Public Class Import
         Dim numLigne As Integer = 0
         Dim leRepertoire As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
         Dim CreationArticleOK As Boolean = True
-        Dim ligneLue As StreamReader
+        Dim ligneLue As StreamReader = Nothing
         Dim myLine As String
 
         'lance fenetre dexplorateur
@@ -980,10 +983,9 @@ Public Class Import
                             If numLigne <> 0 Then
 
                                 Dim myArgLines() As String = myLine.Split(";")
-                                ' Nine fields let a row in, but index 9 (sale price) is read
-                                ' unconditionally, so rows need at least 10 fields. Columns from
-                                ' index 10 onward are optional.
-                                If myArgLines.Length >= 9 Then
+                                ' Rows need at least 10 fields, since index 9 (sale price) is
+                                ' read unconditionally. Columns from index 10 onward are optional.
+                                If myArgLines.Length >= 10 Then
 
                                     Debug.Print("Article : " & numLigne)
 
@@ -1000,6 +1002,7 @@ Public Class Import
                                             oFamille.fam_libelle = Chaine.tronquer(myArgLines(0), 50)
                                             uow.CommitChanges()
                                         End If
+                                        oSousFamille = Nothing
                                         If Not String.IsNullOrEmpty(myArgLines(1)) Then
                                             oSousFamille = uow.FindObject(Of ARTICLE_FAMILLE_SSFAM)(CriteriaOperator.And(New BinaryOperator("fam_code", oFamille.fam_code), New BinaryOperator("sfm_designation", Chaine.tronquer(myArgLines(1), 50))))
 
@@ -1092,6 +1095,8 @@ Public Class Import
                                             If IsNumeric(myArgLines(8)) Then
                                                 If CDec(myArgLines(8)) >= 0 Then
                                                     prixAchat = CDec(myArgLines(8))
+                                                Else
+                                                    prixAchat = 0
                                                 End If
                                             Else
                                                 prixAchat = 0
@@ -1105,6 +1110,8 @@ Public Class Import
                                             If IsNumeric(myArgLines(9)) Then
                                                 If CDec(myArgLines(9)) >= 0 Then
                                                     prixVente = CDec(myArgLines(9))
+                                                Else
+                                                    prixVente = 0
                                                 End If
                                             Else
                                                 prixVente = 0
@@ -1161,9 +1168,9 @@ Public Class Import
                                                 End If
                                             End If
 
-                                            ' Attributs is cleared only after a successful commit,
-                                            ' so each row's attributes apply to that row's article
-                                            ' only.
+                                            ' Attributs is cleared on every row, so each row's
+                                            ' attributes apply to that row's article only.
+                                            Attributs = ""
                                             If myArgLines.Length > 14 Then
                                                 If Not String.IsNullOrEmpty(myArgLines(14)) Then
                                                     Attributs = myArgLines(14).ToString
@@ -1177,7 +1184,7 @@ Public Class Import
                                         If CreationArticleOK Then
 
                                             If Not String.IsNullOrEmpty(myArgLines(2)) Then
-                                                oArticle = uow.FindObject(Of ARTICLE)(New BinaryOperator("art_code", myArgLines(2)))
+                                                oArticle = uow.FindObject(Of ARTICLE)(New BinaryOperator("art_code", Chaine.tronquer(myArgLines(2), 30)))
                                                 If oArticle Is Nothing Then
                                                     oArticle = New ARTICLE(uow)
                                                     oArticle.art_code = Chaine.tronquer(myArgLines(2), 30)
@@ -1189,7 +1196,7 @@ Public Class Import
                                                 ' prefix, e.g. "FR" and "LG" give "FRLG". When both
                                                 ' are empty, the dossier's soc_prefixeArticle is
                                                 ' used.
-                                                prefixeCodeFamilleSousFamille = oFamille.fam_prefixe & oSousFamille.sfm_prefixe
+                                                prefixeCodeFamilleSousFamille = oFamille.fam_prefixe & If(oSousFamille IsNot Nothing, oSousFamille.sfm_prefixe, "")
 
                                                 If String.IsNullOrEmpty(prefixeCodeFamilleSousFamille) Then
                                                     prefixeCodeFamilleSousFamille = prefixeCodeArticle
@@ -1238,6 +1245,8 @@ Public Class Import
                                         erreurs &= vbTab & " -ligne " & numLigne & " :  famille absente" & vbNewLine
                                     End If
 
+                                Else
+                                    erreurs &= vbTab & " -ligne " & numLigne & " :  la ligne n'est pas conforme" & vbNewLine
                                 End If
                             End If
                         End If
@@ -1267,6 +1276,7 @@ Public Class Import
                 Catch ex As Exception
                     waitForm.CloseWait(oform)
                     LogMsg(ex)
+                    If ligneLue IsNot Nothing Then ligneLue.Close()
                 End Try
             End If
         End If
@@ -1359,10 +1369,9 @@ Public Class Import
                     If Not String.IsNullOrEmpty(myLine) Then
 
                         Dim myArgLines() As String = myLine.Split(";")
-                        ' Nine fields are enough to enter, but indexes up to 9 are read below, or
-                        ' 10 for a "Sélection" file. Complete rows therefore carry 10 or 11
-                        ' fields.
-                        If myArgLines.Length >= 9 Then
+                        ' Indexes up to 9 are read below, or 10 for a "Sélection" file, so
+                        ' complete rows carry 10 or 11 fields.
+                        If myArgLines.Length >= If(isSelectiveFile, 11, 10) Then
                             Debug.Print("Article : " & numLigne)
 
                             If isSelectiveFile Then
@@ -1509,6 +1518,8 @@ Public Class Import
                             Else
                                 erreurs &= vbTab & " -ligne " & numLigne & " :  Code article inexistant." & vbNewLine
                             End If
+                        Else
+                            erreurs &= vbTab & " -ligne " & numLigne & " :  la ligne n'est pas conforme" & vbNewLine
                         End If
 
                     End If
@@ -1557,7 +1568,7 @@ Public Class Import
         Dim repertoire As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
         Dim erreurs As String = ""
         Dim CreationArticleOK As Boolean = True
-        Dim ligneLue As StreamReader
+        Dim ligneLue As StreamReader = Nothing
         Dim myLine As String
         Dim ordre As Integer = 10
 
@@ -1594,9 +1605,9 @@ Public Class Import
                             numLigne = numLigne + 1
                             If numLigne <> 0 Then
                                 Dim myArgLines() As String = myLine.Split(";")
-                                ' Four fields let a row in, but index 5 (forced price) is read
-                                ' further down, so every row needs six fields.
-                                If myArgLines.Length >= 4 Then
+                                ' Every row needs six fields, since index 5 (forced price) is
+                                ' read further down.
+                                If myArgLines.Length >= 6 Then
                                     ' The wait form is shown again on every row to update its
                                     ' caption with the current line and group.
                                     waitForm.ShowWait(oform, "Import Attributs Ligne " & numLigne & " Article:" & myArgLines(0))
@@ -1662,11 +1673,14 @@ Public Class Import
                                         uow1.CommitChanges()
 
                                     End If
+                                Else
+                                    erreurs &= vbTab & " -ligne " & numLigne & " :  la ligne n'est pas conforme" & vbNewLine
                                 End If
                             End If
                         End If
                         myLine = ligneLue.ReadLine()
                     End While
+                    ligneLue.Close()
 
                     If erreurs.Length > 0 Then
                         Dim nomFichier As String = repertoire & "\erreurImportAttributs_" & Now.ToString("_yyyyMMdd_hhmmss") & ".txt"
@@ -1682,7 +1696,9 @@ Public Class Import
                     End If
 
                 Catch ex As Exception
+                    waitForm.CloseWait(oform)
                     LogMsg(ex)
+                    If ligneLue IsNot Nothing Then ligneLue.Close()
                 End Try
             End If
         End If
@@ -1852,9 +1868,9 @@ Public Class Import
                             ' name.
                             If myArgLines.Length >= 2 Then
                                 If Not String.IsNullOrEmpty(myArgLines(0)) Then
-                                    ' The lookup uses the raw code, while a new client stores it
-                                    ' truncated to 30 characters.
-                                    oClient = uow.FindObject(Of CLIENT)(New BinaryOperator("cli_code", myArgLines(0)))
+                                    ' The lookup applies the same 30-character truncation as the
+                                    ' stored code.
+                                    oClient = uow.FindObject(Of CLIENT)(New BinaryOperator("cli_code", Chaine.tronquer(myArgLines(0), 30)))
                                     If oClient Is Nothing Then
                                         oClient = New CLIENT(uow)
                                         oClient.cli_code = Chaine.tronquer(myArgLines(0), 30)
@@ -1976,6 +1992,7 @@ Public Class Import
                     End If
 
                 Catch ex As Exception
+                    waitForm.CloseWait(oform)
                     LogMsg(ex)
                 End Try
             End If

@@ -114,4 +114,46 @@ Public Class ImpressionTests
         Assert.Contains(String.Format("{0:n2}", 20D), texte)
     End Sub
 
+    <Fact>
+    Public Sub EtiquettesDeDeuxCommandes_ChaqueCopieASonNumero_SansLigneAjoutee()
+        Dim codes As New ArrayList
+        Dim chemin As String = Path.Combine(Dossier, "Etiquette.repx")
+        Using uow As New UnitOfWork()
+            codes.Add(CreerPiece(uow, 20, "CV0001", False, True))
+            Dim cli As CLIENT = uow.GetObjectByKey(Of CLIENT)("C001")
+            Dim art As ARTICLE = uow.GetObjectByKey(Of ARTICLE)("PL00001")
+            Dim doc As New DOCENTETE(uow) With {.doe_piece = "CV0002", .doe_tiers = cli, .dot_code = 20, .doe_date = New Date(2026, 3, 2)}
+            Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .art_code = art, .dol_designation = "Plateau", .dol_quantite = 1, .dol_imprimer = True}
+            uow.CommitChanges()
+            codes.Add(doc.doe_code)
+            For Each piece As DOCENTETE In New XPCollection(Of DOCENTETE)(uow)
+                piece.doe_nbEtiquette = 2
+            Next
+            ' Etiquette : une ligne par copie, avec son tagEdition.
+            Dim etat As New XtraReport()
+            Dim texte As New XRLabel With {.Name = "XrTag", .SizeF = New SizeF(500, 20)}
+            texte.DataBindings.Add(New XRBinding("Text", Nothing, "tagEdition"))
+            Dim detail As New DetailBand With {.Name = "Detail", .HeightF = 20}
+            detail.Controls.Add(texte)
+            etat.Bands.Add(detail)
+            etat.SaveLayout(chemin)
+            Dim edition As New EDITION(uow) With {.edi_typeEdition = 40, .edi_nomEdition = "Etiquette", .edi_poid = False, .edi_Multi = True, .edi_cheminFichier = chemin}
+            uow.CommitChanges()
+        End Using
+
+        Dim pdf As String = Path.Combine(Dossier, "etiquettes.pdf")
+        Using uow As New UnitOfWork()
+            Assert.True(ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, 40, CInt(codes(0)), False, codes, "Etiquette", Nothing, pdf))
+            uow.CommitChanges()
+        End Using
+        Dim imprime As String = File.ReadAllText(pdf, Encoding.GetEncoding(28591))
+
+        For Each copie As String In {"CV0001_1", "CV0001_2", "CV0002_1", "CV0002_2"}
+            Assert.Contains(copie, imprime)
+        Next
+        Using uow As New UnitOfWork()
+            Assert.Equal(2, New XPCollection(Of DOCLIGNE)(uow).Count)
+        End Using
+    End Sub
+
 End Class

@@ -128,6 +128,10 @@ Public Class Imprimer
                         End If
                         If IsNothing(odoss) = False Then
                             Dim ListeOfObjetsToPrint As New ArrayList()
+                            ' Label copies are made in a unit of work of their own that is never
+                            ' committed, so the commits on uow (majMontantHT of the next piece)
+                            ' do not save them as new lines.
+                            Dim uowEtiquettes As UnitOfWork = If(oEdition.edi_typeEdition = 40, New UnitOfWork(uow.DataLayer), Nothing)
                             Dim oDocEntete As DOCENTETE
                             For Each codePiece As Integer In listeCodePiece
 
@@ -188,7 +192,7 @@ Public Class Imprimer
                                             ' with two labels that gives P7_1 and P7_2.
                                             For index = 1 To oDocEntete.doe_nbEtiquette
                                                 For Each oDocLigne As DOCLIGNE In xpcollLigne
-                                                    Dim oDocLigneClone As DOCLIGNE = oDocLigne
+                                                    Dim oDocLigneClone As DOCLIGNE = uowEtiquettes.GetObjectByKey(Of DOCLIGNE)(oDocLigne.dol_code).clone()
                                                     oDocLigneClone.tagEdition = oDocEntete.doe_piece & "_" & index.ToString
                                                     Debug.Print(oDocEntete.doe_piece & " " & oDocLigne.dol_designation & " " & oDocLigne.tagEdition)
                                                     ListeOfObjetsToPrint.Add(oDocLigneClone)
@@ -211,6 +215,7 @@ Public Class Imprimer
                             If oEdition.edi_typeEdition = 40 Then
                                 monReport.DataSource = ListeOfObjetsToPrint
                                 monReport.CreateDocument()
+                                uowEtiquettes.Dispose()
 
 
                                 NewXtraReport.Pages.AddRange(monReport.Pages)

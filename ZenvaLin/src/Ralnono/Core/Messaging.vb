@@ -106,12 +106,13 @@ Namespace Ralnono.Core
 
         Public Shared Function displayDateDoc(typeDoc As Integer, oEntete As DOCENTETE) As Date
             Try
-                Dim frmDate As XInputDateDoc = New XInputDateDoc(typeDoc, oEntete)
-                frmDate.StartPosition = FormStartPosition.CenterScreen
-                frmDate.ShowDialog()
-                ' The date is read whether the dialog was confirmed or closed. .Date drops the
-                ' time.
-                Return frmDate.MyDateDoc.Date
+                Using frmDate As XInputDateDoc = New XInputDateDoc(typeDoc, oEntete)
+                    frmDate.StartPosition = FormStartPosition.CenterScreen
+                    frmDate.ShowDialog()
+                    ' The date is read whether the dialog was confirmed or closed. .Date drops the
+                    ' time.
+                    Return frmDate.MyDateDoc.Date
+                End Using
             Catch ex As Exception
                 LogMsg(ex)
                 ' On error the result is the default Date, which DateIsnothing detects.

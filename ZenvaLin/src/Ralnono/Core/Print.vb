@@ -53,7 +53,13 @@ Namespace Ralnono.Core
 
             ' Same page setup as the preview, but no form is shown. The file at cheminPDF is
             ' written directly.
-            link.ExportToPdf(cheminPDF)
+            Try
+                link.ExportToPdf(cheminPDF)
+            Finally
+                Dim ps As PrintingSystemBase = link.PrintingSystemBase
+                link.Dispose()
+                If ps IsNot Nothing Then ps.Dispose()
+            End Try
         End Sub
 
         ''' <summary>

@@ -289,6 +289,27 @@ Public Class CorrectifsTests
     End Sub
 
     <Fact>
+    Public Sub NumerotationPersoSansPrefixe_DeuxCommandes_NumerosSuivis()
+        Dim cli = Preparer()
+        Dim uow As UnitOfWork = CType(cli.Session, UnitOfWork)
+        Dim dos As DOSSIER = uow.GetObjectByKey(Of DOSSIER)(1)
+        dos.soc_numerotationAutoPerso = True
+        ' Le type de pièce tel que MajTypeDoc le crée : ni préfixe, ni format de date, ni largeur.
+        If uow.GetObjectByKey(Of DOCTYPE)(20) Is Nothing Then
+            Dim dot As New DOCTYPE(uow) With {.dot_code = 20, .dot_titre = "CommandeVente"}
+        End If
+        uow.CommitChanges()
+        Dim an As String = Now.ToString("yy")
+
+        Dim premier As String = Ralnono.Core.Process.NumAutoDoc(uow, dos, 20, Nothing)
+        Dim doc As New DOCENTETE(uow) With {.doe_piece = premier, .doe_tiers = cli, .dot_code = 20}
+        uow.CommitChanges()
+
+        Assert.Equal("CDE" & an & "00001", premier)
+        Assert.Equal("CDE" & an & "00002", Ralnono.Core.Process.NumAutoDoc(uow, dos, 20, Nothing))
+    End Sub
+
+    <Fact>
     Public Sub CommandeAchat_EnvoyeeAuFtpDuFournisseur()
         Dim uow = CType(Preparer(True).Session, UnitOfWork)
         Using serveur As PairLocal = PairLocal.Ftp("fournisseur", "secret"), reponses As New Timer With {.Interval = 100}

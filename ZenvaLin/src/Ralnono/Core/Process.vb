@@ -281,10 +281,14 @@ Namespace Ralnono.Core
                             ' gives width 5, 100000 >= 43, so CDE00042.
                             If zero >= CLng(CDbl(sufix) + 2) Then
                                 valueMax = prefixNum & Format(CLng(CDbl(sufix) + 1), New String("0", nbreCaract))
+                            ElseIf prefixNum.Length > 1 Then
+                                ' A prefix of several characters is kept whole and the number
+                                ' grows by one digit.
+                                valueMax = prefixNum & Format(CLng(CDbl(sufix) + 1), New String("0", nbreCaract))
                             Else
-                                ' When the width is used up, or there are no digits, the code
-                                ' moves to the letter after the prefix's first character and
-                                ' restarts at 001, e.g. A999 becomes B001.
+                                ' With a one-character prefix, when the width is used up, or there
+                                ' are no digits, the code moves to the next letter and restarts at
+                                ' 001, e.g. A999 becomes B001.
                                 valueMax = Chr(Asc(prefixNum.Substring(0)) + 1) & "001"
                             End If
 
@@ -303,7 +307,8 @@ Namespace Ralnono.Core
                     Return valueMax
                 End If
             Catch ex As Exception
-                ' Errors are not logged here; callers get an empty string.
+                ' Errors are logged here; callers get an empty string.
+                Messaging.LogMsg(ex)
                 Return ""
             End Try
 
@@ -317,7 +322,8 @@ Namespace Ralnono.Core
         ''' </summary>
         Public Shared Function PrefixNumAuto(docType As Integer, uow As UnitOfWork, ByRef newSaisieMax As String, ByRef longPref As Integer) As String
             Dim now1 As Date = DateTime.Now
-            ' Returned as is when the document type is not found or an error occurs.
+            ' Returned as is when an error occurs, or when the document type is not found and no
+            ' piece of this series exists yet.
             Dim newSaisie As String = "CDE" & now1.ToString("yy") & "00001"
             Dim tailleMax As Integer = 7
             longPref = 3 ' 'preface CDE
@@ -336,24 +342,39 @@ Namespace Ralnono.Core
                         newSaisieMax = newSaisie
                         longPref = Len(newSaisie)
                     End If
+                    Dim nbreCaract As Integer = oDocType.dot_numAutoNbreCaract
+                    If String.IsNullOrEmpty(oDocType.dot_numAutoPrefixe) AndAlso String.IsNullOrEmpty(oDocType.dot_numAutoFormatDate) Then
+                        ' Without prefix or date format the default series is used: CDE, the year
+                        ' and, unless a width is set, five digits as in the default number.
+                        newSaisie = "CDE" & now1.ToString("yy")
+                        longPref = Len(newSaisie)
+                        If nbreCaract = 0 Then nbreCaract = 4
+                    End If
 
-                    ' The numeric part is dot_numAutoNbreCaract zeros plus a final digit, hence
-                    ' the + 1.
-                    longPref += oDocType.dot_numAutoNbreCaract + 1 'longueur Prefixe + longueur du numero
+                    ' The numeric part is nbreCaract zeros plus a final digit, hence the + 1.
+                    longPref += nbreCaract + 1 'longueur Prefixe + longueur du numero
 
                     Dim xpVxPiece As New XPView(uow, GetType(DOCENTETE)) 'DECLA
                     xpVxPiece.AddProperty("Piece", "doe_piece", False, True, SortDirection.Descending)
                     xpVxPiece.Criteria = New BinaryOperator("doe_piece", newSaisie & "%", BinaryOperatorType.Like)
                     If xpVxPiece.Count = 0 Then
-                        If oDocType.dot_numAutoNbreCaract <> 0 Then
-                            For ind As Integer = 1 To oDocType.dot_numAutoNbreCaract
+                        If nbreCaract <> 0 Then
+                            For ind As Integer = 1 To nbreCaract
                                 newSaisie = newSaisie & "0"
-                                If ind = oDocType.dot_numAutoNbreCaract Then
+                                If ind = nbreCaract Then
                                     newSaisie = newSaisie & "1"
                                 End If
                                 newSaisieMax = newSaisieMax & "9"
                             Next
                         End If
+                    End If
+                Else
+                    longPref = Len(newSaisie)
+                    Dim xpVxDefaut As New XPView(uow, GetType(DOCENTETE)) 'DECLA
+                    xpVxDefaut.AddProperty("Piece", "doe_piece", False, True, SortDirection.Descending)
+                    xpVxDefaut.Criteria = CriteriaOperator.Parse("Len(doe_piece) = ? AND doe_piece LIKE ?", longPref, "CDE" & now1.ToString("yy") & "%")
+                    If xpVxDefaut.Count > 0 Then
+                        newSaisie = "CDE" & now1.ToString("yy")
                     End If
                 End If
 
@@ -386,17 +407,23 @@ Namespace Ralnono.Core
                         newSaisieMax = newSaisie
                         longPref = Len(newSaisie)
                     End If
+                    Dim nbreCaract As Integer = oSiteCfg.sitnum_NbreCaract
+                    If String.IsNullOrEmpty(oSiteCfg.sitnum_prefixe) AndAlso String.IsNullOrEmpty(oSiteCfg.sitnum_formatDate) Then
+                        newSaisie = "CDE" & now1.ToString("yy")
+                        longPref = Len(newSaisie)
+                        If nbreCaract = 0 Then nbreCaract = 4
+                    End If
 
-                    longPref += oSiteCfg.sitnum_NbreCaract + 1 'longueur Prefixe + longueur du numero
+                    longPref += nbreCaract + 1 'longueur Prefixe + longueur du numero
 
                     Dim xpVxPiece As New XPView(uow, GetType(DOCENTETE)) 'DECLA
                     xpVxPiece.AddProperty("Piece", "doe_piece", False, True, SortDirection.Descending)
                     xpVxPiece.Criteria = New BinaryOperator("doe_piece", newSaisie & "%", BinaryOperatorType.Like)
                     If xpVxPiece.Count = 0 Then
-                        If oSiteCfg.sitnum_NbreCaract <> 0 Then
-                            For ind As Integer = 1 To oSiteCfg.sitnum_NbreCaract
+                        If nbreCaract <> 0 Then
+                            For ind As Integer = 1 To nbreCaract
                                 newSaisie = newSaisie & "0"
-                                If ind = oSiteCfg.sitnum_NbreCaract Then
+                                If ind = nbreCaract Then
                                     newSaisie = newSaisie & "1"
                                 End If
                                 newSaisieMax = newSaisieMax & "9"
@@ -487,9 +514,9 @@ Namespace Ralnono.Core
                 If xpColl.Count = 0 Then
                     sqlString = "" : newCode = l_lng
                 Else
-                    ' The number is read from the fourth character on, whatever the prefix length.
-                    If IsNumeric(xpColl(0).cli_code.Substring(3)) Then
-                        l_cpt = CInt(xpColl(0).cli_code.Substring(3))
+                    ' The number is read from the character after the prefix on.
+                    If IsNumeric(xpColl(0).cli_code.Substring(prefixe.Length)) Then
+                        l_cpt = CInt(xpColl(0).cli_code.Substring(prefixe.Length))
                         ' The prefix sits inside the format string, so numeric format symbols in
                         ' it, such as 0, # or ., are interpreted rather than copied. Example:
                         ' CLI000041 gives 42, then CLI000042.
@@ -499,7 +526,7 @@ Namespace Ralnono.Core
                         xpColl.Sorting.Add(New SortProperty("cli_code", DevExpress.Xpo.DB.SortingDirection.Descending))
                         xpColl.Criteria = CriteriaOperator.And(sqlString, sqlString1)
                         If xpColl.Count > 0 Then
-                            l_cpt = CInt(xpColl(0).cli_code.Substring(3))
+                            l_cpt = CInt(xpColl(0).cli_code.Substring(prefixe.Length))
                             newCode = Format(CDbl(l_cpt) + 1, prefixe & "000000")
                         End If
                     End If

@@ -154,6 +154,8 @@ Public Class Mail
                 Return True
             Catch ex As Exception
                 Call Messaging.LogMsg(ex)
+                message.Attachments.Dispose()
+                message.Dispose()
                 Return False
             End Try
         Catch ex As Exception
@@ -216,9 +218,12 @@ Public Class Mail
             ' This overload sets no credentials, SSL or timeout, so SmtpClient defaults apply,
             ' including its 100 s timeout.
             Dim _Client As New SmtpClient(Hostname, Port)
-            _Client.Send(message)
-            message.Attachments.Dispose()
-            message.Dispose()
+            Try
+                _Client.Send(message)
+            Finally
+                message.Attachments.Dispose()
+                message.Dispose()
+            End Try
             Return True
         Catch ex As Exception
             ' Unlike the other senders, this one logs the exception against uow.
@@ -235,7 +240,7 @@ Public Class Mail
     ''' </summary>
     Public Shared Function EmailValide(mail_address As String) As Boolean
         'VALIDATION D'UN Email
-        Dim _rmail As New Text.RegularExpressions.Regex("^([a-zA-Z0-9_\-\.]+)@((\[[0-9]{1,3}\.[0-9]{1,3}\.[0-9]{1,3}\.)|(([a-zA-Z0-9\-]+\.)+))([a-zA-Z]{2,4}|[0-9]{1,3})(\]?)$", Text.RegularExpressions.RegexOptions.IgnoreCase)
+        Dim _rmail As New Text.RegularExpressions.Regex("^([a-zA-Z0-9_\-\.\+]+)@((\[[0-9]{1,3}\.[0-9]{1,3}\.[0-9]{1,3}\.)|(([a-zA-Z0-9\-]+\.)+))([a-zA-Z]{2,}|[0-9]{1,3})(\]?)$", Text.RegularExpressions.RegexOptions.IgnoreCase)
         ' Passing Nothing makes Regex.IsMatch throw, so a Nothing entry in any list ends SendMail
         ' through its outer Catch with False.
         Return _rmail.IsMatch(mail_address)
@@ -263,6 +268,7 @@ Public Class Mail
     ''' </summary>
     Public Shared Function EnvoiEMail(Hostname As String, Port As Integer, authentification As Boolean, EnableSSL As Boolean, smtpUsername As String, smtpPassword As String, MailObjet As String, MailBody As String,
                MailFrom As String, MailTo As ArrayList, mailToCopie As ArrayList, mailtoCopieCachee As ArrayList, MailAttache As ArrayList, signature As String, ByRef msgErreur As String) As Boolean
+        Dim s As RichEditControl = Nothing
         Try
 
             ' Vérifier les mails destinataires.
@@ -271,7 +277,7 @@ Public Class Mail
             Dim listeDestinataires = ""
 
             'gestion de la signature 
-            Dim s As New RichEditControl()
+            s = New RichEditControl()
 
 
             If Not MailTo Is Nothing Then
@@ -400,11 +406,15 @@ Public Class Mail
                 Return True
             Catch ex As Exception
                 Call Messaging.LogMsg(ex)
+                message.Attachments.Dispose()
+                message.Dispose()
                 Return False
             End Try
         Catch ex As Exception
             Call Messaging.LogMsg(ex)
             Return False
+        Finally
+            If s IsNot Nothing Then s.Dispose()
         End Try
     End Function
 

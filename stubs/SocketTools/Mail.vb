@@ -7,6 +7,7 @@ Namespace SocketTools
 
     ''' <summary>Composes one message and keeps its text and recipients.</summary>
     Public Class MailMessage
+        Implements IDisposable
 
         Public Enum MimeCharacterSet
             [Default] = 0
@@ -73,6 +74,12 @@ Namespace SocketTools
             End Get
         End Property
 
+        Public Sub Dispose() Implements IDisposable.Dispose
+            m_message = Nothing
+            m_builder = Nothing
+            m_recipients.Clear()
+        End Sub
+
         Private Sub AddAddresses(list As InternetAddressList, addresses As String)
             If String.IsNullOrEmpty(addresses) Then Return
             For Each a As String In addresses.Split(";"c)
@@ -86,6 +93,7 @@ Namespace SocketTools
 
     ''' <summary>SMTP session that sends a composed message text to one envelope recipient.</summary>
     Public Class SmtpClient
+        Implements IDisposable
 
         Private m_client As MailKit.Net.Smtp.SmtpClient
 
@@ -145,13 +153,23 @@ Namespace SocketTools
                 m_client = Nothing
             End If
         End Sub
+
+        ''' <summary>Closes a connection still open.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Disconnect()
+        End Sub
     End Class
 
-    ''' <summary>Name resolver; SendMailold only initializes it.</summary>
+    ''' <summary>Name resolver; SendMailold only initializes and disposes it.</summary>
     Public Class DnsClient
+        Implements IDisposable
+
         Public Function Initialize(runtimeKey As String) As Boolean
             Return True
         End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
 End Namespace

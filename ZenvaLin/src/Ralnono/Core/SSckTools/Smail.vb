@@ -176,6 +176,12 @@ Namespace Ralnono.Core.SSckTools
                 ' msgErreur.
                 LogMsg(ex)
                 Return False
+            Finally
+                ' As for FileTransfer in MyFTP: Dispose releases each object and closes a
+                ' connection left open by an exception.
+                smtpClient.Dispose()
+                dnsClient.Dispose()
+                mailMsg.Dispose()
             End Try
 
         End Function

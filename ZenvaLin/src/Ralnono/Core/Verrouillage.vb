@@ -29,8 +29,7 @@ Public Class Verrouillage
             Debug.Print(Now() & " Verification Verrou")
             Dim verrou_Obj As VERROU = uow.FindObject(Of VERROU)(New BinaryOperator("ver_cle", Cleverrou))
             If IsNothing(verrou_Obj) Then
-                poserVerrou(uow, Cleverrou)
-                Return True
+                Return poserVerrou(uow, Cleverrou)
             Else
 
                 ' A lock held by the same Windows user counts as granted, and no second lock is
@@ -64,7 +63,7 @@ Public Class Verrouillage
                 uow.Delete(verrou_Obj)
                 uow.CommitChanges()
             Catch ex As Exception
-
+                DevExpress.XtraEditors.XtraMessageBox.Show("Suppression du verrou impossible : " & ex.Message, "Verrou", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
             End Try
         End Using
     End Sub

@@ -25,18 +25,20 @@ Public Class Web
         ' The adapter query is skipped when Windows reports no network at all.
         If System.Windows.Forms.SystemInformation.Network = True Then
             bUdpKill = False
-            Dim searcher As New System.Management.ManagementObjectSearcher("SELECT NetConnectionStatus FROM Win32_NetworkAdapter")
-            For Each manOb As System.Management.ManagementObject In searcher.Get()
-                ' Adapters with no status value are ignored.
-                If (Not (manOb.Item("NetConnectionStatus") Is Nothing)) Then
-                    ' One adapter with status 2 is enough to return True.
-                    If (Convert.ToInt32(manOb.Item("NetConnectionStatus")) = 2) Then
-                        bUdpKill = True
-                        Exit For
-                    End If
-                End If
-            Next
-            searcher.Dispose()
+            Using searcher As New System.Management.ManagementObjectSearcher("SELECT NetConnectionStatus FROM Win32_NetworkAdapter")
+                Using results As System.Management.ManagementObjectCollection = searcher.Get()
+                    For Each manOb As System.Management.ManagementObject In results
+                        ' Adapters with no status value are ignored.
+                        If (Not (manOb.Item("NetConnectionStatus") Is Nothing)) Then
+                            ' One adapter with status 2 is enough to return True.
+                            If (Convert.ToInt32(manOb.Item("NetConnectionStatus")) = 2) Then
+                                bUdpKill = True
+                                Exit For
+                            End If
+                        End If
+                    Next
+                End Using
+            End Using
         End If
         Return bUdpKill
     End Function

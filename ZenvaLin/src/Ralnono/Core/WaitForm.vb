@@ -23,11 +23,12 @@ Namespace Ralnono.Core
             Try
                 If GlobAzureConnect Then
                     DevExpress.XtraSplashScreen.SplashScreenManager.ShowForm(Frm, GetType(WaitForm1), True, True, False)
-                    DevExpress.XtraSplashScreen.SplashScreenManager.Default.SetWaitFormDescription("Chargement des données")
+                    DevExpress.XtraSplashScreen.SplashScreenManager.Default.SetWaitFormDescription(If(String.IsNullOrEmpty(Msg), "Chargement des données", Msg))
                 Else
                     If Not IsNothing(Frm) Then Frm.Cursor = System.Windows.Forms.Cursors.WaitCursor
                 End If
-                GlobMdi.BarStaticMsg.Caption = "Chargement des données..."
+                ' Without a message the fixed text is shown.
+                GlobMdi.BarStaticMsg.Caption = If(String.IsNullOrEmpty(Msg), "Chargement des données...", Msg)
                 Return True
             Catch ex As Exception
                 Messaging.LogMsg(ex)

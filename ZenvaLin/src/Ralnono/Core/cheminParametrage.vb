@@ -38,6 +38,8 @@ Public Class cheminParametrage
         Catch ex As Exception
             Messaging.LogMsg(ex)
             Return Nothing
+        Finally
+            uow.Dispose()
         End Try
 
     End Function
@@ -59,6 +61,8 @@ Public Class cheminParametrage
         Catch ex As Exception
             Messaging.LogMsg(ex)
             Return Nothing
+        Finally
+            uow.Dispose()
         End Try
 
     End Function

@@ -8,7 +8,7 @@ Namespace Ralnono.Lexiquelocal
 
         Public Sub initColl()
             ' The UnitOfWork is built without arguments, so it uses the default XPO data layer.
-            Dim vUow As New DevExpress.Xpo.UnitOfWork
+            Using vUow As New DevExpress.Xpo.UnitOfWork
 
             Dim obj As LexiqueTerme
 
@@ -39,6 +39,7 @@ Namespace Ralnono.Lexiquelocal
                 End If
             Next
             Debug.Print("fin lexique:" & Now.ToString)
+            End Using
 
         End Sub
     End Class

@@ -79,7 +79,7 @@ Public Class DataLayout
                                 myItems.Text = Documentation.NomClair(Nomchamp:=myNomChamp, Description:=tooltipbulle, Typetag:=typetag, uow1:=uow1)
                             End If
                         Else
-                            If String.IsNullOrEmpty(CStr(myControl.Tag.ToString.Trim.Length) & "") Then
+                            If myControl.Tag.ToString.Trim.Length > 0 Then
                                 If myItems.Text.Trim.Length > 0 Then
                                     myItems.Text = myControl.Tag.ToString
                                     tooltipbulle = myControl.Tag.ToString

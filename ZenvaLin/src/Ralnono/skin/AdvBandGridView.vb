@@ -38,9 +38,8 @@ Namespace Ralnono.skin
             Dim tooltip As String = Nothing
             Dim libelle As String = ""
             For Each c As DevExpress.XtraGrid.Columns.GridColumn In mygrd.Columns
-                ' IndexOf > 0 hides only names containing "timestamp" after the first character,
-                ' so a name starting with it stays visible.
-                If c.Name.IndexOf("timestamp") > 0 Then
+                ' Columns whose name contains "timestamp" are hidden.
+                If c.Name.IndexOf("timestamp") >= 0 Then
                     c.Visible = False
                 End If
                 ' The tooltip variable is shared across columns and takes whatever NomClair leaves

@@ -148,7 +148,7 @@ Namespace Ralnono.skin
             Dim tooltip As String = Nothing
             Dim libelle As String = Nothing
             For Each c As GridColumn In mygrd.Columns
-                If c.FieldName.IndexOf("timestamp") > 0 Then
+                If c.FieldName.IndexOf("timestamp") >= 0 Then
                     c.Visible = False
                 End If
                 ' A non-empty column Tag overrides NomClair and serves as both caption and

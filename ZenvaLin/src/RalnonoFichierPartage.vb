@@ -51,7 +51,7 @@ Public Class RalnonoFichierPartage
                         Case 2
                             GlobHashFichier.Add("P" & mixedFichier.fic_code, mymix)
                         Case Else
-                            Select Case mixedFichier.fic_nom
+                            Select Case If(mixedFichier.fic_nom IsNot Nothing AndAlso mixedFichier.fic_nom.StartsWith("LOGOSITE", StringComparison.Ordinal), "LOGOSITE", mixedFichier.fic_nom)
                                 Case "LOGO"
                                     ' The first DOSSIER with dos_code >= 0 is used as the company
                                     ' record. The logo is written to disk only when no file exists
@@ -59,36 +59,40 @@ Public Class RalnonoFichierPartage
                                     ' overwritten.
                                     Dim dosObj As ORDER.DOSSIER = myUow.FindObject(Of ZenvaLin.ORDER.DOSSIER)(New DevExpress.Data.Filtering.BinaryOperator("dos_code", 0, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual))
                                     If Not IsNothing(dosObj) Then
-                                        If Not File.Exists(dosObj.soc_CheminImage) Then
+                                        If Not String.IsNullOrEmpty(dosObj.soc_CheminImage) AndAlso Not File.Exists(dosObj.soc_CheminImage) Then
                                             If Not IsNothing(mymix) Then
                                                 Dim fi = New FileInfo(dosObj.soc_CheminImage)
                                                 If Not Directory.Exists(fi.DirectoryName) Then
                                                     Directory.CreateDirectory(fi.DirectoryName)
                                                 End If
-                                                Image.FromStream(mymix).Save(dosObj.soc_CheminImage)
+                                                Using img As Image = Image.FromStream(mymix)
+                                                    img.Save(dosObj.soc_CheminImage)
+                                                End Using
 
                                             End If
                                         End If
                                     End If
                                 Case "LOGOSITE"
                                     Dim count As Integer = -1
-                                    Dim result As String = count
-                                    Dim vrac As Integer = mixedFichier.fic_nom.Replace("LOGOSITE", String.Empty)
-                                    Integer.TryParse(result, vrac)
+                                    Dim result As String = mixedFichier.fic_nom.Replace("LOGOSITE", String.Empty)
+                                    Dim vrac As Integer = -1
+                                    If Integer.TryParse(result, vrac) Then count = vrac
                                     Dim sitObj As ORDER.SITE = myUow.FindObject(Of ZenvaLin.ORDER.SITE)(New DevExpress.Data.Filtering.BinaryOperator("sit_code", count))
                                     If Not IsNothing(sitObj) Then
-                                        If Not File.Exists(sitObj.sit_CheminImage) Then
+                                        If Not String.IsNullOrEmpty(sitObj.sit_CheminImage) AndAlso Not File.Exists(sitObj.sit_CheminImage) Then
                                             If Not IsNothing(mymix) Then
                                                 Dim fi = New FileInfo(sitObj.sit_CheminImage)
                                                 If Not Directory.Exists(fi.DirectoryName) Then
                                                     Directory.CreateDirectory(fi.DirectoryName)
                                                 End If
-                                                Image.FromStream(mymix).Save(sitObj.sit_CheminImage)
+                                                Using img As Image = Image.FromStream(mymix)
+                                                    img.Save(sitObj.sit_CheminImage)
+                                                End Using
                                             End If
                                         End If
                                     End If
-                                ' Files of other types whose name is neither LOGO nor LOGOSITE are
-                                ' neither cached nor written to disk.
+                                ' Files of other types whose name is neither LOGO nor starts with
+                                ' LOGOSITE are neither cached nor written to disk.
                                 Case Else
                                     Continue For
                             End Select
@@ -178,6 +182,9 @@ Public Class RalnonoFichierPartage
                                 If codeFichier <> -1 Then
                                     clobObj.fic_code = codeFichier
                                     File.Move(cheminFichier, cheminFichier & ".bak")
+                                    UnitOfWork1.CommitChanges()
+                                Else
+                                    fic.Delete()
                                     UnitOfWork1.CommitChanges()
                                 End If
 

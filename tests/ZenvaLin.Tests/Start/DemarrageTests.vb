@@ -79,6 +79,24 @@ Public Class DemarrageTests
     End Sub
 
     <Fact>
+    Public Sub LogoPartageSansCheminDImage_OuvreQuandMemeLAccueil()
+        ' Le logo partagé (FICHIER LOGO) est resté alors que le dossier n'a pas de chemin d'image.
+        Using uow As New UnitOfWork()
+            Dim logo As New ZenvaLin.ORDER.FICHIER(uow) With {.fic_nom = "LOGO", .fic_type = ZenvaLin.ORDER.FICHIER.TypeFichier.TypeLogo, .fic_fichier = New Byte() {1, 2, 3}}
+            uow.CommitChanges()
+        End Using
+        _login = "AdminRALNONO"
+        _motDePasse = ""
+        _minuteur.Start()
+        Dim mdi As New XMdi()
+        mdi.Show()
+        Application.DoEvents()
+
+        Assert.Contains(mdi.MdiChildren, Function(f) TypeOf f Is Xaccueil)
+        mdi.Close()
+    End Sub
+
+    <Fact>
     Public Sub MauvaisMotDePasse_EstRefuse()
         Using uow As New UnitOfWork()
             Dim user As New ZenvaLin.ORDER.UTILISATEUR(uow) With {.CodeUtilisateur = "U1", .login = "marie", .motDePasse = "juste"}

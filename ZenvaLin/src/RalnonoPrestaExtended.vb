@@ -193,12 +193,12 @@ Public Class RalnonoPrestaExtended
                     ' throws if the file exists.
                     IO.File.Delete(PathFichierPhoto)
                 End If
-                Dim wStream As New IO.FileStream(PathFichierPhoto, IO.FileMode.CreateNew, IO.FileAccess.Write)
-                ' Value throws when the product has no default image. The catch then ends the
-                ' whole run, and the file just created is left empty.
-                Dim imageData() As Byte = GenFactImg.GetProductImage(listeProduit(i).id.Value, listeProduit(i).id_default_image.Value)
-                wStream.Write(imageData, 0, imageData.Length)
-                wStream.Close()
+                Using wStream As New IO.FileStream(PathFichierPhoto, IO.FileMode.CreateNew, IO.FileAccess.Write)
+                    ' Value throws when the product has no default image. The catch then ends the
+                    ' whole run, and the file just created is left empty.
+                    Dim imageData() As Byte = GenFactImg.GetProductImage(listeProduit(i).id.Value, listeProduit(i).id_default_image.Value)
+                    wStream.Write(imageData, 0, imageData.Length)
+                End Using
 
                 OutPut &= NomFichierPhoto & ";"
                 OutPut &= PathFichierPhoto & ";"

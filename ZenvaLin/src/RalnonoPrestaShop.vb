@@ -94,9 +94,9 @@ Public Class RalnonoPrestaShop
                             Password = OBJ_DOSSIER.soc_motDePassePrestashop
 
                             ' The previous sync date is kept apart here because the article pass
-                            ' sets soc_dateDernSynchroPrestashop to now before depublication runs.
-                            ' Depublication must still select the articles changed since the
-                            ' earlier run, not since a moment ago.
+                            ' sets soc_dateDernSynchroPrestashop to the start of this run before
+                            ' depublication runs. Depublication must still select the articles
+                            ' changed since the earlier run, not since this one began.
                             dateDepub = OBJ_DOSSIER.soc_dateDernSynchroPrestashop
 
                             '*******************************************'
@@ -326,6 +326,8 @@ Public Class RalnonoPrestaShop
                                                                 dicoCrit.Clear()
                                                                 dicoCrit.Add("active", "1")
                                                                 LstTax = FactoryTax.GetByFilter(dicoCrit)
+                                                                'prix hors taxe par défaut si aucun taux ne correspond
+                                                                oProduit.price = OBJ_ARTICLE.art_prixVenteHT
                                                                 'recherche le taux de tva
                                                                 If LstTax.Count > 0 Then
                                                                     For Each OBJ_TAX As Entities.tax In LstTax
@@ -567,6 +569,9 @@ Public Class RalnonoPrestaShop
                                                             If ProductAttribut.Count > 0 Then
                                                                 IncAttrib = 1
                                                                 FactoryCombinaison = New CombinationFactory(BaseUrl, Account, Password)
+                                                                dicoCrit.Clear()
+                                                                dicoCrit.Add("id_product", objProd.id)
+                                                                Dim LstCombiExist As List(Of Entities.combination) = FactoryCombinaison.GetByFilter(dicoCrit)
                                                                 ' One combination is created per option value, each
                                                                 ' holding a single value.
                                                                 For Each oEntre As KeyValuePair(Of product_option_value, ORDER.ARTICLE_VALEUR_ATTRIBUT) In ProductAttribut
@@ -613,13 +618,20 @@ Public Class RalnonoPrestaShop
                                                                     End If
 
                                                                     oCombinaison.associations.product_option_values.Add(oEntre.Key)
-                                                                    ' Add returns the created combination, and its id is
-                                                                    ' what gets attached to the product below.
-                                                                    oCombinaison = FactoryCombinaison.Add(oCombinaison)
+                                                                    ' A combination of the product already holding this value
+                                                                    ' is updated. Otherwise Add returns the created combination,
+                                                                    ' and its id is what gets attached to the product below.
+                                                                    Dim oCombiExist As Entities.combination = LstCombiExist.Find(Function(c) c.associations.product_option_values.Exists(Function(v) v.id = oEntre.Key.id))
+                                                                    If IsNothing(oCombiExist) Then
+                                                                        oCombinaison = FactoryCombinaison.Add(oCombinaison)
 
-                                                                    oAssoAttribut = New combinations
-                                                                    oAssoAttribut.id = oCombinaison.id
-                                                                    objProd.associations.combinations.Add(oAssoAttribut)
+                                                                        oAssoAttribut = New combinations
+                                                                        oAssoAttribut.id = oCombinaison.id
+                                                                        objProd.associations.combinations.Add(oAssoAttribut)
+                                                                    Else
+                                                                        oCombinaison.id = oCombiExist.id
+                                                                        FactoryCombinaison.Update(oCombinaison)
+                                                                    End If
 
                                                                     IncAttrib = IncAttrib + 1
                                                                 Next
@@ -642,13 +654,13 @@ Public Class RalnonoPrestaShop
                                     ' The last sync date moves only when published articles were
                                     ' found, and after both passes. Depublication below still uses
                                     ' dateDepub taken before this run.
-                                    OBJ_DOSSIER.soc_dateDernSynchroPrestashop = Date.Now
+                                    OBJ_DOSSIER.soc_dateDernSynchroPrestashop = ProchDateSynchro
                                     uow.CommitChanges()
                                 End If
 
                                 ' Depublication runs even when no published article changed, but
                                 ' never after the photo check stops the pass.
-                                synchroDepublierArticle(uow, isTache, dateDepub, OBJ_DOSSIER, BaseUrl, Account, Password, txtMsg)
+                                synchroDepublierArticle(uow, isTache, dateDepub, ProchDateSynchro, OBJ_DOSSIER, BaseUrl, Account, Password, txtMsg)
                             End If
 
                         Else
@@ -785,7 +797,7 @@ Public Class RalnonoPrestaShop
         ''' product with the same reference is set inactive. Articles never sent to the shop are
         ''' ignored.
         ''' </summary>
-        Public Shared Sub synchroDepublierArticle(ByVal uow As DevExpress.Xpo.UnitOfWork, ByVal isTache As Boolean, ByVal dateDernSynchro As DateTime, ByVal oDossier As ORDER.DOSSIER, ByVal BaseUrl As String, ByVal Account As String, ByVal Password As String, ByRef txtMsg As TextEdit)
+        Public Shared Sub synchroDepublierArticle(ByVal uow As DevExpress.Xpo.UnitOfWork, ByVal isTache As Boolean, ByVal dateDernSynchro As DateTime, ByVal dateProchSynchro As DateTime, ByVal oDossier As ORDER.DOSSIER, ByVal BaseUrl As String, ByVal Account As String, ByVal Password As String, ByRef txtMsg As TextEdit)
 
             '*********************************************'
             '* recuperer les articles qui ne sont plus en ligne pour les dépublier'
@@ -854,8 +866,9 @@ Public Class RalnonoPrestaShop
 
                         IncArt = IncArt + 1
                     Next
-                    ' The last sync date moves only when some unpublished article was selected.
-                    oDossier.soc_dateDernSynchroPrestashop = Date.Now
+                    ' The last sync date moves only when some unpublished article was selected,
+                    ' to the start of the run, so changes made during it are sent next time.
+                    oDossier.soc_dateDernSynchroPrestashop = dateProchSynchro
                     uow.CommitChanges()
                 End If
 
@@ -1387,7 +1400,9 @@ Public Class RalnonoPrestaShop
                                                 If Not String.IsNullOrEmpty(DateLivraison) Then
                                                     .doe_datelivraison = Convert.ToDateTime(DateLivraison).Date
                                                     'date format 2023-03-22 09:00:00
-                                                    .doe_heurelivraison = Convert.ToDateTime(strHeureLiv)
+                                                    If Not String.IsNullOrEmpty(strHeureLiv) Then
+                                                        .doe_heurelivraison = Convert.ToDateTime(strHeureLiv)
+                                                    End If
                                                 Else
                                                     If ObjOrder.delivery_date <> "0000-00-00 00:00:00" Then
                                                         .doe_datelivraison = Convert.ToDateTime(ObjOrder.delivery_date)
@@ -1561,14 +1576,14 @@ Public Class RalnonoPrestaShop
                                                             ' quantity until an option weight replaces it below.
                                                             If oArticle.art_type <> "POIDS" Then
                                                                 .dol_montantHT = oArticle.art_prixVente * .dol_quantite
-                                                                .dol_poidssigne = Signe * .dol_poidssigne
+                                                                .dol_poidssigne = Signe * .dol_qtepoids
                                                             Else
                                                                 If OBJ_DOSSIER.dos_gestionPoids = True Then
                                                                     .dol_montantHT = oArticle.art_prixVente * .dol_qtepoids
                                                                 Else
                                                                     .dol_montantHT = oArticle.art_prixVente * .dol_quantite
                                                                 End If
-                                                                .dol_poidssigne = Signe * .dol_poidssigne
+                                                                .dol_poidssigne = Signe * .dol_qtepoids
                                                             End If
                                                         End If
 
@@ -1612,14 +1627,14 @@ Public Class RalnonoPrestaShop
                                                                     Else
                                                                         .dol_montantHT = oArticle.art_prixVente * .dol_quantite
                                                                     End If
-                                                                    .dol_poidssigne = Signe * .dol_poidssigne
+                                                                    .dol_poidssigne = Signe * .dol_qtepoids
                                                                 End If
                                                             End If
                                                         End If
 
                                                         If OBJ_DOSSIER.soc_optGestionDeclinaison = True Then
 
-                                                            If Not String.IsNullOrEmpty(AttributLigneCom) Then
+                                                            If Not String.IsNullOrEmpty(AttributLigneCom) AndAlso Not IsNothing(oArticle) Then
                                                                 'Affectation de l'attribut : lecture recup du code attribut 
                                                                 'BARQUETTE 150 g
                                                                 Dim Attrib As ORDER.ARTICLE_VALEUR_ATTRIBUT
@@ -1638,7 +1653,7 @@ Public Class RalnonoPrestaShop
 
                                                                     If oArticle.art_type <> "POIDS" Then
                                                                         .dol_montantHT = .dol_prixHT * .dol_quantite
-                                                                        .dol_quantitesigne = .dol_quantitesigne * Signe
+                                                                        .dol_quantitesigne = .dol_quantite * Signe
                                                                     Else
                                                                         If OBJ_DOSSIER.dos_gestionPoids = True Then
                                                                             .dol_prixHT = oArticle.art_prixVente
@@ -1649,7 +1664,7 @@ Public Class RalnonoPrestaShop
 
                                                                             .dol_montantHT = .dol_prixHT * .dol_quantite
                                                                         End If
-                                                                        .dol_poidssigne = Signe * .dol_poidssigne
+                                                                        .dol_poidssigne = Signe * .dol_qtepoids
 
                                                                     End If
                                                                 End If

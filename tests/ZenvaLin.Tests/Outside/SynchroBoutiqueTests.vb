@@ -99,4 +99,61 @@ Public Class SynchroBoutiqueTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ArticleADeclinaisonRenvoye_UneSeuleDeclinaisonDansLaBoutique()
+        Preparer()
+        Dim valeur As product_option_value = New ProductOptionValueFactory(_boutique, "CLE", "").Add(New product_option_value With {.id_attribute_group = 1})
+        Using uow As New UnitOfWork(), boites As New BoitesDeMessage()
+            Dim detail As New ATTRIBUT_GROUPE_DETAIL(uow) With {.atg_code = New ATTRIBUT_GROUPE(uow) With {.atg_nom = "Barquette"}, .atd_valeur = "150 g", .atd_idWeb = valeur.id}
+            Dim declinaison As New ARTICLE_VALEUR_ATTRIBUT(uow) With {.art_code = uow.FindObject(Of ARTICLE)(New BinaryOperator("art_code", "A1")), .atd_code = detail, .atv_actif = True}
+            uow.CommitChanges()
+            RalnonoPrestaShop.Synchro.synchroArticle(uow, True, Nothing, True, False, True)
+            ' L'article modifié depuis est renvoyé à la synchronisation suivante.
+            uow.FindObject(Of DOSSIER)(Nothing).soc_dateDernSynchroPrestashop = Date.MinValue
+            uow.CommitChanges()
+            RalnonoPrestaShop.Synchro.synchroArticle(uow, True, Nothing, True, False, True)
+
+            Assert.Single(New CombinationFactory(_boutique, "CLE", "").GetAll())
+        End Using
+    End Sub
+
+    ''' <summary>Commande web WEB0002 livrée le 24/12/2026 au créneau donné, d'une ligne de 2 de l'article A1 rendu article au poids.</summary>
+    Private Function CommandeAuPoids(uow As UnitOfWork, creneau As String) As DOCENTETE
+        Dim client As customer = New CustomerFactory(_boutique, "CLE", "").Add(New customer With {.email = "paul@exemple.test", .lastname = "Martin", .firstname = "Paul"})
+        Dim adresse As address = New AddressFactory(_boutique, "CLE", "").Add(New address With {.[alias] = "Maison", .address1 = "1 rue Haute", .postcode = "44000", .city = "Nantes"})
+        Dim cde As Bukimedia.PrestaSharp.Entities.order = New OrderFactory(_boutique, "CLE", "").Add(New Bukimedia.PrestaSharp.Entities.order With {.reference = "WEB0002", .id_customer = client.id, .id_address_invoice = adresse.id,
+            .id_address_delivery = adresse.id, .id_carrier = 0, .payment = "Carte bancaire", .total_paid = 29D, .current_state = 2,
+            .ddw_order_date = "2026-12-24 00:00:00", .ddw_order_time = creneau})
+        Dim art As ARTICLE = uow.FindObject(Of ARTICLE)(New BinaryOperator("art_code", "A1"))
+        art.art_idWeb = 77
+        art.art_type = "POIDS"
+        uow.CommitChanges()
+        Call New OrderDetailFactory(_boutique, "CLE", "").Add(New order_detail With {.id_order = cde.id, .product_id = 77, .product_reference = "A1", .product_quantity = 2, .product_attribute_id = 0})
+        RalnonoPrestaShop.Synchro.synchroCommande(uow, True, Nothing)
+        Return uow.FindObject(Of DOCENTETE)(New BinaryOperator("doe_idCdeWeb", cde.id.Value))
+    End Function
+
+    <Fact>
+    Public Sub CommandeWeb_DateDeLivraisonSansHeure_Reprise()
+        Preparer()
+        Dim id As Integer
+        Using uow As New UnitOfWork(), boites As New BoitesDeMessage()
+            id = CommandeAuPoids(uow, "").doe_code
+        End Using
+        Using uow As New UnitOfWork()
+            Dim piece As DOCENTETE = uow.GetObjectByKey(Of DOCENTETE)(id)
+            Assert.Equal(#12/24/2026#, piece.doe_datelivraison)
+            Assert.Equal(2D, piece.DOCLIGNEs.Cast(Of DOCLIGNE)().Single().dol_quantite)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CommandeWeb_LigneDArticleAuPoids_PoidsSigneNegatif()
+        Preparer()
+        Using uow As New UnitOfWork(), boites As New BoitesDeMessage()
+            Dim ligne As DOCLIGNE = CommandeAuPoids(uow, "18:00 - 20:00").DOCLIGNEs.Cast(Of DOCLIGNE)().Single()
+            Assert.Equal(-2D, ligne.dol_poidssigne)
+        End Using
+    End Sub
+
 End Class

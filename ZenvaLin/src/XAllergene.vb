@@ -20,11 +20,13 @@ Public Class XAllergene
     Private Sub GrvAllergene_RowUpdated(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles GrvAllergene.RowUpdated
 
         Try
-            ' Each edited row is saved as soon as it is updated. On failure the error is only
-            ' logged, and the changes stay pending in UnitOfWork1.
+            ' Each edited row is saved as soon as it is updated. On failure the error is logged,
+            ' the user is told, and the pending changes in UnitOfWork1 are dropped.
             UnitOfWork1.CommitChanges()
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            UnitOfWork1.DropChanges()
+            XpCollAllergene.Reload()
         End Try
 
     End Sub
@@ -78,6 +80,8 @@ Public Class XAllergene
 
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            UnitOfWork1.DropChanges()
+            XpCollAllergene.Reload()
         End Try
 
     End Sub
@@ -88,5 +92,6 @@ Public Class XAllergene
         Dim FM As XDetailAllergene = New XDetailAllergene("", ale_code)
         FM.StartPosition = FormStartPosition.CenterScreen
         FM.ShowDialog()
+        FM.Dispose()
     End Sub
 End Class

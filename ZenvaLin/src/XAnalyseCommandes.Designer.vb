@@ -447,7 +447,7 @@ Partial Class XAnalyseCommandes
         Me.PivotGridQteEntree.Area = DevExpress.XtraPivotGrid.PivotArea.RowArea
         Me.PivotGridQteEntree.AreaIndex = 1
         Me.PivotGridQteEntree.Caption = "QteEntree"
-        Me.PivotGridQteEntree.CellFormat.FormatString = "2"
+        Me.PivotGridQteEntree.CellFormat.FormatString = "n2"
         Me.PivotGridQteEntree.CellFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.PivotGridQteEntree.FieldName = "art_code.art_quantiteAppro"
         Me.PivotGridQteEntree.Name = "PivotGridQteEntree"

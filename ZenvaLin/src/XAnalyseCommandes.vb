@@ -75,9 +75,11 @@ Public Class XAnalyseCommandes
                 ' dropped. Example: 08:45 gives 2000-01-01 08:45.
                 heuremin = DateSerial(2000, 1, 1).AddHours(DateEdit1.DateTime.TimeOfDay.Hours).AddMinutes(DateEdit1.DateTime.TimeOfDay.Minutes)
                 heuremax = DateSerial(2000, 1, 1).AddHours(DateEdit2.DateTime.TimeOfDay.Hours).AddMinutes(DateEdit2.DateTime.TimeOfDay.Minutes)
-                ' Either bound is enough for a match, because the two conditions are joined with
-                ' Or, not And.
-                critheure = DevExpress.Data.Filtering.CriteriaOperator.Or(New DevExpress.Data.Filtering.BinaryOperator("doe_code.doe_heurelivraison", heuremin, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual), New DevExpress.Data.Filtering.BinaryOperator("doe_code.doe_heurelivraison", heuremax, DevExpress.Data.Filtering.BinaryOperatorType.LessOrEqual))
+                ' Both bounds must match, because the two conditions are joined with
+                ' And. Only the time of day is compared, as the stored time lies on the
+                ' delivery day.
+                Dim heureliv As New DevExpress.Data.Filtering.FunctionOperator(DevExpress.Data.Filtering.FunctionOperatorType.GetTimeOfDay, New DevExpress.Data.Filtering.OperandProperty("doe_code.doe_heurelivraison"))
+                critheure = DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator(heureliv, New DevExpress.Data.Filtering.OperandValue(heuremin.TimeOfDay.Ticks), DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual), New DevExpress.Data.Filtering.BinaryOperator(heureliv, New DevExpress.Data.Filtering.OperandValue(heuremax.TimeOfDay.Ticks), DevExpress.Data.Filtering.BinaryOperatorType.LessOrEqual))
             End If
 
             'critere client
@@ -115,6 +117,7 @@ Public Class XAnalyseCommandes
         Catch ex As Exception
             ' Errors are only logged, so the grid keeps its previous filter.
             Messaging.LogMsg(ex)
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 

@@ -63,6 +63,7 @@ Namespace DevExpress.Data.Filtering
         ToStr
         Abs
         Round
+        GetTimeOfDay
     End Enum
 
     ''' <summary>Base of every criteria node.</summary>

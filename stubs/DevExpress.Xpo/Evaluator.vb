@@ -190,6 +190,7 @@ Namespace DevExpress.Data.Filtering.Helpers
                     If args.Count > 2 Then Return s0.Substring(st, Math.Min(CInt(args(2)), s0.Length - st))
                     Return s0.Substring(st)
                 Case FunctionOperatorType.Abs : Return If(IsNull(args(0)), Nothing, CObj(Math.Abs(Convert.ToDecimal(args(0)))))
+                Case FunctionOperatorType.GetTimeOfDay : Return If(IsNull(args(0)), Nothing, CObj(Convert.ToDateTime(args(0), CultureInfo.InvariantCulture).TimeOfDay.Ticks))
                 Case FunctionOperatorType.Round
                     If IsNull(args(0)) Then Return Nothing
                     Return Math.Round(Convert.ToDecimal(args(0)), If(args.Count > 1, CInt(args(1)), 0), MidpointRounding.AwayFromZero)

@@ -193,6 +193,8 @@ Namespace DevExpress.Xpo.Helpers
                     Return New SqlExpr("SUBSTR(" & a(0).Sql & ", " & a(1).Sql & " + 1" & If(a.Count > 2, ", " & a(2).Sql, "") & ")", GetType(String))
                 Case FunctionOperatorType.Abs : Return New SqlExpr("ABS(" & a(0).Sql & ")", a(0).ClrType)
                 Case FunctionOperatorType.Round : Return New SqlExpr("ROUND(" & a(0).Sql & If(a.Count > 1, ", " & a(1).Sql, "") & ")", GetType(Decimal))
+                Case FunctionOperatorType.GetTimeOfDay ' ticks since midnight, from the ISO text
+                    Return New SqlExpr("((CAST(STRFTIME('%H', " & a(0).Sql & ") AS INTEGER) * 3600000 + CAST(STRFTIME('%M', " & a(0).Sql & ") AS INTEGER) * 60000 + CAST(ROUND(STRFTIME('%f', " & a(0).Sql & ") * 1000) AS INTEGER)) * 10000)", GetType(Long))
             End Select
             If String.Equals(f.FunctionName, "Like", StringComparison.OrdinalIgnoreCase) AndAlso a.Count = 2 Then
                 Return New SqlExpr("(" & a(0).Sql & " LIKE " & a(1).Sql & ")", GetType(Boolean))

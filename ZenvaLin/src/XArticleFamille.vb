@@ -38,10 +38,11 @@ Public Class XArticleFamille
     End Sub
 
     Private Sub GrvSsFam_InitNewRow(sender As Object, e As InitNewRowEventArgs) Handles GrvSsFam.InitNewRow
-        Dim fam_code As Integer = CInt(CStr(GrvFam.GetFocusedRowCellValue("fam_code")))
-        ' A code of zero or less means no saved family is focused, so no parent is assigned.
+        Dim fam_code As Integer = CInt(GrvFam.GetFocusedRowCellValue("fam_code"))
+        ' A code of zero or less means no saved family is focused, so the new row is given up.
         If fam_code <= 0 Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Vous devez sélectionner une famille", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Me.BeginInvoke(New MethodInvoker(AddressOf GrvSsFam.CancelUpdateCurrentRow))
             Exit Sub
         End If
 

@@ -25,6 +25,9 @@ Public Class XCharge
 
     End Sub
     Private Sub SplActualiserPlan_Click(sender As Object, e As EventArgs) Handles SplActualiserPlan.Click
+        ' The button stays disabled while the refresh runs, since LogMsg lets clicks through.
+        SplActualiserPlan.Enabled = False
+        Try
         ' Nothing is refreshed when no DOSSIER passes this filter.
         Dim MyDossier As DOSSIER = UnitOfWork1.FindObject(Of DOSSIER)(New BinaryOperator("dos_titre", "/////", BinaryOperatorType.NotEqual))
         If IsNothing(MyDossier) = False Then
@@ -67,6 +70,9 @@ Public Class XCharge
             LogMsg("Fin.")
 
         End If
+        Finally
+            SplActualiserPlan.Enabled = True
+        End Try
     End Sub
 
     Private Sub XCharge_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -130,7 +136,7 @@ Public Class XCharge
         Dim MyXpViewSetTemps As XPView = New XPView(UnitOfWork1, GetType(OFAB_LIGNE_CHARGE))
         ' premier groupe de clause
         MyXpViewSetTemps.AddProperty("of_code", "of_code", True, True, SortDirection.Ascending)
-        MyXpViewSetTemps.AddProperty("ofl_code", "ofl_code", True, True, SortDirection.Ascending)
+        MyXpViewSetTemps.AddProperty("ofl_code", "Max(ofl_code)", False, True, SortDirection.None)
         MyXpViewSetTemps.AddProperty("ofc_annee", "ofc_annee", True, True, SortDirection.Ascending)
         MyXpViewSetTemps.AddProperty("ofc_semaine", "ofc_semaine", True, True, SortDirection.Ascending)
         MyXpViewSetTemps.AddProperty("SumTempsCharge", "Sum(ofc_temps)", False, True, SortDirection.None)
@@ -150,8 +156,10 @@ Public Class XCharge
         For i = 0 To MyXpViewSetTemps.Count - 1
             LogMsg(i & "::" & MyXpViewSetTemps(i)("of_code").ToString & MyXpViewSetTemps(i)("ofc_semaine").ToString)
 
-            MyPlanCharge.SetMemberValue("ChargeS" & i + 1, MyXpViewSetTemps(i)("SumTempsCharge"))
-            MyPlanCharge.SetMemberValue("ProdS" & i + 1, MyXpViewSetTemps(i)("SumTempsProd"))
+            If Not (i > 14) Then
+                MyPlanCharge.SetMemberValue("ChargeS" & i + 1, MyXpViewSetTemps(i)("SumTempsCharge"))
+                MyPlanCharge.SetMemberValue("ProdS" & i + 1, MyXpViewSetTemps(i)("SumTempsProd"))
+            End If
 
 
         Next

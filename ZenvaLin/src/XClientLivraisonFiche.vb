@@ -52,7 +52,7 @@ Public Class XClientLivraisonFiche
             End If
             'Si c'est une adresse de livraison principale
             'Si l'adresse de livraison est une adresse principale alors la seule , basculement
-            If o.cli_code.CLIENT_LIVRAISONs.Count = 0 Then
+            If o.cli_code.CLIENT_LIVRAISONs.Count = 0 OrElse (o.cli_code.CLIENT_LIVRAISONs.Count = 1 AndAlso o.cli_code.CLIENT_LIVRAISONs.Contains(o)) Then
                 o.clv_principal = True
             Else
                 If o.clv_principal = True Then

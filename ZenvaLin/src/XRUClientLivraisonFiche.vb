@@ -60,7 +60,7 @@ Public Class XRUClientLivraisonFiche
                     oClientEtabli.cli_code = oClient
                 End If
 
-                If oClientEtabli.cli_code.CLIENT_LIVRAISONs.Count = 0 Then
+                If oClientEtabli.cli_code.CLIENT_LIVRAISONs.Count = 0 OrElse (oClientEtabli.cli_code.CLIENT_LIVRAISONs.Count = 1 AndAlso oClientEtabli.cli_code.CLIENT_LIVRAISONs.Contains(oClientEtabli)) Then
                     oClientEtabli.clv_principal = True
                 Else
                     If oClientEtabli.clv_principal Then

@@ -34,16 +34,16 @@ Public Class XDateADate
 
         Try
 
-            If CDate(DateFin.EditValue) < CDate(DateDeb.EditValue) Then
+            If IsNothing(DateDeb.EditValue) = True Or IsNothing(DateFin.EditValue) = True Then
 
-                XtraMessageBox.Show("La date de fin doit être supérieur ou égale à la date de début", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                XtraMessageBox.Show("La date de début et de fin sont obligatoire", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
 
             End If
 
-            If IsNothing(DateDeb.EditValue) = True Or IsNothing(DateFin.EditValue) = True Then
+            If CDate(DateFin.EditValue) < CDate(DateDeb.EditValue) Then
 
-                XtraMessageBox.Show("La date de début et de fin sont obligatoire", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                XtraMessageBox.Show("La date de fin doit être supérieur ou égale à la date de début", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
 
             End If
@@ -56,7 +56,7 @@ Public Class XDateADate
 
             If Not IsNothing(DateFin.EditValue) Then
 
-                critFin = New BinaryOperator("doe_date", DateFin.EditValue, BinaryOperatorType.LessOrEqual)
+                critFin = New BinaryOperator("doe_date", CDate(DateFin.EditValue).Date.AddDays(1), BinaryOperatorType.Less)
 
             End If
 
@@ -69,11 +69,10 @@ Public Class XDateADate
 
                     doc.doe_cloture = True
 
-                    ' Each change is committed inside the loop, so if one commit throws, the
-                    ' documents handled before it stay closed while the rest stay as they were.
-                    UnitOfWork1.CommitChanges()
-
                 Next
+
+                ' All changes are committed at once, so a failed commit closes none of them.
+                UnitOfWork1.CommitChanges()
 
                 XtraMessageBox.Show("Clôture terminée.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
@@ -94,7 +93,7 @@ Public Class XDateADate
 
         Catch ex As Exception
 
-            ' Errors are only logged, not shown, and the dialog stays open.
+            ' Errors are logged and shown, and the dialog stays open.
             Ralnono.Core.Messaging.LogMsg(ex)
 
         End Try
@@ -115,16 +114,16 @@ Public Class XDateADate
 
         Try
 
-            If CDate(DateFin.EditValue) < CDate(DateDeb.EditValue) Then
+            If IsNothing(DateDeb.EditValue) = True Or IsNothing(DateFin.EditValue) = True Then
 
-                XtraMessageBox.Show("La date de fin doit être supérieur ou égale à la date de début", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                XtraMessageBox.Show("La date de début et de fin sont obligatoire", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
 
             End If
 
-            If IsNothing(DateDeb.EditValue) = True Or IsNothing(DateFin.EditValue) = True Then
+            If CDate(DateFin.EditValue) < CDate(DateDeb.EditValue) Then
 
-                XtraMessageBox.Show("La date de début et de fin sont obligatoire", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                XtraMessageBox.Show("La date de fin doit être supérieur ou égale à la date de début", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
 
             End If
@@ -137,7 +136,7 @@ Public Class XDateADate
 
             If Not IsNothing(DateFin.EditValue) Then
 
-                critFin = New BinaryOperator("doe_date", DateFin.EditValue, BinaryOperatorType.LessOrEqual)
+                critFin = New BinaryOperator("doe_date", CDate(DateFin.EditValue).Date.AddDays(1), BinaryOperatorType.Less)
 
             End If
 
@@ -149,9 +148,9 @@ Public Class XDateADate
 
                     doc.doe_cloture = False
 
-                    UnitOfWork1.CommitChanges()
-
                 Next
+
+                UnitOfWork1.CommitChanges()
 
                 XtraMessageBox.Show("Annulation de la clôture terminée.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()

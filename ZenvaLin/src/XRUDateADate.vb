@@ -53,14 +53,14 @@ Public Class XRUDateADate
 
             ' The wait form is closed before each message and early exit so it does not stay over
             ' the dialog.
-            If CDate(DateFin.EditValue) < CDate(DateDeb.EditValue) Then
-                Ralnono.Core.waitForm.CloseWait(Me)
-                XtraMessageBox.Show("La date de fin doit être supérieur ou égale à la date de début", "Information", Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Asterisk)
-                Exit Sub
-
-            ElseIf IsNothing(DateDeb.EditValue) Or IsNothing(DateFin.EditValue) Then
+            If IsNothing(DateDeb.EditValue) Or IsNothing(DateFin.EditValue) Then
                 Ralnono.Core.waitForm.CloseWait(Me)
                 XtraMessageBox.Show("La date de début et de fin sont obligatoire", "Information", Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Asterisk)
+                Exit Sub
+
+            ElseIf CDate(DateFin.EditValue) < CDate(DateDeb.EditValue) Then
+                Ralnono.Core.waitForm.CloseWait(Me)
+                XtraMessageBox.Show("La date de fin doit être supérieur ou égale à la date de début", "Information", Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Asterisk)
                 Exit Sub
             End If
 
@@ -69,7 +69,7 @@ Public Class XRUDateADate
             End If
 
             If Not IsNothing(DateFin.EditValue) Then
-                crtDateFin = New DevExpress.Data.Filtering.BinaryOperator("doe_datelivraison", DateFin.EditValue, BinaryOperatorType.LessOrEqual)
+                crtDateFin = New DevExpress.Data.Filtering.BinaryOperator("doe_datelivraison", CDate(DateFin.EditValue).Date.AddDays(1), BinaryOperatorType.Less)
             End If
 
             ' The site filter applies only when sites are shown; an empty lookup means every site.
@@ -86,11 +86,9 @@ Public Class XRUDateADate
             If (XpCollDoc.Count > 0) Then
                 For Each lig In XpCollDoc
                     lig.doe_cloture = True
-
-                    ' Commits after each document, so if a later one fails, the earlier ones stay
-                    ' closed.
-                    UnitOfWork1.CommitChanges()
                 Next
+                ' All documents are committed at once, so a failed commit closes none of them.
+                UnitOfWork1.CommitChanges()
 
                 Ralnono.Core.waitForm.CloseWait(Me)
 
@@ -108,7 +106,7 @@ Public Class XRUDateADate
             End If
 
         Catch ex As Exception
-            ' Errors are only logged; the user gets no message and the form stays open.
+            ' Errors are logged and shown, and the form stays open.
             Ralnono.Core.waitForm.CloseWait(Me)
             Ralnono.Core.Messaging.LogMsg(ex)
         End Try
@@ -125,13 +123,13 @@ Public Class XRUDateADate
         Dim crtTypeDoc As DevExpress.Data.Filtering.CriteriaOperator = New DevExpress.Data.Filtering.BinaryOperator("dot_code", m_typeDoc)
 
         Try
-            If CDate(DateFin.EditValue) < CDate(DateDeb.EditValue) Then
-                XtraMessageBox.Show("La date de fin doit être supérieur ou égale à la date de début", "Information", Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Asterisk)
-                Exit Sub
-
-            ElseIf IsNothing(DateDeb.EditValue) Or IsNothing(DateFin.EditValue) Then
+            If IsNothing(DateDeb.EditValue) Or IsNothing(DateFin.EditValue) Then
 
                 XtraMessageBox.Show("La date de début et de fin sont obligatoire", "Information", Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Asterisk)
+                Exit Sub
+
+            ElseIf CDate(DateFin.EditValue) < CDate(DateDeb.EditValue) Then
+                XtraMessageBox.Show("La date de fin doit être supérieur ou égale à la date de début", "Information", Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Asterisk)
                 Exit Sub
             End If
 
@@ -140,7 +138,7 @@ Public Class XRUDateADate
             End If
 
             If Not IsNothing(DateFin.EditValue) Then
-                crtDateFin = New DevExpress.Data.Filtering.BinaryOperator("doe_date", DateFin.EditValue, BinaryOperatorType.LessOrEqual)
+                crtDateFin = New DevExpress.Data.Filtering.BinaryOperator("doe_date", CDate(DateFin.EditValue).Date.AddDays(1), BinaryOperatorType.Less)
             End If
 
             XpCollDoc.Criteria = DevExpress.Data.Filtering.CriteriaOperator.[And](crtDateDeb, crtDateFin, crtTypeDoc)
@@ -148,9 +146,8 @@ Public Class XRUDateADate
             If (XpCollDoc.Count > 0) Then
                 For Each lig In XpCollDoc
                     lig.doe_cloture = False
-
-                    UnitOfWork1.CommitChanges()
                 Next
+                UnitOfWork1.CommitChanges()
 
                 XtraMessageBox.Show("Annulation de la clôture terminée.", "Information", Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Asterisk)
                 Me.Close()

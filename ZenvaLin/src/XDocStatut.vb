@@ -17,10 +17,13 @@ Public Class XDocStatut
 
     Private Sub GrvStatut_RowUpdated(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles GrvStatut.RowUpdated
         Try
-            ' Each edited row is saved at once; errors are logged, not rethrown.
+            ' Each edited row is saved at once; on error it is logged, shown, and the pending changes are dropped.
             UnitOfWork1.CommitChanges()
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            UnitOfWork1.RollbackTransaction()
+            UnitOfWork1.DropIdentityMap()
+            XpCollStatut.Reload()
         End Try
     End Sub
 
@@ -47,6 +50,9 @@ Public Class XDocStatut
                             UnitOfWork1.CommitChanges()
                         Catch ex As Exception
                             Ralnono.Core.Messaging.LogMsg(ex)
+                            UnitOfWork1.RollbackTransaction()
+                            UnitOfWork1.DropIdentityMap()
+                            XpCollStatut.Reload()
                         End Try
                     End If
                 Else

@@ -41,6 +41,10 @@ Public Class XDuplication
         Try
             ' Objects found here belong to UnitOfWork1, not to the session of the copied document.
             oClient = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", LkpClient.EditValue))
+            If IsNothing(oClient) Then
+                DevExpress.XtraEditors.XtraMessageBox.Show("Veuillez choisir un client", "Duplication", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             If Not IsNothing(oClient) Then
                 m_oclient = oClient
                 m_DateLiv = DateLiv.EditValue

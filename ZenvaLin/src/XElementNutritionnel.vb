@@ -44,6 +44,8 @@ Public Class XElementNutritionnel
                             UnitOfWork1.PurgeDeletedObjects()
                             UnitOfWork1.CommitChanges()
                         Catch ex As Exception
+                            UnitOfWork1.RollbackTransaction()
+                            XpCollElement.Reload()
                             Core.Messaging.LogMsg(ex)
                         End Try
                     End If

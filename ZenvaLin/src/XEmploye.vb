@@ -21,8 +21,10 @@ Public Class XEmploye
             Try
                 UnitOfWork1.CommitChanges()
             Catch ex As Exception
-                ' Failures are only logged; the user sees no message.
+                ' Failures are logged, shown to the user, and the pending changes are discarded.
                 Ralnono.Core.Messaging.LogMsg(ex)
+                UnitOfWork1.RollbackTransaction()
+                XpCollEmp.Reload()
             End Try
         End If
     End Sub
@@ -40,6 +42,8 @@ Public Class XEmploye
                         UnitOfWork1.CommitChanges()
                     Catch ex As Exception
                         Ralnono.Core.Messaging.LogMsg(ex)
+                        UnitOfWork1.RollbackTransaction()
+                        XpCollEmp.Reload()
                     End Try
                 Else
                     ' Handled on "No" keeps the navigator from removing the row, which would

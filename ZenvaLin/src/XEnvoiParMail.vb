@@ -118,6 +118,9 @@ Public Class XEnvoiParMail
                         Me.Cursor = Cursors.Default
                         DevExpress.XtraEditors.XtraMessageBox.Show("Mail envoyé.", "INFORMATION", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Me.Close()
+                    Else
+                        Me.Cursor = Cursors.Default
+                        DevExpress.XtraEditors.XtraMessageBox.Show("Le mail n'a pas été envoyé :" & vbNewLine & erreurSmtp, "Erreur envoi", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
                 ' Reached on failure as well, so the wait cursor is always cleared and the dialog

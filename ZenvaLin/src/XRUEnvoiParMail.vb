@@ -215,6 +215,9 @@ Public Class XRUEnvoiParMail
                         Else
                             DevExpress.XtraEditors.XtraMessageBox.Show("Mail envoyé.", "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
+                    Else
+                        Ralnono.Core.waitForm.CloseWait(Me)
+                        DevExpress.XtraEditors.XtraMessageBox.Show("Le mail n'a pas été envoyé :" & vbNewLine & monErreur, "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 Else
                     If Ralnono.Core.SSckTools.SMail.SendMail(m_Hote, m_port, m_authentification, m_envoiSecurise, m_smtpUser, m_smtpMdp, m_smtpClientId, m_smtpCleSecret, m_smtpOptOauth, TextSujet.Text, RichEditControl1.Text, mailExpediteur, aDestinataire, Nothing, Nothing, aFichierJoint, RichEditControl1.HtmlText, m_fileImgSignature, m_sansSecurite, monErreur) Then
@@ -224,6 +227,9 @@ Public Class XRUEnvoiParMail
                         Else
                             DevExpress.XtraEditors.XtraMessageBox.Show("Mail envoyé.", "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
+                    Else
+                        Ralnono.Core.waitForm.CloseWait(Me)
+                        DevExpress.XtraEditors.XtraMessageBox.Show("Le mail n'a pas été envoyé :" & vbNewLine & monErreur, "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
             Else

@@ -110,6 +110,9 @@ Public Class XRUSiteMail
                     Else
                         DevExpress.XtraEditors.XtraMessageBox.Show("Mail envoyé.", "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     End If
+                Else
+                    Ralnono.Core.waitForm.CloseWait(Me)
+                    DevExpress.XtraEditors.XtraMessageBox.Show("Le mail n'a pas été envoyé :" & vbNewLine & ErrMess, "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             Else
                 Ralnono.Core.waitForm.CloseWait(Me)

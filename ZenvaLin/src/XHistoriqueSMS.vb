@@ -25,6 +25,7 @@ Public Class XHistoriqueSMS
 
     Private Sub Spl_Export_Click(sender As Object, e As EventArgs) Handles Spl_Export.Click
 
+        If GrvEnteteSMS.FocusedRowHandle < 0 Then Exit Sub
         Dim smse_nomSMS As String = GrvEnteteSMS.GetFocusedRowCellValue("smse_nomSMS").ToString
         Ralnono.Core.ExportExcel.exporterGrid(UnitOfWork1, GrdCtlLigneSMS, "HistoriqueSMSenvoyés_" & smse_nomSMS & ".xls")
 

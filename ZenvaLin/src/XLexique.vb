@@ -30,15 +30,18 @@ Public Class XLexique
             '-----Commande Supprimer--------
             If e.Button.ButtonType = DevExpress.XtraEditors.NavigatorButtonType.Remove Then
                 If XtraMessageBox.Show("Etes-vous sûr de vouloir supprimer cet élément?", "Demande de confirmation", _
-                                        MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
+                                        MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> System.Windows.Forms.DialogResult.Yes Then e.Handled = True : Exit Sub
                 currentLex.Delete()
                 Try
                     UnitOfWork1.CommitChanges()
                     ' Marking the click handled stops the navigator's own removal, because the
-                    ' object is already deleted through XPO; it is set only once the commit
-                    ' succeeds.
+                    ' object is already deleted through XPO; if the commit fails the deletion
+                    ' is rolled back and the row is kept.
                     e.Handled = True
                 Catch ex As Exception
+                    UnitOfWork1.RollbackTransaction()
+                    XpCollLexique.Reload()
+                    e.Handled = True
                     Ralnono.Core.Messaging.LogMsg(ex)
                 End Try
 

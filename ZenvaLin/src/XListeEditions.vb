@@ -17,8 +17,8 @@ Public Class XListeEditions
     End Sub
     Private Sub GrvEdition_RowUpdated(ByVal sender As Object, ByVal e As RowObjectEventArgs) Handles GrvEdition.RowUpdated
         Try
-            ' Every row edit is committed at once. A failed commit is only logged, and the user is
-            ' not told.
+            ' Every row edit is committed at once. A failed commit is logged, and LogMsg shows its
+            ' message to the user.
             UnitOfWork1.CommitChanges()
         Catch ex As Exception
             LogMsg(ex)
@@ -43,6 +43,7 @@ Public Class XListeEditions
                     UnitOfWork1.PurgeDeletedObjects()
                     UnitOfWork1.CommitChanges()
                 Catch ex As Exception
+                    UnitOfWork1.DropChanges()
                     LogMsg(ex)
                 End Try
             End If
@@ -50,7 +51,7 @@ Public Class XListeEditions
     End Sub
 
     Private Sub Spl_Designer_Click(sender As Object, e As EventArgs) Handles Spl_Designer.Click
-        Dim xrDesigner = New XRDesignFormEx()
+        Using xrDesigner = New XRDesignFormEx()
         ' Group rows have negative handles and the new-item row has no template yet, so both are
         ' skipped.
         If GrvEdition.FocusedRowHandle >= 0 And Not GrvEdition.FocusedRowHandle = GridControl.NewItemRowHandle Then
@@ -70,13 +71,14 @@ Public Class XListeEditions
                 ' Type 50 gets a custom page 800 wide and 2100 high. Type 40 gets a custom page,
                 ' but its size changes only when the name contains "Multi" (case-sensitive),
                 ' giving 2100 by 2970. Any other type gets A4.
+                xrDesigner.DesignPanel.Report.ReportUnit = ReportUnit.TenthsOfAMillimeter
                 If edition.edi_typeEdition = 50 Then
                     xrDesigner.DesignPanel.Report.PaperKind = Printing.PaperKind.Custom
                     xrDesigner.DesignPanel.Report.PageWidth = 800
                     xrDesigner.DesignPanel.Report.PageHeight = 2100
                 ElseIf edition.edi_typeEdition = 40 Then
                     xrDesigner.DesignPanel.Report.PaperKind = Printing.PaperKind.Custom
-                    If edition.edi_nomEdition.Contains("Multi") Then
+                    If edition.edi_nomEdition IsNot Nothing AndAlso edition.edi_nomEdition.Contains("Multi") Then
                         xrDesigner.DesignPanel.Report.PageHeight = 2970
                         xrDesigner.DesignPanel.Report.PageWidth = 2100
                     End If
@@ -84,7 +86,6 @@ Public Class XListeEditions
                     xrDesigner.DesignPanel.Report.PaperKind = Printing.PaperKind.A4
                 End If
 
-                xrDesigner.DesignPanel.Report.ReportUnit = ReportUnit.TenthsOfAMillimeter
                 xrDesigner.DesignPanel.Report.RequestParameters = False
 
                 fieldList.UpdateDataSource(host)
@@ -98,6 +99,7 @@ Public Class XListeEditions
                 XtraMessageBox.Show("Le fichier " + edition.edi_cheminFichier + " n'existe pas.", "Ouverture impossible", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
         End If
+        End Using
     End Sub
     Public Class SaveCommandHandler
         Implements ICommandHandler

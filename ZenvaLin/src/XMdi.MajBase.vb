@@ -182,14 +182,14 @@ Partial Public Class XMdi
 	                            END")
 
 
-        UnitOfWork1.ExecuteNonQuery("If not exists(select * from sys.columns 
+        UnitOfWork1.ExecuteNonQuery("If exists(select * from sys.columns 
         where Name = 'lex_champ' and Object_ID = Object_ID('LEXIQUE'))
 	    BEGIN
 		ALTER TABLE LEXIQUE ALTER COLUMN lex_champ nvarchar(255)
 
 	    end
         ")
-        UnitOfWork1.ExecuteNonQuery("If not exists(select * from sys.columns 
+        UnitOfWork1.ExecuteNonQuery("If exists(select * from sys.columns 
         where Name = 'lex_table' and Object_ID = Object_ID('LEXIQUE'))
 	    BEGIN
 		  ALTER TABLE LEXIQUE ALTER COLUMN lex_table nvarchar(255)
@@ -197,14 +197,14 @@ Partial Public Class XMdi
 	    end
         ")
 
-        UnitOfWork1.ExecuteNonQuery("If not exists(select * from sys.columns 
+        UnitOfWork1.ExecuteNonQuery("If exists(select * from sys.columns 
         where Name = 'lex_LibelleClair' and Object_ID = Object_ID('LEXIQUE'))
 	    BEGIN
 		   ALTER TABLE LEXIQUE ALTER COLUMN lex_LibelleClair nvarchar(255)
 
 	    end
         ")
-        UnitOfWork1.ExecuteNonQuery("If not exists(select * from sys.columns 
+        UnitOfWork1.ExecuteNonQuery("If exists(select * from sys.columns 
         where Name = 'lex_LibelleClair' and Object_ID = Object_ID('LEXIQUE'))
 	    BEGIN
 		   ALTER TABLE LEXIQUE ALTER COLUMN lex_LibelleClair nvarchar(255)

@@ -100,39 +100,42 @@ Partial Public Class XMdi
             Dim dr = XtraMessageBox.Show("Voulez-vous effectuer la mise à jour du dossier ?", "Mise à jour dossier", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If dr = DialogResult.Yes Then
                 waitForm.ShowWait(Me, "Mise à jour du dossier")
-                UnitOfWork1.Reload(odossier)
-                MajBase()
-                MajTypeDoc()
-                MajParamGpe()
-                MajTypeClient()
-                MajChamps()
-                MajLexique()
-                majTypeCateg()
-                majClientReglManquant()
-                majHeureLivraison()
-                majvendeur()
-                majSemaineType()
-                majVueArticle()
-                odossier.soc_numVersionLogiciel = My.Application.Info.Version.ToString
-                odossier.soc_versionMaj = versionMaj
-                MajMarge()
-                ' A null or zero mode both become 1.
-                If IsNothing(odossier.soc_modeCalculHt) Then odossier.soc_modeCalculHt = 1
-                If odossier.soc_modeCalculHt = 0 Then odossier.soc_modeCalculHt = 1
-                If IsNothing(odossier.soc_optArtActiveImprime) Then odossier.soc_optArtActiveImprime = True
+                Try
+                    UnitOfWork1.Reload(odossier)
+                    MajBase()
+                    MajTypeDoc()
+                    MajParamGpe()
+                    MajTypeClient()
+                    MajChamps()
+                    MajLexique()
+                    majTypeCateg()
+                    majClientReglManquant()
+                    majHeureLivraison()
+                    majvendeur()
+                    majSemaineType()
+                    majVueArticle()
+                    odossier.soc_numVersionLogiciel = My.Application.Info.Version.ToString
+                    odossier.soc_versionMaj = versionMaj
+                    MajMarge()
+                    ' A null or zero mode both become 1.
+                    If IsNothing(odossier.soc_modeCalculHt) Then odossier.soc_modeCalculHt = 1
+                    If odossier.soc_modeCalculHt = 0 Then odossier.soc_modeCalculHt = 1
+                    If IsNothing(odossier.soc_optArtActiveImprime) Then odossier.soc_optArtActiveImprime = True
 
-                ' A start date before today is moved to 1 January of the current year, so this
-                ' happens on nearly every upgrade. An end date already past becomes 31 December of
-                ' the current year.
-                If odossier.soc_dateDebStock < Date.Now Then
-                    odossier.soc_dateDebStock = DateSerial(Date.Now.Year, 1, 1)
-                End If
-                If odossier.soc_dateFinStock < Date.Now Then
-                    odossier.soc_dateFinStock = DateSerial(Date.Now.Year, 12, 31)
-                End If
+                    ' A start date before today is moved to 1 January of the current year, so this
+                    ' happens on nearly every upgrade. An end date already past becomes 31 December of
+                    ' the current year.
+                    If odossier.soc_dateDebStock < Date.Now Then
+                        odossier.soc_dateDebStock = DateSerial(Date.Now.Year, 1, 1)
+                    End If
+                    If odossier.soc_dateFinStock < Date.Now Then
+                        odossier.soc_dateFinStock = DateSerial(Date.Now.Year, 12, 31)
+                    End If
 
-                UnitOfWork1.CommitChanges()
-                waitForm.CloseWait(Me)
+                    UnitOfWork1.CommitChanges()
+                Finally
+                    waitForm.CloseWait(Me)
+                End Try
                 XtraMessageBox.Show("Mise à jour du dossier réussie.", "Réussie", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
@@ -229,7 +232,7 @@ Partial Public Class XMdi
                                 oRegClient.ccr_nbJour = oCrMdlReg.cre_nbJour
                                 oRegClient.ccr_leJour = oCrMdlReg.cre_leJour
                                 oRegClient.ccr_solde = oCrMdlReg.cre_solde
-                                oRegClient.ccr_repartition = oRegClient.ccr_repartition
+                                oRegClient.ccr_repartition = oCrMdlReg.cre_repartition
                                 oRegClient.ccr_pardefaut = True
                                 UnitOfWork1.CommitChanges()
                             End If
@@ -352,11 +355,11 @@ Partial Public Class XMdi
 
                 Next
             End If
-            commands.Dispose()
-
-            usession.Dispose()
         Catch ex As Exception
             LogMsg(ex)
+        Finally
+            commands.Dispose()
+            usession.Dispose()
         End Try
     End Sub
 
@@ -456,7 +459,8 @@ Partial Public Class XMdi
             LogMsg(ex)
             ' The query text is added so the log shows which statement failed.
             Throw New Exception("Problème à la connexion" & vbCrLf & ex.Message & vbCrLf & query)
-
+        Finally
+            If Not IsNothing(sqlConnection1) Then sqlConnection1.Dispose()
         End Try
     End Sub
 

@@ -40,7 +40,7 @@ Partial Public Class XRUClientFiche
                                     oclientReglement.ccr_nbJour = oCondRegle.cre_nbJour
                                     oclientReglement.ccr_leJour = oCondRegle.cre_leJour
                                     oclientReglement.ccr_solde = oCondRegle.cre_solde
-                                    oclientReglement.ccr_repartition = oclientReglement.ccr_repartition
+                                    oclientReglement.ccr_repartition = oCondRegle.cre_repartition
                                     oclientReglement.ccr_pardefaut = True
                                     ' The new condition is committed at once, with the rest of the
                                     ' pending changes in the unit of work.

@@ -32,4 +32,30 @@ Public Class DialecteSqlTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MajLexique_RelanceeNAjouteAucunDoublon()
+        Principale.MajLexique()
+        Principale.MajLexique()
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of LEXIQUE)(uow).GroupBy(Function(l) l.lex_champ).Where(Function(g) g.Count() > 1).Select(Function(g) g.Key))
+            Assert.Equal("Créé par", uow.FindObject(Of LEXIQUE)(New DevExpress.Data.Filtering.BinaryOperator("lex_champ", "USERCREATION")).lex_LibelleClair)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MajDossier_RegleParDefautDuClientReprendLaRepartitionDuModele()
+        Using uow As New UnitOfWork()
+            Dim modele As New CONDITION_MODELE(uow) With {.cmd_libelle = "30 jours"}
+            uow.CommitChanges()
+            Dim ligne As New CONDITION_MODELE_REGLEMENT(uow) With {.cmd_code = modele, .cre_nbJour = 30, .cre_repartition = 100D}
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1, .soc_echeanceParDefaut = modele.cmd_code}
+            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_type = "CLIENT"}
+            uow.CommitChanges()
+        End Using
+        Principale.ReglementParDefaut(Champ(Of UnitOfWork)(Principale, "UnitOfWork1").GetObjectByKey(Of CLIENT)("C001"))
+        Using uow As New UnitOfWork()
+            Assert.Equal(100D, New XPCollection(Of CLIENT_MODELE_REGLEMENT)(uow).Single().ccr_repartition)
+        End Using
+    End Sub
+
 End Class

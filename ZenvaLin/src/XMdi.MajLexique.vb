@@ -815,7 +815,7 @@ Partial Public Class XMdi
             End If
             vChampLexc.lex_table = "TVA"
             vChampLexc.lex_LibelleClair = "Modifié le"
-            vChampLexc.lex_Description = "Description Création le"
+            vChampLexc.lex_Description = "Description Modifié le"
             vChampLexc.lex_typechamp = "N ---"
             UnitOfWork1.CommitChanges()
 
@@ -1209,8 +1209,8 @@ Partial Public Class XMdi
                 vChampLexc.lex_champ = "ART_CMREELPOURC"
             End If
             vChampLexc.lex_table = "ARTICLE"
-            vChampLexc.lex_LibelleClair = "% C.M. Théorique"
-            vChampLexc.lex_Description = "Description % C.M. Théorique"
+            vChampLexc.lex_LibelleClair = "% C.M. réel"
+            vChampLexc.lex_Description = "Description % C.M. réel"
             vChampLexc.lex_typechamp = "N ---"
             UnitOfWork1.CommitChanges()
 
@@ -1221,8 +1221,8 @@ Partial Public Class XMdi
                 vChampLexc.lex_champ = "ART_PVTREELTTC"
             End If
             vChampLexc.lex_table = "ARTICLE"
-            vChampLexc.lex_LibelleClair = "P.V. théorique TTC"
-            vChampLexc.lex_Description = "Description P.V. théorique TTC"
+            vChampLexc.lex_LibelleClair = "P.V. réel TTC"
+            vChampLexc.lex_Description = "Description P.V. réel TTC"
             vChampLexc.lex_typechamp = "N ---"
             UnitOfWork1.CommitChanges()
 
@@ -1603,7 +1603,7 @@ Partial Public Class XMdi
             vChampLexc = UnitOfWork1.FindObject(Of LEXIQUE)(New BinaryOperator("lex_champ", "SOC_OPTARTFOURNISSEUR"))
             If vChampLexc Is Nothing Then
                 vChampLexc = New LEXIQUE(UnitOfWork1)
-                vChampLexc.lex_champ = "SOC_OPTGESTIONFOURNISSEUR"
+                vChampLexc.lex_champ = "SOC_OPTARTFOURNISSEUR"
             End If
             vChampLexc.lex_table = "DOSSIER"
             vChampLexc.lex_LibelleClair = "Activer les articles fournisseur"
@@ -1695,11 +1695,11 @@ Partial Public Class XMdi
             vChampLexc = UnitOfWork1.FindObject(Of LEXIQUE)(New BinaryOperator("lex_champ", "USERCREATION"))
             If vChampLexc Is Nothing Then
                 vChampLexc = New LEXIQUE(UnitOfWork1)
-                vChampLexc.lex_champ = "DATEMODIF"
+                vChampLexc.lex_champ = "USERCREATION"
             End If
             vChampLexc.lex_table = "ARTICLE_FOURNISSEUR"
-            vChampLexc.lex_LibelleClair = "Modifié le"
-            vChampLexc.lex_Description = "Modifié le"
+            vChampLexc.lex_LibelleClair = "Créé par"
+            vChampLexc.lex_Description = "Créé par"
             vChampLexc.lex_typechamp = "N ---"
             UnitOfWork1.CommitChanges()
 
@@ -2042,7 +2042,7 @@ Partial Public Class XMdi
             End If
             vChampLexc.lex_table = "FTP"
             vChampLexc.lex_LibelleClair = "N° de ligne de départ"
-            vChampLexc.lex_Description = "Nom du répertoire backup"
+            vChampLexc.lex_Description = "N° de ligne de départ"
             vChampLexc.lex_typechamp = "N ---"
             UnitOfWork1.CommitChanges()
 
@@ -2735,8 +2735,8 @@ Partial Public Class XMdi
                 vChampLexc.lex_champ = "SOC_CHOIXVENTEPARDEFAUT"
             End If
             vChampLexc.lex_table = "DOSSIER"
-            vChampLexc.lex_LibelleClair = "Activer l''écran choix menu en vente"
-            vChampLexc.lex_Description = "Activer l''écran choix menu en vente"
+            vChampLexc.lex_LibelleClair = "Activer l'écran choix menu en vente"
+            vChampLexc.lex_Description = "Activer l'écran choix menu en vente"
             vChampLexc.lex_typechamp = "N ---"
             UnitOfWork1.CommitChanges()
 
@@ -2849,8 +2849,8 @@ Partial Public Class XMdi
                 vChampLexc.lex_champ = "SOC_OPTIMPRIMEWEB"
             End If
             vChampLexc.lex_table = "DOSSIER"
-            vChampLexc.lex_LibelleClair = "Activer l''impression des Cdes Web"
-            vChampLexc.lex_Description = "Description Activer l''impression des Cdes Web"
+            vChampLexc.lex_LibelleClair = "Activer l'impression des Cdes Web"
+            vChampLexc.lex_Description = "Description Activer l'impression des Cdes Web"
             vChampLexc.lex_typechamp = "N ---"
             UnitOfWork1.CommitChanges()
 

@@ -278,7 +278,7 @@ Partial Public Class XMdi
                                     End If
                                 End If
                             Else
-                                fichier = UnitOfWork1.FindObject(Of ORDER.FICHIER)(CriteriaOperator.And(New BinaryOperator("fic_nom", Path.GetFileName(edit.edi_cheminFichier)), New BinaryOperator("fic_typeEdition", edit.edi_typeEdition)))
+                                fichier = UnitOfWork1.FindObject(Of ORDER.FICHIER)(CriteriaOperator.And(New BinaryOperator("fic_nom", Path.GetFileNameWithoutExtension(edit.edi_cheminFichier)), New BinaryOperator("fic_typeEdition", edit.edi_typeEdition)))
                                 If IsNothing(fichier) = False Then
                                     edit.RecupRepxSql(fichier)
                                     UnitOfWork1.CommitChanges()

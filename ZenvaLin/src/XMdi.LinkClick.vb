@@ -332,6 +332,7 @@ Partial Public Class XMdi
                 Dim formAdd As New Xassistance
                 formAdd.StartPosition = FormStartPosition.CenterScreen
                 formAdd.ShowDialog()
+                formAdd.Dispose()
             Case "NavBarSauvegarde"
                 If (IO.File.Exists(My.Application.Info.DirectoryPath & "\SQLBackupAndFTP\SQLBackupAndFTP.exe") = False) Then
                     Ralnono.Core.Process.Start(My.Application.Info.DirectoryPath & "\SQLBackupAndFTP\PRINORA.Application.exe", "")

@@ -35,8 +35,10 @@ Public Class XOfabFiche
             CType(Me.BindingContext(XpCollOFfab).Current, ORDER.OFAB).CalculCharge(UnitOfWork1, "")
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            Return
         End Try
-        ' The form closes whether or not the commit succeeded; a failure is only logged.
+        ' The form closes only when the commit succeeded; a failure is logged and shown, and the
+        ' form stays open.
         Me.Close()
     End Sub
 

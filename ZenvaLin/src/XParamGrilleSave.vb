@@ -282,14 +282,16 @@ Public Class XParamGrilleSave
             If e.Button.ButtonType = NavigatorButtonType.Remove Then
                 'suppression du fichier xml avant suppression de l'enregistrement de la base
                 Dim param As PARAM_GRILLE = UnitOfWork1.FindObject(Of PARAM_GRILLE)(New BinaryOperator("prm_code", GridViewParam.GetFocusedRowCellValue("prm_code")))
-                If Not IsNothing(param) Then idFichier = param.fic_code
-                Dim rep As String = FunctionDirectory.getPath("REPPARAMGRILLE")
-                Try
-                    IO.File.Delete(rep & param.prm_fichier)
-                Catch ex As Exception
-                    DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                End Try
-                param.Delete()
+                If Not IsNothing(param) Then
+                    idFichier = param.fic_code
+                    Dim rep As String = FunctionDirectory.getPath("REPPARAMGRILLE")
+                    Try
+                        IO.File.Delete(rep & param.prm_fichier)
+                    Catch ex As Exception
+                        DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    End Try
+                    param.Delete()
+                End If
                 ' Handled is set because the object is already deleted through the UnitOfWork.
                 e.Handled = True
                 Try

@@ -72,15 +72,15 @@ Public Class XPaveTactil
 
             TextQte.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
             ' Decimal places come from the folder, e.g. soc_nbreDecimal 2 gives the mask "n2".
-            TextQte.Properties.Mask.EditMask = "n" & m_dossier.soc_nbreDecimal
+            If Not IsNothing(m_dossier) Then TextQte.Properties.Mask.EditMask = "n" & m_dossier.soc_nbreDecimal
             TextQte.Properties.Mask.UseMaskAsDisplayFormat = True
 
             Textpoids.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-            Textpoids.Properties.Mask.EditMask = "n" & m_dossier.soc_nbreDecimal
+            If Not IsNothing(m_dossier) Then Textpoids.Properties.Mask.EditMask = "n" & m_dossier.soc_nbreDecimal
             Textpoids.Properties.Mask.UseMaskAsDisplayFormat = True
 
             TxtQtePortion.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-            TxtQtePortion.Properties.Mask.EditMask = "n" & m_dossier.soc_nbreDecimal
+            If Not IsNothing(m_dossier) Then TxtQtePortion.Properties.Mask.EditMask = "n" & m_dossier.soc_nbreDecimal
             TxtQtePortion.Properties.Mask.UseMaskAsDisplayFormat = True
 
             ' charger les données / Hors composition et variété
@@ -114,7 +114,7 @@ Public Class XPaveTactil
                 End If
                 'Affichage du nombred e portion 
 
-                If m_dossier.soc_activeCalculMarge Then
+                If Not IsNothing(m_dossier) AndAlso m_dossier.soc_activeCalculMarge Then
                     If Not IsNothing(oart.art_unite) Then
                         If oart.art_unite.art_type = "COMPOSE" Then
                             LayoutQtePortion.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
@@ -130,7 +130,7 @@ Public Class XPaveTactil
                 End If
 
                 ' modif prix de vente
-                If m_dossier.soc_modifPrixVente Then
+                If Not IsNothing(m_dossier) AndAlso m_dossier.soc_modifPrixVente Then
                     TextPrixVente.ReadOnly = False
                 Else
                     TextPrixVente.ReadOnly = True
@@ -216,7 +216,7 @@ Public Class XPaveTactil
                         End If
                     End If
                 Else
-                    If m_dossier.soc_activeCalculMarge Then
+                    If Not IsNothing(m_dossier) AndAlso m_dossier.soc_activeCalculMarge Then
                         If Not IsNothing(oart.art_unite) Then
                             If oart.art_unite.art_type = "COMPOSE" Then
                                 ' A new composed line starts with as many portions as the pcb,
@@ -248,8 +248,8 @@ Public Class XPaveTactil
     Private Sub XPaveTactil_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         ' The portion field takes focus for composed articles. When margin calculation is on but
         ' the article has no unit, no field is focused.
-        If m_dossier.soc_activeCalculMarge Then
-            If Not IsNothing(oart.art_unite) Then
+        If Not IsNothing(m_dossier) AndAlso m_dossier.soc_activeCalculMarge Then
+            If Not IsNothing(oart) AndAlso Not IsNothing(oart.art_unite) Then
                 If oart.art_unite.art_type = "COMPOSE" Then
                     TxtQtePortion.Focus()
                 Else
@@ -591,7 +591,7 @@ Public Class XPaveTactil
     Private Sub TextQte_Validated(sender As Object, e As EventArgs) Handles TextQte.Validated
         ' affiche pcb dans qteportion
 
-        If m_dossier.soc_activeCalculMarge Then
+        If Not IsNothing(m_dossier) AndAlso m_dossier.soc_activeCalculMarge Then
             If Not IsNothing(oart.art_unite) Then
                 If oart.art_unite.art_type = "COMPOSE" Then
                     majPortionViaQte()
@@ -616,7 +616,7 @@ Public Class XPaveTactil
         Try
             ' Alerts appear only when the folder option is on and the article is stock-managed.
             ' The threshold is inclusive, so stock equal to soc_qteMiniStock also warns.
-            If m_dossier.soc_optionAlerteStock Then
+            If Not IsNothing(m_dossier) AndAlso m_dossier.soc_optionAlerteStock Then
 
                 If oart.art_gestionEnStock Then
                     qteStock = oart.getStock(Me.UnitOfWork1, m_dossier, oldSaisie, qteSaisie)

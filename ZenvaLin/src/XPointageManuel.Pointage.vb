@@ -27,17 +27,16 @@ Partial Public Class XPointageManuel
         ' instead of stopping at the first.
         SaisieIsValid = True
 
-        ' Each name field must hold at least three characters, or Substring throws; the "---"
-        ' placeholder is what a failed lookup leaves behind.
-        If TxtNomEmploye.Text.Substring(0, 3) = "---" Then
+        ' The "---" placeholder is what a failed lookup leaves behind.
+        If TxtNomEmploye.Text.StartsWith("---", StringComparison.Ordinal) Then
             SaisieIsValid = False
             MemoInformations.Text = MemoInformations.Text & vbCrLf & "Le code employé ou les initiales ne sont pas valides."
         End If
-        If TxtLibArticle.Text.Substring(0, 3) = "---" Then
+        If TxtLibArticle.Text.StartsWith("---", StringComparison.Ordinal) Then
             SaisieIsValid = False
             MemoInformations.Text = MemoInformations.Text & vbCrLf & "L'ordre de fabrication n'est pas valide."
         End If
-        If TxtLibOperation.Text.Substring(0, 3) = "---" Then
+        If TxtLibOperation.Text.StartsWith("---", StringComparison.Ordinal) Then
             SaisieIsValid = False
             MemoInformations.Text = MemoInformations.Text & vbCrLf & "L'opération n'est pas valide."
         End If
@@ -65,9 +64,9 @@ Partial Public Class XPointageManuel
         m_pointage = m_employe.PointageEnCours(UnitOfWork1)
 
         If IsNothing(m_pointage) = False Then           'il s'agit d'un depointage
-            m_pointage.emp_code.emp_code = TxtCodeEmploye.Text
-            m_pointage.of_code.of_code = TxtOrdreFabrication.Text
-            m_pointage.ope_code.ope_code = TxtCodeOperation.Text
+            m_pointage.emp_code = m_employe
+            m_pointage.of_code = UnitOfWork1.FindObject(Of ORDER.OFAB)(New DevExpress.Data.Filtering.BinaryOperator("of_code", TxtOrdreFabrication.Text))
+            m_pointage.ope_code = UnitOfWork1.FindObject(Of ORDER.OPERATION)(New DevExpress.Data.Filtering.BinaryOperator("ope_code", TxtCodeOperation.Text))
             m_pointage.pro_datefin = datePointage
             m_pointage.pro_type = "MANUEL"
 
@@ -76,16 +75,16 @@ Partial Public Class XPointageManuel
             Dim secs As Integer = CInt(DateDiff(DateInterval.Second, m_pointage.pro_datedeb, datePointage))
             m_pointage.pro_temps = CDec(Math.Round(secs / 3600, 2))
 
-            m_pointage.pro_dateCreation = Now()
-            m_pointage.pro_userCreation = My.User.Name
             m_pointage.pro_dateModification = Now()
             m_pointage.pro_userModification = My.User.Name
             Try
                 ' The closed period is committed before the weekly capacity and order totals are
-                ' recomputed. A failed commit is only logged, and the recomputation still runs.
+                ' recomputed. A failed commit is dropped and shown, and the entry stops there.
                 UnitOfWork1.CommitChanges()
             Catch ex As Exception
+                UnitOfWork1.DropChanges()
                 Ralnono.Core.Messaging.LogMsg(ex)
+                Exit Sub
             End Try
 
             ' The capacity row is matched on the period's year, week and operation. When no row
@@ -137,7 +136,9 @@ Partial Public Class XPointageManuel
             Try
                 UnitOfWork1.CommitChanges()
             Catch ex As Exception
+                UnitOfWork1.DropChanges()
                 Ralnono.Core.Messaging.LogMsg(ex)
+                Exit Sub
             End Try
 
             ' The employee keeps the last order and operation started.

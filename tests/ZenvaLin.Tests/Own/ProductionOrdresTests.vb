@@ -110,6 +110,32 @@ Public Class ProductionOrdresTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PointageManuel_DebutPuisFinSurUnOrdreSansLibelle()
+        Using uow As New UnitOfWork()
+            Operation(uow)
+            Dim ordre As New OFAB(uow) With {.of_code = "OF000001"}
+            Dim emp As New EMPLOYE(uow) With {.emp_code = "E1", .emp_initiales = "JD", .emp_nom = "Dupont", .emp_prenom = "Jean"}
+            uow.CommitChanges()
+        End Using
+        Using ecran As New XPointageManuel()
+            ecran.Show()
+            For Each etape In {"début", "fin"}
+                Champ(Of DevExpress.XtraEditors.TextEdit)(ecran, "TxtCodeEmploye").Text = "E1"
+                Champ(Of DevExpress.XtraEditors.TextEdit)(ecran, "Txtinitiales").Text = "JD"
+                ecran.GetType().GetMethod("Txtinitiales_Validated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ecran, New Object() {Nothing, EventArgs.Empty})
+                Champ(Of DevExpress.XtraEditors.TextEdit)(ecran, "TxtOrdreFabrication").Text = "OF000001"
+                Champ(Of DevExpress.XtraEditors.TextEdit)(ecran, "TxtCodeOperation").Text = "DEC"
+                ecran.PointageDepointage()
+            Next
+        End Using
+
+        Using uow As New UnitOfWork()
+            Dim periode = New XPCollection(Of PRODUCTION)(uow).Single()
+            Assert.Equal("OF000001 DEC E1 True", String.Join(" ", periode.of_code.of_code, periode.ope_code.ope_code, periode.emp_code.emp_code, periode.pro_datefin > Date.MinValue))
+        End Using
+    End Sub
+
     Private Shared Iterator Function Enfants(parent As Control) As IEnumerable(Of Control)
         For Each c As Control In parent.Controls
             Yield c

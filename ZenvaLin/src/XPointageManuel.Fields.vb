@@ -11,6 +11,9 @@ Partial Public Class XPointageManuel
         m_employe = UnitOfWork1.FindObject(Of ORDER.EMPLOYE)(CriteriaOperator.And(New BinaryOperator("emp_code", Me.TxtCodeEmploye.Text), New BinaryOperator("emp_initiales", Me.Txtinitiales.Text)))
         If IsNothing(m_employe) Then
             Me.TxtNomEmploye.Text = "---Erreur initiales pour ce code employé"
+            m_mode = ""
+            Me.SplPointage.Enabled = False
+            Me.SplDepointage.Enabled = False
         Else
             Me.TxtNomEmploye.Text = m_employe.emp_nom & " " & m_employe.emp_prenom
             'récupération Pointage En cours
@@ -41,7 +44,7 @@ Partial Public Class XPointageManuel
                 Me.SplPointage.Focus()
             End If
         End If
-        ' This runs for every outcome; after a failed lookup m_mode keeps its previous value.
+        ' This runs for every outcome; after a failed lookup m_mode is empty.
         MajInformations(Now, Me.TxtCodeEmploye.Text)
     End Sub
 

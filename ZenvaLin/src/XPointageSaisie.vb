@@ -44,7 +44,9 @@ Public Class XPointageSaisie
                     ' before the start still gives a positive time. Example: 08:00 to 09:45 is
                     ' 6300 s / 3600 = 1.75.
                     Dim Tps As Double = Math.Abs(Math.Round(DateDiff(DateInterval.Second, dateValDeb, DateFin) / 3600, 2))
+                    m_MajTemps = False
                     GrvProd.SetRowCellValue(e.RowHandle, "pro_temps", Math.Round(Tps, 2))
+                    m_MajTemps = True
                 End If
             Case "pro_datefin"
                 ' Editing pro_temps writes pro_datefin, which raises this event again. m_Updatefin
@@ -57,11 +59,14 @@ Public Class XPointageSaisie
                     DateDeb = GrvProd.GetRowCellValue(e.RowHandle, "pro_datedeb")
                     DateFin = GrvProd.GetRowCellValue(e.RowHandle, "pro_datefin")
                     Dim Tps As Double = Math.Abs(Math.Round(DateDiff(DateInterval.Second, DateDeb, DateFin) / 3600, 2))
+                    m_MajTemps = False
                     GrvProd.SetRowCellValue(e.RowHandle, "pro_temps", Math.Round(Tps, 2))
+                    m_MajTemps = True
                 Else
                     m_Updatefin = True
                 End If
             Case "pro_temps"
+                If Not m_MajTemps Then Exit Select
                 m_Updatefin = False
                 Dim DateDeb As Date
                 Dim dbTemps As Double
@@ -88,6 +93,7 @@ Public Class XPointageSaisie
     End Sub
 
     Dim m_Updatefin As Boolean = True
+    Dim m_MajTemps As Boolean = True
     Private Sub GrvProd_RowUpdated(sender As Object, e As RowObjectEventArgs) Handles GrvProd.RowUpdated
         ' Saves the row before the order is looked up by its key and its production time is
         ' updated.
@@ -114,15 +120,17 @@ Public Class XPointageSaisie
                         If Rslt = DialogResult.Yes Then
                             Prod.Delete()
                             ' Handled is set on both answers, so the navigator never removes the
-                            ' row itself. If the commit fails, the error is only logged and the
-                            ' row still leaves the grid.
+                            ' row itself: the deleted object leaves the grid's collection on its
+                            ' own. If the commit fails, the delete is dropped, the error is shown
+                            ' and the row comes back.
                             e.Handled = True
                             Try
                                 UnitOfWork1.CommitChanges()
                             Catch ex As Exception
+                                UnitOfWork1.DropChanges()
+                                XpCollProd.Reload()
                                 Ralnono.Core.Messaging.LogMsg(ex)
                             End Try
-                            GrvProd.DeleteSelectedRows()
                         Else
                             e.Handled = True
                         End If

@@ -136,6 +136,31 @@ Public Class ProductionOrdresTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SaisiePointage_SupprimerUneLigneNEnSupprimeQuUne()
+        Using uow As New UnitOfWork()
+            Operation(uow)
+            Dim ordre As New OFAB(uow) With {.of_code = "OF000001"}
+            For i = 1 To 2
+                Dim p As New PRODUCTION(uow) With {.of_code = ordre, .pro_date = Date.Today, .pro_datedeb = Now, .pro_datefin = Now, .pro_temps = i}
+            Next
+            uow.CommitChanges()
+        End Using
+        Using oui As New Timer With {.Interval = 100}, ecran As New XPointageSaisie()
+            AddHandler oui.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Yes)
+            oui.Start()
+            ecran.Show()
+            Dim grille = Champ(Of GridView)(ecran, "GrvProd")
+            grille.FocusedRowHandle = grille.LocateByValue("pro_temps", 1D)
+            ecran.GetType().GetMethod("GrdCtlProd_EmbeddedNavigator_ButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ecran, New Object() {Nothing, New DevExpress.XtraEditors.NavigatorButtonClickEventArgs(New DevExpress.XtraEditors.NavigatorButton(DevExpress.XtraEditors.NavigatorButtonType.Remove))})
+            Champ(Of UnitOfWork)(ecran, "UnitOfWork1").CommitChanges()
+            Assert.Equal(1, grille.RowCount)
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal(2, CInt(New XPCollection(Of PRODUCTION)(uow).Single().pro_temps))
+        End Using
+    End Sub
+
     Private Shared Iterator Function Enfants(parent As Control) As IEnumerable(Of Control)
         For Each c As Control In parent.Controls
             Yield c

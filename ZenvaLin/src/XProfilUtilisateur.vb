@@ -179,8 +179,8 @@ Public Class XProfilUtilisateur
         Dim prof As ORDER.UTILISATEUR_PROFIL
         prof = e.Row
         ' A profile is accepted only with CodeProfil above 0 and a non-empty NomProfil. If the
-        ' commit throws, creerDroitsMenu is skipped and the error is only logged, yet the row
-        ' stays valid.
+        ' commit throws, creerDroitsMenu is skipped, the error is logged and the row is marked
+        ' invalid.
         If prof.CodeProfil > 0 Then
             If Not IsNothing(prof.NomProfil) Then
                 If prof.NomProfil.Length > 0 Then
@@ -191,6 +191,8 @@ Public Class XProfilUtilisateur
                         prof.creerDroitsMenu(UnitOfWork1)
                     Catch ex As Exception
                         LogMsg(ex)
+                        e.Valid = False
+                        e.ErrorText = ex.Message
                     End Try
 
 
@@ -238,6 +240,9 @@ Public Class XProfilUtilisateur
                                     UnitOfWork1.CommitChanges()
                                 Catch ex As Exception
                                     LogMsg(ex)
+                                    UnitOfWork1.RollbackTransaction()
+                                    XpCollProfil.Reload()
+                                    XpCollMenuProfil.Reload()
                                 End Try
                             Else
                                 e.Handled = True

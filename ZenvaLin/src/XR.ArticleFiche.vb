@@ -28,7 +28,7 @@ Partial Public Class XRUArticleFiche
 
         ' When the dossier option is on, the real theoretical TTC price follows the sale price
         ' before the theoretical figures are recomputed.
-        If m_dossier.soc_optTarifTheoFicheArt Then
+        If Not IsNothing(m_dossier) AndAlso m_dossier.soc_optTarifTheoFicheArt Then
             obj.art_PVTReelTTC = obj.art_prixVente
             UnitOfWork1.CommitChanges()
 
@@ -56,7 +56,7 @@ Partial Public Class XRUArticleFiche
         If String.IsNullOrEmpty(obj.art_code) Then Exit Sub
         obj.MajPrixHTetMarge(UnitOfWork1)
 
-        If m_dossier.soc_optTarifTheoFicheArt Then
+        If Not IsNothing(m_dossier) AndAlso m_dossier.soc_optTarifTheoFicheArt Then
             ' The rate is held as a fraction and the theoretical VAT as a percent, so 0.055
             ' becomes 5.5.
             obj.art_TVATheo = obj.art_tauxTVA * 100
@@ -256,7 +256,10 @@ Partial Public Class XRUArticleFiche
             Core.waitForm.ShowWait(Me, "Mise à jour des déclinaisons...")
             Dim obj As ORDER.ARTICLE = CType(CType(Me.BindingContext(XpCollArt), CurrencyManager).Current, ORDER.ARTICLE)
 
-            If IsNothing(obj) Then Exit Sub
+            If IsNothing(obj) Then
+                Core.waitForm.CloseWait(Me)
+                Exit Sub
+            End If
             ' Without an attribute group there is nothing to generate, so the wait form is closed
             ' and the method returns.
             If IsNothing(obj.atg_code) Then
@@ -289,7 +292,7 @@ New DevExpress.Data.Filtering.BinaryOperator("atd_code", A.atd_code)))
 
                         ' New variants start active unless the dossier option turns them off by
                         ' default.
-                        If m_dossier.soc_optAttributFauxParDefaut = True Then objATV.atv_actif = False
+                        If Not IsNothing(m_dossier) AndAlso m_dossier.soc_optAttributFauxParDefaut = True Then objATV.atv_actif = False
 
                         objATV.atv_prixFinalTTC = obj.art_prixVente
                         objATV.atv_ordre = A.atd_ordre

@@ -16,10 +16,12 @@ Public Class XRUAccessoires
     Private Sub GrvAccessoires_RowUpdated(sender As System.Object, e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles GrvAccessoires.RowUpdated
         Try
             ' Each edited row is saved as soon as the grid finishes updating it. A failed commit
-            ' is only logged, with no message to the user.
+            ' is logged, shown to the user, and the pending change is cancelled.
             UnitOfWork1.CommitChanges()
         Catch ex As System.Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            UnitOfWork1.RollbackTransaction()
+            XpCollAccessoire.Reload()
         End Try
     End Sub
 

@@ -10,11 +10,13 @@ Public Class XRUAllergene
 
     Private Sub GrvAllergene_RowUpdated(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles GrvAllergene.RowUpdated
         Try
-            ' Every finished row edit is saved at once. A failed commit is only logged, so the
-            ' change stays pending in UnitOfWork1 until the next commit.
+            ' Every finished row edit is saved at once. A failed commit is logged and shown, and
+            ' the pending changes are dropped so later commits are not held back.
             Me.UnitOfWork1.CommitChanges()
         Catch ex As Exception
             ralnono.Core.Messaging.LogMsg(ex)
+            Me.UnitOfWork1.DropChanges()
+            Me.XpCollAllergene.Reload()
         End Try
     End Sub
 
@@ -48,7 +50,9 @@ Public Class XRUAllergene
     End Sub
 
     Private Sub BarBtnSupprimer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarBtnSupprimer.ItemClick
-        Dim LeAllergene = Me.UnitOfWork1.FindObject(Of ORDER.ALLERGENE)(New DevExpress.Data.Filtering.BinaryOperator("ale_code", CInt(Me.GrvAllergene.GetFocusedRowCellValue("ale_code").ToString)))
+        Dim LeCode = Me.GrvAllergene.GetFocusedRowCellValue("ale_code")
+        If LeCode Is Nothing OrElse IsDBNull(LeCode) Then Exit Sub
+        Dim LeAllergene = Me.UnitOfWork1.FindObject(Of ORDER.ALLERGENE)(New DevExpress.Data.Filtering.BinaryOperator("ale_code", CInt(LeCode.ToString)))
         If IsNothing(LeAllergene) = False AndAlso XtraMessageBox.Show("Voulez-vous supprimer l'allergène : " & LeAllergene.ale_nom & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             Dim ls As XPCollection(Of ORDER.ARTICLE_ALLERGENE) = New XPCollection(Of ORDER.ARTICLE_ALLERGENE)(Me.UnitOfWork1)
             With ls

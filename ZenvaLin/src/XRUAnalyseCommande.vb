@@ -176,8 +176,8 @@ Public Class XRUAnalyseCommande
             Me.BarEditPreparer.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
         End If
         ' The dossier default replaces the designer value of 2.
-        Me.BarEditNivComposant.EditValue = odossier.soc_optAnalyseNiveauDefaut
-        If (odossier.soc_activeCalculMarge = True) Then
+        If Not IsNothing(odossier) Then Me.BarEditNivComposant.EditValue = odossier.soc_optAnalyseNiveauDefaut
+        If (Not IsNothing(odossier) AndAlso odossier.soc_activeCalculMarge = True) Then
             Me.coldol_qtePortion.DisplayFormat.FormatString = "{0:n" + nbreDecimal.ToString + "}"
             coldol_qtePortion.Visible = True
             ' Places the portion columns beside the quantity columns.
@@ -204,7 +204,7 @@ Public Class XRUAnalyseCommande
                 Dim numDoc As Integer = CInt(GrvPrepa.GetFocusedRowCellValue("doe_code!Key"))
                 Dim TypeDoc As Integer = CInt(GrvPrepa.GetFocusedRowCellValue("doe_type"))
 
-                If TypeDoc = 10 AndAlso odossier.ecranTactil(Me.UnitOfWork1, "Achat") = True Then
+                If TypeDoc = 10 AndAlso Not IsNothing(odossier) AndAlso odossier.ecranTactil(Me.UnitOfWork1, "Achat") = True Then
                     'Achat
 
                     Dim CdeF As New XRUCommandeFicheTactileV3(numDoc, TypeDoc)
@@ -217,7 +217,7 @@ Public Class XRUAnalyseCommande
                     CdeF.MdiParent = Me.MdiParent
                     CdeF.Show()
                 Else
-                    If odossier.ecranTactil(Me.UnitOfWork1, "Vente") = True Then
+                    If Not IsNothing(odossier) AndAlso odossier.ecranTactil(Me.UnitOfWork1, "Vente") = True Then
                         Dim CdeF As New XRUCommandeFicheTactileV3(numDoc, TypeDoc)
                         CdeF.Tag = "Commande " & numDoc
                         CdeF.MdiParent = Me.MdiParent
@@ -411,7 +411,7 @@ Public Class XRUAnalyseCommande
 
     ''' <summary>
     ''' Builds the criteria for the listed lines and returns a readable summary through critClair
-    ''' for the reports. It returns Nothing if any step throws, for example when a date bound is
+    ''' for the reports. It returns a criteria matching no line if any step throws, for example when a date bound is
     ''' empty and CDate fails.
     ''' </summary>
     Public Function getFiltre(ByRef critClair As String) As CriteriaOperator
@@ -477,7 +477,7 @@ Public Class XRUAnalyseCommande
                 cFiltreStatut = Nothing
                 cFiltreStatutNULL = Nothing
             End If
-            If odossier.soc_masquerCompose Then
+            If Not IsNothing(odossier) AndAlso odossier.soc_masquerCompose Then
                 CfiltreTypeArticle = New BinaryOperator("art_code.art_type", "COMPOSE", BinaryOperatorType.NotEqual)
             End If
 
@@ -488,7 +488,7 @@ Public Class XRUAnalyseCommande
                 critClair = String.Format("{0}{1}{2}", critClair, Chr(13) & Chr(10), "Site : " & unSite.sit_libelle)
 
             Else
-                If (odossier.soc_droitsParSite = True) Then
+                If (Not IsNothing(odossier) AndAlso odossier.soc_droitsParSite = True) Then
                     If (Not IsNothing(Me.oUser)) Then
                         Dim oListeSiteAutorise As ArrayList = Me.oUser.getSitesAutorises(Me.UnitOfWork1)
                         Dim listeSiteCode As New ArrayList
@@ -517,7 +517,7 @@ Public Class XRUAnalyseCommande
                     cFiltreFamille = CriteriaOperator.And(cFiltreReseau, cfiltreEntete, cFiltrePeriode, cFiltreStatutNULL, New BinaryOperator("art_code.fam_code.fam_code", Me.BarLkpFamille.EditValue), cFiltreSite, CfiltreTypeArticle, cfiltreLabo)
                     critClair = String.Format("{0}{1}{2}", critClair, Chr(13) & Chr(10), "Famille: " & uneFamille.fam_libelle)
                 Else
-                    cFiltreFamille = CriteriaOperator.And(cFiltreReseau, cfiltreEntete, cFiltrePeriode, cFiltreSite, cfiltreLabo, cFiltreStatutNULL)
+                    cFiltreFamille = CriteriaOperator.And(cFiltreReseau, cfiltreEntete, cFiltrePeriode, cFiltreSite, cfiltreLabo, cFiltreStatutNULL, CfiltreTypeArticle)
                 End If
             End If
 
@@ -561,7 +561,9 @@ Public Class XRUAnalyseCommande
             Return cFiltreFamille
         Catch ex As Exception
             Messaging.LogMsg(ex)
-            Return Nothing
+            Return New BinaryOperator(New OperandValue(1), New OperandValue(0), BinaryOperatorType.Equal)
+        Finally
+            cLigneTrouve.Dispose()
         End Try
 
     End Function

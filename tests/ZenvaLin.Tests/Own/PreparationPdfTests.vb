@@ -30,4 +30,26 @@ Public Class PreparationPdfTests
         Assert.Contains("Plateau", texte)
     End Sub
 
+    <Fact>
+    Public Sub NiveauComposantEfface_NumeroDeRecette_LaisseLesLignesHorsPeriode()
+        Using uow As New UnitOfWork()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1, .soc_editionPrepaRecette = True}
+            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
+            Dim art As New ARTICLE(uow) With {.art_code = "PL00001", .art_libelle = "Plateau", .art_type = "COMPOSE"}
+            Dim doc As New DOCENTETE(uow) With {.doe_piece = "CDE0001", .doe_tiers = cli, .dot_code = 20, .doe_datelivraison = Today.AddYears(-1)}
+            Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = 20, .art_code = art, .dol_designation = "Plateau", .dol_quantite = 2}
+            uow.CommitChanges()
+        End Using
+        Using boites As New BoitesDeMessage(), ecran As New XRUAnalyseCommande()
+            ecran.Show()
+            Champ(Of DevExpress.XtraBars.BarEditItem)(ecran, "BarEditNivComposant").EditValue = Nothing
+            Champ(Of DevExpress.XtraBars.BarEditItem)(ecran, "BarEditItemPrepaRecette").EditValue = True
+            ecran.GenereNumPrepaRecette()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal(0, New XPCollection(Of DOCLIGNE)(uow).Single().dol_numEdition)
+        End Using
+    End Sub
+
 End Class

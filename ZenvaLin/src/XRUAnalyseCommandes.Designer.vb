@@ -268,7 +268,7 @@ Partial Class XRUAnalyseCommandes
         Me.PivotGridQteEntree.Area = DevExpress.XtraPivotGrid.PivotArea.ColumnArea
         Me.PivotGridQteEntree.AreaIndex = 1
         Me.PivotGridQteEntree.Caption = "QteEntree"
-        Me.PivotGridQteEntree.CellFormat.FormatString = "2"
+        Me.PivotGridQteEntree.CellFormat.FormatString = "n2"
         Me.PivotGridQteEntree.CellFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.PivotGridQteEntree.FieldName = "art_code.art_quantiteAppro"
         Me.PivotGridQteEntree.Name = "PivotGridQteEntree"

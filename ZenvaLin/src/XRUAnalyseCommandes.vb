@@ -85,7 +85,7 @@ Public Class XRUAnalyseCommandes
 
         ' The portion fields are shown and formatted only when margin calculation is active for
         ' the dossier.
-        If m_dossier.soc_activeCalculMarge Then
+        If Not IsNothing(m_dossier) AndAlso m_dossier.soc_activeCalculMarge Then
 
             fielddolqtePortion.CellFormat.FormatString = "{0:n" & m_NbreDecimal & "}"
             fielddolqtePortion.TotalCellFormat.FormatString = "{0:n" & m_NbreDecimal & "}"
@@ -147,7 +147,7 @@ Public Class XRUAnalyseCommandes
                 Dim m_dt2 As Date
                 Dim m_dt As Date = System.DateTime.MinValue
 
-                If CDate(BarDateEdit1.EditValue).TimeOfDay.Hours = 0 And CDate(BarDateEdit1.EditValue).TimeOfDay.Hours = 0 Then
+                If CDate(BarDateEdit1.EditValue).TimeOfDay.Hours = 0 And CDate(BarDateEdit2.EditValue).TimeOfDay.Hours = 0 Then
                     CriteriaOperatorDateLivSeule = Nothing
                 Else
                     ' Each bound is rebuilt from its date, hour and minute, so seconds are

@@ -246,6 +246,7 @@ Partial Public Class XRUArticle
 
                                 'Integration des nouvelles valeurs
                                 msOAttributGroupeDetail.Criteria = New BinaryOperator("atg_code", oAttributGroupe)
+                                msOAttributGroupeDetail.Sorting.Clear()
                                 msOAttributGroupeDetail.Sorting.Add(New SortProperty("atd_ordre", SortingDirection.Ascending))
                                 For Each ogroupeDetail As ATTRIBUT_GROUPE_DETAIL In msOAttributGroupeDetail
                                     oArticleValeurAttribut = UnitOfWork1.FindObject(Of ARTICLE_VALEUR_ATTRIBUT)(CriteriaOperator.And(New BinaryOperator("art_code", oArticle), New BinaryOperator("atd_code", ogroupeDetail)))
@@ -312,16 +313,19 @@ Partial Public Class XRUArticle
         Else
             doc = CreateObject("bpac.Document")
             If doc.Open(cheminModele) Then
-                doc.GetObject("objArticle").Text = codeArt & " - " & libelle
-                doc.GetObject("objUnite").Text = unite
-                ' "n2" follows the current culture. For example, 3.5 becomes "3,50 €" under French
-                ' settings.
-                doc.GetObject("objPrix").Text = prix.ToString("n2") & " €"
-                doc.StartPrint("", bpac.PrintOptionConstants.bpoDefault)
-                ' Prints one copy per call.
-                numErr = doc.PrintOut(1, bpac.PrintOptionConstants.bpoDefault)
-                doc.EndPrint()
-                doc.Close()
+                Try
+                    doc.GetObject("objArticle").Text = codeArt & " - " & libelle
+                    doc.GetObject("objUnite").Text = unite
+                    ' "n2" follows the current culture. For example, 3.5 becomes "3,50 €" under French
+                    ' settings.
+                    doc.GetObject("objPrix").Text = prix.ToString("n2") & " €"
+                    doc.StartPrint("", bpac.PrintOptionConstants.bpoDefault)
+                    ' Prints one copy per call.
+                    numErr = doc.PrintOut(1, bpac.PrintOptionConstants.bpoDefault)
+                    doc.EndPrint()
+                Finally
+                    doc.Close()
+                End Try
             Else
                 XtraMessageBox.Show("Aucun chemin d'étiquette n'est spécifié dans le dossier ", "Aucune étiquette", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If

@@ -147,6 +147,8 @@ Partial Public Class XRUArticle
 
                                                             ' #### : Affectation Libellé Famille 
                                                             ' #### : Premier champ du fichier Input
+                                                            familleCourante = Nothing
+                                                            ssFamilleCourante = Nothing
                                                             If Not String.IsNullOrEmpty(ligne(0)) Then
                                                                 ' A missing family is created and committed
                                                                 ' immediately, before type and unit are checked. A
@@ -211,14 +213,14 @@ Partial Public Class XRUArticle
                                                                                 ' An existing article with this code is updated in
                                                                                 ' place and all its fields are overwritten. With a
                                                                                 ' repeated code, the last line wins.
-                                                                                articleCourant = UnitOfWork1.FindObject(Of ARTICLE)(New BinaryOperator("art_code", ligne(2)))
+                                                                                articleCourant = UnitOfWork1.FindObject(Of ARTICLE)(New BinaryOperator("art_code", tronquer(ligne(2), 30)))
                                                                                 If articleCourant Is Nothing Then
                                                                                     articleCourant = New ARTICLE(UnitOfWork1)
                                                                                     articleCourant.art_code = tronquer(ligne(2), 30)
                                                                                 End If
                                                                             Else
                                                                                 articleCourant = New ARTICLE(UnitOfWork1)
-                                                                                articleCourant.initCodeArticle(codeCourant)
+                                                                                articleCourant.initCodeArticle(prefixeType)
                                                                             End If
                                                                             With articleCourant
                                                                                 .fam_code = familleCourante
@@ -340,7 +342,7 @@ Partial Public Class XRUArticle
     ''' and written to a text file.
     ''' </summary>
     Private Sub importArticles()
-        Dim file As StreamReader
+        Dim file As StreamReader = Nothing
         Dim ligneLue As String
         Dim ligne() As String
         Dim repertoire, ligneErr As String
@@ -427,7 +429,7 @@ Partial Public Class XRUArticle
                 repertoire = Ralnono.Core.Fichier.getRepertoire(FOUVRIR.FileName)
                 Try
                     ' #### : Lecture du fichier .csv
-                    file = New StreamReader(FOUVRIR.FileName)
+                    file = New StreamReader(FOUVRIR.FileName, System.Text.Encoding.Default)
                     ligneLue = file.ReadLine()
                     '#### sortie de boucle sur read à null (fin de fichier)
                     While (ligneLue IsNot Nothing)
@@ -513,7 +515,7 @@ Partial Public Class XRUArticle
                                                                                                 ' place, and every field below is overwritten from
                                                                                                 ' the line. If the file holds the same code twice,
                                                                                                 ' the last line wins.
-                                                                                                articleCourant = UnitOfWork1.FindObject(Of ARTICLE)(New BinaryOperator("art_code", ligne(2)))
+                                                                                                articleCourant = UnitOfWork1.FindObject(Of ARTICLE)(New BinaryOperator("art_code", tronquer(ligne(2), 30)))
                                                                                                 If articleCourant Is Nothing Then
                                                                                                     articleCourant = New ARTICLE(UnitOfWork1)
                                                                                                     articleCourant.art_code = tronquer(ligne(2), 30)
@@ -643,6 +645,8 @@ Partial Public Class XRUArticle
                     ' still run.
                     Messaging.LogMsg(ex)
 
+                Finally
+                    If file IsNot Nothing Then file.Close()
                 End Try
 
                 ' Reloading and then filtering on art_isSupp = False shows active articles only,

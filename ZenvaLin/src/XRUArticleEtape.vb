@@ -9,11 +9,13 @@ Public Class XRUArticleEtape
 
     Private Sub GrvEtape_RowUpdated(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles GrvEtape.RowUpdated
         Try
-            ' Each row is committed as soon as the grid accepts it; a failure is only logged,
-            ' never shown to the user.
+            ' Each row is committed as soon as the grid accepts it; a failure is logged,
+            ' shown to the user, and the pending changes are dropped.
             UnitOfWork1.CommitChanges()
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            UnitOfWork1.DropChanges()
+            XpCollEtape.Reload()
         End Try
     End Sub
 

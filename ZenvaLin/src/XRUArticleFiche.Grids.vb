@@ -85,7 +85,7 @@ Partial Public Class XRUArticleFiche
 
             ' With this option on, the cost price is set equal to the new purchase price, and then
             ' the margin and theoretical tariff are refreshed.
-            If m_dossier.soc_optTarifTheoFicheArt Then
+            If Not IsNothing(m_dossier) AndAlso m_dossier.soc_optTarifTheoFicheArt Then
                 Article.art_prixRevient = Article.art_prixAchat
                 art_prixRevientTextEdit.Text = total
                 UnitOfWork1.CommitChanges()
@@ -163,7 +163,7 @@ Partial Public Class XRUArticleFiche
                     Next
                     ' The total goes to the cost price when the option is on, and otherwise to the
                     ' purchase price.
-                    If m_dossier.soc_optTarifTheoFicheArt Then
+                    If Not IsNothing(m_dossier) AndAlso m_dossier.soc_optTarifTheoFicheArt Then
                         ART.art_prixRevient = prix
                         art_prixRevientTextEdit.EditValue = prix
                     Else

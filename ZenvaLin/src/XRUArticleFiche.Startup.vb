@@ -87,7 +87,8 @@ Partial Public Class XRUArticleFiche
 
             If IsNothing(m_dossier) = False Then
                 If String.IsNullOrEmpty(m_dossier.soc_type) = False Then
-                    art_typeLookUpEdit.Text = art_typeLookUpEdit.Properties.Items.Add(m_dossier.soc_type).ToString
+                    art_typeLookUpEdit.Properties.Items.Add(m_dossier.soc_type)
+                    art_typeLookUpEdit.Text = m_dossier.soc_type
                 End If
                 ' One mask serves both the component quantity column and the sale price editor.
                 ' For example, soc_nbreDecimal = 2 gives "n2", which shows 1234.5 as 1,234.50.
@@ -219,7 +220,7 @@ Partial Public Class XRUArticleFiche
             itemSum.DisplayFormat = "Coût de revient {0:c3}"
             GrvArticleComposant.Columns("art_composantPrixRevient").Summary.Add(itemSum)
 
-            If m_dossier.soc_activeCalculMarge = True Then
+            If IsNothing(m_dossier) = False AndAlso m_dossier.soc_activeCalculMarge = True Then
                 Dim itemSum2 As GridColumnSummaryItem = New GridColumnSummaryItem()
                 itemSum2.SummaryType = DevExpress.Data.SummaryItemType.Custom
                 itemSum2.DisplayFormat = "Coût de revient unitaire {0:c3}"
@@ -256,7 +257,7 @@ Partial Public Class XRUArticleFiche
             End If
             ' Zero keeps the designer's format for the cost column. For example, 4 gives "n4",
             ' which shows 1.23456 as 1.2346.
-            If m_dossier.soc_PrixRevientDecimale <> 0 Then
+            If IsNothing(m_dossier) = False AndAlso m_dossier.soc_PrixRevientDecimale <> 0 Then
                 colart_composantPrixRevient.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
                 colart_composantPrixRevient.DisplayFormat.FormatString = "n" & m_dossier.soc_PrixRevientDecimale
             End If
@@ -270,6 +271,9 @@ Partial Public Class XRUArticleFiche
                 art_typeLookUpEdit.EditValue = "STANDARD"
                 oart = CType(TryCast(Me.BindingContext(XpCollArt), CurrencyManager).Current, ORDER.ARTICLE)
                 oart.art_type = "STANDARD"
+                If IsNothing(m_dossier) = False Then
+                    art_venteChoixCheckEdit.Checked = m_dossier.soc_ChoixVenteParDefaut
+                End If
                 OngletVisuCodeArt.Visibility = LayoutVisibility.Always
                 OngletComposants.Visibility = LayoutVisibility.Never
                 Layout_AjoutLigne.Visibility = LayoutVisibility.Never
@@ -343,7 +347,7 @@ Partial Public Class XRUArticleFiche
                     CheckedListAllergene.Enabled = False
                     OngletComposants.Visibility = LayoutVisibility.Always
                     TabbedControlGroup1.SelectedTabPage = OngletComposants
-                    If m_dossier.soc_optSimulationPrix = True Then
+                    If IsNothing(m_dossier) = False AndAlso m_dossier.soc_optSimulationPrix = True Then
                         BarBtnSimuler.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
                         colartc_QteSimule.Visible = True
                     End If
@@ -357,21 +361,20 @@ Partial Public Class XRUArticleFiche
                     GrvArticleComposant.OptionsView.NewItemRowPosition = NewItemRowPosition.None
                     GrdCtlArticleComposant.EmbeddedNavigator.Buttons.Append.Visible = False
                     GrdCtlArticleComposant.EmbeddedNavigator.Buttons.Remove.Visible = False
-                    If m_dossier.soc_optTarifTheoFicheArt = True Then
+                    If IsNothing(m_dossier) = False AndAlso m_dossier.soc_optTarifTheoFicheArt = True Then
                         GroupTarifTheo.Visibility = LayoutVisibility.Always
                     Else
                         GroupTarifTheo.Visibility = LayoutVisibility.Never
                     End If
                     Layout_AjoutLigne.Visibility = LayoutVisibility.Always
                     Layout_SupprimerLigne.Visibility = LayoutVisibility.Always
-                    ' When the option is on, the checkbox is always shown checked, because the
-                    ' setting's value is True. The same rule applies to non-compound articles
+                    ' When the option is on, the checkbox shows the article's stored value. The
+                    ' same rule applies to non-compound articles
                     ' below.
-                    If m_dossier.soc_ChoixVenteParDefaut = True Then
+                    If IsNothing(m_dossier) = False AndAlso m_dossier.soc_ChoixVenteParDefaut = True Then
                         GridColumn1.Visible = True
 
                         ItemForart_venteChoix.Visibility = LayoutVisibility.Always
-                        art_venteChoixCheckEdit.Checked = m_dossier.soc_ChoixVenteParDefaut
                     Else
                         GridColumn1.Visible = False
                         ItemForart_venteChoix.Visibility = LayoutVisibility.Never
@@ -379,7 +382,7 @@ Partial Public Class XRUArticleFiche
                     End If
                     ' For compound articles the portion count is shown alongside the mode.
                     ' Non-compound articles show only the mode.
-                    If m_dossier.soc_activeCalculMarge = True Then
+                    If IsNothing(m_dossier) = False AndAlso m_dossier.soc_activeCalculMarge = True Then
                         ItemForart_modeCalcul.Visibility = LayoutVisibility.Always
                         ItemForart_NbPortion.Visibility = LayoutVisibility.Always
                     End If
@@ -392,17 +395,16 @@ Partial Public Class XRUArticleFiche
                     Layout_SupprimerLigne.Visibility = LayoutVisibility.Never
                     BarBtnSimuler.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
                     colartc_QteSimule.Visible = False
-                    If m_dossier.soc_ChoixVenteParDefaut = True Then
+                    If IsNothing(m_dossier) = False AndAlso m_dossier.soc_ChoixVenteParDefaut = True Then
                         GridColumn1.Visible = True
                         ItemForart_venteChoix.Visibility = LayoutVisibility.Always
-                        art_venteChoixCheckEdit.Checked = m_dossier.soc_ChoixVenteParDefaut
                     Else
                         GridColumn1.Visible = False
                         ItemForart_venteChoix.Visibility = LayoutVisibility.Never
                         art_venteChoixCheckEdit.Checked = False
                     End If
                     TabbedControlGroup1.SelectedTabPage = OngletValeurNutri
-                    If m_dossier.soc_activeCalculMarge = True Then
+                    If IsNothing(m_dossier) = False AndAlso m_dossier.soc_activeCalculMarge = True Then
                         ItemForart_modeCalcul.Visibility = LayoutVisibility.Always
                     End If
                 End If
@@ -418,10 +420,10 @@ Partial Public Class XRUArticleFiche
                 XpCollLigneAchat.Criteria = CriteriaOperator.And(New BinaryOperator("art_code!Key", m_codearticle), New BinaryOperator("doe_type", "10"))
                 ' When an option is off, its collection keeps its designer criteria, and its tab
                 ' was hidden above.
-                If m_dossier.soc_optArtFournisseur = True Then
+                If IsNothing(m_dossier) = False AndAlso m_dossier.soc_optArtFournisseur = True Then
                     XpCollArtFourn.Criteria = New BinaryOperator("art_code!Key", m_codearticle)
                 End If
-                If m_dossier.soc_optArtSite = True Then
+                If IsNothing(m_dossier) = False AndAlso m_dossier.soc_optArtSite = True Then
                     XpCollArtSite.Criteria = New BinaryOperator("art_code!Key", m_codearticle)
                 End If
                 addValeurNut(oart)

@@ -54,6 +54,7 @@ Partial Public Class XRUArticleFiche
                 'nvel article
                 UnitOfWork1.CommitChanges()
                 initPR(False)
+                Ralnono.Core.WaitForm.CloseWait(Me)
                 Me.Close()
             Else
                 'maj
@@ -70,7 +71,7 @@ Partial Public Class XRUArticleFiche
                 initPR(False)
                 ' The theoretical tariff update depends on the dossier option and runs after the
                 ' commit.
-                If (m_dossier.soc_optTarifTheoFicheArt) Then
+                If Not IsNothing(m_dossier) AndAlso m_dossier.soc_optTarifTheoFicheArt Then
                     objArticle.MajTarifTheo(UnitOfWork1)
                 End If
                 Ralnono.Core.WaitForm.CloseWait(Me)
@@ -315,10 +316,12 @@ Partial Public Class XRUArticleFiche
     End Function
 
     Public Sub RotateImg(ByVal cheminImage As String, ByVal sens As RotateFlipType)
+        Dim tempName As String = Nothing
         Try
             ' The displayed image is released before the file on disk is rewritten.
             Me.art_photoPictureEdit.Image.Dispose()
-            Dim tempName As String = My.Computer.FileSystem.GetTempFileName
+            Me.art_photoPictureEdit.Image = Nothing
+            tempName = My.Computer.FileSystem.GetTempFileName
             ' GetTempFileName creates an empty file, so it is deleted first; otherwise File.Copy
             ' without overwrite would fail because the target already exists.
             File.Delete(tempName)
@@ -341,6 +344,11 @@ Partial Public Class XRUArticleFiche
             Me.art_photoPictureEdit.Image = img
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            Try
+                If Not String.IsNullOrEmpty(tempName) Then File.Delete(tempName)
+            Catch exDel As Exception
+                Ralnono.Core.Messaging.LogMsg(exDel)
+            End Try
         End Try
     End Sub
 

@@ -103,7 +103,7 @@ Partial Public Class XRUArticleFiche
         Dim recup As ARTICLE_COMPOSANT = Me.UnitOfWork1.FindObject(Of ARTICLE_COMPOSANT)(DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("art_composant", art_composant), New DevExpress.Data.Filtering.BinaryOperator("art_code!Key", codearticle)))
 
         If Not IsNothing(recup) Then
-            If XtraMessageBox.Show("Voulez-vous supprimer l'article " & compo.art_libelle & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            If XtraMessageBox.Show("Voulez-vous supprimer l'article " & If(compo Is Nothing, art_composant, compo.art_libelle) & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 Try
                     Me.UnitOfWork1.Delete(recup)
                     Me.UnitOfWork1.PurgeDeletedObjects()
@@ -353,7 +353,13 @@ Partial Public Class XRUArticleFiche
 
                     'Récupérer le chemin du fichier sur le disque.
                     Dim imgPath As String = openFileDialog1.FileName
-                    Me.art_photoPictureEdit.Image = Image.FromFile(imgPath)
+                    Dim oldImg As Image = Me.art_photoPictureEdit.Image
+                    Using loadedImg As Image = Image.FromFile(imgPath)
+                        Me.art_photoPictureEdit.Image = New Bitmap(loadedImg)
+                    End Using
+                    If oldImg IsNot Nothing Then
+                        oldImg.Dispose()
+                    End If
                     Dim art As ARTICLE = TryCast(Me.BindingContext(XpCollArt), CurrencyManager).Current
                     If Not IsNothing(art) Then
                         ' Only the file path is stored on the article, stamped with the time it
@@ -415,7 +421,7 @@ Partial Public Class XRUArticleFiche
             Me.GrdCtlArticleComposant.EmbeddedNavigator.Buttons.Remove.Visible = False
 
             'Vente à choix
-            If m_dossier.soc_ChoixVenteParDefaut = True Then
+            If Not IsNothing(m_dossier) AndAlso m_dossier.soc_ChoixVenteParDefaut = True Then
                 Me.GridColumn1.Visible = True
                 Me.ItemForart_venteChoix.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 Me.art_venteChoixCheckEdit.Checked = m_dossier.soc_ChoixVenteParDefaut
@@ -427,7 +433,7 @@ Partial Public Class XRUArticleFiche
 
             'Cache la colonne prix de revient théorique si option non cochée 
             Me.GrvArticleComposant.RowHeight = 0
-            If m_dossier.soc_optTarifTheoFicheArt = True Then
+            If Not IsNothing(m_dossier) AndAlso m_dossier.soc_optTarifTheoFicheArt = True Then
                 Me.GroupTarifTheo.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Else
                 Me.GroupTarifTheo.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
@@ -435,7 +441,7 @@ Partial Public Class XRUArticleFiche
 
 
             'calcul marge
-            If m_dossier.soc_activeCalculMarge = True Then
+            If Not IsNothing(m_dossier) AndAlso m_dossier.soc_activeCalculMarge = True Then
                 ' When margin calculation is on, a new compound article starts with a portion
                 ' count of 1.
                 If m_new = True Then
@@ -458,7 +464,7 @@ Partial Public Class XRUArticleFiche
             Me.art_venteChoixCheckEdit.Checked = False
 
             'calcul marge
-            If m_dossier.soc_activeCalculMarge = True Then
+            If Not IsNothing(m_dossier) AndAlso m_dossier.soc_activeCalculMarge = True Then
                 Me.ItemForart_NbPortion.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             End If
 
@@ -550,7 +556,7 @@ Partial Public Class XRUArticleFiche
             Me.UnitOfWork1.CommitChanges()
             art.MajPrixHTetMarge(Me.UnitOfWork1)
             'Calcul du prix de revient théorique si l'option est cochée
-            If m_dossier.soc_optTarifTheoFicheArt = True Then
+            If Not IsNothing(m_dossier) AndAlso m_dossier.soc_optTarifTheoFicheArt = True Then
                 ' With the theoretical-cost option on, the cost price is set equal to the purchase
                 ' price before calculTheo runs.
                 art.art_prixRevient = art.art_prixAchat

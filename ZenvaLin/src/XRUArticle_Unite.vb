@@ -68,10 +68,12 @@ Public Class XRUArticle_Unite
     Private Sub GrvArticleUnite_ValidateRow(sender As Object, e As DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs) Handles GrvArticleUnite.ValidateRow
         Try
             ' This commits everything pending in the unit of work, not just this row. A failed
-            ' commit is only logged, and the row is still accepted.
+            ' commit is logged, and the row is rejected so it stays in edit.
             UnitOfWork1.CommitChanges()
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            e.Valid = False
+            e.ErrorText = ex.Message
         End Try
     End Sub
 
@@ -84,7 +86,7 @@ Public Class XRUArticle_Unite
                     stat = UnitOfWork1.FindObject(Of ORDER.ARTICLE_UNITE)(New DevExpress.Data.Filtering.BinaryOperator("aru_code", GrvArticleUnite.GetFocusedRowCellValue("aru_code")))
                     If IsNothing(stat) = False Then
                         If DevExpress.XtraEditors.XtraMessageBox.Show("Voulez-vous supprimer l'unité " + stat.aru_libelle + "?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                            xArticle.Criteria = New DevExpress.Data.Filtering.BinaryOperator("art_unite", stat.aru_libelle)
+                            xArticle.Criteria = New DevExpress.Data.Filtering.BinaryOperator("art_unite!Key", stat.aru_code)
                             If xArticle.Count > 0 Then
                                 DevExpress.XtraEditors.XtraMessageBox.Show("Suppression impossible, L'unité est associée à un ou plusieurs articles. ", "Confirmation", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                 ' Handled stops the navigator's own removal, so rows are removed
@@ -100,6 +102,8 @@ Public Class XRUArticle_Unite
                                     UnitOfWork1.CommitChanges()
                                 Catch ex As Exception
                                     Ralnono.Core.Messaging.LogMsg(ex)
+                                    UnitOfWork1.RollbackTransaction()
+                                    XpCollArticleUnite.Reload()
                                 End Try
                             End If
 

@@ -68,7 +68,7 @@ Public Class XRUCalculMarge
             ListeLigne.AddProperty("Site", "doe_code.doe_site", True, True, SortDirection.Ascending)
 
             'Champs Somme
-            ListeLigne.AddProperty("SommeQte", "dol_quantite", True, True, SortDirection.Ascending)
+            ListeLigne.AddProperty("SommeQte", "SUM(dol_quantite)", False, True, SortDirection.Ascending)
 
             ListeLigne.Criteria = CriteriaOperator.And(New BinaryOperator("doe_code.doe_datelivraison", Me.BarDateDeb.EditValue, BinaryOperatorType.GreaterOrEqual), New BinaryOperator("doe_code.doe_datelivraison", Me.BarDateFin.EditValue, BinaryOperatorType.LessOrEqual), New BinaryOperator("doe_code.dot_code", 100), Critere)
             ListeSommeQte = New XPView(UnitOfWork1, GetType(DOCLIGNE))
@@ -240,8 +240,8 @@ Public Class XRUCalculMarge
                         End If
 
                     End If
-                    Ralnono.Core.waitForm.CloseWait(Me)
                 Next
+                Ralnono.Core.waitForm.CloseWait(Me)
             Else
                 XtraMessageBox.Show("Aucune donnée sur la période selectionnée.", "Actualiser", Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If

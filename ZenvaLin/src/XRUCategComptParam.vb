@@ -396,10 +396,10 @@ Public Class XRUCategComptParam
 
             ' CloseForm also runs when the splash was never shown because there was no dossier or
             ' no document.
-            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm()
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
 
         Catch ex As Exception
-            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm()
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             Ralnono.Core.Messaging.LogMsg(ex)
         End Try
     End Sub

@@ -145,7 +145,6 @@ Public Class XRUClient
         Else
           e.Handled = True
         End If
-        GrvwClient.DeleteSelectedRows()
 
       End If
     End If
@@ -202,6 +201,7 @@ Public Class XRUClient
 
   Private Sub BarBtnSupprimer_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarBtnSupprimer.ItemClick
     Dim s As String
+    If IsNothing(GrvwClient.GetFocusedRowCellValue("cli_code")) Then Return
     s = GrvwClient.GetFocusedRowCellValue("cli_code").ToString
     Dim o1 As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", s))
     If XtraMessageBox.Show("Voulez-vous supprimer le client " & o1.cli_facintitule & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
@@ -214,8 +214,8 @@ Public Class XRUClient
       Else
         Try
           ' Delivery, SMS and payment-model rows for this customer are deleted before the
-          ' customer, each group in its own commit. If a later step throws, the groups already
-          ' committed stay deleted and the error is only logged.
+          ' customer, all in one commit. If it throws, nothing is deleted: the pending deletions
+          ' are dropped and the error is logged and shown.
           Dim xcolliv As New XPCollection(Of ORDER.CLIENT_LIVRAISON)(UnitOfWork1)
           ' "cli_code!Key" compares against the key of the referenced CLIENT, not the object
           ' itself; the SMS and payment-model lookups below use the same form.
@@ -225,7 +225,6 @@ Public Class XRUClient
             ' PurgeDeletedObjects removes the rows from the database rather than leaving them
             ' marked as deleted by XPO.
             UnitOfWork1.PurgeDeletedObjects()
-            UnitOfWork1.CommitChanges()
           End If
           xcolliv.Dispose()
 
@@ -234,7 +233,6 @@ Public Class XRUClient
           If xcolsms.Count > 0 Then
             UnitOfWork1.Delete(xcolsms)
             UnitOfWork1.PurgeDeletedObjects()
-            UnitOfWork1.CommitChanges()
           End If
           xcolsms.Dispose()
 
@@ -243,7 +241,6 @@ Public Class XRUClient
           If xcolreg.Count > 0 Then
             UnitOfWork1.Delete(xcolreg)
             UnitOfWork1.PurgeDeletedObjects()
-            UnitOfWork1.CommitChanges()
           End If
           xcolreg.Dispose()
 
@@ -251,6 +248,7 @@ Public Class XRUClient
           UnitOfWork1.PurgeDeletedObjects()
           UnitOfWork1.CommitChanges()
         Catch ex As Exception
+          UnitOfWork1.RollbackTransaction()
           Ralnono.Core.Messaging.LogMsg(ex)
         End Try
       End If
@@ -258,6 +256,7 @@ Public Class XRUClient
   End Sub
 
   Private Sub BarBtnOk_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarBtnOk.ItemClick
+    If IsNothing(GrvwClient.GetFocusedRowCellValue("cli_code")) Then Return
     m_txt.EditValue = GrvwClient.GetFocusedRowCellValue("cli_code").ToString()
     Me.Close()
   End Sub
@@ -273,6 +272,7 @@ Public Class XRUClient
 
 #Region "Droit à l'oubli"
   Private Sub BarButtonRGPD_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonRGPD.ItemClick
+    If IsNothing(GrvwClient.GetFocusedRowCellValue("cli_code")) Then Return
     If Ralnono.Core.Messaging.ShowQuestionMsg("Voulez-vous supprimer les informations de " & GrvwClient.GetFocusedRowCellValue("cli_facintitule").ToString & " ?", "DROIT A L'OUBLI") = Windows.Forms.DialogResult.Yes Then
       ' The customer is looked up again by code in UnitOfWork1. After RgpdDroitALOubli both the
       ' object and the list are reloaded so the grid shows the erased values.
@@ -354,7 +354,7 @@ Public Class XRUClient
                 ' creates a customer with that code cut to 30 characters. An empty code creates
                 ' one numbered by numAutoCliFou.
                 If Not String.IsNullOrEmpty(tempo(0)) Then
-                  codeClient = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", tempo(0)))
+                  codeClient = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", Ralnono.Core.Chaine.tronquer(tempo(0), 30)))
                   If IsNothing(codeClient) Then
                     codeClient = New ORDER.CLIENT(UnitOfWork1)
                     codeClient.cli_code = Ralnono.Core.Chaine.tronquer(tempo(0), 30)
@@ -436,10 +436,11 @@ Public Class XRUClient
                     UnitOfWork1.CommitChanges()
                   Catch ex As Exception
                     Ralnono.Core.Messaging.LogMsg(ex)
-                    OccursErreurs &= vbTab & " -" & $"ligne {Lec} : La validation du client en base n'a pas pu être effectuée."
+                    OccursErreurs &= vbTab & " -" & $"ligne {Lec} : La validation du client en base n'a pas pu être effectuée." & vbCrLf
                     Exit Do
                   End Try
                 Else
+                  UnitOfWork1.RollbackTransaction()
                   OccursErreurs &= vbTab & " -" & $"ligne {Lec} :  nom client absent" & vbCrLf
                 End If
               End If
@@ -459,6 +460,9 @@ Public Class XRUClient
         XpCollClient.Criteria = New BinaryOperator("cli_type", "CLIENT")
         DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm()
         Me.Cursor = Cursors.Default
+        If Not String.IsNullOrEmpty(OccursErreurs) Then
+          XtraMessageBox.Show("Lignes non importées :" & vbCrLf & OccursErreurs, "Import des clients", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
 
 
       End If

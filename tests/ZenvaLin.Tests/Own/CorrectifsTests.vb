@@ -502,4 +502,33 @@ Public Class CorrectifsTests
         Assert.Null(copie.doe_facturePiece)
     End Sub
 
+    ''' <summary>Le bouton « supprimer » du navigateur de la liste des clients, sur C001, puis la réponse donnée ;
+    ''' rend les codes des clients restés en base une fois la liste enregistrée.</summary>
+    Private Function SupprimerDuNavigateur(reponse As DialogResult) As String()
+        Dim cli = Preparer()
+        Dim autre As New CLIENT(cli.Session) With {.cli_code = "C002", .cli_facintitule = "Martin", .cli_type = "CLIENT"}
+        cli.Session.CommitChanges()
+        Using liste As New XRUClient(""), reponses = Repondre(reponse)
+            liste.Show()
+            Dim grille = Champ(Of GridView)(liste, "GrvwClient")
+            grille.FocusedRowHandle = Enumerable.Range(0, grille.RowCount).First(Function(i) CStr(grille.GetRowCellValue(i, "cli_code")) = "C001")
+            Dim clic As New DevExpress.XtraEditors.NavigatorButtonClickEventArgs(New DevExpress.XtraEditors.NavigatorButton(DevExpress.XtraEditors.NavigatorButtonType.Remove))
+            liste.GetType().GetMethod("GrdCtlClient_EmbeddedNavigator_ButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(liste, New Object() {Nothing, clic})
+            Champ(Of UnitOfWork)(liste, "UnitOfWork1").CommitChanges()
+        End Using
+        Using uow As New UnitOfWork()
+            Return New XPCollection(Of CLIENT)(uow).Select(Function(c) c.cli_code).OrderBy(Function(c) c).ToArray()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ListeDesClients_SuppressionRefusee_LesClientsRestent()
+        Assert.Equal({"C001", "C002"}, SupprimerDuNavigateur(DialogResult.No))
+    End Sub
+
+    <Fact>
+    Public Sub ListeDesClients_SuppressionAcceptee_SeulLeClientChoisiEstSupprime()
+        Assert.Equal({"C002"}, SupprimerDuNavigateur(DialogResult.Yes))
+    End Sub
+
 End Class

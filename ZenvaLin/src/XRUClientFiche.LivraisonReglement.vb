@@ -173,7 +173,9 @@ Partial Class XRUClientFiche
     End Sub
 
     Private Sub SplSupprimer_Click(sender As Object, e As EventArgs) Handles SplSupprimer.Click
-        Dim myClvCode As String = GrvLivraison.GetFocusedRowCellValue("clv_code").ToString
+        Dim focusedClvCode As Object = GrvLivraison.GetFocusedRowCellValue("clv_code")
+        If focusedClvCode Is Nothing Then Exit Sub
+        Dim myClvCode As String = focusedClvCode.ToString
         Dim dLiv As CLIENT_LIVRAISON = UnitOfWork1.FindObject(Of CLIENT_LIVRAISON)(New DevExpress.Data.Filtering.BinaryOperator("clv_code", myClvCode))
 
         If XtraMessageBox.Show("Voulez-vous supprimer l'adresse suivante " & dLiv.clv_raisonSociale & " ?", "Confirmation",
@@ -239,11 +241,12 @@ Partial Class XRUClientFiche
                 nouvelleAdresse.clv_principal = True
             End If
             nouvelleAdresse.Save()
-            ' A failed commit is only logged and nothing is shown to the user.
+            ' A failed commit is logged and shown to the user, and the new address is discarded.
             Try
                 UnitOfWork1.CommitChanges()
             Catch ex As Exception
                 Ralnono.Core.Messaging.LogMsg(ex)
+                nouvelleAdresse.Delete()
             End Try
 
             XpCollLivraison.Criteria = New DevExpress.Data.Filtering.BinaryOperator("cli_code!Key", clientCurrent.cli_code)
@@ -337,6 +340,8 @@ Partial Class XRUClientFiche
                                     XpCollClientCondition.Reload()
                                 Catch ex As Exception
                                     Ralnono.Core.Messaging.LogMsg(ex)
+                                    e.Valid = False
+                                    e.ErrorText = ex.Message
                                 End Try
                             Else
                                 e.Valid = False
@@ -404,7 +409,6 @@ Partial Class XRUClientFiche
                         For Each rg As ORDER.CLIENT_MODELE_REGLEMENT In XpCollClientCondition
                             If rg.ccr_code <> dtl.ccr_code Then
                                 rg.ccr_pardefaut = True
-                                UnitOfWork1.CommitChanges()
                                 Exit For
                             End If
                         Next

@@ -50,6 +50,7 @@ Public Class XRUClientLivraisonFiche
 
     Private Sub BarBtnValider_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarBtnValider.ItemClick
         Dim oClientEtabli As ORDER.CLIENT_LIVRAISON
+        Me.BindingContext(XpCollLivraison).EndCurrentEdit()
         oClientEtabli = Me.BindingContext(XpCollLivraison).Current
 
         ' Both Nothing and an empty string are rejected, but a name made only of spaces passes.

@@ -71,7 +71,7 @@ Partial Public Class XRUCommande
 
     Private Sub XRUCommande_Disposed(sender As Object, e As System.EventArgs) Handles MyBase.Disposed
         ' Releases the grid parameterizer together with the form.
-        oParametreur.Dispose()
+        If oParametreur IsNot Nothing Then oParametreur.Dispose()
         oParametreur = Nothing
         GC.Collect()
     End Sub

@@ -538,6 +538,8 @@ Partial Public Class XRUCommande
 
         Catch ex As Exception
             Messaging.LogMsg(ex)
+            UnitOfWork1.RollbackTransaction()
+            GrvCommande.SetFocusedRowCellValue("doe_factureVente", False)
         End Try
 
     End Sub
@@ -613,6 +615,7 @@ Partial Public Class XRUCommande
             If e.Clicks = 2 Then
 
                 waitForm.ShowWait(Me, String.Empty)
+                Try
 
                 ' Only 10, 20, 70, 30, 100 and 110 open a form. Any other type falls through,
                 ' so the wait form just shows and closes.
@@ -674,7 +677,9 @@ Partial Public Class XRUCommande
 
                 End Select
 
-                waitForm.CloseWait(Me)
+                Finally
+                    waitForm.CloseWait(Me)
+                End Try
             End If
 
         End If

@@ -242,7 +242,7 @@ Partial Public Class XRUCommande
                                         ' method at the first affected order. Orders already
                                         ' mailed in this run keep status 20, and later selected
                                         ' orders are not processed.
-                                        If Not String.IsNullOrEmpty(soc_mail) And Not IsNothing(soc_port) And Not String.IsNullOrEmpty(soc_hote) Then
+                                        If Not String.IsNullOrEmpty(soc_mail) And soc_port <> 0 And Not String.IsNullOrEmpty(soc_hote) Then
                                             If Ralnono.Core.Mail.EmailValide(soc_mail) Then
 
                                                 ' The signature flag picks the sending routine. Only
@@ -251,7 +251,7 @@ Partial Public Class XRUCommande
                                                 If MsgSig Then
                                                     rtf.Options.DocumentSaveOptions.CurrentFormat = DocumentFormat.Html
                                                     rtf.Options.DocumentSaveOptions.DefaultFormat = DocumentFormat.Html
-                                                    rtf.HtmlText = cliMessage
+                                                    rtf.Text = cliMessage
 
                                                     ' The order moves to status 20 only when the send
                                                     ' call returns True. On failure the order keeps its
@@ -271,10 +271,12 @@ Partial Public Class XRUCommande
                                                 End If
 
                                             Else
+                                                Waitform.CloseWait(Me)
                                                 XtraMessageBox.Show("Veuillez vérifier vos paramétrages email. Mail expéditeur invalide", "Email", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                                                 Exit Sub
                                             End If
                                         Else
+                                            Waitform.CloseWait(Me)
                                             XtraMessageBox.Show("Veuillez vérifier vos paramétrages email.", "Email", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                                             Exit Sub
                                         End If
@@ -463,10 +465,10 @@ Partial Public Class XRUCommande
         Dim BinaryStream As Object '/*As Stream*/
         'building ADODB.Stream object 
         BinaryStream = CreateObject("ADODB.Stream")
-        ' The text is written with the us-ascii charset, so no byte order mark precedes the bytes
-        ' that get base64-encoded.
+        ' The text is written with the utf-8 charset; the byte order mark it adds is skipped before
+        ' the bytes that get base64-encoded are read.
         BinaryStream.Type = 2 '/*adTypeText*/
-        BinaryStream.Charset = "us-ascii"
+        BinaryStream.Charset = "utf-8"
         BinaryStream.Open()
         BinaryStream.WriteText(text)
         'rewind 
@@ -474,9 +476,10 @@ Partial Public Class XRUCommande
         '/*adTypeBinary*/
         BinaryStream.Type = 1
         'and ignore BOM 
-        BinaryStream.Position = 0
+        BinaryStream.Position = 3
         Stream_StringToBinary = BinaryStream.Read
         'Closing and releasing resources 
+        BinaryStream.Close()
         BinaryStream = Nothing
     End Function
 

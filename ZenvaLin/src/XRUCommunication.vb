@@ -355,16 +355,17 @@ Public Class XRUCommunication
         Dim BinaryStream
         BinaryStream = CreateObject("ADODB.Stream")
         BinaryStream.Type = 2
-        BinaryStream.Charset = "us-ascii"
+        BinaryStream.Charset = "utf-8"
         'Open the stream And write text/string data To the object
         BinaryStream.Open()
         BinaryStream.WriteText(text)
         ' ADODB.Stream only lets Type change at position 0. The stream is rewound before switching
-        ' from text (2) to binary (1), then rewound again before reading.
+        ' from text (2) to binary (1), then moved past the utf-8 byte order mark before reading.
         BinaryStream.Position = 0
         BinaryStream.Type = 1
-        BinaryStream.Position = 0
+        BinaryStream.Position = 3
         Stream_StringToBinary = BinaryStream.Read
+        BinaryStream.Close()
         BinaryStream = Nothing
     End Function
 

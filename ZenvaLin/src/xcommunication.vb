@@ -333,7 +333,7 @@ Public Class XCommunication
 
     ''' <summary>
     ''' Base64 through an MSXML bin.base64 node. "ab:cd" gives "YWI6Y2Q=". The text is written as
-    ''' us-ascii, so non-ASCII characters do not survive.
+    ''' utf-8 and its byte order mark skipped, so non-ASCII characters survive.
     ''' </summary>
     Function Base64Encode(ByVal sText)
         Dim oXML, oNode
@@ -350,15 +350,16 @@ Public Class XCommunication
     Function Stream_StringToBinary(text As Object)
         Dim [Object] As Object = CreateObject("ADODB.Stream")
         [Object].Type = 2 'adTypeText = 2
-        [Object].Charset = "us-ascii"
+        [Object].Charset = "utf-8"
         [Object].Open()
         [Object].WriteText(text)
         ' ADODB.Stream allows changing Type only at position 0, so the rewind must come before the
         ' switch to binary.
         [Object].Position = 0 'Set Position to 0 To allow read the whole stream Next read
         [Object].Type = 1 'adTypeBinary = 1
-        [Object].Position = 0
+        [Object].Position = 3 'skip the BOM
         Stream_StringToBinary = [Object].Read
+        [Object].Close()
         [Object] = Nothing
     End Function
 

@@ -1,5 +1,5 @@
 ' Stand-in for the Windows COM object ADODB.Stream (no COM here). CreateObject finds this class by
-' its ProgId attribute. Only the members 001 calls: text written in a charset, read back as bytes.
+' its ProgId attribute. Only the members 001 calls: text written in a charset, read back as bytes, then closed.
 Imports System.IO
 Imports System.Runtime.InteropServices
 
@@ -39,8 +39,15 @@ Namespace ComObjects
             m_stream = New MemoryStream()
         End Sub
 
+        ''' <summary>Text written at the start of the stream is preceded by the charset's byte order mark, as ADODB does
+        ''' (EF BB BF for utf-8, FF FE for unicode, none for us-ascii).</summary>
         Public Sub WriteText(text As String)
-            Dim data As Byte() = System.Text.Encoding.GetEncoding(Charset).GetBytes(text)
+            Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding(Charset)
+            If m_stream.Length = 0 Then
+                Dim bom As Byte() = enc.GetPreamble()
+                m_stream.Write(bom, 0, bom.Length)
+            End If
+            Dim data As Byte() = enc.GetBytes(text)
             m_stream.Write(data, 0, data.Length)
         End Sub
 
@@ -50,6 +57,11 @@ Namespace ComObjects
             m_stream.Read(data, 0, data.Length)
             Return data
         End Function
+
+        Public Sub Close()
+            m_stream.Dispose()
+            m_stream = Nothing
+        End Sub
     End Class
 
 End Namespace

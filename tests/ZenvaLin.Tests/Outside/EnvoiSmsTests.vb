@@ -70,4 +70,13 @@ Public Class EnvoiSmsTests
         End Using
     End Sub
 
+    ''' <summary>Un mot de passe accentué garde ses lettres (utf-8) dans l'identifiant Basic de la liste des commandes.</summary>
+    <Fact>
+    Public Sub IdentifiantAccentue_EnBase64DeSonUtf8()
+        Preparer()
+        Using liste As New XRUCommande(20)
+            Assert.Equal("YWI6Y8Op", liste.Base64Encode("ab:cé"))
+        End Using
+    End Sub
+
 End Class

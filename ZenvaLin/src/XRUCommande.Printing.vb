@@ -119,6 +119,8 @@ Partial Public Class XRUCommande
         Catch ex As Exception
             Call Ralnono.Core.Messaging.LogMsg(ex)
             Return False
+        Finally
+            If Not IsNothing(Report) Then Report.Dispose()
         End Try
     End Function
     Private Function getEditionAdresse(odossier As DOSSIER) As String

@@ -396,6 +396,7 @@ Partial Public Class XRUCommandeFiche
 
         Catch ex As Exception
             LogMsg(ex)
+            Me.Close()
         End Try
     End Sub
 
@@ -439,7 +440,6 @@ Partial Public Class XRUCommandeFiche
                                     For Each ite In CollAllergene
                                         sAllergene &= " -> " & ite.ale_code.ale_nom & vbCrLf
                                     Next
-                                    CollAllergene.Dispose()
                                     ' The tooltip is keyed by row handle and column, so moving to
                                     ' another cell counts as a new tooltip.
                                     id = pos.RowHandle.ToString & " - " & pos.Column.ToString
@@ -479,6 +479,8 @@ Partial Public Class XRUCommandeFiche
 
         Catch ex As Exception
             LogMsg(ex)
+        Finally
+            CollAllergene.Dispose()
         End Try
 
     End Sub

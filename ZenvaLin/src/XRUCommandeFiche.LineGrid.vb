@@ -480,13 +480,13 @@ Partial Public Class XRUCommandeFiche
                     e.Appearance.BackColor = System.Drawing.Color.White
                 Case "1"
                     e.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-                    e.Appearance.Font = New System.Drawing.Font(e.Appearance.Font, System.Drawing.FontStyle.Italic)
+                    e.Appearance.FontStyleDelta = System.Drawing.FontStyle.Italic
                 Case "2"
                     e.Appearance.BackColor = System.Drawing.Color.Ivory
-                    e.Appearance.Font = New System.Drawing.Font(e.Appearance.Font, System.Drawing.FontStyle.Italic)
+                    e.Appearance.FontStyleDelta = System.Drawing.FontStyle.Italic
                 Case "3"
                     e.Appearance.BackColor = System.Drawing.Color.LightGreen
-                    e.Appearance.Font = New System.Drawing.Font(e.Appearance.Font, System.Drawing.FontStyle.Italic)
+                    e.Appearance.FontStyleDelta = System.Drawing.FontStyle.Italic
             End Select
 
         End If

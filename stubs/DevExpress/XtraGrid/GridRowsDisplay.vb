@@ -55,6 +55,7 @@ Namespace DevExpress.XtraGrid
         Private _currentBeforeClick As Point = New Point(-1, -1)
         Private _signature As String
         Private _editRequested As Boolean
+        Private ReadOnly _styledFonts As New Dictionary(Of Tuple(Of Font, FontStyle), Font)
         Private _pushing As Boolean
         Private WithEvents _editTimer As New Timer()
 
@@ -454,6 +455,7 @@ Namespace DevExpress.XtraGrid
             If app.Options.UseBackColor AndAlso Not app.BackColor.IsEmpty Then e.CellStyle.BackColor = app.BackColor
             If app.Options.UseForeColor AndAlso Not app.ForeColor.IsEmpty Then e.CellStyle.ForeColor = app.ForeColor
             If app.Options.UseFont AndAlso app.HasFont Then e.CellStyle.Font = app.Font
+            If app.FontStyleDelta <> FontStyle.Regular Then e.CellStyle.Font = StyledFont(If(e.CellStyle.Font, Font), app.FontStyleDelta)
             If gv IsNot Nothing Then
                 If Not gv.OptionsSelection.EnableAppearanceFocusedRow AndAlso Not MultiSelect Then
                     e.CellStyle.SelectionBackColor = e.CellStyle.BackColor
@@ -474,7 +476,19 @@ Namespace DevExpress.XtraGrid
             If source.Options.UseBackColor AndAlso Not source.BackColor.IsEmpty Then target.BackColor = source.BackColor
             If source.Options.UseForeColor AndAlso Not source.ForeColor.IsEmpty Then target.ForeColor = source.ForeColor
             If source.Options.UseFont AndAlso source.HasFont Then target.Font = source.Font
+            target.FontStyleDelta = target.FontStyleDelta Or source.FontStyleDelta
         End Sub
+
+        ''' <summary>The font with a style added (FontStyleDelta), made once per font and style as DevExpress caches it.</summary>
+        Private Function StyledFont(baseFont As Font, delta As FontStyle) As Font
+            Dim key = Tuple.Create(baseFont, delta)
+            Dim f As Font = Nothing
+            If Not _styledFonts.TryGetValue(key, f) Then
+                f = New Font(baseFont, baseFont.Style Or delta)
+                _styledFonts(key) = f
+            End If
+            Return f
+        End Function
 
         ''' <summary>The appearance of an expression rule whose expression the row meets (Nothing otherwise).</summary>
         Private Shared Function RuleAppearance(rule As GridFormatRule, row As Object) As AppearanceObject

@@ -58,6 +58,7 @@ Partial Public Class XRUCommandeFiche
                         edit.Properties.DataSource = xpvAttributs
                         Cursor = Cursors.Default
                     Catch ex As Exception
+                        Cursor = Cursors.Default
                         Messaging.LogMsg(ex)
                     End Try
                 Case Else
@@ -270,7 +271,7 @@ Partial Public Class XRUCommandeFiche
 
             If clauseSite Then
                 Try
-                    If Not IsNothing(LkpSiteAchat.EditValue) Then
+                    If (m_typedoc = 100 AndAlso Not IsNothing(LkpSite.EditValue)) OrElse (m_typedoc <> 100 AndAlso Not IsNothing(LkpSiteAchat.EditValue)) Then
                         Dim oSite As SITE = UnitOfWork1.FindObject(Of SITE)(critere)
                         If Not IsNothing(oSite) Then
                             Dim result As DialogResult = XtraMessageBox.Show("Voulez-vous ajouter les articles liés au site : " & oSite.sit_libelle & " à cette commande?",
@@ -323,6 +324,7 @@ Partial Public Class XRUCommandeFiche
                         XtraMessageBox.Show("Aucun site achat n'est sélectionné.", "Article", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 Catch ex As Exception
+                    waitForm.CloseWait(Me)
                     Messaging.LogMsg(ex)
                 End Try
             End If
@@ -471,6 +473,7 @@ Partial Public Class XRUCommandeFiche
                         End If
                     End If
                 Catch ex As Exception
+                    waitForm.CloseWait(Me)
                     Messaging.LogMsg(ex)
                 End Try
             End If

@@ -531,4 +531,46 @@ Public Class CorrectifsTests
         Assert.Equal({"C002"}, SupprimerDuNavigateur(DialogResult.Yes))
     End Sub
 
+    <Fact>
+    Public Sub EnteteDeCommande_NumeroDejaPrisPourCeClient_RefuseeMaisPasSurElleMeme()
+        Dim cli = Preparer()
+        Dim cde = Piece(cli, 20, "CV0001", 5)
+        Dim creer = GetType(XRUCommandeFiche).GetMethod("CreationEntete", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Using reponses = Repondre(DialogResult.No), fiche As New XRUCommandeFiche(cde.doe_code, 20)
+            fiche.Show()
+            Assert.True(CBool(creer.Invoke(fiche, New Object() {20, "C001", "CV0001"})))
+        End Using
+        Using reponses = Repondre(DialogResult.No), fiche As New XRUCommandeFiche(0, 20)
+            fiche.Show()
+            Champ(Of DevExpress.XtraEditors.TextEdit)(fiche, "doe_pieceTextEdit").Text = "CV0001"
+            Champ(Of DevExpress.XtraEditors.LookUpEdit)(fiche, "LkpClient").EditValue = "C001"
+            Assert.False(CBool(creer.Invoke(fiche, New Object() {20, "C001", "CV0001"})))
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Single(New XPCollection(Of DOCENTETE)(uow, New BinaryOperator("doe_piece", "CV0001")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Facture_AjoutDesArticlesDuSiteDeVenteChoisi_LignesAjoutees()
+        Dim cli = Preparer()
+        Dim fac = Piece(cli, 100, "FA0001", 1)
+        Dim uow = CType(cli.Session, UnitOfWork)
+        uow.FindObject(Of DOSSIER)(New BinaryOperator("dos_code", 1)).soc_optArtSite = True
+        Dim site As New SITE(uow) With {.sit_libelle = "Boutique"}
+        uow.CommitChanges()
+        Dim art = fac.DOCLIGNEs(0).art_code
+        art.art_prixVente = 10D
+        Dim lien As New ARTICLE_SITE(uow) With {.art_code = art, .codeSite = site.sit_code}
+        uow.CommitChanges()
+        Using reponses = Repondre(DialogResult.Yes), fiche As New XRUCommandeFiche(fac.doe_code, 100)
+            fiche.Show()
+            Champ(Of DevExpress.XtraEditors.LookUpEdit)(fiche, "LkpSite").EditValue = site.sit_code
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnAjoutAllArt").PerformClick()
+        End Using
+        Using lecture As New UnitOfWork()
+            Assert.Equal(2, New XPCollection(Of DOCLIGNE)(lecture, New BinaryOperator("doe_code", fac.doe_code)).Count)
+        End Using
+    End Sub
+
 End Class

@@ -231,8 +231,7 @@ Partial Public Class XRUCommandeFiche
                 oXrpt.XpCollArtAllerg.Criteria = criteriaOp
 
                 ' Every sub-report control in every band gets the same allergen report. This loop
-                ' runs only when at least one article has allergens, so the footer is hidden only
-                ' in that case.
+                ' runs only when at least one article has allergens.
                 For Each band As DevExpress.XtraReports.UI.Band In xrpt.Bands
                     For Each ctrl As DevExpress.XtraReports.UI.XRControl In band.Controls
                         If TypeOf (ctrl) Is DevExpress.XtraReports.UI.XRSubreport Then
@@ -240,13 +239,15 @@ Partial Public Class XRUCommandeFiche
                             Ssreport.ReportSource = oXrpt
                         End If
                     Next
+                Next
+            End If
 
-                    If Not odoss.dos_gestionCartouchePied Then
-                        If TypeOf (band) Is DevExpress.XtraReports.UI.ReportFooterBand Then
-                            band.Visible = False
-                        End If
+            ' The report footer follows the setting whether or not any article has allergens.
+            If Not IsNothing(odoss) AndAlso Not odoss.dos_gestionCartouchePied Then
+                For Each band As DevExpress.XtraReports.UI.Band In xrpt.Bands
+                    If TypeOf (band) Is DevExpress.XtraReports.UI.ReportFooterBand Then
+                        band.Visible = False
                     End If
-
                 Next
             End If
 
@@ -364,7 +365,9 @@ Partial Public Class XRUCommandeFiche
 
         ' The header is created only after the dialog closes, so it uses the customer chosen
         ' there.
-        CreationEntete(m_typedoc, LkpClient.EditValue.ToString, doe_pieceTextEdit.Text)
+        If LkpClient.EditValue IsNot Nothing Then
+            CreationEntete(m_typedoc, LkpClient.EditValue.ToString, doe_pieceTextEdit.Text)
+        End If
         XpCollClient.Reload()
         ActualiseClient()
 

@@ -44,9 +44,11 @@ Partial Public Class XRUCommandeFiche
                 ValidCommande()
                 'Affectation des information du client dans la fiche client
                 Dim x As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", LkpClient.EditValue))
-                TxtTel.Text = x.cli_telephone
-                TxtPortable.Text = x.cli_portable
-                TxtEmail.Text = x.cli_email
+                If Not IsNothing(x) Then
+                    TxtTel.Text = x.cli_telephone
+                    TxtPortable.Text = x.cli_portable
+                    TxtEmail.Text = x.cli_email
+                End If
             End If
         End If
     End Sub
@@ -161,9 +163,9 @@ Partial Public Class XRUCommandeFiche
         Try
             ' New documents are skipped here, since the flag is saved with the rest of the header.
             If m_new Then Exit Sub
-            ' The header is found by piece number, so the number must be saved before the flag can
-            ' be stored.
-            Dim doc As ORDER.DOCENTETE = UnitOfWork1.FindObject(Of ORDER.DOCENTETE)(New BinaryOperator("doe_piece", doe_pieceTextEdit.Text))
+            ' The header is found by piece number and type, so the number must be saved before the
+            ' flag can be stored.
+            Dim doc As ORDER.DOCENTETE = UnitOfWork1.FindObject(Of ORDER.DOCENTETE)(CriteriaOperator.And(New BinaryOperator("doe_piece", doe_pieceTextEdit.Text), New BinaryOperator("dot_code", m_typedoc)))
             If Not IsNothing(doc) Then
                 doc.doe_cloture = doe_clotureCheckEdit.Checked
                 UnitOfWork1.CommitChanges()
@@ -199,7 +201,7 @@ Partial Public Class XRUCommandeFiche
                     If Not IsNothing(doc) Then
                         'Nouveau numéro
                         num = Ralnono.Core.Process.NumAutoDoc(UnitOfWork1, oDossier, m_typedoc, doc.sit_code)
-                        ocom.doe_piece = num
+                        If Not IsNothing(ocom) Then ocom.doe_piece = num
                         doe_pieceTextEdit.Text = num
                     End If
                 End If
@@ -307,6 +309,7 @@ Partial Public Class XRUCommandeFiche
                 End If
             End If
         Catch ex As Exception
+            waitForm.CloseWait(Me)
             LogMsg(ex)
         End Try
 
@@ -367,13 +370,13 @@ Partial Public Class XRUCommandeFiche
                 End If
             End If
 
-            If String.IsNullOrEmpty(doe_dateDateEdit.EditValue.ToString) <> True Then
+            If String.IsNullOrEmpty(Convert.ToString(doe_dateDateEdit.EditValue)) <> True Then
                 If Date.Compare(Nothing, CDate(doe_dateDateEdit.EditValue)) <> 0 Then
                     ocom.doe_date = CDate(doe_dateDateEdit.EditValue)
                 End If
             End If
 
-            If String.IsNullOrEmpty(TimeHeureLivraison.EditValue.ToString) <> True Then
+            If String.IsNullOrEmpty(Convert.ToString(TimeHeureLivraison.EditValue)) <> True Then
                 ocom.doe_heurelivraison = CDate(TimeHeureLivraison.EditValue)
             End If
 

@@ -40,8 +40,7 @@ Partial Public Class XRUCommandeFiche
                         LkpLivraison.Properties.NullText = "- Adresse de Facturation -"
                     End If
                 End If
-                CreationEntete(m_typedoc, LkpClient.EditValue, doe_pieceTextEdit.Text)
-                ValidCommande()
+                If CreationEntete(m_typedoc, LkpClient.EditValue, doe_pieceTextEdit.Text) Then ValidCommande()
                 'Affectation des information du client dans la fiche client
                 Dim x As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", LkpClient.EditValue))
                 If Not IsNothing(x) Then

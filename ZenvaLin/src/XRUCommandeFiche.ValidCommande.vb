@@ -57,8 +57,10 @@ Partial Public Class XRUCommandeFiche
             doc = UnitOfWork1.FindObject(Of DOCENTETE)(CriteriaOperator.And(New BinaryOperator("dot_code", m_typedoc), _
                                                                             New BinaryOperator("doe_tiers!Key", LkpClient.EditValue), _
                                                                             New BinaryOperator("doe_piece", doe_pieceTextEdit.Text)))
-            If Not IsNothing(doc) Then
-                UnitOfWork1.CommitChanges()
+            If Not IsNothing(doc) AndAlso doc IsNot OCommande Then
+                XtraMessageBox.Show("Ce numéro de pièce existe déjà pour ce client", "Doublon", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                doe_pieceTextEdit.Focus()
+                Return False
             Else
                 UnitOfWork1.CommitChanges()
             End If
@@ -72,6 +74,7 @@ Partial Public Class XRUCommandeFiche
 
             Return True
         Catch ex As Exception
+            Messaging.LogMsg(ex)
             Return False
         End Try
     End Function
@@ -439,7 +442,7 @@ Partial Public Class XRUCommandeFiche
 
     Public Sub MajFocusLigne()
         Try
-            If GrvLigne.FocusedRowHandle <= 0 Then Exit Sub
+            If GrvLigne.FocusedRowHandle < 0 Then Exit Sub
             If IsNothing(GrvLigne.GetFocusedRowCellValue("art_code")) Then Exit Sub
             ' The weight column is editable only when weight management is on and the article type
             ' is POIDS.

@@ -161,8 +161,10 @@ Partial Public Class XRUCommandeFicheTactileV3
             existDoc = UnitOfWork1.FindObject(Of ORDER.DOCENTETE)(DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("dot_code", m_typedoc),
                                                                                                                  New DevExpress.Data.Filtering.BinaryOperator("doe_tiers!Key", LkpClient.EditValue),
                                                                                                                  New DevExpress.Data.Filtering.BinaryOperator("doe_piece", doe_pieceTextEdit.Text)))
-            If Not IsNothing(existDoc) Then
-                UnitOfWork1.CommitChanges()
+            If Not IsNothing(existDoc) AndAlso existDoc IsNot ocom Then
+                XtraMessageBox.Show("Ce numéro de pièce existe déjà pour ce client", "Doublon", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
+                doe_pieceTextEdit.Focus()
+                Return False
             Else
                 UnitOfWork1.CommitChanges()
             End If
@@ -185,6 +187,7 @@ Partial Public Class XRUCommandeFicheTactileV3
 
             Return True
         Catch ex As Exception
+            Ralnono.Core.Messaging.LogMsg(ex)
             Return False
         End Try
     End Function

@@ -64,14 +64,20 @@ Public Class DemarrageTests
         identification.BeginInvoke(New MethodInvoker(AddressOf bouton.PerformClick))
     End Sub
 
-    <Fact>
-    Public Sub Identification_OuvreLaFenetrePrincipaleEtLAccueil()
+    ''' <summary>Ouvre la fenêtre principale ; le minuteur s'identifie en AdminRALNONO sans mot de passe.</summary>
+    Private Function OuvrirEnAdministrateur() As XMdi
         _login = "AdminRALNONO"
         _motDePasse = ""
         _minuteur.Start()
         Dim mdi As New XMdi()
         mdi.Show()
         Application.DoEvents()
+        Return mdi
+    End Function
+
+    <Fact>
+    Public Sub Identification_OuvreLaFenetrePrincipaleEtLAccueil()
+        Dim mdi As XMdi = OuvrirEnAdministrateur()
 
         Assert.Equal("AdminRalnono", ModMain.GlobCodeUtilisateur)
         Assert.Contains(mdi.MdiChildren, Function(f) TypeOf f Is Xaccueil)
@@ -85,12 +91,7 @@ Public Class DemarrageTests
             Dim logo As New ZenvaLin.ORDER.FICHIER(uow) With {.fic_nom = "LOGO", .fic_type = ZenvaLin.ORDER.FICHIER.TypeFichier.TypeLogo, .fic_fichier = New Byte() {1, 2, 3}}
             uow.CommitChanges()
         End Using
-        _login = "AdminRALNONO"
-        _motDePasse = ""
-        _minuteur.Start()
-        Dim mdi As New XMdi()
-        mdi.Show()
-        Application.DoEvents()
+        Dim mdi As XMdi = OuvrirEnAdministrateur()
 
         Assert.Contains(mdi.MdiChildren, Function(f) TypeOf f Is Xaccueil)
         mdi.Close()

@@ -116,6 +116,7 @@ Partial Public Class XRUCommandeFicheTactileV3
     End Sub
 
     Private Sub doe_pieceTextEdit_Validated(sender As Object, e As EventArgs) Handles doe_pieceTextEdit.Validated
+        If (XpCollCommande.Count = 0) Then Exit Sub
         Dim bs As CurrencyManager = TryCast(Me.BindingContext(XpCollCommande), CurrencyManager)
         Dim ocomGrid As ORDER.DOCENTETE = CType(bs.Current, ORDER.DOCENTETE)
         ' The message only informs the user. Validated runs after focus has already left, so an
@@ -151,9 +152,11 @@ Partial Public Class XRUCommandeFicheTactileV3
                 Dim oT As CLIENT = UnitOfWork1.FindObject(Of CLIENT)(New BinaryOperator("cli_code", LkpClient.EditValue))
                 ' Filling these boxes in code does not raise their Validated events, which fire
                 ' only when focus leaves them. The client record is therefore not rewritten here.
-                TxtTel.Text = oT.cli_telephone
-                TxtPortable.Text = oT.cli_portable
-                TxtEmail.Text = oT.cli_email
+                If Not IsNothing(oT) Then
+                    TxtTel.Text = oT.cli_telephone
+                    TxtPortable.Text = oT.cli_portable
+                    TxtEmail.Text = oT.cli_email
+                End If
 
             End If
         End If
@@ -212,7 +215,7 @@ Partial Public Class XRUCommandeFicheTactileV3
 
     'Evènement sur le Layout principal
     Private Sub LayoutControlClient_DoubleClick(sender As Object, e As EventArgs) Handles LayoutControlClient.DoubleClick
-        If Not String.IsNullOrEmpty(LkpClient.EditValue) Then
+        If Not String.IsNullOrEmpty(Convert.ToString(LkpClient.EditValue)) Then
             Dim mSaisiecli As New XRUClientFiche(LkpClient.EditValue.ToString(), "CLIENT")
             mSaisiecli.Tag = ("Client " & LkpClient.Text)
             mSaisiecli.StartPosition = FormStartPosition.CenterScreen

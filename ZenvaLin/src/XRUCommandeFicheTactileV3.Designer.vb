@@ -705,6 +705,7 @@ Partial Class XRUCommandeFicheTactileV3
         Me.ImageTicket.Size = New System.Drawing.Size(310, 339)
         Me.ImageTicket.StyleController = Me.DataLayoutControl1
         Me.ImageTicket.TabIndex = 62
+        Me.ImageTicket.ToolTipController = Me.ToolTipController1
         '
         'ImageCollection1
         '

@@ -108,6 +108,7 @@ Partial Public Class XRUCommandeFicheTactileV3
 
 
         Catch ex As Exception
+            Ralnono.Core.waitForm.CloseWait(Me)
             Ralnono.Core.Messaging.LogMsg(ex)
         End Try
     End Sub
@@ -306,7 +307,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                             ' keep their text over the picture.
                             e.Item.Text = ""
                         Else
-                            If Not IsNothing(oFamille.fam_couleur) Or oFamille.fam_couleur <> 0 Then
+                            If Not IsNothing(oFamille.fam_couleur) AndAlso oFamille.fam_couleur <> 0 Then
                                 ' The colour is read as a 32-bit ARGB value. -65536 (&HFFFF0000)
                                 ' gives opaque red, while 255 has an alpha of 0 and draws a
                                 ' transparent blue.
@@ -329,7 +330,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                             e.Item.BackgroundImage = Image.FromStream(ms)
                             e.Item.BackgroundImageScaleMode = DevExpress.XtraEditors.TileItemImageScaleMode.Squeeze
                         Else
-                            If Not IsNothing(oSsFamille.sfm_couleur) Or oSsFamille.sfm_couleur <> 0 Then
+                            If Not IsNothing(oSsFamille.sfm_couleur) AndAlso oSsFamille.sfm_couleur <> 0 Then
                                 e.Item.AppearanceItem.Normal.BackColor = Color.FromArgb(oSsFamille.sfm_couleur)
                             End If
                         End If
@@ -358,13 +359,13 @@ Partial Public Class XRUCommandeFicheTactileV3
                 pos.Offset(-edit.MaskBox.Location.X, -edit.MaskBox.Location.Y)
                 If edit.Name = Me.doe_commentaireTextEdit.Name Then e.Info = New ToolTipControlInfo(pos, Me.doe_commentaireTextEdit.Text)
                 If edit.Name = Me.doe_commentaireInterneTextEdit.Name Then e.Info = New ToolTipControlInfo(pos, Me.doe_commentaireInterneTextEdit.Text)
-                If edit.Name = Me.ImageTicket.Name Then
-                    Dim index As Integer = Me.ImageTicket.IndexFromPoint(e.ControlMousePosition)
-                    If index <> -1 Then
-                        Dim text As String = CStr(ImageTicket.GetItem(index))
-                        Dim key As Object = index.ToString() & text
-                        e.Info = New ToolTipControlInfo(key, text)
-                    End If
+            End If
+            If e.SelectedControl Is Me.ImageTicket Then
+                Dim index As Integer = Me.ImageTicket.IndexFromPoint(e.ControlMousePosition)
+                If index <> -1 Then
+                    Dim text As String = CStr(ImageTicket.GetItem(index))
+                    Dim key As Object = index.ToString() & text
+                    e.Info = New ToolTipControlInfo(key, text)
                 End If
             End If
         Catch ex As Exception

@@ -21,6 +21,20 @@ Namespace DevExpress.XtraEditors
         Public Property HotTrackItems As Boolean
         Public Property SortOrder As DevExpress.Data.ColumnSortOrder
 
+        Private _toolTipController As DevExpress.Utils.ToolTipController
+
+        ''' <summary>Controller whose GetActiveObjectInfo gives this list's tooltip.</summary>
+        Public Property ToolTipController As DevExpress.Utils.ToolTipController
+            Get
+                Return _toolTipController
+            End Get
+            Set(value As DevExpress.Utils.ToolTipController)
+                If _toolTipController IsNot Nothing Then _toolTipController.Detach(Me)
+                _toolTipController = value
+                If value IsNot Nothing Then value.Attach(Me)
+            End Set
+        End Property
+
         Public ReadOnly Property ItemCount As Integer
             Get
                 Return MyBase.Items.Count

@@ -235,6 +235,7 @@ Partial Class XRUCommandeFicheTactileV3
     ''' components, then a subtotal. Returns False if any step throws.
     ''' </summary>
     Private Function TypeCompose(piece As String) As Boolean
+        Dim xpCollLigneCompose As XPCollection(Of ORDER.DOCLIGNE) = Nothing
         Try
 
             Dim j As Integer = 0
@@ -254,7 +255,7 @@ Partial Class XRUCommandeFicheTactileV3
             Dim currentCommentaire As String = ""
             ' This collection is only used for the count check below. The rows come from
             ' XpCollLigne.
-            Dim xpCollLigneCompose As XPCollection(Of ORDER.DOCLIGNE) = New XPCollection(Of ORDER.DOCLIGNE)(UnitOfWork1)
+            xpCollLigneCompose = New XPCollection(Of ORDER.DOCLIGNE)(UnitOfWork1)
             Dim s As String = "n0"
             Dim Separator As String = "   "
 
@@ -279,7 +280,7 @@ Partial Class XRUCommandeFicheTactileV3
                     Dim niveauCompose As Integer = ligne.dol_niveaucomposant
 
                     If m_typedoc = 10 Then
-                        ST = ligne.art_code.art_prixAchat * ligne.dol_quantite
+                        If Not IsNothing(ligne.art_code) Then ST = ligne.art_code.art_prixAchat * ligne.dol_quantite
                         TailleNomArticle = Len(ligne.dol_designation)
                         If TailleNomArticle > 30 Then
                             NomArticle = Mid(ligne.dol_designation, 1, 28)
@@ -288,16 +289,16 @@ Partial Class XRUCommandeFicheTactileV3
                             NomArticle = ligne.dol_designation
                         End If
                         ' Only head lines of composed articles (dol_codeligne_compose = 0) are
-                        ' printed as main rows and counted in the subtotal. VB's And evaluates
-                        ' both sides, so art_code must not be Nothing here.
-                        If ligne.art_code.art_type = "COMPOSE" And ligne.dol_codeligne_compose = 0 Then
+                        ' printed as main rows and counted in the subtotal. Lines without an
+                        ' article are skipped here.
+                        If Not IsNothing(ligne.art_code) AndAlso ligne.art_code.art_type = "COMPOSE" And ligne.dol_codeligne_compose = 0 Then
                             ligneArticle = NomArticle.PadRight(31, " ") & Separator.PadLeft(5, " ") & ligne.dol_quantite.ToString(s).PadLeft(7, " ")
                             ligneArticle = ligneArticle & Separator.PadLeft(4, " ") & ligne.dol_prixHT.ToString("n2").PadLeft(7, " ")
                             ligneArticle = ligneArticle & Separator.PadLeft(4, " ") & ligne.dol_montantHT.ToString("n2").PadLeft(7, " ")
                             If ligne.art_code.art_estAllergene Then
                                 j = ImageTicket.Items.Add(ligneArticle, 0)
                             Else
-                                j = ImageTicket.Items.Add(ligneArticle, niveauCompose)
+                                j = ImageTicket.Items.Add(ligneArticle)
                             End If
                             ImageTicket.Items(j).Tag = ligne.dol_code
                             If Not String.IsNullOrEmpty(ligne.dol_commentaire) Then
@@ -356,7 +357,7 @@ Partial Class XRUCommandeFicheTactileV3
                                 If ligne.art_code.art_estAllergene Then
                                     j = ImageTicket.Items.Add(ligneArticle, 0)
                                 Else
-                                    j = ImageTicket.Items.Add(ligneArticle, niveauCompose)
+                                    j = ImageTicket.Items.Add(ligneArticle)
                                 End If
                                 ImageTicket.Items(j).Tag = ligne.dol_code
                                 If Not String.IsNullOrEmpty(ligne.dol_commentaire) Then
@@ -410,6 +411,7 @@ Partial Class XRUCommandeFicheTactileV3
             xpCollLigneCompose.Dispose()
             Return True
         Catch ex As Exception
+            If xpCollLigneCompose IsNot Nothing Then xpCollLigneCompose.Dispose()
             Return False
         End Try
 

@@ -124,6 +124,31 @@ Public Class SaisieGrillesTests
         Assert.Empty(_boites)
     End Sub
 
+    <Theory>
+    <InlineData(10)>
+    <InlineData(20)>
+    Public Sub PieceTactile_ComposeSansAllergene_SansIconeAllergeneAuTicket(typeDoc As Integer)
+        Preparer()
+        Dim code As Integer
+        Using uow As New UnitOfWork()
+            Dim sand As New ARTICLE(uow) With {.art_code = "SAND", .art_libelle = "Sandwich", .art_type = "COMPOSE", .art_prixAchat = 2D}
+            Dim doc As New DOCENTETE(uow) With {.doe_piece = "P0001", .doe_tiers = uow.GetObjectByKey(Of CLIENT)("C001"), .dot_code = typeDoc,
+                .doe_date = Now.Date, .doe_datelivraison = Now.Date.AddDays(1), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
+            Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = typeDoc, .doe_piece = "P0001", .art_code = sand, .dol_designation = "Sandwich",
+                .dol_quantite = 1, .dol_quantitesigne = 1, .dol_imprimer = True}
+            uow.CommitChanges()
+            code = doc.doe_code
+        End Using
+        Using fiche As New XRUCommandeFicheTactileV3(code, typeDoc), minuteur = Repondeur()
+            fiche.Show()
+            Application.DoEvents()
+            Dim ticket = Champ(Of DevExpress.XtraEditors.ImageListBoxControl)(fiche, "ImageTicket")
+            Dim tete = Enumerable.Range(0, ticket.ItemCount).Select(Function(i) ticket.Items(i)).Single(Function(it) it.Tag IsNot Nothing AndAlso CStr(it.Value).StartsWith("Sandwich"))
+            Assert.Equal(-1, tete.ImageIndex)
+        End Using
+        Assert.Empty(_boites)
+    End Sub
+
     <Fact>
     Public Sub Unites_LaCelluleTypeSOuvreSansMessage()
         Preparer()

@@ -189,7 +189,8 @@ Partial Public Class XRUCommandeFicheTactileV3
                 objLigne.getCompteTVA(UnitOfWork1)
 
                 'Test si l'article est un article composé
-                Dim art As ORDER.ARTICLE = UnitOfWork1.FindObject(Of ORDER.ARTICLE)(CriteriaOperator.And(New BinaryOperator("art_code", objLigne.art_code.art_code),
+                Dim art As ORDER.ARTICLE = Nothing
+                If Not IsNothing(objLigne.art_code) Then art = UnitOfWork1.FindObject(Of ORDER.ARTICLE)(CriteriaOperator.And(New BinaryOperator("art_code", objLigne.art_code.art_code),
                             New BinaryOperator("art_type", "COMPOSE")))
 
                 ' Component lines are generated before the dialog and generated again after it,
@@ -434,7 +435,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                                         If m_ModifComp = True Then
                                             objLigneCompo.dol_quantite = objLigneCompo.dol_quantite
                                         Else
-                                            objLigneCompo.dol_quantite = compo.art_composantQte * objLigne.dol_quantite
+                                            objLigneCompo.dol_quantite = compo2.art_composantQte * objLigne.dol_quantite
                                         End If
 
                                         If m_AffichageQteDispoComp = True Then objLigneCompo.dol_quantitesigne = coeffSigne * objLigneCompo.dol_quantite
@@ -539,6 +540,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                     Next
                 End If
             End If
+            Return True
         Catch ex As Exception
             LogMsg(ex)
             Return False

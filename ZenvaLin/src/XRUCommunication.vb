@@ -43,7 +43,11 @@ Public Class XRUCommunication
         Ralnono.skin.Ribbon.InitSkin(Me.RibbonControl1, Me.UnitOfWork1)
         Ralnono.skin.GridView.GridFilterReadOnly(Me.GrvClient, Me.UnitOfWork1)
         Ralnono.skin.GridView.GridFilterReadOnly(Me.GrvClientSelec, Me.UnitOfWork1)
-        Call getCredit()
+        Try
+            Call getCredit()
+        Catch ex As Exception
+            Messaging.LogMsg(ex)
+        End Try
     End Sub
 
     Private Sub Memo_Sms_EditValueChanging(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ChangingEventArgs) Handles Memo_Sms.EditValueChanging
@@ -183,7 +187,6 @@ Public Class XRUCommunication
                 code = client.cli_code
                 portable = FormatTEL(portable)
                 If Not IsNothing(portable) Then
-                    m_listeClient.Add(portable)
                     TAB(i, 0) = code
                     TAB(i, 1) = portable
                 End If

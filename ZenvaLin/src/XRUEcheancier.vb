@@ -108,10 +108,10 @@ Public Class XRUEcheancier
 
     ''' <summary>
     ''' A new row copies the header fields and starts as one balancing instalment for the whole
-    ''' doe_montantHT. doe_tiers must not be Nothing here.
+    ''' doe_montantHT. doe_tiers is left empty when the header has no tiers.
     ''' </summary>
     Private Sub GrvEcheancier_InitNewRow(sender As Object, e As Views.Grid.InitNewRowEventArgs) Handles GrvEcheancier.InitNewRow
-        Me.GrvEcheancier.SetFocusedRowCellValue("doe_tiers", m_oEntete.doe_tiers.cli_code)
+        If Not IsNothing(m_oEntete.doe_tiers) Then Me.GrvEcheancier.SetFocusedRowCellValue("doe_tiers", m_oEntete.doe_tiers.cli_code)
         Me.GrvEcheancier.SetFocusedRowCellValue("doe_code!Key", m_oEntete.doe_code)
         Me.GrvEcheancier.SetFocusedRowCellValue("dot_code", m_oEntete.dot_code)
         Me.GrvEcheancier.SetFocusedRowCellValue("doe_piece", m_oEntete.doe_piece)
@@ -235,9 +235,8 @@ Public Class XRUEcheancier
                 For Each oCurrECH As ORDER.DOCECHEANCIER In XpCollDocEcheancier
                     ' Code 6 is allowed on at most one instalment. A second one only raises a
                     ' message and refocuses the row; the row stays saved. A row with no payment
-                    ' mode throws here, the exception is logged, and the remaining rows go
-                    ' unchecked.
-                    If oCurrECH.mre_code.mre_code = 6 Then
+                    ' mode is skipped, and the remaining rows are still checked.
+                    If Not IsNothing(oCurrECH.mre_code) AndAlso oCurrECH.mre_code.mre_code = 6 Then
                         total += 1
                         If total > 1 Then
                             XtraMessageBox.Show("En traite acceptée, une seule échéance est autorisée.", "Saisie invalide", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -298,7 +297,7 @@ Public Class XRUEcheancier
                 MajEcheance(m_oEntete.doe_code)
                 Dim total As Integer = 0
                 For Each oCurrECH As ORDER.DOCECHEANCIER In XpCollDocEcheancier
-                    If oCurrECH.mre_code.mre_code = 6 Then
+                    If Not IsNothing(oCurrECH.mre_code) AndAlso oCurrECH.mre_code.mre_code = 6 Then
                         total += 1
                         If total > 1 Then
                             XtraMessageBox.Show("En traite acceptée, une seule échéance est autorisée.", "Saisie invalide", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -85,6 +85,7 @@ Public Class XRUFacturationRecapFiltre
         Dim FrmClient As New XRUClient("", 0, LkpClient)
         FrmClient.StartPosition = FormStartPosition.CenterScreen
         FrmClient.ShowDialog()
+        FrmClient.Dispose()
         waitForm.CloseWait(Me)
     End Sub
 

@@ -21,7 +21,7 @@ Public Class XRUFactureValid
             Dim _doc As DOCENTETE = UnitOfWork1.FindObject(Of DOCENTETE)(DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("dot_code", item.dot_code), New DevExpress.Data.Filtering.BinaryOperator("doe_piece", item.doe_piece)))
             If IsNothing(_doc) Then
                 item.bkc_checkValid = False
-                _Message += "Pièce inexistante :" + CStr(item.dot_code) + " - " + item.doe_piece
+                _Message += "Pièce inexistante :" + CStr(item.dot_code) + " - " + item.doe_piece + vbCrLf
                 Continue For
             End If
             Dim _dataBlock As String = _doc.GetDataBlockChain()
@@ -38,6 +38,9 @@ Public Class XRUFactureValid
         Next
 
         Ralnono.Core.waitForm.CloseWait(Me)
+        If _Message <> String.Empty Then
+            DevExpress.XtraEditors.XtraMessageBox.Show(_Message, "Vérification", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
     End Sub
     Private Sub XRUFactureValid_Load(sender As Object, e As EventArgs) Handles Me.Load
         Ralnono.skin.GridView.GridFilterReadOnly(Me.GrvBlockChain, UnitOfWork1)

@@ -40,11 +40,11 @@ Public Class XRUFicheFTP
             If Not IsNothing(oFtp) Then
                 string_error = oFtp.IsValide()
             End If
-            UnitOfWork1.CommitChanges()
             If Not String.IsNullOrEmpty(string_error) Then
                 DevExpress.XtraEditors.XtraMessageBox.Show(string_error, "Erreurs", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
+            UnitOfWork1.CommitChanges()
 
             Me.Close()
         Catch ex As Exception

@@ -101,6 +101,26 @@ Public Class EchangesFtpTests
         End Using
     End Sub
 
+    ''' <summary>Paramètres FTP → Ajouter : une fiche sans fournisseur est refusée à Valider et rien n'est enregistré.</summary>
+    <Fact>
+    Public Sub FicheFtpIncomplete_RefuseeSansEnregistrement()
+        Using boites As New BoitesDeMessage()
+            Dim fiche As New XRUFicheFTP(0)
+            fiche.Show()
+            Dim ftp As FTP = CType(fiche.BindingContext(Champ(Of XPCollection)(fiche, "XpCollFTP")).Current, FTP)
+            ftp.ftp_libelle = "Primeurs du Sud"
+            ftp.ftp_hote = "127.0.0.1"
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnValider").PerformClick()
+
+            Assert.Contains(boites.Textes, Function(t) t.StartsWith("Erreurs"))
+            Assert.False(fiche.IsDisposed)
+            fiche.Close()
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of FTP)(uow))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub MauvaisMotDePasse_ConnexionRefuseeSignalee()
         Using uow As New UnitOfWork()

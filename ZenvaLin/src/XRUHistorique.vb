@@ -212,7 +212,7 @@ Public Class XRUHistorique
         ' Type 20 opens as a sale; every other type opens as a purchase. The dossier setting then
         ' picks the touch screen or the standard form.
         If m_type = 20 Then
-            If oParam.ecranTactil(UnitOfWork1, "Vente") = True Then
+            If Not IsNothing(oParam) AndAlso oParam.ecranTactil(UnitOfWork1, "Vente") = True Then
                 Dim documentVente As New XRUCommandeFicheTactileV3(id, m_type)
                 documentVente.MdiParent = MdiParent
                 documentVente.Show()
@@ -224,7 +224,7 @@ Public Class XRUHistorique
                 waitForm.CloseWait(Me)
             End If
         Else
-            If oParam.ecranTactil(UnitOfWork1, "Achat") = True Then
+            If Not IsNothing(oParam) AndAlso oParam.ecranTactil(UnitOfWork1, "Achat") = True Then
                 Dim documentAchat As New XRUCommandeFicheTactileV3(id, m_type)
                 documentAchat.MdiParent = MdiParent
                 documentAchat.Show()

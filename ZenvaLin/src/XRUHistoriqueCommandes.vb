@@ -45,7 +45,7 @@ Public Class XRUHistoriqueCommandes
         Ralnono.skin.Ribbon.InitSkin(RibbonControl1, UnitOfWork1)
         Ralnono.skin.GridView.GridFilterReadOnly(GridViewZtmp, UnitOfWork1)
         formatting()
-        oParametreur.appliquerParamDefaut()
+        If oParametreur IsNot Nothing Then oParametreur.appliquerParamDefaut()
         colztmp_commentaire.OptionsColumn.ReadOnly = False
         colztmp_commentaire.OptionsColumn.AllowEdit = False
     End Sub
@@ -121,7 +121,7 @@ Public Class XRUHistoriqueCommandes
                 UnitOfWork1.CommitChanges()
 
                 ' Only orders matching these criteria are historised into the new snapshot.
-                Using oEncours As New XPCollection(Of ORDER.DOCENTETE)(UnitOfWork1, CriteriaOperator.And(New BinaryOperator("dot_code", 20), New BinaryOperator("doe_cloture", False)))
+                Using oEncours As New XPCollection(Of ORDER.DOCENTETE)(UnitOfWork1, CriteriaOperator.And(New BinaryOperator("dot_code", 20), New BinaryOperator("doe_cloture", False), filtreSite))
                     For Each oCommande As ORDER.DOCENTETE In oEncours
                         oCommande.historiser(UnitOfWork1, oHistoriqueEntete)
                     Next
@@ -150,6 +150,7 @@ Public Class XRUHistoriqueCommandes
 
     Private Sub SplComparer_Click(sender As Object, e As EventArgs) Handles SplComparer.Click
         Dim iProgress As Integer
+        Dim bEchec As Boolean = False
         If LkpVersion.EditValue IsNot Nothing Then
             If XtraMessageBox.Show("Etes vous sûr de vouloir comparer l'encours des commandes actuelles avec celui du " + LkpVersion.Text + " ?", "Demande de confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 ' Buttons stay disabled during the comparison so it cannot be restarted or the
@@ -204,9 +205,10 @@ Public Class XRUHistoriqueCommandes
                                 End If
                             Next
                             Try
-                                ' A failed commit is only logged, and the next stage still runs.
+                                ' A failed commit is logged and flagged, and the next stage still runs.
                                 UnitOfWork1.CommitChanges()
                             Catch ex As Exception
+                                bEchec = True
                                 Ralnono.Core.Messaging.LogMsg(ex)
                             End Try
                         End Using
@@ -215,7 +217,7 @@ Public Class XRUHistoriqueCommandes
                         Dim iCpt1 As Integer
                         ' Uses the same criteria as the snapshot in BarBtnArrete_ItemClick, so
                         ' both sides cover the same set of orders; change them together.
-                        Using oCurrentOrder As New XPCollection(Of ORDER.DOCENTETE)(UnitOfWork1, CriteriaOperator.And(New BinaryOperator("dot_code", 20), New BinaryOperator("doe_cloture", False)))
+                        Using oCurrentOrder As New XPCollection(Of ORDER.DOCENTETE)(UnitOfWork1, CriteriaOperator.And(New BinaryOperator("dot_code", 20), New BinaryOperator("doe_cloture", False), filtreSite))
                             For Each oCurrent As ORDER.DOCENTETE In oCurrentOrder
                                 iCpt1 += 1
                                 ' Fills 80 to 100 over the current open orders, for example 80 + 5
@@ -226,6 +228,7 @@ Public Class XRUHistoriqueCommandes
                             Try
                                 UnitOfWork1.CommitChanges()
                             Catch ex As Exception
+                                bEchec = True
                                 Ralnono.Core.Messaging.LogMsg(ex)
                             End Try
                         End Using
@@ -242,6 +245,7 @@ Public Class XRUHistoriqueCommandes
                         ProgressBarControl1.EditValue = 100
                     End If
                 Catch ex As Exception
+                    bEchec = True
                     Ralnono.Core.Messaging.LogMsg(ex)
                 End Try
                 ' Stays disabled until a comparison has been run on this form.
@@ -249,7 +253,9 @@ Public Class XRUHistoriqueCommandes
                 LayoutCtrlProgress.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 SplashScreenManager.CloseForm()
 
-                XtraMessageBox.Show("Le comparatif a bien été généré.", "Fin du traitement", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If Not bEchec Then
+                    XtraMessageBox.Show("Le comparatif a bien été généré.", "Fin du traitement", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
                 Me.Cursor = Cursors.Default
                 BarBtnArrete.Enabled = True
                 BarBtnFermer.Enabled = True
@@ -274,7 +280,7 @@ Public Class XRUHistoriqueCommandes
     End Sub
 
     Private Sub XRUHistoriqueCommandes_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        oParametreur.Dispose()
+        If oParametreur IsNot Nothing Then oParametreur.Dispose()
         oParametreur = Nothing
         System.GC.Collect()
     End Sub

@@ -52,4 +52,39 @@ Public Class PreparationPdfTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EncoursMemorise_DroitsParSite_SeulesLesCommandesDuSiteAutorise()
+        Principale.MajAdmin(False)
+        Using uow As New UnitOfWork()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1, .soc_droitsParSite = True}
+            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
+            Dim art As New ARTICLE(uow) With {.art_code = "PL00001", .art_libelle = "Plateau"}
+            Dim nord As New SITE(uow) With {.sit_libelle = "Nord"}
+            Dim sud As New SITE(uow) With {.sit_libelle = "Sud"}
+            Dim admin = uow.FindObject(Of UTILISATEUR)(New DevExpress.Data.Filtering.BinaryOperator("login", "AdminRALNONO"))
+            Dim droit As New UTILISATEUR_SITE(uow) With {.usi_actif = True, .sit_code = nord, .CodeUtilisateur = admin}
+            For Each c In {New With {.piece = "CDE0001", .site = nord}, New With {.piece = "CDE0002", .site = sud}}
+                Dim doc As New DOCENTETE(uow) With {.doe_piece = c.piece, .doe_tiers = cli, .dot_code = 20, .doe_site = c.site, .doe_datelivraison = Today}
+                Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = 20, .art_code = art, .dol_designation = "Plateau", .dol_quantite = 2, .dol_imprimer = True}
+            Next
+            uow.CommitChanges()
+            ModMain.GlobCodeUtilisateur = admin.CodeUtilisateur
+        End Using
+        ' Oui à la confirmation, OK au message de fin.
+        Using reponses As New Timer With {.Interval = 100}, ecran As New XRUHistoriqueCommandes()
+            AddHandler reponses.Tick, Sub()
+                                          For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name.Contains("MessageBox")).ToList()
+                                              f.DialogResult = If(f.Text = "Demande de confirmation", DialogResult.Yes, DialogResult.OK)
+                                          Next
+                                      End Sub
+            reponses.Start()
+            ecran.Show()
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarBtnArrete").PerformClick()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Assert.Equal({"CDE0001"}, New XPCollection(Of HISTO_COMMANDE_LIGNE)(uow).Select(Function(l) l.doe_code.doe_piece))
+        End Using
+    End Sub
+
 End Class

@@ -46,8 +46,13 @@ Public Class XRUImportArtFournisseur
             Dim ftp = UnitOfWork1.FindObject(Of ORDER.FTP)(New DevExpress.Data.Filtering.BinaryOperator("ftp_code", LkUpFtp.EditValue))
             If Not IsNothing(ftp) Then
 
-                ' If ftp_fournisseur is Nothing this throws, and the Catch only logs it.
-                TxtFournisseur.Text = ftp.ftp_fournisseur.cli_facintitule
+                ' If ftp_fournisseur is Nothing the supplier field is cleared and a message is shown.
+                If IsNothing(ftp.ftp_fournisseur) Then
+                    TxtFournisseur.Text = ""
+                    DevExpress.XtraEditors.XtraMessageBox.Show("Aucun fournisseur n'est renseigné pour ce paramètrage Ftp", "Fournisseur", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    TxtFournisseur.Text = ftp.ftp_fournisseur.cli_facintitule
+                End If
                 TxtNumLigne.Text = ftp.ftp_numLigne
                 TxtDelimite.Text = ftp.ftp_delimite
 

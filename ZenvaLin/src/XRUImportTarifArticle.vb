@@ -65,21 +65,25 @@ Public Class XRUImportTarifArticle
         Dim PathXlSx As String = ""
         Dim PathCsv As String = ButtonFichier.EditValue
 
-        If IO.Path.GetExtension(PathCsv) = ".xlsx" Or IO.Path.GetExtension(PathCsv) = ".xls" Then
+        If String.Equals(IO.Path.GetExtension(PathCsv), ".xlsx", StringComparison.OrdinalIgnoreCase) Or String.Equals(IO.Path.GetExtension(PathCsv), ".xls", StringComparison.OrdinalIgnoreCase) Then
             ' The CSV is written next to the workbook, under the same name with a .csv extension.
             Dim Newpath As String = PathCsv.Replace(IO.Path.GetExtension(PathCsv), ".csv")
 
-            Dim spreadsheetControl = New DevExpress.XtraSpreadsheet.SpreadsheetControl()
+            Using spreadsheetControl = New DevExpress.XtraSpreadsheet.SpreadsheetControl()
 
-            Dim workbook As IWorkbook = spreadsheetControl.Document
-            workbook.LoadDocument(PathCsv)
+                Dim workbook As IWorkbook = spreadsheetControl.Document
+                Try
+                    workbook.LoadDocument(PathCsv)
 
-            ' Semicolon separator and the system default code page are set before saving, since
-            ' they shape the written file.
-            workbook.Options.Export.Csv.ValueSeparator = ";"c
-            workbook.Options.Export.Csv.Encoding = System.Text.Encoding.Default
-            workbook.SaveDocument(Newpath, DevExpress.Spreadsheet.DocumentFormat.Csv)
-            workbook.Dispose()
+                    ' Semicolon separator and the system default code page are set before saving, since
+                    ' they shape the written file.
+                    workbook.Options.Export.Csv.ValueSeparator = ";"c
+                    workbook.Options.Export.Csv.Encoding = System.Text.Encoding.Default
+                    workbook.SaveDocument(Newpath, DevExpress.Spreadsheet.DocumentFormat.Csv)
+                Finally
+                    workbook.Dispose()
+                End Try
+            End Using
             PathXlSx = Newpath
         Else
             ' Any other extension, including .csv, is imported as is.

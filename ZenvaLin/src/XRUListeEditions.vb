@@ -202,6 +202,7 @@ Public Class XRUListeEditions
     End Sub
 
     Private Sub BarBtnSupprimer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarBtnSupprimer.ItemClick
+        If IsNothing(GrvEdition.GetFocusedRowCellValue("edi_code")) Then Exit Sub
         Dim codeEdi As String = GrvEdition.GetFocusedRowCellValue("edi_code").ToString()
         Dim oEdition As ORDER.EDITION = UnitOfWork1.FindObject(Of ORDER.EDITION)(New BinaryOperator("edi_code", codeEdi))
 
@@ -237,8 +238,6 @@ Public Class XRUListeEditions
     Private Sub BarBtnDesigner_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarBtnDesigner.ItemClick
 
         Try
-            Dim designer As New XRDesignFormEx
-
             Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
 
             ' Negative handles are not data rows, so only real rows can be opened.
@@ -353,6 +352,8 @@ Public Class XRUListeEditions
         Catch ex As Exception
             Ralnono.Core.waitForm.CloseWait(Me)
             Ralnono.Core.Messaging.LogMsg(ex)
+        Finally
+            designForm.Dispose()
         End Try
     End Sub
 
@@ -455,6 +456,7 @@ Public Class XRUListeEditions
             End If
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            Ralnono.Core.waitForm.CloseWait(Me)
         End Try
 
     End Sub
@@ -478,7 +480,7 @@ Public Class XRUListeEditions
             End If
 
         Catch ex As Exception
-
+            Ralnono.Core.Messaging.LogMsg(ex)
         End Try
 
 

@@ -138,7 +138,7 @@ Public Class XRUModeleReglement
     End Sub
     Private Sub GrdCtlModeleRegl_EmbeddedNavigator_ButtonClick(sender As Object, e As NavigatorButtonClickEventArgs) Handles GrdCtlModeleRegl.EmbeddedNavigator.ButtonClick
         Dim cm As CurrencyManager = Me.BindingContext(Me.XpCollLigneRegl)
-        Dim currentObj As ORDER.CONDITION_MODELE_REGLEMENT = cm.Current
+        Dim currentObj As ORDER.CONDITION_MODELE_REGLEMENT = If(cm.Count > 0, cm.Current, Nothing)
         If e.Button.ButtonType = NavigatorButtonType.Remove Then
             ' Current is Nothing when the detail grid has no rows.
             If currentObj IsNot Nothing Then

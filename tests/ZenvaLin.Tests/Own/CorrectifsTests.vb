@@ -573,4 +573,17 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ModeleDeReglement_SansLigne_MoinsRefuseParUnMessage()
+        Dim uow = CType(Preparer().Session, UnitOfWork)
+        Dim modele As New CONDITION_MODELE(uow) With {.cmd_libelle = "Trente jours"}
+        uow.CommitChanges()
+        Using boites As New BoitesDeMessage(), ecran As New XRUModeleReglement()
+            ecran.Show()
+            Dim navigateur = Champ(Of DevExpress.XtraGrid.GridControl)(ecran, "GrdCtlModeleRegl").EmbeddedNavigator
+            navigateur.PerformClick(navigateur.Buttons.Remove)
+            Assert.StartsWith("Suppression impossible", Assert.Single(boites.Textes))
+        End Using
+    End Sub
+
 End Class

@@ -169,8 +169,8 @@ Public Class XParamGrilleSave
         ' A default is kept only for a private preset, the same rule the check box enabling
         ' enforces.
         If Not paramGrille.prm_prive Then paramGrille.prm_defaut = False
-        verifDoublonDefaut(paramGrille)
         If verifDoublonNom(paramGrille) Then
+            verifDoublonDefaut(paramGrille)
             paramGrille.Save()
             ' The layout file is written only after the record has been committed.
             Try
@@ -202,6 +202,7 @@ Public Class XParamGrilleSave
             End Try
             'si un filtre parait par défaut, on décoche les autres filtres
         Else
+            paramGrille.Delete()
             DevExpress.XtraEditors.XtraMessageBox.Show("Un paramétrage existe déjà sous ce nom.", "Ajout impossible", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
@@ -348,12 +349,16 @@ Public Class XParamGrilleSave
         Dim param As PARAM_GRILLE = UnitOfWork1.FindObject(Of PARAM_GRILLE)(New BinaryOperator("prm_code", prmApplique))
         If Not param Is Nothing Then
             If param.prm_user = System.Environment.UserName Then
-                If pivOrigine Is Nothing Then
-                    fenOrigine.SaveLayoutToXml(repParam & param.prm_fichier)
-                Else
-                    pivOrigine.SaveLayoutToXml(repParam & param.prm_fichier)
-                End If
-                DevExpress.XtraEditors.XtraMessageBox.Show("Le paramétrage " & param.prm_nom & " a bien été mis à jour.", "Fin de l'opération", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Try
+                    If pivOrigine Is Nothing Then
+                        fenOrigine.SaveLayoutToXml(repParam & param.prm_fichier)
+                    Else
+                        pivOrigine.SaveLayoutToXml(repParam & param.prm_fichier)
+                    End If
+                    DevExpress.XtraEditors.XtraMessageBox.Show("Le paramétrage " & param.prm_nom & " a bien été mis à jour.", "Fin de l'opération", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Catch ex As Exception
+                    DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                End Try
             Else
                 DevExpress.XtraEditors.XtraMessageBox.Show("Vous n'êtes pas le créateur de ce paramétrage.", "Echec de l'opération", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If

@@ -287,10 +287,10 @@ Public Class XRUParamGrilleSave
                         .art_codeAtelier = codeArticle
                     End With
                 End If
-                ' Runs before the name check. Any default flag it clears on another record is only
-                ' changed in UnitOfWork1 and is written by the next CommitChanges.
-                verifDoublonDefaut(prm)
                 If verifDoublonNom(prm) Then
+                    ' Runs after the name check. Any default flag it clears on another record is only
+                    ' changed in UnitOfWork1 and is written by the next CommitChanges.
+                    verifDoublonDefaut(prm)
                     ' The record is committed before the layout file is written. If writing the
                     ' file fails, the error is shown but the database row already exists.
                     prm.Save()
@@ -324,6 +324,7 @@ Public Class XRUParamGrilleSave
                         XtraMessageBox.Show(ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try
                 Else
+                    prm.Delete()
                     XtraMessageBox.Show("Un paramétrage existe déjà sous ce nom.", "Ajout impossible", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             End If
@@ -345,16 +346,25 @@ Public Class XRUParamGrilleSave
             ' Only the creator may overwrite a layout. The file keeps its original name even if
             ' the row was renamed.
             If prm.prm_user = Environment.UserName Then
-                If pivOrigine Is Nothing Then
-                    fenOrigine.SaveLayoutToXml(chemintravail & prm.prm_fichier)
-                Else
-                    pivOrigine.SaveLayoutToXml(chemintravail & prm.prm_fichier)
+                If Not Directory.Exists(chemintravail) Then
+                    XtraMessageBox.Show("Le répertoire configuré n'existe pas.", "Repertoire inexistant", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Exit Sub
                 End If
-                prm.prm_prive = prm_priveCheckEdit.Checked
-                prm.prm_defaut = prm_defautCheckEdit.Checked
-                prm.SaveFichier(UnitOfWork1, chemintravail)
-                UnitOfWork1.CommitChanges()
-                XtraMessageBox.Show("Le paramétrage " & prm.prm_nom & " a bien été mis à jour.", "Fin de l'opération", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Try
+                    If pivOrigine Is Nothing Then
+                        fenOrigine.SaveLayoutToXml(chemintravail & prm.prm_fichier)
+                    Else
+                        pivOrigine.SaveLayoutToXml(chemintravail & prm.prm_fichier)
+                    End If
+                    prm.prm_prive = prm_priveCheckEdit.Checked
+                    prm.prm_defaut = prm_defautCheckEdit.Checked
+                    verifDoublonDefaut(prm)
+                    prm.SaveFichier(UnitOfWork1, chemintravail)
+                    UnitOfWork1.CommitChanges()
+                    XtraMessageBox.Show("Le paramétrage " & prm.prm_nom & " a bien été mis à jour.", "Fin de l'opération", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Catch ex As Exception
+                    XtraMessageBox.Show(ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                End Try
             Else
                 XtraMessageBox.Show("Vous n'êtes pas le créateur de ce paramétrage.", "Echec de l'opération", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If

@@ -531,6 +531,37 @@ Public Class CorrectifsTests
         Assert.Equal({"C002"}, SupprimerDuNavigateur(DialogResult.Yes))
     End Sub
 
+    ''' <summary>Vue de la liste des clients (GrvwClient) de l'utilisateur courant, dans le dossier des vues du dossier 1.</summary>
+    Private Function Vue(nom As String, defaut As Boolean) As PARAM_GRILLE
+        Dim uow As New UnitOfWork()
+        Dim dos = uow.FindObject(Of DOSSIER)(New BinaryOperator("dos_code", 1))
+        dos.soc_repertoireGrille = Path.Combine(Dossier, "vues") & Path.DirectorySeparatorChar
+        Dim prm As New PARAM_GRILLE(uow) With {.prm_nom = nom, .prm_fenetre = "GrvwClient", .prm_fichier = "GrvwClient_" & nom & ".xml",
+            .prm_prive = True, .prm_defaut = defaut}
+        uow.CommitChanges()
+        Return prm
+    End Function
+
+    <Fact>
+    Public Sub Vues_NomDejaPrisRefusePuisAutreNomAjoute_UneSeuleVueDuPremierNom()
+        Preparer()
+        Vue("Vue1", False)
+        Using liste As New XRUClient(""), reponses = Repondre(DialogResult.OK)
+            liste.Show()
+            Dim grille = Champ(Of GridView)(liste, "GrvwClient")
+            Using dialogue As New XRUParamGrilleSave(grille, New BinaryOperator("prm_fenetre", "GrvwClient"), 0)
+                dialogue.Show()
+                For Each nom In {"Vue1", "Vue2"}
+                    Champ(Of DevExpress.XtraEditors.TextEdit)(dialogue, "prm_nomTextEdit").Text = nom
+                    Champ(Of DevExpress.XtraEditors.SimpleButton)(dialogue, "SplEnregistrer").PerformClick()
+                Next
+            End Using
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal({"Vue1", "Vue2"}, New XPCollection(Of PARAM_GRILLE)(uow).Select(Function(p) p.prm_nom).OrderBy(Function(n) n).ToArray())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub EnteteDeCommande_NumeroDejaPrisPourCeClient_RefuseeMaisPasSurElleMeme()
         Dim cli = Preparer()

@@ -64,7 +64,7 @@ Public Class XRUFicheFTP
                 selectedPath = dialog.SelectedPath
                 ' The path is stored with a trailing separator, for example C:\Data becomes
                 ' C:\Data\.
-                Me.ftp_repertoireLocalTextEdit.Text = selectedPath & "\"
+                Me.ftp_repertoireLocalTextEdit.Text = selectedPath.TrimEnd("\"c) & "\"
             End If
 
         Catch ex As Exception

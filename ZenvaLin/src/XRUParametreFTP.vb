@@ -81,7 +81,7 @@ Public Class XRUParametreFTP
                 Dim repertoire As String = oDialg.SelectedPath
                 ' The stored folder always ends with a separator, e.g. "C:\Export" becomes
                 ' "C:\Export\".
-                Me.GrvFtp.SetFocusedRowCellValue("ftp_repertoireLocal", repertoire & "\")
+                Me.GrvFtp.SetFocusedRowCellValue("ftp_repertoireLocal", repertoire.TrimEnd("\"c) & "\")
             End If
 
         Catch exp As Exception

@@ -86,8 +86,10 @@ Public Class XRUSemaineType
                         If XpCollJourLiv.Count > 0 Then
                             DevExpress.XtraEditors.XtraMessageBox.Show("Suppression impossible, vous devez supprimer les paramétrages associés aux fournisseurs", "Confirmation", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             e.Handled = True
+                            XpCollJourLiv.Dispose()
                             Exit Sub
                         End If
+                        XpCollJourLiv.Dispose()
 
 
                         Try
@@ -247,6 +249,7 @@ Public Class XRUSemaineType
                     XpCollJourLiv.Criteria = New DevExpress.Data.Filtering.BinaryOperator("ts_code!Key", semaine.ts_code)
                     If XpCollJourLiv.Count > 0 Then
                         DevExpress.XtraEditors.XtraMessageBox.Show("Cette semaine type est lié à un ou plusieurs fournisseur(s)", "Suppression impossible", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
+                        XpCollJourLiv.Dispose()
                         Exit Sub
                     End If
                     XpCollJourLiv.Dispose()

@@ -63,6 +63,8 @@ Public Class XRUSite
 
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            e.Valid = False
+            e.ErrorText = ex.Message
         End Try
     End Sub
 
@@ -122,6 +124,7 @@ Public Class XRUSite
 
                     If nonsupr.Count > 0 Then
                         XtraMessageBox.Show("Le site " & currentSite.sit_libelle & " est lié à un ou plusieurs documents (vente/achat/devis).", "Suppression", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                        e.Handled = True
                     Else
                         Dim XpoNumAuto As New XPCollection(Of ORDER.SITE_NUMAUTO)(UnitOfWork1)
                         XpoNumAuto.Criteria = New BinaryOperator("sit_code", currentSite.sit_code)
@@ -149,13 +152,15 @@ Public Class XRUSite
     End Sub
 
     ''' <summary>
-    ''' A commit failure is only logged. e.Valid is left unchanged, so the row is still accepted.
+    ''' A commit failure is logged, and the row is rejected so it stays in edit.
     ''' </summary>
     Private Sub GrvNumAuto_ValidateRow(sender As Object, e As ValidateRowEventArgs) Handles GrvNumAuto.ValidateRow
         Try
             UnitOfWork1.CommitChanges()
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            e.Valid = False
+            e.ErrorText = ex.Message
         End Try
     End Sub
 
@@ -281,7 +286,7 @@ Public Class XRUSite
     Private Sub BarBtnParamMail_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarBtnParamMail.ItemClick
         Try
 
-            If IsNothing(GrvSite.GetFocusedRowCellValue("sit_code").ToString) = False Then
+            If IsNothing(GrvSite.GetFocusedRowCellValue("sit_code")) = False Then
                 ' Opens the mail settings of the focused site as a modal dialog.
                 Dim uSiteMail As New XRUSiteMail(CInt(GrvSite.GetFocusedRowCellValue("sit_code").ToString))
                 uSiteMail.StartPosition = FormStartPosition.CenterScreen

@@ -83,7 +83,7 @@ Public Class XRUSynchroPrestashop
                             xpvCde.AddProperty("dateCreation", "Max(doe_dateCreation)", False, True, DevExpress.Xpo.SortDirection.Descending)
                             xpvCde.Criteria = critere
                             If xpvCde.Count > 0 Then
-                                If CType(xpvCde(0).Item("dateCreation"), Date) >= Date.MinValue Then
+                                If Not IsDBNull(xpvCde(0).Item("dateCreation")) AndAlso CType(xpvCde(0).Item("dateCreation"), Date) > Date.MinValue Then
                                     TextEditDatedernCommande.Text = CType(xpvCde(0).Item("dateCreation"), Date).ToLongDateString & " " & CType(xpvCde(0).Item("dateCreation"), Date).ToLongTimeString
                                 End If
                             End If
@@ -109,7 +109,7 @@ Public Class XRUSynchroPrestashop
 
     Private Sub BarButtonItemStartSynchro_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemStartSynchro.ItemClick
         If m_modeCalc Then
-            Dim doss As DOSSIER = UnitOfWork1.FindObject(Of DOSSIER)(New DevExpress.Data.Filtering.BinaryOperator("dos_code", 1, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual))
+            Dim doss As DOSSIER = UnitOfWork1.FindObject(Of DOSSIER)(New DevExpress.Data.Filtering.BinaryOperator("dos_code", 0, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual))
             If Not IsNothing(doss) Then
                 RalnonoPrestaExtended.ListeArticle(doss.soc_URLPrestashop, doss.soc_comptePrestashop, doss.soc_motDePassePrestashop, TextEditLog)
             End If
@@ -152,12 +152,12 @@ Public Class XRUSynchroPrestashop
 
                 ActuMessage("Actualisation des informations")
                 ActuInfos()
-                Dim NewDate As Date = Date.Now.AddMilliseconds(30000)
+                Dim NewDate As Date = Date.Now.AddMilliseconds(doss.soc_delaiTimerMilliSec)
                 ActuMessage("Attente prochain passage... ->" & NewDate.ToLongTimeString)
                 ' Later passes use the per-dossier delay. A value below 1 makes Interval throw;
                 ' the catch logs it and the timer stays stopped while Stop is still enabled.
                 Timer1.Interval = doss.soc_delaiTimerMilliSec
-                Timer1.Start()
+                If BarButtonItemStop.Enabled Then Timer1.Start()
             End If
         Catch ex As Exception
             LogMsg(ex)

@@ -29,4 +29,19 @@ Public Class SynchroCompteursTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SansCommandeWebRecente_DateDerniereCommandeResteVide()
+        Using uow As New UnitOfWork()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1, .soc_dateDernRecupPrestashop = Now}
+            uow.CommitChanges()
+        End Using
+
+        Using boites As New BoitesDeMessage(), synchro As New XRUSynchroPrestashop()
+            synchro.Show()
+            Application.DoEvents()
+            Assert.Equal("", Champ(Of DevExpress.XtraEditors.TextEdit)(synchro, "TextEditDatedernCommande").Text)
+            Assert.Empty(boites.Textes)
+        End Using
+    End Sub
+
 End Class

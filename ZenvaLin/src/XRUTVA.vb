@@ -58,6 +58,7 @@ Public Class XRUTVA
                 XpCollCategorieComptable.Criteria = New BinaryOperator("tva_code!Key", ITva.tva_code)
                 If XpCollCategorieComptable.Count > 0 Then
                     XtraMessageBox.Show("Cette TVA est lié à une ou plusieurs catégorie comptable", "Suppression impossible", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    XpCollCategorieComptable.Dispose()
                     Return
                 End If
                 XpCollCategorieComptable.Dispose()
@@ -67,6 +68,7 @@ Public Class XRUTVA
                 XpCollArticleComptable.Criteria = New BinaryOperator("tva_code!Key", ITva.tva_code)
                 If XpCollArticleComptable.Count > 0 Then
                     XtraMessageBox.Show("Cette TVA est lié à un ou plusieurs support (Article,Famille,Sous-famille...)", "Suppression impossible", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    XpCollArticleComptable.Dispose()
                     Return
                 End If
                 XpCollArticleComptable.Dispose()
@@ -75,7 +77,7 @@ Public Class XRUTVA
                 ' Purging removes the deleted TVA for good, not just marks it as deleted.
                 UnitOfWork1.PurgeDeletedObjects()
                 UnitOfWork1.CommitChanges()
-                XpCollTva.Dispose()
+                XpCollTva.Reload()
             End If
         End If
     End Sub

@@ -98,6 +98,8 @@ Public Class XRUTransfertComptable
                         End If
                     Catch ex As Exception
                         Messaging.LogMsg(ex)
+                        waitForm.CloseWait(Me)
+                        Exit Sub
                     End Try
 
                     ' When no document matches, no export file is created.
@@ -107,37 +109,39 @@ Public Class XRUTransfertComptable
                         ' and 4 for the VAT. The next header then starts at 5.
                         Dim iCount As Integer = 1
 
-                        Dim file As New IO.StreamWriter(sEcriture, False)
-                        Dim ligne As String
-                        ligne = "###EBP v3" & vbNewLine
-                        For Each oDocEntete As DOCENTETE In xpcollentete
-                            ligne = ecrireDoc(iCount, oDocEntete, oDossier)
-                            file.WriteLine(ligne)
-                            ' A document with no lines still gets its header line.
-                            If oDocEntete.DOCLIGNEs.Count > 0 Then
-                                For Each oDocLigne As DOCLIGNE In oDocEntete.DOCLIGNEs
-                                    iCount += 1
-                                    ligne = ecrireProduit(iCount, oDocLigne)
-                                    file.WriteLine(ligne)
-                                Next
-                            End If
-                            If oDocEntete.DOCPIEDs.Count > 0 Then
-                                For Each oDocPied As DOCPIED In oDocEntete.DOCPIEDs
-                                    iCount += 1
-                                    ligne = ecrireTVA(iCount, oDocPied)
-                                    file.WriteLine(ligne)
-                                Next
-                            End If
-                            ' Each document is committed as soon as its lines are written. If a
-                            ' later document fails, the earlier ones stay marked as transferred
-                            ' and the next run will not pick them up again.
-                            oDocEntete.doe_estTransfertComptable = True
-                            UnitOfWork1.CommitChanges()
-                            ' Moves past the number used by this document's last line, so the next
-                            ' header gets a fresh number.
-                            iCount += 1
-                        Next
-                        file.Close()
+                        Using file As New IO.StreamWriter(sEcriture, False)
+                            Dim ligne As String
+                            ligne = "###EBP v3" & vbNewLine
+                            file.Write(ligne)
+                            For Each oDocEntete As DOCENTETE In xpcollentete
+                                ligne = ecrireDoc(iCount, oDocEntete, oDossier)
+                                file.WriteLine(ligne)
+                                ' A document with no lines still gets its header line.
+                                If oDocEntete.DOCLIGNEs.Count > 0 Then
+                                    For Each oDocLigne As DOCLIGNE In oDocEntete.DOCLIGNEs
+                                        iCount += 1
+                                        ligne = ecrireProduit(iCount, oDocLigne)
+                                        file.WriteLine(ligne)
+                                    Next
+                                End If
+                                If oDocEntete.DOCPIEDs.Count > 0 Then
+                                    For Each oDocPied As DOCPIED In oDocEntete.DOCPIEDs
+                                        iCount += 1
+                                        ligne = ecrireTVA(iCount, oDocPied)
+                                        file.WriteLine(ligne)
+                                    Next
+                                End If
+                                ' Each document is committed as soon as its lines are written. If a
+                                ' later document fails, the earlier ones stay marked as transferred
+                                ' and the next run will not pick them up again.
+                                oDocEntete.doe_estTransfertComptable = True
+                                UnitOfWork1.CommitChanges()
+                                ' Moves past the number used by this document's last line, so the next
+                                ' header gets a fresh number.
+                                iCount += 1
+                            Next
+                            file.Close()
+                        End Using
                         waitForm.CloseWait(Me)
                         XtraMessageBox.Show("Export des écritures réussi.", "Transfert", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     Else
@@ -202,6 +206,7 @@ Public Class XRUTransfertComptable
 
                         If oEntete.DOCLIGNEs.Count > 0 Then
                             For Each oLigne As DOCLIGNE In oEntete.DOCLIGNEs
+                                critCC = Nothing
                                 If Not IsNothing(oLigne.doe_code) Then
                                     If Not IsNothing(oLigne.doe_code.cco_code) Then
                                         ' Limits the lookup to the document's accounting category.
@@ -253,6 +258,8 @@ Public Class XRUTransfertComptable
                                             msgErreur &= sLib & " N° " & oEntete.doe_piece & " article : " & oLigne.art_code.art_libelle & " possède un compte comptable (" & oLigne.dol_compteArticle & ") trop long ( > " & oDossier.soc_NbreCaractCompteComptable & ")" & Chr(13) & Chr(10)
                                         End If
                                     End If
+                                ElseIf String.IsNullOrEmpty(oLigne.dol_compteArticle) Then
+                                    msgErreur &= sLib & " N° " & oEntete.doe_piece & " ligne sans article ne possède aucun compte comptable." & Chr(13) & Chr(10)
                                 End If
                             Next
 

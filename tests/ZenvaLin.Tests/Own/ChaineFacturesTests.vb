@@ -1,3 +1,4 @@
+Imports System.IO
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports ZenvaLin.ORDER
@@ -114,6 +115,44 @@ Public Class ChaineFacturesTests
             facture.calculEcheance(uow)
             Assert.Equal(New Date(2026, 5, 1), New XPCollection(Of DOCECHEANCIER)(uow).Single().deh_dateEcheance)
         End Using
+    End Sub
+
+    ''' <summary>Transfert comptable d'une facture validée : le fichier EBP commence par sa ligne de format, puis l'en-tête de la facture.</summary>
+    <Fact>
+    Public Sub TransfertComptable_FactureValidee_FichierEbpOuvertParSaLigneDeFormat()
+        Using uow As New UnitOfWork()
+            Dim dos As New DOSSIER(uow) With {.dos_code = 1, .soc_repertoireEcriture = Dossier, .soc_prefixComptable = "411", .soc_NbreCaractCompteComptable = 10}
+            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
+            Dim tva As New TVA(uow) With {.tva_libelle = "Réduite", .tva_taux = 5.5D, .tva_compte = "445710"}
+            Dim facture As New DOCENTETE(uow) With {.doe_piece = "FA0001", .doe_tiers = cli, .dot_code = 100, .doe_date = Today, .doe_estDocValide = True, .doe_montantHT = 10.55D}
+            Dim ligne As New DOCLIGNE(uow) With {.doe_code = facture, .doe_type = 100, .art_code = New ARTICLE(uow) With {.art_code = "A1", .art_libelle = "Tarte"},
+                .dol_compteArticle = "706000", .dol_quantite = 1, .dol_montantHT = 10.55D, .dol_montantReelHT = 10D, .dol_montantTVA = 0.55D}
+            Dim pied As New DOCPIED(uow) With {.doe_code = facture, .tauxTva = 5.5D, .dop_montantReelHT = 10D, .dop_montantTVA = 0.55D}
+            uow.CommitChanges()
+        End Using
+        Dim titres As New List(Of String)
+        Using reponses As New Timer With {.Interval = 100}, ecran As New XRUTransfertComptable()
+            AddHandler reponses.Tick, Sub()
+                                          For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name.Contains("MessageBox")).ToList()
+                                              titres.Add(f.Text)
+                                              f.DialogResult = DialogResult.Yes
+                                          Next
+                                      End Sub
+            reponses.Start()
+            ecran.Show()
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarBtnValider").PerformClick()
+        End Using
+
+        ' Le nom est fait avec « \ » : sous Linux, le fichier est à côté du dossier, le nom entier le cite.
+        Dim fichier = Directory.GetFiles(Path.GetDirectoryName(Dossier), Path.GetFileName(Dossier) & "*EBP_*.txt").Concat(Directory.GetFiles(Dossier, "EBP_*.txt")).Single()
+        Try
+            Dim lignes = File.ReadAllLines(fichier)
+            Assert.Equal({"Transfert", "Transfert"}, titres)
+            Assert.Equal("###EBP v3", lignes(0))
+            Assert.StartsWith("1;", lignes(1))
+        Finally
+            File.Delete(fichier)
+        End Try
     End Sub
 
 End Class

@@ -21,10 +21,12 @@ Public Class XRUTypeDocument
 
     Private Sub GrvDocType_RowUpdated(sender As Object, e As RowObjectEventArgs) Handles GrvDocType.RowUpdated
         Try
-            ' Each edited row is saved at once. A failed save is only logged.
+            ' Each edited row is saved at once. A failed save is logged, shown and discarded.
             UnitOfWork1.CommitChanges()
         Catch ex As Exception
             Messaging.LogMsg(ex)
+            UnitOfWork1.RollbackTransaction()
+            XpCollDocType.Reload()
         End Try
     End Sub
 
@@ -61,6 +63,8 @@ Public Class XRUTypeDocument
                     UnitOfWork1.CommitChanges()
                 Catch ex As Exception
                     Messaging.LogMsg(ex)
+                    UnitOfWork1.RollbackTransaction()
+                    XpCollDocType.Reload()
                 End Try
             End If
         End If

@@ -617,4 +617,26 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TypeDeDocument_CodeDejaPris_RefuseEtLeTypeSuivantEnregistre()
+        Preparer()
+        Using uow As New UnitOfWork()
+            Dim commande As New DOCTYPE(uow) With {.dot_code = 20, .dot_titre = "Commande"}
+            uow.CommitChanges()
+        End Using
+        Using ecran As New XRUTypeDocument(), reponses = Repondre(DialogResult.OK)
+            ecran.Show()
+            Dim grille = Champ(Of GridView)(ecran, "GrvDocType")
+            For Each type In {New With {.code = 20, .titre = "Doublon"}, New With {.code = 30, .titre = "Facture"}}
+                grille.AddNewRow()
+                grille.SetFocusedRowCellValue("dot_code", type.code)
+                grille.SetFocusedRowCellValue("dot_titre", type.titre)
+                grille.UpdateCurrentRow()
+            Next
+        End Using
+        Using lecture As New UnitOfWork()
+            Assert.Equal({"Commande", "Facture"}, New XPCollection(Of DOCTYPE)(lecture).OrderBy(Function(t) t.dot_code).Select(Function(t) t.dot_titre))
+        End Using
+    End Sub
+
 End Class

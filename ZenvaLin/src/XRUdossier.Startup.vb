@@ -192,16 +192,13 @@ Partial Public Class XRUdossier
         MsgBox("Fin du traitment.")
     End Sub
     Private Sub BarBtnNiveau_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarBtnNiveau.ItemClick
-        Dim collDocLigne As New DevExpress.Xpo.XPCollection(Of ORDER.DOCLIGNE)(UnitOfWork1)
+        Dim collDocLigne As New DevExpress.Xpo.XPCollection(Of ORDER.DOCLIGNE)(UnitOfWork1, DevExpress.Data.Filtering.CriteriaOperator.Parse("IsNull(dol_niveaucomposant) Or IsNull(dol_codeligne_compose)"))
 
         ''*** Mise à jour NiveauCmp=0 si vide 
         For Each OrdDolCli As ORDER.DOCLIGNE In collDocLigne
-            If OrdDolCli.dol_niveaucomposant = 0 Then
-                OrdDolCli.dol_niveaucomposant = 0
-            End If
-            If OrdDolCli.dol_codeligne_compose = 0 Then
-                OrdDolCli.dol_codeligne_compose = 0
-            End If
+            ' An empty column reads as 0, so setting 0 changes nothing: Save has the line
+            ' written, which stores the 0.
+            UnitOfWork1.Save(OrdDolCli)
             UnitOfWork1.CommitChanges()
         Next
 

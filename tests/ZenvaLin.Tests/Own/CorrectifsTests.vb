@@ -435,6 +435,19 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MajNiveau_RemplitDeZeroLesNiveauxVides()
+        Dim cli = Preparer()
+        Dim uow = CType(cli.Session, UnitOfWork)
+        Piece(cli, 20, "CV0001", 5)
+        uow.ExecuteNonQuery("UPDATE DOCLIGNE SET dol_niveaucomposant = NULL, dol_codeligne_compose = NULL")
+        Using fiche As New XRUdossier()
+            fiche.Show()
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnNiveau").PerformClick()
+        End Using
+        Assert.Equal(0L, Convert.ToInt64(uow.ExecuteScalar("SELECT COUNT(*) FROM DOCLIGNE WHERE dol_niveaucomposant IS NULL OR dol_codeligne_compose IS NULL")))
+    End Sub
+
     ''' <summary>Le dossier ouvert dans une fenêtre principale, une case des paramètres logiciel cochée, puis Valider.</summary>
     Private Shared Sub CocherPuisValider(caseACocher As String)
         Using principale As New Form With {.IsMdiContainer = True}, fiche As New XRUdossier With {.MdiParent = principale}

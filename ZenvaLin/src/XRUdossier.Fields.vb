@@ -553,37 +553,44 @@ Partial Public Class XRUdossier
 
             If Not String.IsNullOrEmpty(soc_mailTextEdit.Text) Then
                 'Le nouvel objet MailMessage 
-                Dim message As Net.Mail.MailMessage = New Net.Mail.MailMessage(soc_mailTextEdit.Text, TextMailDestinataire.Text)
+                Using message As Net.Mail.MailMessage = New Net.Mail.MailMessage(soc_mailTextEdit.Text, TextMailDestinataire.Text)
 
-                'Renseignement de l'objet 
-                message.Subject = corpsMsg
+                    'Renseignement de l'objet 
+                    message.Subject = sujet
 
-                Dim exporter As RichEditMailMessageExporter = New RichEditMailMessageExporter(ctrl, message)
-                exporter.Export()
+                    Dim exporter As RichEditMailMessageExporter = New RichEditMailMessageExporter(ctrl, message)
+                    exporter.Export()
 
-                'Renseignement du serveur SMTP 
-                Dim client As Net.Mail.SmtpClient = New Net.Mail.SmtpClient(soc_hoteTextEdit.Text)
+                    'Renseignement du serveur SMTP 
+                    Using client As Net.Mail.SmtpClient = New Net.Mail.SmtpClient(soc_hoteTextEdit.Text, CInt(soc_portTextEdit.Text))
 
-                'Renseignement des crédentials 
-                If CBool(soc_authentificationCheckEdit.EditValue) Then
-                    ' SSL is enabled only together with credentials. Without authentication the
-                    ' connection uses the client's default.
-                    client.Credentials = New System.Net.NetworkCredential(soc_smptUserTextEdit.Text, soc_smptMdpTextEdit.Text)
-                    'renseigner cette ligne si votre compte lors de l'envoi demande particulierement une connexion SSL 
-                    client.EnableSsl = True
-                End If
+                        'Renseignement des crédentials 
+                        If CBool(soc_authentificationCheckEdit.EditValue) Then
+                            ' SSL is enabled only together with credentials. Without authentication the
+                            ' connection uses the client's default.
+                            client.Credentials = New System.Net.NetworkCredential(soc_smptUserTextEdit.Text, soc_smptMdpTextEdit.Text)
+                            'renseigner cette ligne si votre compte lors de l'envoi demande particulierement une connexion SSL 
+                            client.EnableSsl = CBool(soc_envoiSecuriseCheckEdit.EditValue)
+                        End If
 
-                'Envoi du mail 
-                client.Send(message)
+                        'Envoi du mail 
+                        client.Send(message)
+                    End Using
+                End Using
 
                 waitForm.CloseWait(Me)
                 XtraMessageBox.Show("Mail envoyé.", "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
+            Else
+                waitForm.CloseWait(Me)
+                XtraMessageBox.Show("Veuillez remplir le mail expéditeur.", "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
         Catch ex As Exception
             waitForm.CloseWait(Me)
             LogMsg(ex)
+        Finally
+            ctrl.Dispose()
         End Try
 
 
@@ -600,7 +607,7 @@ Partial Public Class XRUdossier
                 Dim xpDocEntete As New XPCollection(Of DOCENTETE)(unit, New BinaryOperator("doe_cloture", False))
                 Try
                     ' An exception on one document ends the loop. Documents already processed keep
-                    ' their results, and the end message is still shown.
+                    ' their results; the error is shown and the end message is not.
                     If xpDocEntete.Count > 0 Then
 
                         For Each doc As DOCENTETE In xpDocEntete
@@ -614,7 +621,8 @@ Partial Public Class XRUdossier
 
                 Catch ex As Exception
                     LogMsg(ex)
-
+                    waitForm.CloseWait(Me)
+                    Return
                 End Try
 
                 waitForm.CloseWait(Me)

@@ -161,27 +161,31 @@ Partial Public Class XRUdossier
 
                 ' Only headers whose doe_cloture is False are loaded.
                 Dim xpDocEnTete As XPCollection(Of DOCENTETE) = New XPCollection(Of DOCENTETE)(worker, New BinaryOperator("doe_cloture", False))
+                Try
 
-                If xpDocEnTete.Count > 0 Then
+                    If xpDocEnTete.Count > 0 Then
 
-                    For Each ItemEnt As DOCENTETE In xpDocEnTete
+                        For Each ItemEnt As DOCENTETE In xpDocEnTete
 
-                        Ralnono.Core.waitForm.UpdateMessage("Recalcul pièce " & ItemEnt.doe_piece & " ...")
+                            Ralnono.Core.waitForm.UpdateMessage("Recalcul pièce " & ItemEnt.doe_piece & " ...")
 
-                        ItemEnt.majMontantHT(worker, False)
+                            ItemEnt.majMontantHT(worker, False)
 
-                    Next
+                        Next
 
-                End If
+                    End If
 
-                xpDocEnTete.Dispose()
-                worker.Dispose()
+                Finally
+                    xpDocEnTete.Dispose()
+                    worker.Dispose()
+                End Try
 
                 Ralnono.Core.waitForm.CloseWait(Me)
                 MsgBox("Maj terminée")
             End If
 
         Catch ex As Exception
+            Ralnono.Core.waitForm.CloseWait(Me)
             Ralnono.Core.Messaging.LogMsg(ex)
         End Try
     End Sub

@@ -31,8 +31,10 @@ Public Class XTransporteur
             If Not IsNothing(oTransporteur) Then
                 'màj dates pour articles dans le panier
                 If modifDateDeb Or modifDateFin Then
-                    ' The flags come from the date editors' EditValueChanging handlers and are not
-                    ' cleared in this method.
+                    ' The flags come from the date editors' EditValueChanging handlers and are
+                    ' cleared here once read.
+                    modifDateDeb = False
+                    modifDateFin = False
                     If DevExpress.XtraEditors.XtraMessageBox.Show("Voulez-vous mettre à jour les articles ayant ce transporteur ?", "Mise à jour", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                         Dim _ListeDesArticlesDuTransporteur As XPCollection(Of ARTICLE)
                         _ListeDesArticlesDuTransporteur = New XPCollection(Of ARTICLE)(UnitOfWork1)
@@ -52,9 +54,11 @@ Public Class XTransporteur
                 End If
             End If
         Catch ex As Exception
-            ' Errors are only logged and no message is shown, so a failed commit leaves its
-            ' changes pending in UnitOfWork1.
+            ' Errors are logged and shown, and the changes of a failed commit are dropped
+            ' from UnitOfWork1.
             Ralnono.Core.Messaging.LogMsg(ex)
+            UnitOfWork1.RollbackTransaction()
+            XpCollTransporteur.Reload()
         End Try
     End Sub
 

@@ -35,6 +35,7 @@ Public Class XTypeDocument
 
                     If xPcoll.Count > 0 Then
                         DevExpress.XtraEditors.XtraMessageBox.Show("Des documents sont liés au type sélectionné", "INFORMATION", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        e.Handled = True
                         Return
                     End If
 

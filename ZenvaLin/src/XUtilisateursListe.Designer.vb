@@ -150,6 +150,7 @@ Partial Class XUtilisateursListe
         'RptTXT50
         '
         Me.RptTXT50.AutoHeight = False
+        Me.RptTXT50.MaxLength = 50
         Me.RptTXT50.Name = "RptTXT50"
         '
         'colPrenom

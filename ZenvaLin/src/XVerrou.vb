@@ -9,11 +9,12 @@ Public Class XVerrou
 
     Private Sub GrvVerrou_RowUpdated(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles GrvVerrou.RowUpdated
         Try
-            ' Each edited row is committed at once; a failure is only logged.
+            ' Each edited row is committed at once; a failure is logged and shown, its changes are dropped and the stored rows reloaded.
             UnitOfWork1.CommitChanges()
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
-
+            UnitOfWork1.RollbackTransaction()
+            XpCollVerrou.Reload()
         End Try
     End Sub
 
@@ -32,6 +33,8 @@ Public Class XVerrou
                         UnitOfWork1.CommitChanges()
                     Catch ex As Exception
                         Ralnono.Core.Messaging.LogMsg(ex)
+                        UnitOfWork1.RollbackTransaction()
+                        XpCollVerrou.Reload()
                     End Try
                 Else
                     ' Declining also sets Handled, so the navigator keeps the row.

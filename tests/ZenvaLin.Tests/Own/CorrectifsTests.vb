@@ -652,4 +652,35 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Verrou_DejaLibereAilleursPuisSupprime_LesAutresVerrousSeModifientEncore()
+        Preparer()
+        Using uow As New UnitOfWork()
+            For Each cle In {"20_CDE2600001", "60_C001"}
+                Dim verrou As New VERROU(uow) With {.ver_cle = cle, .ver_user = "poste1"}
+            Next
+            uow.CommitChanges()
+        End Using
+        Using ecran As New XVerrou(), reponses = Repondre(DialogResult.Yes)
+            ecran.Show()
+            Application.DoEvents()
+            ' La commande se ferme ailleurs et libère son verrou pendant que la liste est ouverte.
+            Using ailleurs As New UnitOfWork()
+                ailleurs.GetObjectByKey(Of VERROU)("20_CDE2600001").Delete()
+                ailleurs.CommitChanges()
+            End Using
+            Dim grille = Champ(Of GridView)(ecran, "GrvVerrou")
+            Dim ligne = Function(cle As String) Enumerable.Range(0, grille.RowCount).First(Function(i) CStr(grille.GetRowCellValue(i, "ver_cle")) = cle)
+            grille.FocusedRowHandle = ligne("20_CDE2600001")
+            Dim navigateur = Champ(Of DevExpress.XtraGrid.GridControl)(ecran, "GrdCtrlVerrou").EmbeddedNavigator
+            navigateur.PerformClick(navigateur.Buttons.Remove)
+            grille.FocusedRowHandle = ligne("60_C001")
+            grille.SetFocusedRowCellValue("ver_user", "poste2")
+            grille.UpdateCurrentRow()
+        End Using
+        Using lecture As New UnitOfWork()
+            Assert.Equal({"poste2"}, New XPCollection(Of VERROU)(lecture).Select(Function(v) v.ver_user))
+        End Using
+    End Sub
+
 End Class

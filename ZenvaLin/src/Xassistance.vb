@@ -3,10 +3,9 @@ Imports DevExpress.XtraEditors
 Public Class Xassistance
 
     Private Sub splTv_Click(sender As Object, e As EventArgs) Handles splTv.Click
-        ' The path is relative to the working folder, which can differ from the application
-        ' folder, so the tool may be missed.
-        If IO.File.Exists(Environment.CurrentDirectory & "/tv.exe") Then
-            Ralnono.Core.Process.Start(Environment.CurrentDirectory & "/tv.exe", "")
+        ' The path is taken from the application folder, whatever the working folder is.
+        If IO.File.Exists(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "tv.exe")) Then
+            Ralnono.Core.Process.Start(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "tv.exe"), "")
         Else
 
             ' When the tool is missing, open its download address instead.
@@ -19,8 +18,8 @@ Public Class Xassistance
     Private Sub SplAnyDesk_Click(sender As Object, e As EventArgs) Handles SplAnyDesk.Click
 
 
-        If IO.File.Exists(Environment.CurrentDirectory & "/AnyDeskRALNONO.exe") Then
-            Ralnono.Core.Process.Start(Environment.CurrentDirectory & "/AnyDeskRALNONO.exe", "")
+        If IO.File.Exists(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AnyDeskRALNONO.exe")) Then
+            Ralnono.Core.Process.Start(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AnyDeskRALNONO.exe"), "")
         Else
 
             Ralnono.Core.Process.Start("https://get.anydesk.com/YOUR_CLIENT_ID/AnyDeskRALNONO.exe", "")

@@ -14,11 +14,13 @@ Public Class Xcapacite
 
     Private Sub GrvCapacite_ValidateRow(sender As Object, e As ValidateRowEventArgs) Handles GrvCapacite.ValidateRow
         Try
-            ' Each validated row is saved at once; a failed commit is only logged and the row is
-            ' still accepted.
+            ' Each validated row is saved at once; a failed commit is logged and the row is
+            ' not accepted.
             Me.UnitOfWork1.CommitChanges()
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)
+            e.Valid = False
+            e.ErrorText = ex.Message
         End Try
 
     End Sub

@@ -29,9 +29,9 @@ Partial Public Class XrptAccuseRecpPRO
 
         If XrLabel34.Text.Length > 0 Then
         Else
-            ' Replace strips every " - ", including any that appear inside XrLabel35's own text,
-            ' so "A - B" prints as "AB".
-            currentLabel.Text = If(strSemaine.Replace(" - ", "") Is Nothing, "", strSemaine.Replace(" - ", ""))
+            ' Only the leading " - " is dropped; any " - " inside XrLabel35's own text is kept,
+            ' so "A - B" prints as "A - B".
+            currentLabel.Text = If(strSemaine.StartsWith(" - "), strSemaine.Substring(3), strSemaine)
         End If
 
     End Sub

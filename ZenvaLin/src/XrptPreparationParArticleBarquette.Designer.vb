@@ -447,7 +447,7 @@ Partial Class XrptPreparationParArticleBarquette
         XrSummary5.Running = DevExpress.XtraReports.UI.SummaryRunning.Group
         Me.XrLabel26.Summary = XrSummary5
         Me.XrLabel26.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopRight
-        Me.XrLabel26.TextFormatString = "{0:# ### ##0;-# ### ##0""""}"
+        Me.XrLabel26.TextFormatString = "{0:# ### ##0;-# ### ##0;""""}"
         '
         'XrLabel25
         '

@@ -772,8 +772,8 @@ Public Class XrptPreparationParCommande_sansPoid
 
         ' With no parameter value, quantities print with no decimals.
         Dim nbDec As Integer = 0
-        If Not IsNothing(Parameters("ParamNbrDecimal")) Then
-            nbDec = Parameters("ParamNbrDecimal").Value
+        If Not IsNothing(Parameters("paramNbrDecimal")) Then
+            nbDec = Parameters("paramNbrDecimal").Value
         End If
 
         Dim xrLab As XRLabel = CType(sender, XRLabel)

@@ -128,7 +128,6 @@ Public Class parametreurGrille
                             codeParamDefaut = r("prm_code")
                             b.ImageOptions.SvgImage = m_imgColl.Item(1)
                         Else
-                            codeParamDefaut = r("prm_code")
                             b.ImageOptions.SvgImage = m_imgColl.Item(0)
                         End If
                     Else

@@ -576,6 +576,18 @@ Public Class CorrectifsTests
     End Sub
 
     <Fact>
+    Public Sub Vues_SansVueAppliquee_ModifierViseLaVueParDefaut()
+        Preparer()
+        Dim defaut = Vue("A", True)
+        Vue("B", False)
+        Using liste As New XRUClient("")
+            Dim menu = Champ(Of DevExpress.XtraBars.BarSubItem)(liste, "BarSubParam")
+            Dim modifier = menu.ItemLinks.Cast(Of DevExpress.XtraBars.BarItemLink)().Single(Function(l) l.Item.Caption = "Modifier").Item
+            Assert.Equal("Mod_" & defaut.prm_code, CStr(modifier.Tag))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EnteteDeCommande_NumeroDejaPrisPourCeClient_RefuseeMaisPasSurElleMeme()
         Dim cli = Preparer()
         Dim cde = Piece(cli, 20, "CV0001", 5)

@@ -114,6 +114,7 @@ Public Class parametreurPivotGrille : Implements System.ComponentModel.IComponen
         popupMenu.ClearLinks()
         For Each xView As ViewRecord In xpviewParamGrille
             Dim barItemLayout = New BarButtonItem(barManager, xView("prm_nom"))
+            barItemLayout.Tag = xView("prm_code")
             popupMenu.AddItem(barItemLayout)
         Next
 
@@ -151,7 +152,6 @@ Public Class parametreurPivotGrille : Implements System.ComponentModel.IComponen
                             paramDefaut = xView("prm_code")
                             barItemParam.ImageOptions.SvgImage = m_imgColl(1)
                         Else
-                            paramDefaut = xView("prm_code")
                             barItemParam.ImageOptions.SvgImage = m_imgColl(0)
                         End If
                     Else
@@ -169,7 +169,7 @@ Public Class parametreurPivotGrille : Implements System.ComponentModel.IComponen
             BarItemModify.ImageOptions.SvgImage = m_imgColl(3)
 
             ' Modifier targets the current layout. With none current, it targets paramDefaut
-            ' instead, and it is left out when the list gave no code.
+            ' instead, and it is left out when no listed layout is default.
             If curParamGrille = 0 Then
                 If paramDefaut <> 0 Then
                     BarItemModify.Tag = "Mod_" & paramDefaut
@@ -242,9 +242,10 @@ Public Class parametreurPivotGrille : Implements System.ComponentModel.IComponen
 
     Public Sub parametrer()
 
-        ' The Tag is reset to the control name here, so from this point layouts are keyed by Name
-        ' even if a custom Tag was set.
-        pivotGrille.Tag = pivotGrille.Name
+        ' The Tag falls back to the control name here only when no Tag is set.
+        If pivotGrille.Tag Is Nothing Then
+            pivotGrille.Tag = pivotGrille.Name
+        End If
         Dim uiParamGrille As New XRUParamGrilleSave(pivotGrille, xpviewParamGrille.Criteria, curParamGrille)
         uiParamGrille.ShowDialog()
         ' The code the dialog ends with becomes current. The reload then picks up any layouts

@@ -116,12 +116,14 @@ Public Class XRUCommunication
         Try
             waitForm.ShowWait(Me, String.Empty)
 
+            Dim nbAvant As Integer = m_listeClient.Count
             Dim m_listeclientRemove = getListeClientSelectionne()
 
             ' The 2600 limit is checked against the whole accumulated recipient list, not only the
             ' rows checked this time.
             If m_listeclientRemove.Count >= 2600 Then
                 XtraMessageBox.Show("La liste de client est égale ou supérieur à 2600.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                m_listeClient.RemoveRange(nbAvant, m_listeClient.Count - nbAvant)
             Else
                 Me.XpCollClientSelec.Criteria = New InOperator("cli_code", m_listeclientRemove)
 

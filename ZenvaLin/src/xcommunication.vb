@@ -30,7 +30,11 @@ Public Class XCommunication
         Ralnono.skin.GridView.GridFilterReadOnly(GrvClient, UnitOfWork1)
         Ralnono.skin.GridView.GridFilterReadOnly(GrvClientSelec, UnitOfWork1)
 
-        getCredit()
+        Try
+            getCredit()
+        Catch ex As Exception
+            Ralnono.Core.Messaging.LogMsg(ex)
+        End Try
     End Sub
 
     Private Sub Memo_Sms_EditValueChanging(sender As Object, e As DevExpress.XtraEditors.Controls.ChangingEventArgs) Handles Memo_Sms.EditValueChanging
@@ -90,11 +94,13 @@ Public Class XCommunication
     Private Sub Spl_Ajouter_Click(sender As Object, e As EventArgs) Handles Spl_Ajouter.Click
         Try
             Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
+            Dim nbAvant As Integer = m_listeClient.Count
             Dim listeCodeClientSelect As ArrayList = getListeClientSelectionne()
             ' The limit is checked against the cumulative list, not just this selection.
             If listeCodeClientSelect.Count >= 2600 Then
                 XtraMessageBox.Show("La liste de client est égale ou supérieur à 2600.", "Information",
                          MessageBoxButtons.OK, MessageBoxIcon.Information)
+                m_listeClient.RemoveRange(nbAvant, m_listeClient.Count - nbAvant)
             Else
                 ' Recipients are the listed codes. Available clients are the base filter AND NOT
                 ' in the list, so a client shows in only one grid. The base filter repeats the
@@ -158,7 +164,6 @@ Public Class XCommunication
 
                 TelStr = FormatTEL(TelStr)
                 If Not IsNothing(TelStr) Then
-                    m_listeClient.Add(TelStr)
                     MonTab(index, 0) = idClient
                     MonTab(index, 1) = TelStr
                 End If

@@ -422,6 +422,7 @@ Partial Public Class XRUCommandeFicheTactileV3
             End If
             Return True
         Catch ex As Exception
+            Ralnono.Core.Messaging.LogMsg(ex)
             Return False
         End Try
     End Function
@@ -451,7 +452,7 @@ Partial Public Class XRUCommandeFicheTactileV3
             For i As Int32 = 0 To ImageTicket.ItemCount - 1
                 If i = ImageTicket.ItemCount - 1 Then
                     ImageTicket.Items.RemoveAt(ImageTicket.ItemCount - 1)
-                    traitbarre2 = "Total TTC".PadRight(26)
+                    traitbarre2 = "Total".PadRight(26)
                     traitbarre2 = traitbarre2 & " " & totalMontant.ToString("c2").PadLeft(40, CChar(" "))
                     ImageTicket.Items.Add(separatorTrait)
                     ImageTicket.Items.Add(traitbarre2)

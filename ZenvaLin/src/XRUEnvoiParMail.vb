@@ -168,9 +168,10 @@ Public Class XRUEnvoiParMail
         Dim aEnvoyer As Boolean = True
         Dim monErreur As String = ""
         Dim fichierOK As Boolean = True
+        Dim mailEnvoye As Boolean = False
 
-        ' A missing subject only asks for confirmation. Answering No skips the send, but the form
-        ' still closes at the end.
+        ' A missing subject only asks for confirmation. Answering No skips the send and keeps the
+        ' form open.
         If TextSujet.Text.Length = 0 Then
             Dim result As DialogResult = DevExpress.XtraEditors.XtraMessageBox.Show("Votre message n'a pas de sujet. Voulez-vous continuer?", "Absence de sujet", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If result = Windows.Forms.DialogResult.No Then
@@ -208,6 +209,7 @@ Public Class XRUEnvoiParMail
                 If m_mailSign Then
                     If Ralnono.Core.Mail.EnvoiEMail(m_Hote, m_port, m_authentification, m_envoiSecurise, m_smtpUser, m_smtpMdp, TextSujet.Text, "", mailExpediteur, aDestinataire, Nothing, Nothing, aFichierJoint, RichEditControl1.HtmlText, monErreur) Then
                         Ralnono.Core.waitForm.CloseWait(Me)
+                        mailEnvoye = True
                         ' A send that returns True can still fill monErreur, which is then shown
                         ' instead of the success message.
                         If Not String.IsNullOrEmpty(monErreur) Then
@@ -222,6 +224,7 @@ Public Class XRUEnvoiParMail
                 Else
                     If Ralnono.Core.SSckTools.SMail.SendMail(m_Hote, m_port, m_authentification, m_envoiSecurise, m_smtpUser, m_smtpMdp, m_smtpClientId, m_smtpCleSecret, m_smtpOptOauth, TextSujet.Text, RichEditControl1.Text, mailExpediteur, aDestinataire, Nothing, Nothing, aFichierJoint, RichEditControl1.HtmlText, m_fileImgSignature, m_sansSecurite, monErreur) Then
                         Ralnono.Core.waitForm.CloseWait(Me)
+                        mailEnvoye = True
                         If Not String.IsNullOrEmpty(monErreur) Then
                             DevExpress.XtraEditors.XtraMessageBox.Show(monErreur, "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
@@ -239,7 +242,7 @@ Public Class XRUEnvoiParMail
             Ralnono.Core.waitForm.CloseWait(Me)
         End If
 
-        Me.Close()
+        If mailEnvoye Then Me.Close()
     End Sub
 
     Private Sub BarBtnFermer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarBtnFermer.ItemClick

@@ -148,6 +148,7 @@ Public Class XRUSiteMail
             ' Whatever the dialog leaves in m_signature is stored, and the commit also saves every
             ' other pending edit on this form.
             m_siteMail.sitm_signature = f.m_signature
+            f.Dispose()
             UnitOfWork1.CommitChanges()
             ' Reload the collection from the database after the commit.
             Me.XpCollSiteMail.Reload()

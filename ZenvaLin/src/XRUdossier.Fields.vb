@@ -100,6 +100,7 @@ Partial Public Class XRUdossier
 
             waitForm.CloseWait(Me)
             oDoss.soc_signature = FsignatureMail.m_signature
+            FsignatureMail.Dispose()
 
             ' CommitChanges saves every pending change in UnitOfWork1, not only the signature.
             ' Other edits made on the form are written here too.

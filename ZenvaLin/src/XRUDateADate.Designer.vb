@@ -73,6 +73,9 @@ Partial Class XRUDateADate
         Me.LkpSite.Name = "LkpSite"
         Me.LkpSite.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.LkpSite.Properties.NullText = "-"
+        Me.LkpSite.Properties.DataSource = Me.XpCollSite
+        Me.LkpSite.Properties.DisplayMember = "sit_libelle"
+        Me.LkpSite.Properties.ValueMember = "sit_code"
         Me.LkpSite.Size = New System.Drawing.Size(334, 20)
         Me.LkpSite.StyleController = Me.LayoutControl1
         Me.LkpSite.TabIndex = 6

@@ -75,7 +75,7 @@ Public Class XRUDateADate
             ' The site filter applies only when sites are shown; an empty lookup means every site.
             If m_afficheSite Then
                 If Not IsNothing(LkpSite.EditValue) Then
-                    crtSite = New DevExpress.Data.Filtering.BinaryOperator("sit_code", LkpSite.EditValue)
+                    crtSite = New DevExpress.Data.Filtering.BinaryOperator("doe_site", LkpSite.EditValue)
                 End If
             End If
 
@@ -113,14 +113,14 @@ Public Class XRUDateADate
     End Sub
 
     ''' <summary>
-    ''' Reopening selects by document date, not delivery date, and ignores the site, so it can reach
-    ''' documents that closing did not.
+    ''' Reopening selects by delivery date and site, the same way closing does.
     ''' </summary>
     Private Sub BarBtnAnnuler_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarBtnAnnuler.ItemClick
         Dim XpCollDoc As New XPCollection(Of ORDER.DOCENTETE)(UnitOfWork1)
         Dim crtDateDeb As DevExpress.Data.Filtering.CriteriaOperator = Nothing
         Dim crtDateFin As DevExpress.Data.Filtering.CriteriaOperator = Nothing
         Dim crtTypeDoc As DevExpress.Data.Filtering.CriteriaOperator = New DevExpress.Data.Filtering.BinaryOperator("dot_code", m_typeDoc)
+        Dim crtSite As DevExpress.Data.Filtering.CriteriaOperator = Nothing
 
         Try
             If IsNothing(DateDeb.EditValue) Or IsNothing(DateFin.EditValue) Then
@@ -134,14 +134,18 @@ Public Class XRUDateADate
             End If
 
             If Not IsNothing(DateDeb.EditValue) Then
-                crtDateDeb = New DevExpress.Data.Filtering.BinaryOperator("doe_date", DateDeb.EditValue, BinaryOperatorType.GreaterOrEqual)
+                crtDateDeb = New DevExpress.Data.Filtering.BinaryOperator("doe_datelivraison", DateDeb.EditValue, BinaryOperatorType.GreaterOrEqual)
             End If
 
             If Not IsNothing(DateFin.EditValue) Then
-                crtDateFin = New DevExpress.Data.Filtering.BinaryOperator("doe_date", CDate(DateFin.EditValue).Date.AddDays(1), BinaryOperatorType.Less)
+                crtDateFin = New DevExpress.Data.Filtering.BinaryOperator("doe_datelivraison", CDate(DateFin.EditValue).Date.AddDays(1), BinaryOperatorType.Less)
             End If
 
-            XpCollDoc.Criteria = DevExpress.Data.Filtering.CriteriaOperator.[And](crtDateDeb, crtDateFin, crtTypeDoc)
+            If m_afficheSite AndAlso Not IsNothing(LkpSite.EditValue) Then
+                crtSite = New DevExpress.Data.Filtering.BinaryOperator("doe_site", LkpSite.EditValue)
+            End If
+
+            XpCollDoc.Criteria = DevExpress.Data.Filtering.CriteriaOperator.[And](crtDateDeb, crtDateFin, crtTypeDoc, crtSite)
 
             If (XpCollDoc.Count > 0) Then
                 For Each lig In XpCollDoc

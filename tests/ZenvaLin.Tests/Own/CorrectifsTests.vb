@@ -695,4 +695,30 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    ''' <summary>Annuler la clôture du mois choisit les commandes par date de livraison et par site, comme la clôture.</summary>
+    <Fact>
+    Public Sub AnnulerLaCloture_CommandesDuSiteLivreesDansLeMois_SeulesRouvertes()
+        Dim cli = Preparer()
+        Dim uow = CType(cli.Session, UnitOfWork)
+        uow.FindObject(Of DOSSIER)(New BinaryOperator("dos_code", 1)).soc_afficheSite = True
+        Dim nord As New SITE(uow) With {.sit_libelle = "Nord"}
+        Dim sud As New SITE(uow) With {.sit_libelle = "Sud"}
+        Dim debut = New Date(Today.Year, Today.Month, 1)
+        Dim livreeCeMois As New DOCENTETE(uow) With {.doe_piece = "CV0001", .doe_tiers = cli, .dot_code = 20, .doe_cloture = True,
+            .doe_date = debut.AddDays(-1), .doe_datelivraison = debut, .doe_site = nord}
+        Dim livreeLeMoisSuivant As New DOCENTETE(uow) With {.doe_piece = "CV0002", .doe_tiers = cli, .dot_code = 20, .doe_cloture = True,
+            .doe_date = debut, .doe_datelivraison = debut.AddMonths(1), .doe_site = nord}
+        Dim livreeAuSud As New DOCENTETE(uow) With {.doe_piece = "CV0003", .doe_tiers = cli, .dot_code = 20, .doe_cloture = True,
+            .doe_date = debut, .doe_datelivraison = debut, .doe_site = sud}
+        uow.CommitChanges()
+        Using reponses = Repondre(DialogResult.OK), ecran As New XRUDateADate With {.m_typeDoc = 20}
+            ecran.Show()
+            Champ(Of DevExpress.XtraEditors.LookUpEdit)(ecran, "LkpSite").EditValue = nord.sit_code
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarBtnAnnuler").PerformClick()
+        End Using
+        Using lecture As New UnitOfWork()
+            Assert.Equal({"CV0002", "CV0003"}, New XPCollection(Of DOCENTETE)(lecture, New BinaryOperator("doe_cloture", True)).Select(Function(d) d.doe_piece).OrderBy(Function(p) p))
+        End Using
+    End Sub
+
 End Class

@@ -16,10 +16,12 @@ Public Class XRUTypeModeReglement
 
     Private Sub GrvType_RowUpdated(sender As Object, e As RowObjectEventArgs) Handles GrvType.RowUpdated
         Try
-            ' Each grid edit is saved at once; a failure is only logged.
+            ' Each grid edit is saved at once; a failure is logged and shown, and the pending change discarded.
             UnitOfWork1.CommitChanges()
         Catch ex As Exception
             Messaging.LogMsg(ex)
+            UnitOfWork1.RollbackTransaction()
+            XpCollTypeRegl.Reload()
         End Try
     End Sub
     Private Sub BarBtnAjouter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarBtnAjouter.ItemClick

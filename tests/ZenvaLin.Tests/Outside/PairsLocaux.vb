@@ -68,7 +68,7 @@ End Class
 
 ''' <summary>
 ''' Ferme les boîtes de message que le programme ouvre pendant un test (dans leur propre boucle de messages) et garde
-''' leur texte.
+''' leur texte. Elles sont fermées par OK, ou par la réponse donnée (Oui pour confirmer).
 ''' </summary>
 Public NotInheritable Class BoitesDeMessage
     Implements IDisposable
@@ -76,12 +76,12 @@ Public NotInheritable Class BoitesDeMessage
     Public ReadOnly Textes As New List(Of String)
     Private ReadOnly _minuteur As New Timer With {.Interval = 100}
 
-    Public Sub New()
+    Public Sub New(Optional reponse As DialogResult = DialogResult.OK)
         AddHandler _minuteur.Tick, Sub()
                                        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                            If f.Modal AndAlso f.GetType().Name.Contains("MessageBox") Then
                                                Textes.Add(f.Text & " : " & String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
-                                               f.DialogResult = DialogResult.OK
+                                               f.DialogResult = reponse
                                            End If
                                        Next
                                    End Sub

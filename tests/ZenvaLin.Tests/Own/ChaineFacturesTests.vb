@@ -130,17 +130,11 @@ Public Class ChaineFacturesTests
             Dim pied As New DOCPIED(uow) With {.doe_code = facture, .tauxTva = 5.5D, .dop_montantReelHT = 10D, .dop_montantTVA = 0.55D}
             uow.CommitChanges()
         End Using
-        Dim titres As New List(Of String)
-        Using reponses As New Timer With {.Interval = 100}, ecran As New XRUTransfertComptable()
-            AddHandler reponses.Tick, Sub()
-                                          For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name.Contains("MessageBox")).ToList()
-                                              titres.Add(f.Text)
-                                              f.DialogResult = DialogResult.Yes
-                                          Next
-                                      End Sub
-            reponses.Start()
+        Dim titres As IEnumerable(Of String)
+        Using boites As New BoitesDeMessage(DialogResult.Yes), ecran As New XRUTransfertComptable()
             ecran.Show()
             Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarBtnValider").PerformClick()
+            titres = boites.Textes.Select(Function(t) t.Substring(0, t.IndexOf(" : "))).ToList()
         End Using
 
         ' Le nom est fait avec « \ » : sous Linux, le fichier est à côté du dossier, le nom entier le cite.

@@ -70,14 +70,8 @@ Public Class PreparationPdfTests
             uow.CommitChanges()
             ModMain.GlobCodeUtilisateur = admin.CodeUtilisateur
         End Using
-        ' Oui à la confirmation, OK au message de fin.
-        Using reponses As New Timer With {.Interval = 100}, ecran As New XRUHistoriqueCommandes()
-            AddHandler reponses.Tick, Sub()
-                                          For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name.Contains("MessageBox")).ToList()
-                                              f.DialogResult = If(f.Text = "Demande de confirmation", DialogResult.Yes, DialogResult.OK)
-                                          Next
-                                      End Sub
-            reponses.Start()
+        ' Oui à la confirmation, qui ferme aussi le message de fin.
+        Using boites As New BoitesDeMessage(DialogResult.Yes), ecran As New XRUHistoriqueCommandes()
             ecran.Show()
             Champ(Of DevExpress.XtraBars.BarButtonItem)(ecran, "BarBtnArrete").PerformClick()
         End Using

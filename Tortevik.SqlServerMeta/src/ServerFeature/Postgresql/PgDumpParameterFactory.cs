@@ -79,11 +79,10 @@ namespace Tortevik.SqlServerMeta.ServerFeature.Postgresql
             var supportedParameters = GetSupportedParameter(version);
             // Matching is by exact string. A flag like "-d" that means different things in
             // different versions is never reported unsupported, because every list contains it.
-            var unsupportedParameters = AllKnowVersion.SelectMany(tuple => tuple.pgDumpVersion.SupportedParameters)
+            return AllKnowVersion.SelectMany(tuple => tuple.pgDumpVersion.SupportedParameters)
                 .Distinct()
                 .Where(s => supportedParameters.All(s1 => (s1 != s)))
                 .ToArray();
-            return unsupportedParameters;
         }
     }
 }

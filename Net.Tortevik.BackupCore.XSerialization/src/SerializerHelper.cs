@@ -269,26 +269,22 @@ namespace Net.Tortevik.BackupCore.XSerialization
         {
             // StreamingContextStates.Other marks these calls as coming from this XML serializer,
             // not a formatter.
-            StreamingContext sc = new StreamingContext(StreamingContextStates.Other);
-            CallSerializationCallbacks<OnDeserializingAttribute>(obj, sc);
+            CallSerializationCallbacks<OnDeserializingAttribute>(obj, new StreamingContext(StreamingContextStates.Other));
         }
 
         public static void CallAfterLoadFromXml(Object obj)
         {
-            StreamingContext sc = new StreamingContext(StreamingContextStates.Other);
-            CallSerializationCallbacks<OnDeserializedAttribute>(obj, sc);
+            CallSerializationCallbacks<OnDeserializedAttribute>(obj, new StreamingContext(StreamingContextStates.Other));
         }
 
         public static void CallBeforeWriteToXml(Object obj)
         {
-            StreamingContext sc = new StreamingContext(StreamingContextStates.Other);
-            CallSerializationCallbacks<OnSerializingAttribute>(obj, sc);
+            CallSerializationCallbacks<OnSerializingAttribute>(obj, new StreamingContext(StreamingContextStates.Other));
         }
 
         public static void CallAfterWriteToXml(Object obj)
         {
-            StreamingContext sc = new StreamingContext(StreamingContextStates.Other);
-            CallSerializationCallbacks<OnSerializedAttribute>(obj, sc);
+            CallSerializationCallbacks<OnSerializedAttribute>(obj, new StreamingContext(StreamingContextStates.Other));
         }
 
         #endregion

@@ -179,8 +179,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                             var collectionObject = proxyText.Parent.Data as IList;
                             if (collectionObject != null)
                             {
-                                var simpleItem = ValueDeserializer.DeserializeValue(reader.Value, proxyText.Parent.ItemsType, (IEnumerable<object>)null);
-                                collectionObject.Add(simpleItem);
+                                collectionObject.Add(ValueDeserializer.DeserializeValue(reader.Value, proxyText.Parent.ItemsType, (IEnumerable<object>)null));
                             }
                         }
                         else
@@ -335,8 +334,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                             var collectionObject = proxyText.Parent.Data as IList;
                             if (collectionObject != null)
                             {
-                                var simpleItem = ValueDeserializer.DeserializeValue(reader.Value, proxyText.Parent.ItemsType, (IEnumerable<object>)null);
-                                collectionObject.Add(simpleItem);
+                                collectionObject.Add(ValueDeserializer.DeserializeValue(reader.Value, proxyText.Parent.ItemsType, (IEnumerable<object>)null));
                             }
                         }
                         else
@@ -425,12 +423,11 @@ namespace Net.Tortevik.BackupCore.XSerialization
                 {
                     Type type = null;
 
-                    object rootObjData = rootObj.Data;
                     object val = null;
                     try
                     {
                         type = GetPropertyType(prop);
-                        val = prop.GetValue(rootObjData, null);
+                        val = prop.GetValue(rootObj.Data, null);
                         obj = val ?? Activator.CreateInstance(type);
                         SerializerHelper.CallBeforeLoadFromXml(obj);
                     }

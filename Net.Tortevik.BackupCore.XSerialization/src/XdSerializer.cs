@@ -321,8 +321,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
             if (handler != null)
             {
                 protectorKeyInfos = new List<PropertyProtectorKeyInfo>();
-                var e = new CreatePropertyProtectorsEventArgs(protectorKeyInfos);
-                handler(this, e);
+                handler(this, new CreatePropertyProtectorsEventArgs(protectorKeyInfos));
             }
             else
                 protectorKeyInfos = null;

@@ -705,7 +705,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
 						var xattr = xattrs.Where(p => p.Name == propertyInfo.NodeName).FirstOrDefault();
 						if (xattr != null)
 						{
-						object val = ValueDeserializer.DeserializeValue(xattr.Value, propertyInfo.PropertyType, (IEnumerable<object>)propertyInfo.DefaultValues);
+						object val = ValueDeserializer.DeserializeValue(xattr.Value, propertyInfo.PropertyType, propertyInfo.DefaultValues);
 						var encryptionAttr = propertyInfo.EncryptionAttribute;
 						if (encryptionAttr != null)
 						{
@@ -741,7 +741,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
 					{
 						// An empty element is passed as null instead of an empty string, so the
 						// converter can apply its default values.
-						val = ValueDeserializer.DeserializeValue(xElmnt.IsEmpty ? null : xElmnt.Value, propertyInfo.PropertyType, (IEnumerable<object>)propertyInfo.DefaultValues);
+						val = ValueDeserializer.DeserializeValue(xElmnt.IsEmpty ? null : xElmnt.Value, propertyInfo.PropertyType, propertyInfo.DefaultValues);
 						if (propertyInfo.EncryptionAttribute != null && val is string)
 						{
 							var protector = Serializer.PropertyProtector;

@@ -325,8 +325,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                 propertyInfos.
                     Where(p => p.ElementAttribute != null))
             {
-                var propertyInfo = propertyInfoEx.PropertyInfo;
-                object value = propertyInfo.GetValue(obj, null);
+                object value = propertyInfoEx.PropertyInfo.GetValue(obj, null);
 
                 if (value == null)
                     continue;
@@ -373,8 +372,7 @@ namespace Net.Tortevik.BackupCore.XSerialization
                     propertyInfos.
                         Where(p => p.ArrayAttribute != null))
             {
-                var propertyInfo = propertyInfoEx.PropertyInfo;
-                object value = propertyInfo.GetValue(obj, null);
+                object value = propertyInfoEx.PropertyInfo.GetValue(obj, null);
 
                 if (value == null)
                     continue;

@@ -711,7 +711,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job
                 if ((result == System.Windows.Forms.DialogResult.OK) ||
                     (result == System.Windows.Forms.DialogResult.Yes))
                 {
-                    string backupObjectName = openFileDialog.FileName;
+                    string backupFilePath = openFileDialog.FileName;
                     // A single-file restore needs a saved job. If the job has no JobId yet, its
                     // meta info is saved first, and the second check below skips the rest when
                     // that save did not assign one.
@@ -726,9 +726,9 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job
                         // The display name is obtained from the service through the channel, from
                         // the file name alone. The full path is kept separately in PathOfFile.
                         string correctedObjectName = AppModel.Instance.AppController.ChannelHandler.RunF<string>(
-                            service => service.CorrectBackupName(Path.GetFileName(backupObjectName)));
+                            service => service.CorrectBackupName(Path.GetFileName(backupFilePath)));
                         settingModel.JobInfo.RestoreSingleInfo.ObjectName = correctedObjectName;
-                        settingModel.JobInfo.RestoreSingleInfo.PathOfFile = backupObjectName;
+                        settingModel.JobInfo.RestoreSingleInfo.PathOfFile = backupFilePath;
                         // Hidden, not Collapsed, keeps the hint's layout space while it is
                         // invisible.
                         SelectStorageHintCanvas.Visibility = Visibility.Hidden;

@@ -599,8 +599,7 @@ namespace Net.Tortevik.SQLBackupAndFTP.Control.Job
         private void JobNotificationsControl_OnGetterEmailSettings(object sender,
             Func1EventArgs<EmailInfoModel, BaseJobSettingsModel> e)
         {
-            var jobModel = e.Argument;
-            e.Result = jobModel?.JobInfo.EmailInfo;
+            e.Result = e.Argument?.JobInfo.EmailInfo;
         }
 
         private void JobNotificationsControl_OnSetterEmailAdvancedSettings(object sender,

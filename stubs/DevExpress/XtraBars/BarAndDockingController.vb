@@ -3,7 +3,7 @@ Imports System.ComponentModel
 
 Namespace DevExpress.XtraBars
 
-    ''' <summary>Shared look settings of bars and dock panels (written minimal by the reports helper; owner extends it).</summary>
+    ''' <summary>Shared look settings of bars and dock panels.</summary>
     Public Class BarAndDockingController
         Inherits Component
         Implements ISupportInitialize

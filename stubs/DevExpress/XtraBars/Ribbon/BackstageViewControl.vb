@@ -6,7 +6,7 @@ Namespace DevExpress.XtraBars.Ribbon
 
     ''' <summary>
     ''' The application menu of a ribbon: its button items as a column of buttons beside the
-    ''' selected tab's content (written minimal by the reports helper; owner extends it).
+    ''' selected tab's content.
     ''' </summary>
     Public Class BackstageViewControl
         Inherits Panel

@@ -3,7 +3,7 @@ Imports System.ComponentModel
 
 Namespace DevExpress.XtraBars.Ribbon
 
-    ''' <summary>An entry of a backstage view (written minimal by the reports helper; owner extends it).</summary>
+    ''' <summary>An entry of a backstage view.</summary>
     Public Class BackstageViewItemBase
         Inherits Component
 

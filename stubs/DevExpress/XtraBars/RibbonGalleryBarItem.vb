@@ -18,9 +18,8 @@ Namespace DevExpress.XtraBars
                                                For Each g In Gallery.Groups
                                                    If Not g.Visible Then Continue For
                                                    For Each gi In g.Items
-                                                       Dim item = gi
                                                        Dim mi As New ToolStripMenuItem(gi.Caption, gi.ImageOptions.Image) With {.Checked = gi.Checked, .ToolTipText = gi.Hint}
-                                                       AddHandler mi.Click, Sub(s2, e2) Gallery.RaiseItemClick(item)
+                                                       AddHandler mi.Click, Sub(s2, e2) Gallery.RaiseItemClick(gi)
                                                        dd.DropDownItems.Add(mi)
                                                    Next
                                                Next

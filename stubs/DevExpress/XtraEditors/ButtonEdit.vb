@@ -58,12 +58,11 @@ Namespace DevExpress.XtraEditors
             Next
             _buttonControls.Clear()
             For Each b In list
-                Dim eb = b
                 Dim c As New EditorButtonControl() With {.Glyph = b.DisplayText(), .Dock = If(b.IsLeft, DockStyle.Left, DockStyle.Right), .TabStop = False,
                                             .Width = If(b.Width > 0, b.Width, If(String.IsNullOrEmpty(b.Caption), 20, TextRenderer.MeasureText(b.Caption, Font).Width + 10)),
                                             .Enabled = b.Enabled, .FlatStyle = FlatStyle.Standard, .BackColor = System.Drawing.SystemColors.Control, .UseVisualStyleBackColor = True, .Padding = Padding.Empty, .Margin = Padding.Empty, .Tag = b}
                 If b.ImageOptions.Image IsNot Nothing Then c.Image = b.ImageOptions.Image : c.Glyph = ""
-                AddHandler c.Click, Sub(s, e) PerformClick(eb)
+                AddHandler c.Click, Sub(s, e) PerformClick(b)
                 _buttonControls.Add(c)
                 Controls.Add(c)
             Next

@@ -194,9 +194,8 @@ Namespace DevExpress.XtraLayout
             If strip.Items.Count <> t.TabPages.Count Then
                 strip.Items.Clear()
                 For Each p In t.TabPages
-                    Dim page = p
                     Dim b As New ToolStripButton(p.Text) With {.Tag = p, .AutoToolTip = False}
-                    AddHandler b.Click, Sub(s, e) t.SelectedTabPage = page
+                    AddHandler b.Click, Sub(s, e) t.SelectedTabPage = p
                     strip.Items.Add(b)
                 Next
             End If

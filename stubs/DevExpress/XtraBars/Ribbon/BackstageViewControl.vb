@@ -33,18 +33,17 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             _buttons.Controls.Clear()
             For Each item In Items
-                Dim it = item
-                Dim b As New Button() With {.Text = If(String.IsNullOrEmpty(it.Caption), it.Name, it.Caption), .Width = 120, .Enabled = it.Enabled, .Visible = it.Visible}
+                Dim b As New Button() With {.Text = If(String.IsNullOrEmpty(item.Caption), item.Name, item.Caption), .Width = 120, .Enabled = item.Enabled, .Visible = item.Visible}
                 AddHandler b.Click,
                     Sub()
-                        Dim tab = TryCast(it, BackstageViewTabItem)
+                        Dim tab = TryCast(item, BackstageViewTabItem)
                         If tab IsNot Nothing Then
                             SelectedTab = tab
                             For Each c As Control In Controls
                                 If TypeOf c Is BackstageViewClientControl Then c.Visible = (c Is tab.ContentControl)
                             Next
                         End If
-                        it.PerformClick()
+                        item.PerformClick()
                     End Sub
                 _buttons.Controls.Add(b)
             Next

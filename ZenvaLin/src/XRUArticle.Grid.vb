@@ -80,10 +80,8 @@ Partial Public Class XRUArticle
 
 
     Private Sub GrvArticle_RowClick(sender As Object, e As RowClickEventArgs) Handles GrvArticle.RowClick
-        ' InvalidRowHandle + 2 is the handle of the grid's auto filter row, so clicks in the
-        ' filter row never open or pick anything.
-        Dim nullRow As Integer = GridControl.InvalidRowHandle + 2
-        If GrvArticle.FocusedRowHandle = nullRow Then Exit Sub
+        ' Clicks in the grid's auto filter row never open or pick anything.
+        If GrvArticle.FocusedRowHandle = GridControl.AutoFilterRowHandle Then Exit Sub
         If e.Clicks = 2 Then
             Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
             ' Scroll position and focused row are kept before another form takes over.

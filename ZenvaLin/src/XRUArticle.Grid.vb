@@ -164,8 +164,7 @@ Partial Public Class XRUArticle
         ' only the focused row is.
         If CType(BarMultiSelect.EditValue, Boolean) Then 'Multi  Select
             For i = 0 To GrvArticle.GetSelectedRows.Count - 1
-                Dim I1 As Integer = GrvArticle.GetSelectedRows()(i)
-                art_code = GrvArticle.GetRowCellValue(I1, "art_code").ToString()
+                art_code = GrvArticle.GetRowCellValue(GrvArticle.GetSelectedRows()(i), "art_code").ToString()
 
                 lstArtDel.Add(art_code)
             Next

@@ -247,8 +247,7 @@ Partial Public Class XRUArticleFiche
 
         Dim ART As ORDER.ARTICLE = Me.BindingContext(XpCollArt).Current
         ' The type "ARTICLE" and the article code tie the new category row to this article.
-        Dim ccTypeValue As String = "ARTICLE"
-        GrvVisuCateg.SetFocusedRowCellValue("ccv_type", ccTypeValue)
+        GrvVisuCateg.SetFocusedRowCellValue("ccv_type", "ARTICLE")
         If Not IsNothing(ART) Then
             GrvVisuCateg.SetFocusedRowCellValue("ccv_codeStr", ART.art_code)
         End If

@@ -411,10 +411,10 @@ Partial Public Class XRUArticleFiche
     Private Sub SplSuppFou_Click(sender As Object, e As EventArgs) Handles SplSuppFou.Click
         ' The auto filter row holds no record, so nothing is deleted from it.
         If GrvArtFourn.FocusedRowHandle <> GridControl.AutoFilterRowHandle Then
-            Dim visu As ORDER.ARTICLE_FOURNISSEUR = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FOURNISSEUR)(New BinaryOperator("code", GrvArtFourn.GetFocusedRowCellValue("code")))
-            If visu IsNot Nothing AndAlso XtraMessageBox.Show("Voulez-vous supprimer cet élément ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            Dim artFourn As ORDER.ARTICLE_FOURNISSEUR = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FOURNISSEUR)(New BinaryOperator("code", GrvArtFourn.GetFocusedRowCellValue("code")))
+            If artFourn IsNot Nothing AndAlso XtraMessageBox.Show("Voulez-vous supprimer cet élément ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 Try
-                    UnitOfWork1.Delete(visu)
+                    UnitOfWork1.Delete(artFourn)
                     UnitOfWork1.PurgeDeletedObjects()
                     UnitOfWork1.CommitChanges()
                 Catch ex As Exception

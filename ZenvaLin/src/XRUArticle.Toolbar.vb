@@ -340,14 +340,14 @@ Partial Public Class XRUArticle
     ''' </summary>
     Private Function getListeARTICLESelectionne() As ArrayList
         Dim row As Integer
-        Dim indice As String
+        Dim codeArt As String
         Dim Liste As New ArrayList
 
         Try
             For i = 0 To GrvArticle.GetSelectedRows.Count - 1
                 row = GrvArticle.GetSelectedRows()(i)
-                indice = GrvArticle.GetRowCellValue(row, "art_code").ToString
-                Liste.Add(indice)
+                codeArt = GrvArticle.GetRowCellValue(row, "art_code").ToString
+                Liste.Add(codeArt)
             Next
             Return Liste
         Catch ex As Exception

@@ -161,23 +161,23 @@ Public Class XRUArticleFamille
     ''' row's fam_code, so a row with no stored match saves nothing.
     ''' </summary>
     Private Sub RptBtnImage_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RptBtnImage.ButtonClick
-        Dim form1 As New System.Windows.Forms.OpenFileDialog()
+        Dim openFileDialog1 As New System.Windows.Forms.OpenFileDialog()
         Dim myStream As Stream = Nothing
         Try
-            form1.Filter = " Image Files (*.bmp, *.jpg)|*.bmp;*.jpg"
-            form1.FilterIndex = 2
-            form1.RestoreDirectory = True
+            openFileDialog1.Filter = " Image Files (*.bmp, *.jpg)|*.bmp;*.jpg"
+            openFileDialog1.FilterIndex = 2
+            openFileDialog1.RestoreDirectory = True
 
-            If form1.ShowDialog() = DialogResult.OK Then
+            If openFileDialog1.ShowDialog() = DialogResult.OK Then
                 Try
-                    myStream = form1.OpenFile
+                    myStream = openFileDialog1.OpenFile
                     If (myStream IsNot Nothing) Then
 
                         Dim oFamille As ORDER.ARTICLE_FAMILLE
                         oFamille = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FAMILLE)(New BinaryOperator("fam_code", GrvFam.GetFocusedRowCellValue(colfam_code)))
                         If Not IsNothing(oFamille) Then
                             Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
-                            oFamille.saveRepxSql(UnitOfWork1, form1.FileName)
+                            oFamille.saveRepxSql(UnitOfWork1, openFileDialog1.FileName)
                             Ralnono.Core.waitForm.CloseWait(Me)
                         End If
                     End If
@@ -409,23 +409,23 @@ Public Class XRUArticleFamille
     ''' Same flow as the family image button, applied to the focused sub-family.
     ''' </summary>
     Private Sub RptBtnSsImage_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RptBtnSsImage.ButtonClick
-        Dim form1 As New System.Windows.Forms.OpenFileDialog()
+        Dim openFileDialog1 As New System.Windows.Forms.OpenFileDialog()
         Dim myStream As Stream = Nothing
         Try
 
-            form1.Filter = " Image Files (*.bmp, *.jpg)|*.bmp;*.jpg"
-            form1.FilterIndex = 2
-            form1.RestoreDirectory = True
+            openFileDialog1.Filter = " Image Files (*.bmp, *.jpg)|*.bmp;*.jpg"
+            openFileDialog1.FilterIndex = 2
+            openFileDialog1.RestoreDirectory = True
 
-            If form1.ShowDialog() = DialogResult.OK Then
+            If openFileDialog1.ShowDialog() = DialogResult.OK Then
                 Try
-                    myStream = form1.OpenFile
+                    myStream = openFileDialog1.OpenFile
                     If (myStream IsNot Nothing) Then
                         Dim oSSFamille As ORDER.ARTICLE_FAMILLE_SSFAM
                         oSSFamille = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FAMILLE_SSFAM)(New BinaryOperator("sfm_code", GrvSsFam.GetFocusedRowCellValue(colsfm_code)))
                         If Not IsNothing(oSSFamille) Then
                             Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
-                            oSSFamille.saveRepxSql(UnitOfWork1, form1.FileName)
+                            oSSFamille.saveRepxSql(UnitOfWork1, openFileDialog1.FileName)
                             Ralnono.Core.waitForm.CloseWait(Me)
                         End If
                     End If

@@ -286,7 +286,7 @@ Partial Public Class XRUArticleFiche
                 TabbedControlGroup1.SelectedTabPage = OngletVisuCodeArt
                 ' Mode 1 matches the Marge enum value set on the editor next. Keep the two in
                 ' step.
-                oart.art_modeCalcul = 1
+                oart.art_modeCalcul = SuiviProdEnum.ModeCalculMargeArt.Marge
                 art_modeCalculImageComboBoxEdit.EditValue = SuiviProdEnum.ModeCalculMargeArt.Marge
             Else
                 ' If no article matches, Current is Nothing and the next uses of oart throw. The
@@ -332,7 +332,7 @@ Partial Public Class XRUArticleFiche
                 ' In mode 2 the user edits the margin rate and the sale price is locked. In every
                 ' other mode the sale price is editable and the rate is locked. The margin stays
                 ' read-only in both.
-                If (oart.art_modeCalcul = 2) Then
+                If (oart.art_modeCalcul = SuiviProdEnum.ModeCalculMargeArt.PrixVente) Then
                     art_margeTextEdit.ReadOnly = True
                     art_tauxMargeTextEdit.ReadOnly = False
                     art_prixVenteSpinEdit.ReadOnly = True

@@ -157,16 +157,16 @@ Public Class XRUClient
     ' Clicking any cell that uses a hyperlink editor opens a mailto: link built from the cell
     ' value. A Nothing value does nothing, and launch failures are ignored.
     If info.InRowCell AndAlso TypeOf info.Column.ColumnEdit Is RepositoryItemHyperLinkEdit Then
-      Dim prochain As New Process()
+      Dim processMail As New Process()
       Dim value As Object = CType(sender, GridView).GetRowCellValue(info.RowHandle, info.Column)
       If IsNothing(value) Then
         Return
       End If
-      prochain.StartInfo.FileName = "mailto:" + value.ToString()
-      prochain.StartInfo.Verb = "open"
-      prochain.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+      processMail.StartInfo.FileName = "mailto:" + value.ToString()
+      processMail.StartInfo.Verb = "open"
+      processMail.StartInfo.WindowStyle = ProcessWindowStyle.Normal
       Try
-        prochain.Start()
+        processMail.Start()
       Catch
       End Try
     End If

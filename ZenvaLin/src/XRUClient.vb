@@ -292,7 +292,7 @@ Public Class XRUClient
     importerClient()
   End Sub
   Private Sub importerClient()
-    Dim codeClient As ORDER.CLIENT
+    Dim oClient As ORDER.CLIENT
     Dim s As String = ""
     Dim dos As ORDER.DOSSIER = UnitOfWork1.FindObject(Of ORDER.DOSSIER)(Criteria:=New BinaryOperator("dos_code", 1))
     If Not IsNothing(dos) Then
@@ -354,39 +354,39 @@ Public Class XRUClient
                 ' creates a customer with that code cut to 30 characters. An empty code creates
                 ' one numbered by numAutoCliFou.
                 If Not String.IsNullOrEmpty(tempo(0)) Then
-                  codeClient = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", Ralnono.Core.Chaine.tronquer(tempo(0), 30)))
-                  If IsNothing(codeClient) Then
-                    codeClient = New ORDER.CLIENT(UnitOfWork1)
-                    codeClient.cli_code = Ralnono.Core.Chaine.tronquer(tempo(0), 30)
-                    codeClient.cli_type = "CLIENT"
+                  oClient = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", Ralnono.Core.Chaine.tronquer(tempo(0), 30)))
+                  If IsNothing(oClient) Then
+                    oClient = New ORDER.CLIENT(UnitOfWork1)
+                    oClient.cli_code = Ralnono.Core.Chaine.tronquer(tempo(0), 30)
+                    oClient.cli_type = "CLIENT"
                   End If
                 Else
-                  codeClient = New ORDER.CLIENT(UnitOfWork1)
-                  codeClient.cli_code = Ralnono.Core.Process.numAutoCliFou(UnitOfWork1, Ralnono.Core.Generic.enumCodeDOC.CLIENT)
-                  codeClient.cli_type = "CLIENT"
+                  oClient = New ORDER.CLIENT(UnitOfWork1)
+                  oClient.cli_code = Ralnono.Core.Process.numAutoCliFou(UnitOfWork1, Ralnono.Core.Generic.enumCodeDOC.CLIENT)
+                  oClient.cli_type = "CLIENT"
                 End If
                 ' Optional columns are written only when present and non-empty, so updating an
                 ' existing customer never blanks a stored value.
                 If Not String.IsNullOrEmpty(tempo(1)) Then
-                  codeClient.cli_facintitule = Ralnono.Core.Chaine.tronquer(tempo(1), 50)
+                  oClient.cli_facintitule = Ralnono.Core.Chaine.tronquer(tempo(1), 50)
                   If tempo.Length > 2 Then
                     If Not String.IsNullOrEmpty(tempo(2)) Then
-                      codeClient.cli_facadresse1 = Ralnono.Core.Chaine.tronquer(tempo(2), 50)
+                      oClient.cli_facadresse1 = Ralnono.Core.Chaine.tronquer(tempo(2), 50)
                     End If
                   End If
                   If tempo.Length > 3 Then
                     If Not String.IsNullOrEmpty(tempo(3)) Then
-                      codeClient.cli_facadresse2 = Ralnono.Core.Chaine.tronquer(tempo(3), 50)
+                      oClient.cli_facadresse2 = Ralnono.Core.Chaine.tronquer(tempo(3), 50)
                     End If
                   End If
                   If tempo.Length > 4 Then
                     If Not String.IsNullOrEmpty(tempo(4)) Then
-                      codeClient.cli_faccodepostal = Ralnono.Core.Chaine.tronquer(tempo(4), 10)
+                      oClient.cli_faccodepostal = Ralnono.Core.Chaine.tronquer(tempo(4), 10)
                     End If
                   End If
                   If tempo.Length > 5 Then
                     If Not String.IsNullOrEmpty(tempo(5)) Then
-                      codeClient.cli_facville = Ralnono.Core.Chaine.tronquer(tempo(5), 50)
+                      oClient.cli_facville = Ralnono.Core.Chaine.tronquer(tempo(5), 50)
                     End If
 
                   End If
@@ -396,28 +396,28 @@ Public Class XRUClient
                       ' label contains "pro". With no match, clit_code keeps its current value.
                       Dim clientyp As ORDER.CLIENT_TYPE = UnitOfWork1.FindObject(Of ORDER.CLIENT_TYPE)(CriteriaOperator.Parse("contains(lower(clit_libelle), ?)", tempo(6).ToLower))
                       If Not (IsNothing(clientyp)) Then
-                        codeClient.clit_code = clientyp
+                        oClient.clit_code = clientyp
                       End If
                     End If
                   End If
                   If tempo.Length > 7 Then
                     If Not String.IsNullOrEmpty(tempo(7)) Then
-                      codeClient.cli_interlocuteur = Ralnono.Core.Chaine.tronquer(tempo(7), 100)
+                      oClient.cli_interlocuteur = Ralnono.Core.Chaine.tronquer(tempo(7), 100)
                     End If
                   End If
                   If tempo.Length > 8 Then
                     If Not String.IsNullOrEmpty(tempo(8)) Then
-                      codeClient.cli_telephone = Ralnono.Core.Chaine.tronquer(tempo(8), 20)
+                      oClient.cli_telephone = Ralnono.Core.Chaine.tronquer(tempo(8), 20)
                     End If
                   End If
                   If tempo.Length > 9 Then
                     If Not String.IsNullOrEmpty(tempo(9)) Then
-                      codeClient.cli_portable = Ralnono.Core.Chaine.tronquer(tempo(9), 20)
+                      oClient.cli_portable = Ralnono.Core.Chaine.tronquer(tempo(9), 20)
                     End If
                   End If
                   If tempo.Length > 10 Then
                     If Not String.IsNullOrEmpty(tempo(10)) Then
-                      codeClient.cli_email = Ralnono.Core.Chaine.tronquer(tempo(10), 100)
+                      oClient.cli_email = Ralnono.Core.Chaine.tronquer(tempo(10), 100)
                     End If
                   End If
                   If tempo.Length > 11 Then
@@ -425,7 +425,7 @@ Public Class XRUClient
                       ' TryParse follows the current culture; a date it cannot read leaves
                       ' cli_dateNaissance unchanged.
                       If Date.TryParse(tempo(11), dt) Then
-                        codeClient.cli_dateNaissance = dt
+                        oClient.cli_dateNaissance = dt
                       End If
                     End If
                   End If

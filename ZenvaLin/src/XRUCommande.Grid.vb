@@ -577,7 +577,7 @@ Partial Public Class XRUCommande
 
     Private Sub RptChkEdit_CheckedChanged(sender As Object, e As EventArgs) Handles RptChkEdit.CheckedChanged
 
-        Dim cle As DevExpress.XtraEditors.CheckEdit = TryCast(sender, DevExpress.XtraEditors.CheckEdit)
+        Dim chk As DevExpress.XtraEditors.CheckEdit = TryCast(sender, DevExpress.XtraEditors.CheckEdit)
 
         Try
 
@@ -591,7 +591,7 @@ Partial Public Class XRUCommande
                     ' The closure flag follows the checkbox and is committed at once, with no
                     ' confirmation. For order types the list criteria require doe_cloture = False,
                     ' so a closed order falls outside them.
-                    oCmdAchat.doe_cloture = cle.Checked
+                    oCmdAchat.doe_cloture = chk.Checked
                     UnitOfWork1.CommitChanges()
                 End If
 

@@ -74,12 +74,12 @@ Partial Public Class XRUCommandeFiche
 
     Private Sub TxtTel_Validated(sender As Object, e As EventArgs) Handles TxtTel.Validated
         Try
-            Dim tel As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", LkpClient.EditValue))
-            If Not IsNothing(tel) Then
+            Dim client As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", LkpClient.EditValue))
+            If Not IsNothing(client) Then
                 ' An unchanged value skips the commit, so tabbing through the field writes
                 ' nothing.
-                If TxtTel.Text = tel.cli_telephone Then Exit Sub
-                tel.cli_telephone = TxtTel.Text
+                If TxtTel.Text = client.cli_telephone Then Exit Sub
+                client.cli_telephone = TxtTel.Text
                 ' CommitChanges saves every pending change in UnitOfWork1, not just this field.
                 ' Any unsaved header edits are committed at the same time.
                 UnitOfWork1.CommitChanges()
@@ -91,10 +91,10 @@ Partial Public Class XRUCommandeFiche
 
     Private Sub TxtPortable_Validated(sender As Object, e As EventArgs) Handles TxtPortable.Validated
         Try
-            Dim tel As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", LkpClient.EditValue))
-            If Not IsNothing(tel) Then
-                If TxtPortable.Text = tel.cli_portable Then Exit Sub
-                tel.cli_portable = TxtPortable.Text
+            Dim client As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", LkpClient.EditValue))
+            If Not IsNothing(client) Then
+                If TxtPortable.Text = client.cli_portable Then Exit Sub
+                client.cli_portable = TxtPortable.Text
                 UnitOfWork1.CommitChanges()
             End If
         Catch ex As Exception
@@ -104,10 +104,10 @@ Partial Public Class XRUCommandeFiche
 
     Private Sub TxtEmail_Validated(sender As Object, e As EventArgs) Handles TxtEmail.Validated
         Try
-            Dim tel As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", LkpClient.EditValue))
-            If Not IsNothing(tel) Then
-                If TxtEmail.Text = tel.cli_email Then Exit Sub
-                tel.cli_email = TxtEmail.Text
+            Dim client As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", LkpClient.EditValue))
+            If Not IsNothing(client) Then
+                If TxtEmail.Text = client.cli_email Then Exit Sub
+                client.cli_email = TxtEmail.Text
                 UnitOfWork1.CommitChanges()
             End If
         Catch ex As Exception

@@ -217,10 +217,10 @@ Partial Public Class XRUCommandeFiche
                     If Not IsNothing(ocollart2) Then
                         If Not IsNothing(ocollart2.art_unite) Then
                             If ocollart2.art_unite.art_type = "COMPOSE" Then
-                                Dim qlePortion As Decimal = 0
+                                Dim qtePortion As Decimal = 0
                                 Dim parCbPortion As Decimal = 0
                                 Dim qteCarton As Decimal = 0
-                                qlePortion = Convert.ToDecimal(GrvLigne.GetFocusedRowCellValue("dol_qtePortion"))
+                                qtePortion = Convert.ToDecimal(GrvLigne.GetFocusedRowCellValue("dol_qtePortion"))
                                 parCbPortion = Convert.ToDecimal(GrvLigne.GetFocusedRowCellValue("dol_parCbPortion"))
 
                                 If parCbPortion > 0 Then
@@ -228,9 +228,9 @@ Partial Public Class XRUCommandeFiche
                                     ' of 2.5. A per-carton value of zero makes the quantity equal
                                     ' to the portions. Setting the quantity re-enters the handler
                                     ' and recomputes amounts and cartons.
-                                    qteCarton = qlePortion / parCbPortion
+                                    qteCarton = qtePortion / parCbPortion
                                 Else
-                                    qteCarton = qlePortion
+                                    qteCarton = qtePortion
                                 End If
 
                                 GrvLigne.SetFocusedRowCellValue("dol_quantite", qteCarton)

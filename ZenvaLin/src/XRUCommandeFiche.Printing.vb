@@ -350,12 +350,9 @@ Partial Public Class XRUCommandeFiche
 
         Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
 
-        Dim Numcli = ""
-        Dim fic = m_typedoc
-
         ' The card receives LkpClient and can set the selected customer before the header is
         ' created.
-        Dim Client As New XRUClientFiche(Numcli, fic, LkpClient)
+        Dim Client As New XRUClientFiche("", m_typedoc, LkpClient)
         Client.Tag = "Nouveau client"
         Client.StartPosition = FormStartPosition.CenterScreen
 
@@ -390,9 +387,7 @@ Partial Public Class XRUCommandeFiche
 
         Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
 
-        Dim Numcli = ""
-        Dim fic = m_typedoc
-        Dim Client As New XRUClient(Numcli, fic, LkpClient)
+        Dim Client As New XRUClient("", m_typedoc, LkpClient)
         Client.StartPosition = FormStartPosition.CenterScreen
         Client.ShowDialog()
 

@@ -472,10 +472,8 @@ Partial Public Class XRUCommandeFicheTactileV3
             xpvCalcul.AddProperty("QTE", "SUM(dol_quantite)", False, True, DevExpress.Xpo.SortDirection.None)
             xpvCalcul.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("doe_piece", doe_pieceTextEdit.Text),
                                                                                 New DevExpress.Data.Filtering.BinaryOperator("dol_niveaucomposant", 0))
-            Dim Result As Int32
             ' No lines or any failure yields 0. Component lines are excluded from the count.
-            Result = CInt(xpvCalcul(0)("QTE"))
-            Return Result
+            Return CInt(xpvCalcul(0)("QTE"))
         Catch ex As Exception
             Return 0
         End Try

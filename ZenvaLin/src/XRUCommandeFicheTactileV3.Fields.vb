@@ -255,10 +255,9 @@ Partial Public Class XRUCommandeFicheTactileV3
     Private Sub Spl_LoupeClient_Click(sender As System.Object, e As System.EventArgs) Handles Spl_LoupeClient.Click
         Try
             waitForm.ShowWait(Me, String.Empty)
-            Dim query As String = ""
             ' XRUClient receives LkpClient, and the lookups below read whatever value it holds
             ' once the dialog closes.
-            Dim mListeCli As New XRUClient(query, m_typedoc, LkpClient)
+            Dim mListeCli As New XRUClient("", m_typedoc, LkpClient)
             mListeCli.StartPosition = FormStartPosition.CenterScreen
             mListeCli.ShowDialog()
             waitForm.CloseWait(Me)

@@ -73,7 +73,6 @@ Partial Public Class XRUCommandeFicheTactileV3
                     ' Only documents with dot_code 20 or 30 are duplicated. Other types do nothing
                     ' after confirmation, with no message.
                     If (ocom.dot_code = 20 Or ocom.dot_code = 30) Then
-                        Dim oParentFrm = Me
                         Dim ofrm = New ZenvaLin.XDuplication(ocom)
                         ofrm.StartPosition = FormStartPosition.CenterScreen
                         ofrm.ShowDialog()
@@ -94,7 +93,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                                 f1.MdiParent = Me.MdiParent
                                 f1.Show()
                                 Ralnono.Core.waitForm.CloseWait(Me)
-                                oParentFrm.Close()
+                                Me.Close()
                             Else
                                 Ralnono.Core.waitForm.CloseWait(Me)
                                 XtraMessageBox.Show("Erreur lors de la duplication.", "Dupliquer", MessageBoxButtons.OK, MessageBoxIcon.Information)

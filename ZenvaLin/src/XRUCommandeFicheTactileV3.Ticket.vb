@@ -66,7 +66,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                 TileVFamArticle.TileTemplate.Add(New TileViewItemElement() With {.Column = _GridColumnTemp, .TextAlignment = TileItemContentAlignment.MiddleCenter})
                 ' Each level has its own tile colour: pink for sub-families, blue for articles,
                 ' orange for families.
-                Me.TileVFamArticle.Appearance.ItemNormal.BackColor = Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+                Me.TileVFamArticle.Appearance.ItemNormal.BackColor = Color.FromArgb(255, 192, 192)
                 m_tablerecherche = "SOUS-FAMILLE"
 
             Case "SOUS-FAMILLE"
@@ -91,7 +91,7 @@ Partial Public Class XRUCommandeFicheTactileV3
 
                 TileVFamArticle.Columns.Add(_GridColumnTemp)
                 TileVFamArticle.TileTemplate.Add(New TileViewItemElement() With {.Column = _GridColumnTemp, .TextAlignment = TileItemContentAlignment.MiddleCenter})
-                Me.TileVFamArticle.Appearance.ItemNormal.BackColor = Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+                Me.TileVFamArticle.Appearance.ItemNormal.BackColor = Color.FromArgb(192, 192, 255)
                 m_tablerecherche = "ARTICLE"
 
             Case "ARTICLE"
@@ -106,7 +106,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                 _GridColumnTemp = TileVFamArticle.Columns.ColumnByFieldName("fam_libelle")
                 TileVFamArticle.Columns.Add(_GridColumnTemp)
                 TileVFamArticle.TileTemplate.Add(New TileViewItemElement() With {.Column = _GridColumnTemp, .TextAlignment = TileItemContentAlignment.MiddleCenter})
-                Me.TileVFamArticle.Appearance.ItemNormal.BackColor = Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+                Me.TileVFamArticle.Appearance.ItemNormal.BackColor = Color.FromArgb(255, 192, 128)
                 m_tablerecherche = "FAMILLE"
                 TileVFamArticle.RefreshData()
                 If String.IsNullOrEmpty(LkpClient.Text) Then

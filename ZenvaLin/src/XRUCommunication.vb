@@ -117,17 +117,17 @@ Public Class XRUCommunication
             waitForm.ShowWait(Me, String.Empty)
 
             Dim nbAvant As Integer = m_listeClient.Count
-            Dim m_listeclientRemove = getListeClientSelectionne()
+            Dim listeClientSelec = getListeClientSelectionne()
 
             ' The 2600 limit is checked against the whole accumulated recipient list, not only the
             ' rows checked this time.
-            If m_listeclientRemove.Count >= 2600 Then
+            If listeClientSelec.Count >= 2600 Then
                 XtraMessageBox.Show("La liste de client est égale ou supérieur à 2600.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 m_listeClient.RemoveRange(nbAvant, m_listeClient.Count - nbAvant)
             Else
-                Me.XpCollClientSelec.Criteria = New InOperator("cli_code", m_listeclientRemove)
+                Me.XpCollClientSelec.Criteria = New InOperator("cli_code", listeClientSelec)
 
-                Dim critInverse As CriteriaOperator = New NotOperator(New InOperator("cli_code", m_listeclientRemove))
+                Dim critInverse As CriteriaOperator = New NotOperator(New InOperator("cli_code", listeClientSelec))
                 Dim critSms As CriteriaOperator = New BinaryOperator("telSMS", "", BinaryOperatorType.NotEqual)
                 Dim critRefus As CriteriaOperator = New BinaryOperator("cli_refusSMS", False)
                 Dim critBrnOp = CriteriaOperator.And(critSms, critRefus)

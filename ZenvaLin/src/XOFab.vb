@@ -11,8 +11,7 @@ Public Class XOFab
 
     End Sub
     Private Sub GrvOfab_RowClick(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs) Handles GrvOfab.RowClick
-        Dim focusedRow As Integer = &H80000002
-        If GrvOfab.FocusedRowHandle = focusedRow Then Exit Sub
+        If GrvOfab.FocusedRowHandle = DevExpress.XtraGrid.GridControl.AutoFilterRowHandle Then Exit Sub
         ' Only a double click opens the sheet; single clicks do nothing here.
         If e.Clicks = 2 Then
             Ralnono.Core.waitForm.ShowWait(Me, String.Empty)

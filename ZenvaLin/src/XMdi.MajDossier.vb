@@ -512,7 +512,7 @@ Partial Public Class XMdi
         Dim profil As UTILISATEUR_PROFIL = UnitOfWork1.FindObject(Of UTILISATEUR_PROFIL)(New BinaryOperator("CodeProfil", 99))
         If profil Is Nothing Then
             profil = New UTILISATEUR_PROFIL(UnitOfWork1)
-            profil.CodeProfil = 99
+            profil.CodeProfil = SuiviProdEnum.Profil.AdminRALNONO
             profil.NomProfil = "AdminRALNONO"
             profil.Save()
             Try
@@ -537,7 +537,7 @@ Partial Public Class XMdi
             user.CodeUtilisateur = "AdminRalnono"
             user.Nom = "AdminRALNONO"
             user.login = "AdminRALNONO"
-            user.CodeProfil = 99
+            user.CodeProfil = SuiviProdEnum.Profil.AdminRALNONO
 
             Try
                 UnitOfWork1.CommitChanges()
@@ -546,7 +546,7 @@ Partial Public Class XMdi
 
             End Try
         Else
-            user.CodeProfil = 99
+            user.CodeProfil = SuiviProdEnum.Profil.AdminRALNONO
             Try
                 UnitOfWork1.CommitChanges()
             Catch ex As Exception

@@ -165,7 +165,7 @@ Partial Public Class XMdi
             End If
             Select Case stat.CodeProfil
                 ' Only profile 99 gets the two dashboard items set visible here.
-                Case 99
+                Case SuiviProdEnum.Profil.AdminRALNONO
                     ' affichage complet.
                     NavBarDashboard.Visible = True
                     NavBarDashboardCreator.Visible = True
@@ -210,7 +210,7 @@ Partial Public Class XMdi
                         group.Visible = True
                     Else
                         ' Profile 1 always sees NavBarProfil, even without a menu row for it.
-                        If (stat.CodeProfil = 1 And item.ItemName = "NavBarProfil") Then
+                        If (stat.CodeProfil = SuiviProdEnum.Profil.Administrateur And item.ItemName = "NavBarProfil") Then
                             item.Visible = True
                             group.Visible = True
                         Else
@@ -233,7 +233,7 @@ Partial Public Class XMdi
                 Exit Sub
             End If
             Select Case stat.CodeProfil
-                Case 99
+                Case SuiviProdEnum.Profil.AdminRALNONO
                     ' affichage complet.
                     NavBarDashboard.Visible = True
                     NavBarDashboardCreator.Visible = True
@@ -249,7 +249,7 @@ Partial Public Class XMdi
                         item.Visible = True
                         group.Visible = True
                     Else
-                        If (stat.CodeProfil = 1 And item.ItemName = "NavBarProfil") Then
+                        If (stat.CodeProfil = SuiviProdEnum.Profil.Administrateur And item.ItemName = "NavBarProfil") Then
                             item.Visible = True
                             group.Visible = True
                         Else

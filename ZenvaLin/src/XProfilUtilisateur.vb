@@ -162,7 +162,7 @@ Public Class XProfilUtilisateur
             colOrdreTuile.OptionsColumn.AllowEdit = True
             colOrdreTuile.OptionsColumn.ReadOnly = False
 
-            If prof.CodeProfil = 99 Then
+            If prof.CodeProfil = SuiviProdEnum.Profil.AdminRALNONO Then
                 CheckCocherDecocher.Enabled = False
                 colCodeProfil.OptionsColumn.AllowEdit = False
                 colCodeProfil.OptionsColumn.ReadOnly = True
@@ -222,8 +222,8 @@ Public Class XProfilUtilisateur
                 ' Profiles 99 and 1, and any profile that still has users, are never deleted.
                 ' Handled is set on every Remove branch because the deletion, if any, is done here
                 ' rather than by the grid.
-                If oProfil.CodeProfil <> 99 Then
-                    If oProfil.CodeProfil <> 1 Then
+                If oProfil.CodeProfil <> SuiviProdEnum.Profil.AdminRALNONO Then
+                    If oProfil.CodeProfil <> SuiviProdEnum.Profil.Administrateur Then
                     Dim oUtilisateur As ORDER.UTILISATEUR
 
                         oUtilisateur = UnitOfWork1.FindObject(Of ORDER.UTILISATEUR)(New BinaryOperator("CodeProfil", oProfil.CodeProfil))

@@ -51,7 +51,7 @@ Public Class Xaccueil
                 Dim ouser As ORDER.UTILISATEUR = UnitOfWork1.FindObject(Of ORDER.UTILISATEUR)(New BinaryOperator("CodeUtilisateur", GlobCodeUtilisateur))
                 ' Only profiles 99 and 1 may open the file-setup tile. Every other tag goes
                 ' straight to LinkClick.
-                If Not ouser.CodeProfil = 99 And Not ouser.CodeProfil = 1 Then
+                If Not ouser.CodeProfil = SuiviProdEnum.Profil.AdminRALNONO And Not ouser.CodeProfil = SuiviProdEnum.Profil.Administrateur Then
                     Return
                 End If
         End Select

@@ -118,8 +118,8 @@ Partial Public Class XMdi
                     odossier.soc_versionMaj = versionMaj
                     MajMarge()
                     ' A null or zero mode both become 1.
-                    If IsNothing(odossier.soc_modeCalculHt) Then odossier.soc_modeCalculHt = 1
-                    If odossier.soc_modeCalculHt = 0 Then odossier.soc_modeCalculHt = 1
+                    If IsNothing(odossier.soc_modeCalculHt) Then odossier.soc_modeCalculHt = SuiviProdEnum.ModeCalculHt.ParPrix
+                    If odossier.soc_modeCalculHt = 0 Then odossier.soc_modeCalculHt = SuiviProdEnum.ModeCalculHt.ParPrix
                     If IsNothing(odossier.soc_optArtActiveImprime) Then odossier.soc_optArtActiveImprime = True
 
                     ' A start date before today is moved to 1 January of the current year, so this
@@ -476,7 +476,7 @@ Partial Public Class XMdi
             articles.Criteria = CriteriaOperator.Or(New NullOperator("art_modeCalcul"), New BinaryOperator("art_modeCalcul", 0))
             If articles.Count > 0 Then
                 For Each article As ARTICLE In articles
-                    article.art_modeCalcul = 1
+                    article.art_modeCalcul = SuiviProdEnum.ModeCalculMargeArt.Marge
                     UnitOfWork1.CommitChanges()
                 Next
             End If

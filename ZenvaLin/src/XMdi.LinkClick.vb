@@ -62,9 +62,9 @@ Partial Public Class XMdi
                 afficherFenetre(formAdd)
                 XtraTabbedMdiManager1.SelectedPage.Image = NavBarLexique.SmallImage
             Case "NavBarEdition"
-                Dim arrayIntRol As New ArrayList
-                arrayIntRol.Add(0)
-                Dim formAdd As Form = New XRUListeEditions(False, arrayIntRol, odossier.dos_gestionPoids)
+                Dim listeTypeEdi As New ArrayList
+                listeTypeEdi.Add(0)
+                Dim formAdd As Form = New XRUListeEditions(False, listeTypeEdi, odossier.dos_gestionPoids)
                 formAdd.Tag = formAdd.Name
                 afficherFenetre(formAdd)
                 XtraTabbedMdiManager1.SelectedPage.Image = NavBarEdition.SmallImage

@@ -226,12 +226,12 @@ Public Class XCommunication
     Private Function getListeClientSelectionne() As ArrayList
 
         Try
-            Dim icollge As Int32
+            Dim rowHandle As Int32
 
             For i = 0 To GrvClient.GetSelectedRows.Count - 1
-                icollge = GrvClient.GetSelectedRows(i)
+                rowHandle = GrvClient.GetSelectedRows(i)
 
-                Dim idClient As String = GrvClient.GetRowCellValue(icollge, "cli_code").ToString
+                Dim idClient As String = GrvClient.GetRowCellValue(rowHandle, "cli_code").ToString
 
                 m_listeClient.Add(idClient)
             Next
@@ -266,11 +266,11 @@ Public Class XCommunication
     Private Function Supp() As Boolean
 
         Try
-            Dim icollge As Int32
+            Dim rowHandle As Int32
             For i = 0 To GrvClientSelec.GetSelectedRows.Count - 1
-                icollge = GrvClientSelec.GetSelectedRows(i)
+                rowHandle = GrvClientSelec.GetSelectedRows(i)
 
-                Dim idClient As String = GrvClientSelec.GetRowCellValue(icollge, "cli_code").ToString
+                Dim idClient As String = GrvClientSelec.GetRowCellValue(rowHandle, "cli_code").ToString
                 For x = 0 To m_listeClient.Count - 1
                     m_listeClient.Remove(idClient)
                 Next
@@ -379,7 +379,7 @@ Public Class XCommunication
             Dim messagingservice As New com.esendex.sdk.messaging.MessagingService(loginSms, mdpSms)
             Dim message As com.esendex.sdk.messaging.MessagingResult
 
-            Dim NumLigne As ORDER.CLIENT
+            Dim oClient As ORDER.CLIENT
 
             Dim SmsEntete As New ORDER.SMSENTETE(UnitOfWork1)
             Dim SmsLigne As ORDER.SMSLIGNE
@@ -399,12 +399,12 @@ Public Class XCommunication
                     message2.Originator = odossier.soc_nomSMS
                     message = messagingservice.SendMessage(message2)
 
-                    NumLigne = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New DevExpress.Data.Filtering.BinaryOperator("cli_code", idClient))
-                    If Not IsNothing(NumLigne) Then
+                    oClient = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New DevExpress.Data.Filtering.BinaryOperator("cli_code", idClient))
+                    If Not IsNothing(oClient) Then
                         SmsLigne = New ORDER.SMSLIGNE(UnitOfWork1)
                         SmsLigne.smse_id = SmsEntete
-                        SmsLigne.cli_code = NumLigne
-                        SmsLigne.cli_facintitule = NumLigne.cli_facintitule
+                        SmsLigne.cli_code = oClient
+                        SmsLigne.cli_facintitule = oClient.cli_facintitule
                         SmsLigne.smsl_portable = numEtendu
                         SmsLigne.smsl_message = messageTxt
                         ' The gateway batch id is the only link from the stored line to the sent

@@ -76,15 +76,15 @@ Public Class XElementNutritionnel
     Private Sub SplSupprimer_Click(sender As Object, e As EventArgs) Handles SplSupprimer.Click
         ' A row without a code, such as an unsaved new row, has nothing to delete.
         If IsNothing(GrvElement.GetFocusedRowCellValue("elem_code")) OrElse IsDBNull(GrvElement.GetFocusedRowCellValue("elem_code")) Then Return
-        Dim LblCodeNutr As ORDER.ELEMENTNUTRITIONNEL = UnitOfWork1.FindObject(Of ORDER.ELEMENTNUTRITIONNEL)(New BinaryOperator("elem_code", CInt(GrvElement.GetFocusedRowCellValue("elem_code").ToString)))
-        If Not IsNothing(LblCodeNutr) Then
-            If XtraMessageBox.Show("Voulez-vous supprimer la catégorie nutritionnelle : " + LblCodeNutr.elem_libelle + " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+        Dim element As ORDER.ELEMENTNUTRITIONNEL = UnitOfWork1.FindObject(Of ORDER.ELEMENTNUTRITIONNEL)(New BinaryOperator("elem_code", CInt(GrvElement.GetFocusedRowCellValue("elem_code").ToString)))
+        If Not IsNothing(element) Then
+            If XtraMessageBox.Show("Voulez-vous supprimer la catégorie nutritionnelle : " + element.elem_libelle + " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 Dim SousElement As DevExpress.Xpo.XPCollection(Of ORDER.ARTICLE_ELEMNUTRITIONNEL) = New DevExpress.Xpo.XPCollection(Of ORDER.ARTICLE_ELEMNUTRITIONNEL)(UnitOfWork1)
-                SousElement.Criteria = New BinaryOperator("elem_code!Key", LblCodeNutr.elem_code)
+                SousElement.Criteria = New BinaryOperator("elem_code!Key", element.elem_code)
                 If SousElement.Count > 0 Then
                     XtraMessageBox.Show("Cette catégorie nutritionnelle est liée à un ou plusieurs articles", "Suppression impossible", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Else
-                    UnitOfWork1.Delete(LblCodeNutr)
+                    UnitOfWork1.Delete(element)
                     UnitOfWork1.PurgeDeletedObjects()
                     UnitOfWork1.CommitChanges()
                     ' Reloading drops the deleted element from the grid.

@@ -24,11 +24,11 @@ Public Class XOperation
 
         ' Current of an empty CurrencyManager throws, so nothing is read when the list is empty.
         If XpCollOperation.Count > 0 Then
-            Dim piType As ORDER.OPERATION = CType(TryCast(BindingContext(XpCollOperation), CurrencyManager).Current, ORDER.OPERATION)
+            Dim ope As ORDER.OPERATION = CType(TryCast(BindingContext(XpCollOperation), CurrencyManager).Current, ORDER.OPERATION)
             Select Case e.Button.ButtonType
                 Case NavigatorButtonType.Remove
                     If XtraMessageBox.Show("Etes-vous sûr de vouloir supprimer cette opération", "Demande de confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                        piType.Delete()
+                        ope.Delete()
                         ' Stops the navigator's own removal, which would delete the row a second
                         ' time through the collection.
                         e.Handled = True

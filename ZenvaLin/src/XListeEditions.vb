@@ -34,12 +34,12 @@ Public Class XListeEditions
         Dim cellValue = GrvEdition.GetFocusedRowCellValue("edi_code")
         If cellValue Is Nothing Then Exit Sub
         Dim val = cellValue.ToString
-        Dim editeur = UnitOfWork1.FindObject(Of ORDER.EDITION)(New BinaryOperator("edi_code", val))
-        If Not IsNothing(editeur) Then
-            Dim lMsg = XtraMessageBox.Show("Voulez-vous supprimer l'edition : " + editeur.edi_nomEdition + " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        Dim edition = UnitOfWork1.FindObject(Of ORDER.EDITION)(New BinaryOperator("edi_code", val))
+        If Not IsNothing(edition) Then
+            Dim lMsg = XtraMessageBox.Show("Voulez-vous supprimer l'edition : " + edition.edi_nomEdition + " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If lMsg = Windows.Forms.DialogResult.Yes Then
                 Try
-                    UnitOfWork1.Delete(editeur)
+                    UnitOfWork1.Delete(edition)
                     UnitOfWork1.PurgeDeletedObjects()
                     UnitOfWork1.CommitChanges()
                 Catch ex As Exception

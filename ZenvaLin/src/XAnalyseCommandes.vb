@@ -58,9 +58,9 @@ Public Class XAnalyseCommandes
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            Dim critpm, critpma, critsite, critheure, critclient As DevExpress.Data.Filtering.CriteriaOperator
+            Dim critpm, critperiode, critsite, critheure, critclient As DevExpress.Data.Filtering.CriteriaOperator
             'gestion des period
-            critpma = DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("doe_code.doe_datelivraison", DateEdit1.DateTime.Date, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual), New DevExpress.Data.Filtering.BinaryOperator("doe_code.doe_datelivraison", DateEdit2.DateTime.Date, DevExpress.Data.Filtering.BinaryOperatorType.LessOrEqual))
+            critperiode = DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("doe_code.doe_datelivraison", DateEdit1.DateTime.Date, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual), New DevExpress.Data.Filtering.BinaryOperator("doe_code.doe_datelivraison", DateEdit2.DateTime.Date, DevExpress.Data.Filtering.BinaryOperatorType.LessOrEqual))
             critheure = Nothing
             critsite = Nothing
             critclient = Nothing
@@ -95,11 +95,11 @@ Public Class XAnalyseCommandes
             ' CStr of Nothing gives an empty string, so an empty lookup is skipped; a sub-family
             ' takes precedence over its family.
             If Not String.IsNullOrEmpty(CStr(LkpSsFam.EditValue)) Then
-                critpm = DevExpress.Data.Filtering.CriteriaOperator.And(critpma, New DevExpress.Data.Filtering.BinaryOperator("art_code.sfm_code.sfm_code", LkpSsFam.EditValue), critsite, critheure, critclient)
+                critpm = DevExpress.Data.Filtering.CriteriaOperator.And(critperiode, New DevExpress.Data.Filtering.BinaryOperator("art_code.sfm_code.sfm_code", LkpSsFam.EditValue), critsite, critheure, critclient)
             ElseIf Not String.IsNullOrEmpty(CStr(LkpFamille.EditValue)) Then
-                critpm = DevExpress.Data.Filtering.CriteriaOperator.And(critpma, New DevExpress.Data.Filtering.BinaryOperator("art_code.fam_code.fam_code", LkpFamille.EditValue), critsite, critheure, critclient)
+                critpm = DevExpress.Data.Filtering.CriteriaOperator.And(critperiode, New DevExpress.Data.Filtering.BinaryOperator("art_code.fam_code.fam_code", LkpFamille.EditValue), critsite, critheure, critclient)
             Else
-                critpm = DevExpress.Data.Filtering.CriteriaOperator.And(critpma, critsite, critclient)
+                critpm = DevExpress.Data.Filtering.CriteriaOperator.And(critperiode, critsite, critclient)
             End If
 
             ' gestion du critere de recherche sur le produit

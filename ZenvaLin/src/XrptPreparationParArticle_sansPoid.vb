@@ -6,19 +6,19 @@ Public Class XrptPreparationParArticle_sansPoid
 
     Private Sub XrQte_BeforePrint(sender As Object, e As CancelEventArgs) Handles XrQte.BeforePrint
         ' ParamNbrDecimal 3 gives {0:n3}, printing 12.5 as 12.500.
-        Dim type As String = "{0:n" & CType(Parameters("ParamNbrDecimal").Value, Integer) & "}"
+        Dim formatString As String = "{0:n" & CType(Parameters("ParamNbrDecimal").Value, Integer) & "}"
         Dim label As XRLabel = CType(sender, XRLabel)
         Dim sFieldKey As String = label.DataBindings(0).DataMember
 
         Dim fieldValue As Double = Convert.ToDouble(GetCurrentColumnValue(sFieldKey))
-        XrQte.Text = String.Format(type, fieldValue)
+        XrQte.Text = String.Format(formatString, fieldValue)
     End Sub
 
     Private Sub XrSumQte_BeforePrint(sender As Object, e As CancelEventArgs) Handles XrSumQte.BeforePrint
-        Dim type As String = "{0:n" & CType(Parameters("ParamNbrDecimal").Value, Integer) & "}"
+        Dim formatString As String = "{0:n" & CType(Parameters("ParamNbrDecimal").Value, Integer) & "}"
         ' Replaces the designer's {0:n2}, so the article total shows as many decimals as the
         ' lines.
-        XrSumQte.Summary.FormatString = type
+        XrSumQte.Summary.FormatString = formatString
     End Sub
 
 

@@ -8,12 +8,12 @@ Public Class XrptPreparationParClient_sansPoid
 
         Dim label As XRLabel = CType(sender, XRLabel)
         Dim fname As String = label.DataBindings(0).DataMember
-        Dim PropStr As Double
-        PropStr = Convert.ToDouble(GetCurrentColumnValue(fname))
+        Dim fieldValue As Double
+        fieldValue = Convert.ToDouble(GetCurrentColumnValue(fname))
 
         ' Replaces the designer's fixed {0:n2} text, so ParamNbrDecimal decides the decimals: 3
         ' prints three, 0 prints none.
-        XrQte.Text = String.Format("{0:n" & lNbrDecimal & "}", PropStr)
+        XrQte.Text = String.Format("{0:n" & lNbrDecimal & "}", fieldValue)
 
     End Sub
 

@@ -18,9 +18,9 @@ Public Class XrptPreparationParCommande
     End Sub
     Private Sub XrQte_BeforePrint(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles XrQte.BeforePrint
         Dim NbrDecimal As Integer = Parameters.Item("ParamNbrDecimal").Value
-        Dim rg As DevExpress.XtraReports.UI.XRLabel = sender
-        Dim dtField As String = rg.DataBindings(0).DataMember
-        Dim dblVal As Double = Convert.ToDouble(GetCurrentColumnValue(dtField))
+        Dim label As DevExpress.XtraReports.UI.XRLabel = sender
+        Dim fieldName As String = label.DataBindings(0).DataMember
+        Dim dblVal As Double = Convert.ToDouble(GetCurrentColumnValue(fieldName))
         ' Overrides the binding's fixed n2 format: with ParamNbrDecimal 3 the format becomes
         ' "{0:n3}", so 12.5 prints as 12.500.
         Me.XrQte.Text = String.Format("{0:n" & NbrDecimal & "}", dblVal)

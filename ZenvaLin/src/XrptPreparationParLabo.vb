@@ -23,12 +23,12 @@ Public Class XrptPreparationParLabo
         Dim nbrDecimal As Integer = CInt(Me.Parameters("ParamNbrDecimal").Value)
         Dim lab As XRLabel
         Dim strColumnDataMember As String
-        Dim i As Double
+        Dim fieldValue As Double
         lab = CType(sender, XRLabel)
         strColumnDataMember = lab.DataBindings(0).DataMember
-        i = Convert.ToDouble(GetCurrentColumnValue(strColumnDataMember))
+        fieldValue = Convert.ToDouble(GetCurrentColumnValue(strColumnDataMember))
         ' Replaces the bound {0:n2} format with ParamNbrDecimal places, so 3 turns 2.5 into 2.500.
-        Me.XrQte.Text = String.Format("{0:n" & nbrDecimal & "}", i)
+        Me.XrQte.Text = String.Format("{0:n" & nbrDecimal & "}", fieldValue)
     End Sub
 
 End Class

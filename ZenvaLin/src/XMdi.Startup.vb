@@ -44,13 +44,13 @@ Partial Public Class XMdi
             ' login.
             MajAdmin(False)
 
-            Dim stat As New XIdentificationLumis(False, Me)
-            stat.StartPosition = FormStartPosition.CenterScreen
+            Dim identification As New XIdentificationLumis(False, Me)
+            identification.StartPosition = FormStartPosition.CenterScreen
             ' Closes the wait form before the modal login dialog is shown.
             waitForm.CloseWait(Me)
-            stat.ShowDialog()
+            identification.ShowDialog()
             ' If the login does not succeed, nothing is loaded and m_isloading stays True.
-            If stat.m_res Then
+            If identification.m_res Then
                 waitForm.ShowWait(Me, "Chargement des droits utilisateurs...")
                 MajAdmin(True)
                 OpenAdmin()
@@ -135,14 +135,14 @@ Partial Public Class XMdi
     Public Function CheckValidUser() As Boolean
         ' Looks up the current Windows account name as the user code. Returns False when it is not
         ' found.
-        Dim stat = UnitOfWork1.FindObject(Of ORDER.UTILISATEUR)(New BinaryOperator("CodeUtilisateur", System.Environment.UserName))
-        If stat Is Nothing Then
+        Dim utilisateur = UnitOfWork1.FindObject(Of ORDER.UTILISATEUR)(New BinaryOperator("CodeUtilisateur", System.Environment.UserName))
+        If utilisateur Is Nothing Then
             Return False
         End If
         GlobCodeUtilisateur = System.Environment.UserName
-        GlobNomUtilisateur = stat.Nom & " " & stat.Prenom
+        GlobNomUtilisateur = utilisateur.Nom & " " & utilisateur.Prenom
         ' Records the login time. A failed commit is only logged, and the user is still accepted.
-        stat.DateDernierConnexion = Now
+        utilisateur.DateDernierConnexion = Now
         Try
             UnitOfWork1.CommitChanges()
         Catch ex As Exception
@@ -157,13 +157,13 @@ Partial Public Class XMdi
     ''' </summary>
     Public Sub OpenAdmin()
         Try
-            Dim stat = UnitOfWork1.FindObject(Of ORDER.UTILISATEUR)(New BinaryOperator("CodeUtilisateur", GlobCodeUtilisateur))
+            Dim utilisateur = UnitOfWork1.FindObject(Of ORDER.UTILISATEUR)(New BinaryOperator("CodeUtilisateur", GlobCodeUtilisateur))
             ' An unknown user code hides the whole navigation bar.
-            If stat Is Nothing Then
+            If utilisateur Is Nothing Then
                 NavBarControl1.Visible = False
                 Exit Sub
             End If
-            Select Case stat.CodeProfil
+            Select Case utilisateur.CodeProfil
                 ' Only profile 99 gets the two dashboard items set visible here.
                 Case SuiviProdEnum.Profil.AdminRALNONO
                     ' affichage complet.
@@ -171,7 +171,7 @@ Partial Public Class XMdi
                     NavBarDashboardCreator.Visible = True
                 Case Else
             End Select
-            Dim opprofil = New BinaryOperator("codeProfil", stat.CodeProfil)
+            Dim opprofil = New BinaryOperator("codeProfil", utilisateur.CodeProfil)
             Dim opactif = New BinaryOperator("actif", True)
 
             Dim menuSem = UnitOfWork1.FindObject(Of ORDER.MENU)(New BinaryOperator("menuItem", "NavBarSemaineType"))
@@ -185,7 +185,7 @@ Partial Public Class XMdi
                     menuProfilSem = New ORDER.MENU_PROFIL(UnitOfWork1)
                     menuProfilSem.actif = True
                     menuProfilSem.menuItem = menuSem.menuItem
-                    menuProfilSem.codeProfil = stat.CodeProfil
+                    menuProfilSem.codeProfil = utilisateur.CodeProfil
                     UnitOfWork1.CommitChanges()
                 End If
             End If
@@ -210,7 +210,7 @@ Partial Public Class XMdi
                         group.Visible = True
                     Else
                         ' Profile 1 always sees NavBarProfil, even without a menu row for it.
-                        If (stat.CodeProfil = SuiviProdEnum.Profil.Administrateur And item.ItemName = "NavBarProfil") Then
+                        If (utilisateur.CodeProfil = SuiviProdEnum.Profil.Administrateur And item.ItemName = "NavBarProfil") Then
                             item.Visible = True
                             group.Visible = True
                         Else
@@ -227,19 +227,19 @@ Partial Public Class XMdi
     '20220403
     Public Sub OpenAdmin_old()
         Try
-            Dim stat = UnitOfWork1.FindObject(Of ORDER.UTILISATEUR)(New BinaryOperator("CodeUtilisateur", GlobCodeUtilisateur))
-            If stat Is Nothing Then
+            Dim utilisateur = UnitOfWork1.FindObject(Of ORDER.UTILISATEUR)(New BinaryOperator("CodeUtilisateur", GlobCodeUtilisateur))
+            If utilisateur Is Nothing Then
                 NavBarControl1.Visible = False
                 Exit Sub
             End If
-            Select Case stat.CodeProfil
+            Select Case utilisateur.CodeProfil
                 Case SuiviProdEnum.Profil.AdminRALNONO
                     ' affichage complet.
                     NavBarDashboard.Visible = True
                     NavBarDashboardCreator.Visible = True
                 Case Else
             End Select
-            Dim opprofil = New BinaryOperator("codeProfil", stat.CodeProfil)
+            Dim opprofil = New BinaryOperator("codeProfil", utilisateur.CodeProfil)
             Dim opactif = New BinaryOperator("actif", True)
             For Each group As NavBarGroup In NavBarControl1.Groups
                 group.Visible = False
@@ -249,7 +249,7 @@ Partial Public Class XMdi
                         item.Visible = True
                         group.Visible = True
                     Else
-                        If (stat.CodeProfil = SuiviProdEnum.Profil.Administrateur And item.ItemName = "NavBarProfil") Then
+                        If (utilisateur.CodeProfil = SuiviProdEnum.Profil.Administrateur And item.ItemName = "NavBarProfil") Then
                             item.Visible = True
                             group.Visible = True
                         Else

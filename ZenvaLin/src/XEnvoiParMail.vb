@@ -89,7 +89,7 @@ Public Class XEnvoiParMail
         If Me.XpCollPieceJ.Count > 0 Then
             ' There is no early exit, so each missing file gets its own message before sending is
             ' refused.
-            For Each pj As ZenvaLin.pieceJointe In CType(XpCollPieceJ, IEnumerable)
+            For Each pj As ZenvaLin.pieceJointe In XpCollPieceJ
                 If Not System.IO.File.Exists(pj.chemin) Then
                     DevExpress.XtraEditors.XtraMessageBox.Show("Le fichier en pièce jointe est inexistant :" & vbNewLine & pj.chemin, "Erreur pièce jointe", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     pjValide = False

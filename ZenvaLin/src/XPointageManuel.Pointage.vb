@@ -89,7 +89,7 @@ Partial Public Class XPointageManuel
 
             ' The capacity row is matched on the period's year, week and operation. When no row
             ' matches, the capacity update is skipped.
-            uneCapacite = UnitOfWork1.FindObject(Of ZenvaLin.ORDER.CAPACITE)(DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("cap_annee", m_pointage.pro_annee), New DevExpress.Data.Filtering.BinaryOperator("cap_semaine", m_pointage.pro_semaine), New DevExpress.Data.Filtering.BinaryOperator("ope_code", CObj(m_pointage.ope_code))))
+            uneCapacite = UnitOfWork1.FindObject(Of ZenvaLin.ORDER.CAPACITE)(DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("cap_annee", m_pointage.pro_annee), New DevExpress.Data.Filtering.BinaryOperator("cap_semaine", m_pointage.pro_semaine), New DevExpress.Data.Filtering.BinaryOperator("ope_code", m_pointage.ope_code)))
 
             If (Not IsNothing(uneCapacite)) Then
                 uneCapacite.MajTempsProd(Me.UnitOfWork1)

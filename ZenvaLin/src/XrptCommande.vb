@@ -116,7 +116,7 @@ Partial Public Class XrptCommande
         ' The "n" format rounds and adds group separators in the current culture. For example,
         ' with 2 decimals, 1234.567 prints as "1,234.57" under en-US. With 0 decimals it prints
         ' "1,235".
-        XrQte.Text = String.Format("{0:n" & CStr(DecimalNumber) & "}", NumberToFormat)
+        XrQte.Text = String.Format("{0:n" & DecimalNumber & "}", NumberToFormat)
     End Sub
 
 End Class

@@ -33,7 +33,7 @@ Partial Public Class XrptCommande_sansPoid
         Dim XamountLabel As XRLabel = CType(sender, XRLabel)
         Dim FieldName As String = XamountLabel.DataBindings(0).DataMember
         Dim NumberToFormat As Double = Convert.ToDouble(GetCurrentColumnValue(FieldName))
-        XrQte.Text = String.Format("{0:n" & CStr(DecimalNumber) & "}", NumberToFormat)
+        XrQte.Text = String.Format("{0:n" & DecimalNumber & "}", NumberToFormat)
     End Sub
 
 End Class

@@ -33,8 +33,7 @@ Public Class XListeEditions
         ' Nothing and nothing is deleted.
         Dim cellValue = GrvEdition.GetFocusedRowCellValue("edi_code")
         If cellValue Is Nothing Then Exit Sub
-        Dim val = cellValue.ToString
-        Dim edition = UnitOfWork1.FindObject(Of ORDER.EDITION)(New BinaryOperator("edi_code", val))
+        Dim edition = UnitOfWork1.FindObject(Of ORDER.EDITION)(New BinaryOperator("edi_code", cellValue.ToString))
         If Not IsNothing(edition) Then
             Dim lMsg = XtraMessageBox.Show("Voulez-vous supprimer l'edition : " + edition.edi_nomEdition + " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If lMsg = Windows.Forms.DialogResult.Yes Then

@@ -186,10 +186,7 @@ Partial Public Class Xdossier
         ' Finally closes the stream.
         myStream = oOpenfileDialog.OpenFile()
         If (myStream IsNot Nothing) Then
-          Dim filename As String
-
-          filename = oOpenfileDialog.FileName
-          TxtCheminImage.Text = filename
+          TxtCheminImage.Text = oOpenfileDialog.FileName
 
         End If
       Catch Ex As Exception
@@ -218,9 +215,7 @@ Partial Public Class Xdossier
       Try
         myStream = oOpenfileDialog.OpenFile()
         If (myStream IsNot Nothing) Then
-          Dim filename As String
-          filename = oOpenfileDialog.FileName
-          TextCheminEtiquette.Text = filename
+          TextCheminEtiquette.Text = oOpenfileDialog.FileName
         End If
       Catch Ex As Exception
         MessageBox.Show("Cannot read file from disk. Original error: " & Ex.Message)

@@ -52,19 +52,19 @@ Namespace Ralnono.Core
                     ' all seven days get the week number of that Sunday.
                     dat = dat.AddDays(6)
                 End If
-                If vjr = 3 Then
+                If vjr = FirstDayOfWeek.Tuesday Then
                     dat = dat.AddDays(5)
                 End If
-                If vjr = 4 Then
+                If vjr = FirstDayOfWeek.Wednesday Then
                     dat = dat.AddDays(4)
                 End If
-                If vjr = 5 Then
+                If vjr = FirstDayOfWeek.Thursday Then
                     dat = dat.AddDays(3)
                 End If
-                If vjr = 6 Then
+                If vjr = FirstDayOfWeek.Friday Then
                     dat = dat.AddDays(2)
                 End If
-                If vjr = 7 Then
+                If vjr = FirstDayOfWeek.Saturday Then
                     dat = dat.AddDays(1)
                 End If
                 ' Weeks start on Monday, and week 1 is the first week with at least four days in

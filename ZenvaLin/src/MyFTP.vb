@@ -308,7 +308,7 @@ Public Class MyFTP
                         ' Split keeps empty entries: "csv;" yields {"csv", ""}, and EndsWith("")
                         ' is True for every name. EndsWith here is case-sensitive and
                         ' culture-based, so ".csv" does not match "A.CSV".
-                        oExtension = oFtp.ftp_extension.Split(CType(";", Char))
+                        oExtension = oFtp.ftp_extension.Split(";"c)
                     Else
                         oExtension = Nothing
                     End If
@@ -469,7 +469,7 @@ Public Class MyFTP
 
 
                     If Not String.IsNullOrEmpty(oFtp.ftp_extension) Then
-                        oExtension = oFtp.ftp_extension.Split(CType(";", Char))
+                        oExtension = oFtp.ftp_extension.Split(";"c)
                     Else
                         oExtension = Nothing
                     End If
@@ -703,7 +703,7 @@ Public Class MyFTP
 
 
                     If Not String.IsNullOrEmpty(oFtp.ftp_extension) Then
-                        oExtension = oFtp.ftp_extension.Split(CType(";", Char))
+                        oExtension = oFtp.ftp_extension.Split(";"c)
                     Else
                         oExtension = Nothing
                     End If

@@ -14,7 +14,7 @@ Public Class Conversion
         ' Take(18) asks for more than the 13 characters in the list, so all of them are kept.
         Dim tabChars() As Char = chars.Take(18).ToArray
         For i As Integer = 0 To tabChars.Length - 1
-            stringToCleanUp = stringToCleanUp.ToString.Replace(CStr(tabChars(i)), " ")
+            stringToCleanUp = stringToCleanUp.Replace(CStr(tabChars(i)), " ")
         Next
 
         Return stringToCleanUp

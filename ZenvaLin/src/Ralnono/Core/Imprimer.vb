@@ -1271,7 +1271,7 @@ Public Class Imprimer
                             band2.GroupFields.Remove(band2.GroupFields(0))
                         End If
                         band2.GroupFields.Add(GroupField1)
-                        CType(band2, XRControl).Visible = False
+                        band2.Visible = False
                     End If
                 End If
 

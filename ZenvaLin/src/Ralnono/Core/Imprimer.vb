@@ -1592,7 +1592,7 @@ Public Class Imprimer
     ''' </summary>
     Public Shared Function reportMail(UnitOfWork1 As UnitOfWork, ocom As DOCENTETE, oDossier As DOSSIER, oReport As XtraReport, ByVal titre As String, ByVal m_typeDoc As Integer, fen As XtraForm) As Boolean
 
-        Dim oEcole As SITE_MAIL
+        Dim oSiteMail As SITE_MAIL
         Dim clt_email As String = ""
         Dim NomCommande As String = ""
         Dim strNomCommande As String = ""
@@ -1623,24 +1623,24 @@ Public Class Imprimer
             ' otherwise from the dossier.
             If IsNothing(ocom.doe_site) = False Then
 
-                oEcole = UnitOfWork1.FindObject(Of SITE_MAIL)(New BinaryOperator("sit_code", ocom.doe_site))
-                If IsNothing(oEcole) = False Then
+                oSiteMail = UnitOfWork1.FindObject(Of SITE_MAIL)(New BinaryOperator("sit_code", ocom.doe_site))
+                If IsNothing(oSiteMail) = False Then
 
 
                     soc_RaisonSociale = ocom.doe_site.sit_raisonsociale
-                    soc_email = oEcole.sitm_mail
-                    soc_hote = oEcole.sitm_hote
-                    num = oEcole.sitm_port
-                    bool_auth = oEcole.sitm_authentification
-                    bool_envois = oEcole.sitm_envoiSecurise
-                    bool_AvecOption = oEcole.sitm_sansOptSecurite
-                    user_smpt = oEcole.sitm_smptUser
-                    mdp = oEcole.sitm_smptMdp
-                    strSignature = oEcole.sitm_signature
-                    bool_OptionOK = oEcole.sitm_MailAvecSignature
-                    optOauth = oEcole.sitm_optOauth2
-                    clientSecret = oEcole.sitm_cleSecret
-                    clientId = oEcole.sitm_clientId
+                    soc_email = oSiteMail.sitm_mail
+                    soc_hote = oSiteMail.sitm_hote
+                    num = oSiteMail.sitm_port
+                    bool_auth = oSiteMail.sitm_authentification
+                    bool_envois = oSiteMail.sitm_envoiSecurise
+                    bool_AvecOption = oSiteMail.sitm_sansOptSecurite
+                    user_smpt = oSiteMail.sitm_smptUser
+                    mdp = oSiteMail.sitm_smptMdp
+                    strSignature = oSiteMail.sitm_signature
+                    bool_OptionOK = oSiteMail.sitm_MailAvecSignature
+                    optOauth = oSiteMail.sitm_optOauth2
+                    clientSecret = oSiteMail.sitm_cleSecret
+                    clientId = oSiteMail.sitm_clientId
                 Else
                     soc_RaisonSociale = oDossier.soc_raisonsociale
                     soc_email = oDossier.soc_mail

@@ -83,9 +83,9 @@ Public Class RalnonoPrestaExtended
                             ' silently.
                             If list_POV.Count > 0 Then
                                 For Each pov As Entities.product_option_value In list_POV
-                                    Dim honneypot As New Entities.AuxEntities.product_option_value
-                                    honneypot.id = pov.id
-                                    listeProduit(i).associations.product_option_values.Add(honneypot)
+                                    Dim assoPov As New Entities.AuxEntities.product_option_value
+                                    assoPov.id = pov.id
+                                    listeProduit(i).associations.product_option_values.Add(assoPov)
                                     GenFactProduct.Update(listeProduit(i))
                                     Dim combOption1 As New Entities.combination
                                     combOption1.id_product = listeProduit(i).id
@@ -109,7 +109,7 @@ Public Class RalnonoPrestaExtended
                                         combOption1.price = 0
                                     End If
 
-                                    combOption1.associations.product_option_values.Add(honneypot)
+                                    combOption1.associations.product_option_values.Add(assoPov)
                                     ' Add returns the created combination carrying its server id.
                                     ' That id is what links it back to the product.
                                     combOption1 = factComb.Add(combOption1)

@@ -56,10 +56,10 @@ Public Class configUser
         Dim cheminjson As String = GetCheminJson(montypePref)
         ' Indented output keeps the file readable and hand-editable, for example {"DERN_LOG":
         ' "..."}.
-        Dim truc As String = Newtonsoft.Json.JsonConvert.SerializeObject(dic, Newtonsoft.Json.Formatting.Indented)
+        Dim contenuJson As String = Newtonsoft.Json.JsonConvert.SerializeObject(dic, Newtonsoft.Json.Formatting.Indented)
         ' Overwrites or creates the file at the path chosen for this preference type. The result
         ' is always True, whether or not the write succeeded.
-        Ralnono.Core.Fichier.EcritLigne(truc, cheminjson)
+        Ralnono.Core.Fichier.EcritLigne(contenuJson, cheminjson)
         Return True
     End Function
 

@@ -292,8 +292,8 @@ Partial Public Class CLIENT : Inherits XPBaseObject
         ' session and transaction.
         Using uow As New UnitOfWork
             Try
-                Dim FadModele As SelectedData = uow.ExecuteQuery(str, parametres)
-                For Each row As SelectStatementResultRow In FadModele.ResultSet(0).Rows
+                Dim results As SelectedData = uow.ExecuteQuery(str, parametres)
+                For Each row As SelectStatementResultRow In results.ResultSet(0).Rows
                     ' Only the first row is read. Format pads to at least six digits, so 999999 +
                     ' 1 gives seven digits.
                     Return prefixe & Format(CInt(row.Values(0)) + 1, "000000")

@@ -634,7 +634,7 @@ Public Class Import
             Dim leNouveauNomDuFichier As String = ""
             Dim dernFichArchive As String = ""
             Dim oSemaineType As SEMAINE_TYPE = Nothing
-            Dim tsCodescavotab() As String
+            Dim tabLibellesJours() As String
             Dim oClientJourLivraison As CLIENT_JOUR_LIVRAISON = Nothing
             Dim libelleJours As String = ""
             Dim numJour As Integer = 0
@@ -729,10 +729,10 @@ Public Class Import
                                                                                 ' Y, and each day gets its own record.
                                                                                 libelleJours = tableauString(4).Replace("""", "")
                                                                                 If Not String.IsNullOrEmpty(libelleJours) Then
-                                                                                    tsCodescavotab = libelleJours.Split("|")
-                                                                                    If tsCodescavotab.Length > 0 Then
-                                                                                        For i = 0 To tsCodescavotab.Length - 1
-                                                                                            libelleJours = tsCodescavotab(i).Replace("""", "")
+                                                                                    tabLibellesJours = libelleJours.Split("|")
+                                                                                    If tabLibellesJours.Length > 0 Then
+                                                                                        For i = 0 To tabLibellesJours.Length - 1
+                                                                                            libelleJours = tabLibellesJours(i).Replace("""", "")
                                                                                             ' There is one CLIENT_JOUR_LIVRAISON per supplier,
                                                                                             ' week number and day label. An existing record has
                                                                                             ' its week type and day number refreshed.

@@ -658,8 +658,7 @@ Public Class ARTICLE_FAMILLE
                 Dim cmd As New System.Data.SqlClient.SqlCommand(query, _cnxSql)
                 cmd.Parameters.AddWithValue("@libelle", If(fam_libelle, ""))
                 cmd.Parameters.AddWithValue("@prefixe", If(fam_prefixe, ""))
-                Dim FileName As String = cheminFile
-                Dim BLOBData As New System.IO.FileStream(FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                Dim BLOBData As New System.IO.FileStream(cheminFile, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                 'Read blob into a byte array
                 Dim ByteData(BLOBData.Length - 1) As Byte
 

@@ -190,8 +190,7 @@ Public Class EDITION
             ' this object gets version 0.
             If IO.File.Exists(cheminFile) Then
                 Dim command As New SqlClient.SqlCommand(query, oConnect)
-                Dim fileName As String = cheminFile
-                Dim stream As New FileStream(fileName, FileMode.Open, FileAccess.Read)
+                Dim stream As New FileStream(cheminFile, FileMode.Open, FileAccess.Read)
                 ' The buffer is sized to the file length, and an empty file gives an empty array.
                 ' A single Read call is expected to fill it.
                 Dim a(stream.Length - 1) As Byte

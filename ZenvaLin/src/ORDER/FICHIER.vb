@@ -159,8 +159,7 @@ Public Class FICHIER
 
 
             Dim command As New SqlClient.SqlCommand(query, oConnect)
-            Dim fileName As String = cheminFile
-            Dim stream As New FileStream(fileName, FileMode.Open, FileAccess.Read)
+            Dim stream As New FileStream(cheminFile, FileMode.Open, FileAccess.Read)
             Dim a(stream.Length - 1) As Byte
             stream.Read(a, 0, a.Length)
             stream.Close()

@@ -56,7 +56,7 @@ Public Class PARAM_GRILLE
             If fic_code = 0 Then
                 fichOk = New ORDER.FICHIER(UnitOfWork1)
                 fichOk.fic_nom = Me.prm_nom
-                fichOk.fic_type = 2
+                fichOk.fic_type = ORDER.FICHIER.TypeFichier.TypeParamGrille
                 fichOk.fic_typeEdition = 2
                 ' Committed before fichOk.fic_code is read back into this record. The commit also
                 ' flushes every other pending change in UnitOfWork1, including this PARAM_GRILLE.

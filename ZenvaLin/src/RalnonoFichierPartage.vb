@@ -46,9 +46,9 @@ Public Class RalnonoFichierPartage
                     ' gives "E12"; type 2 gives "P12".
                     Dim mymix As New MemoryStream(mixedFichier.fic_fichier)
                     Select Case mixedFichier.fic_type
-                        Case 1
+                        Case ZenvaLin.ORDER.FICHIER.TypeFichier.TypeRepx
                             GlobHashFichier.Add("E" & mixedFichier.fic_code, mymix)
-                        Case 2
+                        Case ZenvaLin.ORDER.FICHIER.TypeFichier.TypeParamGrille
                             GlobHashFichier.Add("P" & mixedFichier.fic_code, mymix)
                         Case Else
                             Select Case If(mixedFichier.fic_nom IsNot Nothing AndAlso mixedFichier.fic_nom.StartsWith("LOGOSITE", StringComparison.Ordinal), "LOGOSITE", mixedFichier.fic_nom)

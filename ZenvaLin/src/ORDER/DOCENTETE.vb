@@ -1117,12 +1117,12 @@ Public Class DOCENTETE
     ''' </summary>
     Public Function AjoutSpooler(uow As UnitOfWork) As Boolean
         Try
-            Dim oSpooler As SPOOLER = uow.FindObject(Of SPOOLER)(DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("spo_type", 1),
+            Dim oSpooler As SPOOLER = uow.FindObject(Of SPOOLER)(DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("spo_type", enumSpoolerType.IMPRESSION),
                                                                                     New DevExpress.Data.Filtering.BinaryOperator("spo_codeElement", Me.doe_code),
                                                                                     New DevExpress.Data.Filtering.BinaryOperator("spo_estRealise", False)))
             If IsNothing(oSpooler) Then
                 oSpooler = New SPOOLER(uow)
-                oSpooler.spo_type = 1
+                oSpooler.spo_type = enumSpoolerType.IMPRESSION
                 oSpooler.spo_codeElement = Me.doe_code
                 oSpooler.spo_codeChaineElement = Me.doe_piece
                 oSpooler.spo_designation = "Impression " + Me.doe_piece

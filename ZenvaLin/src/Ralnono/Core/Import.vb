@@ -1768,7 +1768,7 @@ Public Class Import
                     oAttributGroupe = New ATTRIBUT_GROUPE(uow1)
                     oAttributGroupe.atg_nom = "Poids import"
                     oAttributGroupe.atg_nom2 = "Poids import"
-                    oAttributGroupe.atg_type = 2
+                    oAttributGroupe.atg_type = AttributType.Attribut_2_Tarif
                     uow1.CommitChanges()
                 End If
 

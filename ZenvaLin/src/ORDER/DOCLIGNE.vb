@@ -639,7 +639,7 @@ Public Class DOCLIGNE
                 Select Case odos.soc_modeCalculHt
                     ' Mode 2 works from the line total: 120.00 at 20 gives dol_montantReelHT
                     ' 100.00 and dol_montantTVA 20.00.
-                    Case 2
+                    Case ModeCalculHt.ParMontantLigne
                         dol_montantHT = Math.Round(dol_montantHT, 2)
                         dol_montantReelHT = Math.Round(dol_montantHT * 100 / (100 + dol_tauxtva), 2)
                         dol_montantTVA = dol_montantHT - dol_montantReelHT
@@ -727,7 +727,7 @@ Public Class DOCLIGNE
     Public Function IsNomenclatureModifiePV(uow1 As UnitOfWork) As Boolean
         If art_code.art_venteChoix Then
             Select Case art_code.art_typeNomenclature
-                Case 1
+                Case articleTypeNomenclature.ComposantModifiePV
                     Return True
             End Select
         End If

@@ -28,7 +28,7 @@ Module ModMain
     Public globPrestashop As Boolean = False
     Public globModuleArticle As Boolean = False
 
-    Public globMethodeTauxMarge As Integer = 1
+    Public globMethodeTauxMarge As Integer = MethodeCalculMargeArt.TauxDeMarque
 
     Public globNiveauHighDPI As Integer
     Public GlobTactile As Boolean

@@ -1428,7 +1428,7 @@ Public Class ARTICLE
                                 Select Case ModMain.globMethodeTauxMarge
                                     ' Rate on the purchase price: HT 10.00 and purchase 6.00 give
                                     ' 0.6667, against 0.4 on the selling price below.
-                                    Case 2 'Taux de marge sur prix achat
+                                    Case MethodeCalculMargeArt.TauxDeMarge 'Taux de marge sur prix achat
                                         If art_prixAchat <> 0 Then
                                             art_tauxMarge = Math.Round(((art_prixVenteHT - art_prixAchat) / art_prixAchat), 4)
                                         Else

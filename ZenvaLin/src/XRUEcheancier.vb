@@ -137,17 +137,17 @@ Public Class XRUEcheancier
         ' flag into the row. The row is committed even when no template matches, then validRow
         ' saves it and recalculates the schedule.
         If e.Column.FieldName = Me.colcmd_code.FieldName Then
-            Dim oCurrArt As ORDER.DOCECHEANCIER = GrvEcheancier.GetRow(e.RowHandle)
-            If Not IsNothing(oCurrArt) Then
+            Dim oCurrEcheance As ORDER.DOCECHEANCIER = GrvEcheancier.GetRow(e.RowHandle)
+            If Not IsNothing(oCurrEcheance) Then
                 Dim modeleReg As ORDER.CONDITION_MODELE_REGLEMENT
                 modeleReg = Me.UnitOfWork1.FindObject(Of ORDER.CONDITION_MODELE_REGLEMENT)(New BinaryOperator("cmd_code", Me.GrvEcheancier.GetFocusedRowCellValue("cmd_code")))
                 If Not IsNothing(modeleReg) Then
-                    oCurrArt.mre_code = modeleReg.mre_code
-                    oCurrArt.deh_type = modeleReg.cte_code.cte_code
-                    oCurrArt.deh_NbJour = modeleReg.cre_nbJour
-                    oCurrArt.deh_leJour = modeleReg.cre_leJour
-                    oCurrArt.deh_repartition = modeleReg.cre_repartition
-                    oCurrArt.deh_solde = modeleReg.cre_solde
+                    oCurrEcheance.mre_code = modeleReg.mre_code
+                    oCurrEcheance.deh_type = modeleReg.cte_code.cte_code
+                    oCurrEcheance.deh_NbJour = modeleReg.cre_nbJour
+                    oCurrEcheance.deh_leJour = modeleReg.cre_leJour
+                    oCurrEcheance.deh_repartition = modeleReg.cre_repartition
+                    oCurrEcheance.deh_solde = modeleReg.cre_solde
                 End If
             End If
             Me.UnitOfWork1.CommitChanges()
@@ -193,9 +193,9 @@ Public Class XRUEcheancier
     Private Sub GrvEcheancier_ValidateRow(sender As Object, e As Views.Base.ValidateRowEventArgs) Handles GrvEcheancier.ValidateRow
         If Not Me.GrvEcheancier.GetRowCellValue(e.RowHandle, "deh_type") Is Nothing Then
             If CBool(Me.GrvEcheancier.GetRowCellValue(e.RowHandle, "deh_solde")) Then
-                For Each oCurrArt As ORDER.DOCECHEANCIER In XpCollDocEcheancier
-                    If oCurrArt.deh_code <> CInt(Me.GrvEcheancier.GetRowCellValue(e.RowHandle, "deh_code")) And oCurrArt.deh_solde Then
-                        oCurrArt.deh_solde = False
+                For Each oCurrEcheance As ORDER.DOCECHEANCIER In XpCollDocEcheancier
+                    If oCurrEcheance.deh_code <> CInt(Me.GrvEcheancier.GetRowCellValue(e.RowHandle, "deh_code")) And oCurrEcheance.deh_solde Then
+                        oCurrEcheance.deh_solde = False
                     End If
                 Next
                 e.Valid = True
@@ -207,8 +207,8 @@ Public Class XRUEcheancier
             ' CInt of an empty cell gives 0, so a blank deh_NbJour is checked as 0 days. Negative
             ' values skip the duplicate check.
             If CInt(Me.GrvEcheancier.GetRowCellValue(e.RowHandle, "deh_NbJour")) >= 0 Then
-                For Each oCurrArt As ORDER.DOCECHEANCIER In XpCollDocEcheancier
-                    If oCurrArt.deh_code <> CInt(Me.GrvEcheancier.GetRowCellValue(e.RowHandle, "deh_code")) And oCurrArt.deh_NbJour = CInt(Me.GrvEcheancier.GetRowCellValue(e.RowHandle, "deh_NbJour")) Then
+                For Each oCurrEcheance As ORDER.DOCECHEANCIER In XpCollDocEcheancier
+                    If oCurrEcheance.deh_code <> CInt(Me.GrvEcheancier.GetRowCellValue(e.RowHandle, "deh_code")) And oCurrEcheance.deh_NbJour = CInt(Me.GrvEcheancier.GetRowCellValue(e.RowHandle, "deh_NbJour")) Then
                         e.Valid = False
                         e.ErrorText = "Il ne peut y avoir plusieurs échéances au même nombre de jours."
                         Exit For
@@ -261,9 +261,9 @@ Public Class XRUEcheancier
         Dim _return As Boolean = True
         If Not Me.GrvEcheancier.GetRowCellValue(rowHandle, "deh_type") Is Nothing Then
             If CBool(Me.GrvEcheancier.GetRowCellValue(rowHandle, "deh_solde")) Then
-                For Each oCurrArt As ORDER.DOCECHEANCIER In XpCollDocEcheancier
-                    If oCurrArt.deh_code <> CInt(Me.GrvEcheancier.GetRowCellValue(rowHandle, "deh_code")) And oCurrArt.deh_solde Then
-                        oCurrArt.deh_solde = False
+                For Each oCurrEcheance As ORDER.DOCECHEANCIER In XpCollDocEcheancier
+                    If oCurrEcheance.deh_code <> CInt(Me.GrvEcheancier.GetRowCellValue(rowHandle, "deh_code")) And oCurrEcheance.deh_solde Then
+                        oCurrEcheance.deh_solde = False
                     End If
                 Next
                 _return = True
@@ -273,8 +273,8 @@ Public Class XRUEcheancier
             End If
 
             If CInt(Me.GrvEcheancier.GetRowCellValue(rowHandle, "deh_NbJour")) >= 0 Then
-                For Each oCurrArt As ORDER.DOCECHEANCIER In XpCollDocEcheancier
-                    If oCurrArt.deh_code <> CInt(Me.GrvEcheancier.GetRowCellValue(rowHandle, "deh_code")) And oCurrArt.deh_NbJour = CInt(Me.GrvEcheancier.GetRowCellValue(rowHandle, "deh_NbJour")) Then
+                For Each oCurrEcheance As ORDER.DOCECHEANCIER In XpCollDocEcheancier
+                    If oCurrEcheance.deh_code <> CInt(Me.GrvEcheancier.GetRowCellValue(rowHandle, "deh_code")) And oCurrEcheance.deh_NbJour = CInt(Me.GrvEcheancier.GetRowCellValue(rowHandle, "deh_NbJour")) Then
                         msgError = "Il ne peut y avoir plusieurs échéances au même nombre de jours."
                         _return = False
                         Exit For

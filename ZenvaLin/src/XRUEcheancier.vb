@@ -236,7 +236,7 @@ Public Class XRUEcheancier
                     ' Code 6 is allowed on at most one instalment. A second one only raises a
                     ' message and refocuses the row; the row stays saved. A row with no payment
                     ' mode is skipped, and the remaining rows are still checked.
-                    If Not IsNothing(oCurrECH.mre_code) AndAlso oCurrECH.mre_code.mre_code = 6 Then
+                    If Not IsNothing(oCurrECH.mre_code) AndAlso oCurrECH.mre_code.mre_code = ModeDePaiement.ModeDePaiement_6_Traite_Acceptee Then
                         total += 1
                         If total > 1 Then
                             XtraMessageBox.Show("En traite acceptée, une seule échéance est autorisée.", "Saisie invalide", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -297,7 +297,7 @@ Public Class XRUEcheancier
                 MajEcheance(m_oEntete.doe_code)
                 Dim total As Integer = 0
                 For Each oCurrECH As ORDER.DOCECHEANCIER In XpCollDocEcheancier
-                    If Not IsNothing(oCurrECH.mre_code) AndAlso oCurrECH.mre_code.mre_code = 6 Then
+                    If Not IsNothing(oCurrECH.mre_code) AndAlso oCurrECH.mre_code.mre_code = ModeDePaiement.ModeDePaiement_6_Traite_Acceptee Then
                         total += 1
                         If total > 1 Then
                             XtraMessageBox.Show("En traite acceptée, une seule échéance est autorisée.", "Saisie invalide", MessageBoxButtons.OK, MessageBoxIcon.Information)

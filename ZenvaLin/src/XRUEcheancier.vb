@@ -58,8 +58,7 @@ Public Class XRUEcheancier
     ''' next access.
     ''' </summary>
     Public Sub MajEcheance(CodePiece As Integer)
-        Dim crit As New BinaryOperator("doe_code", CodePiece)
-        Me.XpCollDocEcheancier.Criteria = crit
+        Me.XpCollDocEcheancier.Criteria = New BinaryOperator("doe_code", CodePiece)
         Me.XpCollDocEcheancier.LoadingEnabled = True
     End Sub
 

@@ -58,13 +58,11 @@ Public Class XRUFicheFTP
 
     Private Sub ftp_repertoireLocalTextEdit_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles ftp_repertoireLocalTextEdit.ButtonClick
         Dim dialog As System.Windows.Forms.FolderBrowserDialog = New System.Windows.Forms.FolderBrowserDialog()
-        Dim selectedPath As String
         Try
             If dialog.ShowDialog() = DialogResult.OK Then
-                selectedPath = dialog.SelectedPath
                 ' The path is stored with a trailing separator, for example C:\Data becomes
                 ' C:\Data\.
-                Me.ftp_repertoireLocalTextEdit.Text = selectedPath.TrimEnd("\"c) & "\"
+                Me.ftp_repertoireLocalTextEdit.Text = dialog.SelectedPath.TrimEnd("\"c) & "\"
             End If
 
         Catch ex As Exception

@@ -286,11 +286,9 @@ Public Class XRUHistoriqueCommandes
     End Sub
 
     Private Sub BarButtonPrepaHisto_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonPrepaHisto.ItemClick
-        Dim oCriteria As CriteriaOperator
         Dim oHistoriqueEntete As HISTO_COMMANDE_ENTETE
         If LkpVersion.EditValue Is Nothing Then Ralnono.Core.Messaging.ShowWarningMsg("Vous devez sélectionner une date d'historique pour lancer la préparation", "Erreur")
-        oCriteria = New BinaryOperator("hie_code", LkpVersion.EditValue)
-        oHistoriqueEntete = UnitOfWork1.FindObject(Of HISTO_COMMANDE_ENTETE)(oCriteria)
+        oHistoriqueEntete = UnitOfWork1.FindObject(Of HISTO_COMMANDE_ENTETE)(New BinaryOperator("hie_code", LkpVersion.EditValue))
         If oHistoriqueEntete IsNot Nothing Then
             Dim ofprep As New XRUAnalyseCommande
             ofprep.SetComparatif(oHistoriqueEntete)

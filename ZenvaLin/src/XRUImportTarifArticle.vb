@@ -27,8 +27,7 @@ Public Class XRUImportTarifArticle
                 ' stream is closed in Finally.
                 myStream = openFileDialog1.OpenFile()
                 If (myStream IsNot Nothing) Then
-                    Dim Fichier As String = openFileDialog1.FileName
-                    ButtonFichier.Text = Fichier
+                    ButtonFichier.Text = openFileDialog1.FileName
                 End If
             Catch Ex As Exception
                 MessageBox.Show("Le fichier est déjà ouvert : " & Ex.Message)

@@ -290,10 +290,8 @@ Public Class XRUMenuChoix
                         BarQte.EditValue = 1
                     End If
                 End If
-                Dim dblprixCompose As Decimal
-                dblprixCompose = ORDER.DOCLIGNE.SetPrixModifComposant(m_oligneCompose)
                 ' affecte le prix calculé au composé
-                BarPrixVente.EditValue = dblprixCompose
+                BarPrixVente.EditValue = ORDER.DOCLIGNE.SetPrixModifComposant(m_oligneCompose)
             End If
         Catch ex As Exception
             Ralnono.Core.Messaging.LogMsg(ex)

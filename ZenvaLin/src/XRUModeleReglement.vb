@@ -70,8 +70,7 @@ Public Class XRUModeleReglement
                         ' The detail collection is refiltered on this template so that only its
                         ' lines are deleted. They are committed before the template itself, so no
                         ' line is left pointing to it.
-                        Dim cro As CriteriaOperator = New BinaryOperator("cmd_code", currentObj.cmd_code)
-                        Me.XpCollLigneRegl.Criteria = cro
+                        Me.XpCollLigneRegl.Criteria = New BinaryOperator("cmd_code", currentObj.cmd_code)
                         Try
                             Me.UnitOfWork1.Delete(Me.XpCollLigneRegl)
                             Me.UnitOfWork1.PurgeDeletedObjects()

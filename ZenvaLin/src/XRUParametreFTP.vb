@@ -78,10 +78,9 @@ Public Class XRUParametreFTP
         Dim oDialg As New FolderBrowserDialog
         Try
             If oDialg.ShowDialog = DialogResult.OK Then
-                Dim repertoire As String = oDialg.SelectedPath
                 ' The stored folder always ends with a separator, e.g. "C:\Export" becomes
                 ' "C:\Export\".
-                Me.GrvFtp.SetFocusedRowCellValue("ftp_repertoireLocal", repertoire.TrimEnd("\"c) & "\")
+                Me.GrvFtp.SetFocusedRowCellValue("ftp_repertoireLocal", oDialg.SelectedPath.TrimEnd("\"c) & "\")
             End If
 
         Catch exp As Exception

@@ -141,17 +141,13 @@ Public Class XRUSemaineType
 
     Private Sub GrvParam_CellValueChanged(sender As System.Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GrvParam.CellValueChanged
         Try
-            Dim res As String = ""
-            Dim res2 As String = ""
             ' The day names are hidden columns kept in step with the day numbers, using the same
             ' combo items 1 to 7; for example numJour 3 sets libJour to Mercredi.
             Select Case e.Column.FieldName
                 Case "numJour"
-                    res = Me.RptImgCmbJour.GetDisplayText(Me.GrvParam.GetFocusedRowCellValue("numJour"))
-                    Me.GrvParam.SetFocusedRowCellValue("libJour", res)
+                    Me.GrvParam.SetFocusedRowCellValue("libJour", Me.RptImgCmbJour.GetDisplayText(Me.GrvParam.GetFocusedRowCellValue("numJour")))
                 Case "numJourCde"
-                    res2 = Me.RptImgCmbJour.GetDisplayText(Me.GrvParam.GetFocusedRowCellValue("numJourCde"))
-                    Me.GrvParam.SetFocusedRowCellValue("libJourCde", res2)
+                    Me.GrvParam.SetFocusedRowCellValue("libJourCde", Me.RptImgCmbJour.GetDisplayText(Me.GrvParam.GetFocusedRowCellValue("numJourCde")))
             End Select
 
         Catch ex As Exception

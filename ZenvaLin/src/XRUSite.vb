@@ -270,9 +270,7 @@ Public Class XRUSite
                 ' The stream is opened only to check the file can be read. Only its path is stored
                 ' on the site, not the image.
                 If (myStream IsNot Nothing) Then
-                    Dim cheminFichier As String = openFileDialog1.FileName
-
-                    GrvSite.SetFocusedRowCellValue(colsit_CheminImage, cheminFichier)
+                    GrvSite.SetFocusedRowCellValue(colsit_CheminImage, openFileDialog1.FileName)
                 End If
             Catch Ex As Exception
                 MessageBox.Show("Le fichier est déjà ouvert : " & Ex.Message)

@@ -174,9 +174,7 @@ Public Class XRUSiteMail
                 ' stream is closed in Finally.
                 myStream = openFileDialog1.OpenFile()
                 If (myStream IsNot Nothing) Then
-                    Dim chemin As String
-                    chemin = openFileDialog1.FileName
-                    Me.sitm_imgSignatureTextEdit.Text = chemin
+                    Me.sitm_imgSignatureTextEdit.Text = openFileDialog1.FileName
                 End If
             Catch Ex As Exception
                 MessageBox.Show("Le fichier est déjà ouvert : " & Ex.Message)

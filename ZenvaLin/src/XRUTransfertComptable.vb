@@ -87,9 +87,7 @@ Public Class XRUTransfertComptable
                         ' marked.
                         If Not verificationAnomalie(UnitOfWork1, xpcollentete, oDossier, msgErreur) Then
                             Dim file As New IO.StreamWriter(sEcritureERR, False)
-                            Dim ligne As String
-                            ligne = msgErreur
-                            file.WriteLine(ligne)
+                            file.WriteLine(msgErreur)
                             file.Close()
                             waitForm.CloseWait(Me)
                             XtraMessageBox.Show("Des anomalies ont été détectées. Veuillez consulter le fichier suivant...", "Export", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
@@ -370,7 +368,6 @@ Public Class XRUTransfertComptable
         Dim nature As String = ""
         Dim natureSens As String = ""
         Dim sep As String = ";"
-        Dim compte2 As String = ""
         Try
             ' Code 100 is treated as an invoice and any other code as a credit note. The selection
             ' only allows invoices and credit notes.
@@ -390,8 +387,7 @@ Public Class XRUTransfertComptable
             sligne &= "VE"
             sligne &= sep
             If String.IsNullOrEmpty(oEntete.doe_tiers.compteComptable) Then
-                compte2 = oDossier.soc_prefixComptable & oEntete.doe_tiers.cli_code
-                sligne &= compte2
+                sligne &= oDossier.soc_prefixComptable & oEntete.doe_tiers.cli_code
             Else
                 sligne &= oEntete.doe_tiers.compteComptable
             End If

@@ -310,25 +310,25 @@ Public Class XRUListeEditions
             ' forced.
             If oEdition.edi_typeEdition = 50 Then   '-- Etiquette
                 designForm.DesignPanel.Report.PaperKind = System.Drawing.Printing.PaperKind.Custom
-                CType(designForm.DesignPanel.Report, XtraReport).DataSource = xpCollLigne
+                designForm.DesignPanel.Report.DataSource = xpCollLigne
 
             ElseIf oEdition.edi_typeEdition = 40 Then '-- Fiche article
                 designForm.DesignPanel.Report.PaperKind = System.Drawing.Printing.PaperKind.Custom
-                CType(designForm.DesignPanel.Report, XtraReport).DataSource = xpCollLigne
+                designForm.DesignPanel.Report.DataSource = xpCollLigne
                 If oEdition.edi_nomEdition.Contains("Multi") Then
                     designForm.DesignPanel.Report.PageHeight = 2970
                     designForm.DesignPanel.Report.PageWidth = 2100
                 End If
 
             ElseIf oEdition.edi_typeEdition = 90 Then
-                CType(designForm.DesignPanel.Report, XtraReport).DataSource = xpCollArticle
+                designForm.DesignPanel.Report.DataSource = xpCollArticle
 
             ElseIf oEdition.edi_typeEdition = 120 Then '-- Etiquette recette
-                CType(designForm.DesignPanel.Report, XtraReport).DataSource = xpCollChantier
+                designForm.DesignPanel.Report.DataSource = xpCollChantier
 
             Else
                 designForm.DesignPanel.Report.PaperKind = System.Drawing.Printing.PaperKind.A4
-                CType(designForm.DesignPanel.Report, XtraReport).DataSource = xpCollLigne
+                designForm.DesignPanel.Report.DataSource = xpCollLigne
 
             End If
 
@@ -337,7 +337,7 @@ Public Class XRUListeEditions
             designForm.DesignPanel.Report.ReportUnit = ReportUnit.TenthsOfAMillimeter
             myList.UpdateDataSource(designerHost)
 
-            CType(designForm.DesignDockManager(DesignDockPanelType.FieldList), DockPanel).Show()
+            designForm.DesignDockManager(DesignDockPanelType.FieldList).Show()
             ' Save and Save As always write back to edi_cheminFichier, so the designer never asks
             ' for a path.
             designForm.DesignPanel.AddCommandHandler(New SaveCommandHandler(designForm.DesignPanel, oEdition.edi_cheminFichier))

@@ -26,7 +26,7 @@ Public Class XRUHistoriqueSMS
     Private Sub BarBtnExport_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarBtnExport.ItemClick
 
         ' With no focused row Convert.ToString yields an empty name instead of throwing.
-        Dim smseId As String = Convert.ToString(GrvEnteteSMS.GetFocusedRowCellValue("smse_nomSMS"))
-        Ralnono.Core.ExportExcel.exporterGrid(UnitOfWork1, GrdCtlLigneSMS, "HistoriqueSMSenvoyés_" & smseId & ".xls")
+        Dim smseNom As String = Convert.ToString(GrvEnteteSMS.GetFocusedRowCellValue("smse_nomSMS"))
+        Ralnono.Core.ExportExcel.exporterGrid(UnitOfWork1, GrdCtlLigneSMS, "HistoriqueSMSenvoyés_" & smseNom & ".xls")
     End Sub
 End Class

@@ -61,18 +61,18 @@ Public Class XRUImportTarifArticle
         End If
 
 
-        Dim PathXlSx As String = ""
-        Dim PathCsv As String = ButtonFichier.EditValue
+        Dim PathImport As String = ""
+        Dim PathFichier As String = ButtonFichier.EditValue
 
-        If String.Equals(IO.Path.GetExtension(PathCsv), ".xlsx", StringComparison.OrdinalIgnoreCase) Or String.Equals(IO.Path.GetExtension(PathCsv), ".xls", StringComparison.OrdinalIgnoreCase) Then
+        If String.Equals(IO.Path.GetExtension(PathFichier), ".xlsx", StringComparison.OrdinalIgnoreCase) Or String.Equals(IO.Path.GetExtension(PathFichier), ".xls", StringComparison.OrdinalIgnoreCase) Then
             ' The CSV is written next to the workbook, under the same name with a .csv extension.
-            Dim Newpath As String = PathCsv.Replace(IO.Path.GetExtension(PathCsv), ".csv")
+            Dim Newpath As String = PathFichier.Replace(IO.Path.GetExtension(PathFichier), ".csv")
 
             Using spreadsheetControl = New DevExpress.XtraSpreadsheet.SpreadsheetControl()
 
                 Dim workbook As IWorkbook = spreadsheetControl.Document
                 Try
-                    workbook.LoadDocument(PathCsv)
+                    workbook.LoadDocument(PathFichier)
 
                     ' Semicolon separator and the system default code page are set before saving, since
                     ' they shape the written file.
@@ -83,12 +83,12 @@ Public Class XRUImportTarifArticle
                     workbook.Dispose()
                 End Try
             End Using
-            PathXlSx = Newpath
+            PathImport = Newpath
         Else
             ' Any other extension, including .csv, is imported as is.
-            PathXlSx = ButtonFichier.EditValue
+            PathImport = ButtonFichier.EditValue
         End If
 
-        Ralnono.Core.Import.MajTarifArticle(UnitOfWork1, PathXlSx, Me, listeColonne, ProgressBarControl1)
+        Ralnono.Core.Import.MajTarifArticle(UnitOfWork1, PathImport, Me, listeColonne, ProgressBarControl1)
     End Sub
 End Class

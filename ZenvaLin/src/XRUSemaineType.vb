@@ -64,11 +64,11 @@ Public Class XRUSemaineType
 
             ' On the new-item row e.Handled stays False, so the navigator's own Remove runs.
             If (Not Me.GrvSemaine.FocusedRowHandle = DevExpress.XtraGrid.GridControl.NewItemRowHandle) Then
-                Dim groupe As ORDER.SEMAINE_TYPE = Me.UnitOfWork1.FindObject(Of ORDER.SEMAINE_TYPE)(New DevExpress.Data.Filtering.BinaryOperator("ts_code", Me.GrvSemaine.GetFocusedRowCellValue("ts_code")))
+                Dim semaine As ORDER.SEMAINE_TYPE = Me.UnitOfWork1.FindObject(Of ORDER.SEMAINE_TYPE)(New DevExpress.Data.Filtering.BinaryOperator("ts_code", Me.GrvSemaine.GetFocusedRowCellValue("ts_code")))
 
-                If groupe IsNot Nothing Then
+                If semaine IsNot Nothing Then
 
-                    If DevExpress.XtraEditors.XtraMessageBox.Show("Voulez-vous supprimer la semaine type " & groupe.ts_libelle & "?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+                    If DevExpress.XtraEditors.XtraMessageBox.Show("Voulez-vous supprimer la semaine type " & semaine.ts_libelle & "?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
 
                         ' XpCollParam holds only the focused week's settings through RefreshParam,
                         ' so this counts settings of this week alone. Both checks run after the
@@ -82,7 +82,7 @@ Public Class XRUSemaineType
                         Dim XpCollJourLiv As New DevExpress.Xpo.XPCollection(Of ORDER.CLIENT_JOUR_LIVRAISON)(Me.UnitOfWork1)
                         ' The week object itself is the operand here; the toolbar delete passes
                         ' its integer ts_code instead.
-                        XpCollJourLiv.Criteria = New DevExpress.Data.Filtering.BinaryOperator("ts_code!Key", groupe)
+                        XpCollJourLiv.Criteria = New DevExpress.Data.Filtering.BinaryOperator("ts_code!Key", semaine)
                         If XpCollJourLiv.Count > 0 Then
                             DevExpress.XtraEditors.XtraMessageBox.Show("Suppression impossible, vous devez supprimer les paramétrages associés aux fournisseurs", "Confirmation", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             e.Handled = True
@@ -93,7 +93,7 @@ Public Class XRUSemaineType
 
 
                         Try
-                            UnitOfWork1.Delete(groupe)
+                            UnitOfWork1.Delete(semaine)
                             ' Purging removes the row physically instead of leaving it marked as
                             ' deleted, so the code can no longer be found by FindObject.
                             Me.UnitOfWork1.PurgeDeletedObjects()
@@ -177,14 +177,14 @@ Public Class XRUSemaineType
 
             ' As for weeks, a new-item row is left to the navigator.
             If (Not Me.GrvParam.FocusedRowHandle = DevExpress.XtraGrid.GridControl.NewItemRowHandle) Then
-                Dim groupe As ORDER.SEMAINE_PARAM = Me.UnitOfWork1.FindObject(Of ORDER.SEMAINE_PARAM)(New DevExpress.Data.Filtering.BinaryOperator("sp_code", Me.GrvParam.GetFocusedRowCellValue("sp_code")))
+                Dim semaineParam As ORDER.SEMAINE_PARAM = Me.UnitOfWork1.FindObject(Of ORDER.SEMAINE_PARAM)(New DevExpress.Data.Filtering.BinaryOperator("sp_code", Me.GrvParam.GetFocusedRowCellValue("sp_code")))
 
-                If groupe IsNot Nothing Then
+                If semaineParam IsNot Nothing Then
 
                     If DevExpress.XtraEditors.XtraMessageBox.Show("Voulez-vous supprimer la sous-famille ce paramétrage ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
 
                         Try
-                            UnitOfWork1.Delete(groupe)
+                            UnitOfWork1.Delete(semaineParam)
                             Me.UnitOfWork1.PurgeDeletedObjects()
                             Me.UnitOfWork1.CommitChanges()
 

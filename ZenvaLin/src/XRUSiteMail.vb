@@ -64,9 +64,9 @@ Public Class XRUSiteMail
 
                 If DevExpress.XtraEditors.XtraMessageBox.Show("Voulez-vous supprimer ce paramétrage ?", "Supprimer", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
 
-                    Dim m_siteMail = UnitOfWork1.FindObject(Of ORDER.SITE_MAIL)(New DevExpress.Data.Filtering.BinaryOperator("sit_code", m_site))
-                    If Not IsNothing(m_siteMail) Then
-                        UnitOfWork1.Delete(m_siteMail)
+                    Dim siteMail = UnitOfWork1.FindObject(Of ORDER.SITE_MAIL)(New DevExpress.Data.Filtering.BinaryOperator("sit_code", m_site))
+                    If Not IsNothing(siteMail) Then
+                        UnitOfWork1.Delete(siteMail)
                         ' Delete only marks the row as deleted; this removes it for good before
                         ' the commit.
                         UnitOfWork1.PurgeDeletedObjects()

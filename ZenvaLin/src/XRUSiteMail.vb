@@ -84,7 +84,7 @@ Public Class XRUSiteMail
 
     Private Sub SplTest_Click(sender As Object, e As EventArgs) Handles SplTest.Click
 
-        Dim sub_mail As String = "Mail envoyé par le logiciel RALNONO - Lumis traiteur"
+        Dim corps_mail As String = "Mail envoyé par le logiciel RALNONO - Lumis traiteur"
         Dim obj_mail As String = "Test envoi de mail"
         Dim lstMail As ArrayList = New ArrayList
         Dim lstCC As ArrayList = New ArrayList
@@ -102,7 +102,7 @@ Public Class XRUSiteMail
                 ' saving, but the signature text comes from the row.
                 If Ralnono.Core.SSckTools.SMail.SendMail(sitm_hoteTextEdit.Text, sitm_portTextEdit.Text, sitm_authentificationCheckEdit.EditValue,
                                                   sitm_envoiSecuriseCheckEdit.EditValue, sitm_smptUserTextEdit.Text, sitm_smptMdpTextEdit.Text,
-                                                  sitm_clientIdTextEdit.Text, sitm_cleSecretTextEdit.Text, sitm_optOauth2CheckEdit.EditValue, obj_mail, sub_mail, sitm_mailTextEdit.Text, lstMail, Nothing,
+                                                  sitm_clientIdTextEdit.Text, sitm_cleSecretTextEdit.Text, sitm_optOauth2CheckEdit.EditValue, obj_mail, corps_mail, sitm_mailTextEdit.Text, lstMail, Nothing,
                                                   Nothing, Nothing, m_siteMail.sitm_signature, Me.sitm_imgSignatureTextEdit.Text, sitm_sansOptSecuriteCheckEdit.EditValue, ErrMess) Then
                     Ralnono.Core.waitForm.CloseWait(Me)
                     If Not String.IsNullOrEmpty(ErrMess) Then

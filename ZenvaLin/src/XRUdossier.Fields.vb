@@ -19,7 +19,7 @@ Partial Public Class XRUdossier
 
 
     ''' <summary>
-    ''' soc_mailTextEdit is required; the address in TextMailDestinataire travels in the cc list.
+    ''' soc_mailTextEdit is required; the address in TextMailDestinataire travels in the destinataires list.
     ''' When the signature box is checked, EnvoiEMail is used without the OAuth2 fields. Otherwise
     ''' STMailKit.SendMail gets the client id, secret, OAuth2 flag and the no-security-option flag.
     ''' Both paths pass oDoss.soc_signature.
@@ -28,7 +28,7 @@ Partial Public Class XRUdossier
 
         Dim sujet As String = "Mail envoyé par le logiciel RALNONO - Lumis traiteur"
         Dim corpsMsg As String = "Test envoi de mail"
-        Dim cc As ArrayList = New ArrayList()
+        Dim destinataires As ArrayList = New ArrayList()
         Dim pj As ArrayList = New ArrayList()
         Dim erreur As String = ""
 
@@ -37,11 +37,11 @@ Partial Public Class XRUdossier
             waitForm.ShowWait(Me, String.Empty)
 
             If Not String.IsNullOrEmpty(soc_mailTextEdit.Text) Then
-                cc.Add(TextMailDestinataire.Text)
+                destinataires.Add(TextMailDestinataire.Text)
                 If soc_mailAvecSignatureCheckEdit.Checked = True Then
                     ' CInt throws if the port field is empty or not numeric. The Catch below then
                     ' logs the error without a message to the user.
-                    If EnvoiEMail(soc_hoteTextEdit.Text, CInt(soc_portTextEdit.Text), CBool(soc_authentificationCheckEdit.EditValue), CBool(soc_envoiSecuriseCheckEdit.EditValue), soc_smptUserTextEdit.Text, soc_smptMdpTextEdit.Text, sujet, corpsMsg, soc_mailTextEdit.Text, cc, Nothing, Nothing, Nothing, oDoss.soc_signature, erreur) Then
+                    If EnvoiEMail(soc_hoteTextEdit.Text, CInt(soc_portTextEdit.Text), CBool(soc_authentificationCheckEdit.EditValue), CBool(soc_envoiSecuriseCheckEdit.EditValue), soc_smptUserTextEdit.Text, soc_smptMdpTextEdit.Text, sujet, corpsMsg, soc_mailTextEdit.Text, destinataires, Nothing, Nothing, Nothing, oDoss.soc_signature, erreur) Then
                         waitForm.CloseWait(Me)
                         ' A message shows only when the call returns True. A non-empty erreur is
                         ' shown instead of the success text.
@@ -54,11 +54,11 @@ Partial Public Class XRUdossier
                 Else
 
 
-                    Dim cc2 As ArrayList = New ArrayList()
-                    cc2.Add(My.Application.Info.DirectoryPath & "\ZenvaLin.pdb")
+                    Dim fichiersJoints As ArrayList = New ArrayList()
+                    fichiersJoints.Add(My.Application.Info.DirectoryPath & "\ZenvaLin.pdb")
 
                     If Ralnono.Core.MailKit.STMailKit.SendMail(soc_hoteTextEdit.Text, CInt(soc_portTextEdit.Text), CBool(soc_authentificationCheckEdit.EditValue), CBool(soc_envoiSecuriseCheckEdit.EditValue), soc_smptUserTextEdit.Text, soc_smptMdpTextEdit.Text, soc_clientIdTextEdit.Text, soc_cleSecretTextEdit.Text, CBool(soc_optOauth2CheckEdit.EditValue),
-                                                             sujet, corpsMsg, soc_mailTextEdit.Text, cc, Nothing, Nothing, cc2,
+                                                             sujet, corpsMsg, soc_mailTextEdit.Text, destinataires, Nothing, Nothing, fichiersJoints,
                                                              oDoss.soc_signature, "", CBool(soc_sansOptSecuriteCheckEdit.EditValue), erreur) Then
                         waitForm.CloseWait(Me)
                         If Not String.IsNullOrEmpty(erreur) Then

@@ -195,10 +195,10 @@ Partial Public Class XRUdossier
         Dim collDocLigne As New DevExpress.Xpo.XPCollection(Of ORDER.DOCLIGNE)(UnitOfWork1, DevExpress.Data.Filtering.CriteriaOperator.Parse("IsNull(dol_niveaucomposant) Or IsNull(dol_codeligne_compose)"))
 
         ''*** Mise à jour NiveauCmp=0 si vide 
-        For Each OrdDolCli As ORDER.DOCLIGNE In collDocLigne
+        For Each OrdDol As ORDER.DOCLIGNE In collDocLigne
             ' An empty column reads as 0, so setting 0 changes nothing: Save has the line
             ' written, which stores the 0.
-            UnitOfWork1.Save(OrdDolCli)
+            UnitOfWork1.Save(OrdDol)
             UnitOfWork1.CommitChanges()
         Next
 

@@ -213,7 +213,7 @@ Partial Public Class XRUdossier
             Dim lastDateCours As DateTime = New DateTime
             Dim critFirstDate As DevExpress.Data.Filtering.CriteriaOperator = Nothing
             Dim critLastDate As DevExpress.Data.Filtering.CriteriaOperator = Nothing
-            Dim critSQL As DevExpress.Data.Filtering.BinaryOperator = Nothing
+            Dim critTypeDoc As DevExpress.Data.Filtering.BinaryOperator = Nothing
 
             Dim retourmessage As DialogResult = DevExpress.XtraEditors.XtraMessageBox.Show("Voulez-vous mettre à jour les lignes des documents de vente du mois en-cours ? (Recalcul le coeff signé pour l'affichage des composants écran des dispo)", "Recalcul", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
@@ -227,13 +227,13 @@ Partial Public Class XRUdossier
 
                 critFirstDate = New DevExpress.Data.Filtering.BinaryOperator("doe_code.doe_datelivraison", firstDateCours, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual)
                 critLastDate = New DevExpress.Data.Filtering.BinaryOperator("doe_code.doe_datelivraison", lastDateCours, DevExpress.Data.Filtering.BinaryOperatorType.LessOrEqual)
-                critSQL = New DevExpress.Data.Filtering.BinaryOperator("doe_code.dot_code", 20)
+                critTypeDoc = New DevExpress.Data.Filtering.BinaryOperator("doe_code.dot_code", 20)
 
                 collDocLigne = New DevExpress.Xpo.XPCollection(Of ORDER.DOCLIGNE)(UnitOfWork1)
 
                 ' Lines must match the document type code and have a header delivery date inside
                 ' the current month, both bounds inclusive.
-                collDocLigne.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(critSQL, critFirstDate, critLastDate)
+                collDocLigne.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(critTypeDoc, critFirstDate, critLastDate)
 
                 ' With no matching lines nothing is recalculated, but the end message is still
                 ' shown.

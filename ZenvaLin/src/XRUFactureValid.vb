@@ -2,7 +2,7 @@ Imports ZenvaLin.ORDER
 
 Public Class XRUFactureValid
 
-    Private Sub BarButtonItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonVerif.ItemClick
+    Private Sub BarButtonVerif_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonVerif.ItemClick
         Dim _Message As String = String.Empty
 
 

@@ -33,7 +33,7 @@ Public Class XRUFournisseur
         Me.XpCollFournisseur.Reload()
     End Sub
 
-    Private Sub XFournisseur_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub XRUFournisseur_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Call ralnono.skin.GridView.GridFilterReadOnly(Me.GrvFournisseur, UnitOfWork1)
         Call ralnono.skin.Ribbon.InitSkin(RibbonControl1, UnitOfWork1)
         Call ralnono.skin.GridView.GridNoButton(Me.GrdCtlFournisseur)

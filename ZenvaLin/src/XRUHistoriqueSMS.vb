@@ -2,7 +2,7 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors.DXErrorProvider
 
 Public Class XRUHistoriqueSMS
-    Private Sub XHistoriqueSMS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub XRUHistoriqueSMS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Ralnono.skin.GridView.GridNoFilterReadonly(GrvLigneSMS, UnitOfWork1)
         Ralnono.skin.GridView.GridNoFilterReadonly(GrvEnteteSMS, UnitOfWork1)
         Ralnono.skin.Ribbon.InitSkin(RibbonControl1, UnitOfWork1)

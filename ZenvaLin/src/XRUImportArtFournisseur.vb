@@ -8,7 +8,7 @@ Imports DevExpress.Xpo
 
 Public Class XRUImportArtFournisseur
 
-    Private Sub XImportArtFournisseur_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub XRUImportArtFournisseur_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Ribbon.InitSkin(RibbonControl1, UnitOfWork1)
 

@@ -43,7 +43,7 @@ Public Class XRUListeEditions
 
     End Sub
 
-    Private Sub XListeEditions_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub XRUListeEditions_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         ' Charger le skin
         Ralnono.skin.Ribbon.InitSkin(RibbonControl1, UnitOfWork1)
 

@@ -1,5 +1,5 @@
 Public Class XRUModeReglement
-    Private Sub XModeReglement_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub XRUModeReglement_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call ZenvaLin.Ralnono.skin.Ribbon.InitSkin(RibbonControl1, UnitOfWork1)
         Call ZenvaLin.Ralnono.skin.GridView.GridNoFilter(GrvModeRegl, UnitOfWork1)
         Call ZenvaLin.Ralnono.skin.GridView.GridNoButton(GrdCtrlModeRegl)

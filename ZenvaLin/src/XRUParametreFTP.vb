@@ -6,7 +6,7 @@ Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.Xpo
 
 Public Class XRUParametreFTP
-    Private Sub XParametreFTP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub XRUParametreFTP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Ralnono.skin.Ribbon.InitSkin(Me.RibbonControl1, Me.UnitOfWork1)
         Ralnono.skin.GridView.GridNoFilterReadonly(Me.GrvFtp, Me.UnitOfWork1)
     End Sub

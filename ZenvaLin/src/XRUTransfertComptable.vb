@@ -10,7 +10,7 @@ Imports ZenvaLin.Ralnono.Core
 
 Public Class XRUTransfertComptable
 
-    Private Sub XTransfertComptable_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub XRUTransfertComptable_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Ralnono.skin.Ribbon.InitSkin(RibbonControl1, UnitOfWork1)
         ' Defaults the range to the current calendar month.
         DateDeb.EditValue = FonctionsDate.GetFirstDateOfMonth(DateTime.Now)

@@ -63,7 +63,7 @@ Public Class MENU
             menuProfil = New MENU_PROFIL(uow, codeProfil, menuItem)
 
             ' New rows start active only for profiles 1 and 99; all others start inactive.
-            If codeProfil = 1 Or codeProfil = 99 Then menuProfil.actif = True
+            If codeProfil = SuiviProdEnum.Profil.Administrateur Or codeProfil = SuiviProdEnum.Profil.AdminRALNONO Then menuProfil.actif = True
 
 
             ' A failed commit is passed on to the caller, which logs it.
@@ -72,7 +72,7 @@ Public Class MENU
         Else
             ' Existing rows are reactivated only for profile 99, so an item switched off for
             ' profile 1 stays off.
-            If codeProfil = 99 Then menuProfil.actif = True
+            If codeProfil = SuiviProdEnum.Profil.AdminRALNONO Then menuProfil.actif = True
             uow.CommitChanges()
         End If
 

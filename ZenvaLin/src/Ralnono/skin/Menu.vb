@@ -1079,11 +1079,11 @@ Namespace Ralnono.skin
                 ouser = uow.FindObject(Of UTILISATEUR)(New BinaryOperator("CodeUtilisateur", globCodeUtilisateur))
                 If Not IsNothing(ouser) Then
 
-                    If ouser.CodeProfil = 1 Then '-------------------------------- Groupe administrateur
+                    If ouser.CodeProfil = SuiviProdEnum.Profil.Administrateur Then '-------------------------------- Groupe administrateur
                         'Nous n'appliquons aucune restriction a ce profil
                         GoTo sortie
                     End If
-                    If ouser.CodeProfil = 99 Then '--------------------------------Groupe achat
+                    If ouser.CodeProfil = SuiviProdEnum.Profil.AdminRALNONO Then '--------------------------------Groupe achat
                         'Nous n'appliquons aucune restriction a ce profil
                         GoTo sortie
                     End If
@@ -1138,11 +1138,11 @@ sortie:
                 ouser = uow.FindObject(Of UTILISATEUR)(New BinaryOperator("CodeUtilisateur", globCodeUtilisateur))
                 If Not IsNothing(ouser) Then
 
-                    If ouser.CodeProfil = 1 Then '-------------------------------- Groupe administrateur
+                    If ouser.CodeProfil = SuiviProdEnum.Profil.Administrateur Then '-------------------------------- Groupe administrateur
                         'Nous n'appliquons aucune restriction a ce profil
                         Return Nothing
                     End If
-                    If ouser.CodeProfil = 99 Then '--------------------------------Groupe achat
+                    If ouser.CodeProfil = SuiviProdEnum.Profil.AdminRALNONO Then '--------------------------------Groupe achat
                         'Nous n'appliquons aucune restriction a ce profil
                         Return Nothing
                     End If

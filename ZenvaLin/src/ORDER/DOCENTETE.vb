@@ -1420,19 +1420,19 @@ Public Class DOCENTETE
                             Dim OLigDocEchea As New XPCollection(Of DOCECHEANCIER)(uow)
                             OLigDocEchea.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(New BinaryOperator("doe_code", DocEntOri.doe_code))
                             If OLigDocEchea.Count > 0 Then
-                                Dim ozechea As DOCECHEANCIER
+                                Dim oEcheance As DOCECHEANCIER
                                 For Each dol As DOCECHEANCIER In OLigDocEchea
-                                    ozechea = New DOCECHEANCIER(uow)
+                                    oEcheance = New DOCECHEANCIER(uow)
                                     For Each member As DevExpress.Xpo.Metadata.XPMemberInfo In oLigClass.PersistentProperties
                                         Select Case member.Name
                                             Case "doe_code"
-                                                ozechea.SetMemberValue(member.Name, nouvDoc) ' SetMemberValue
+                                                oEcheance.SetMemberValue(member.Name, nouvDoc) ' SetMemberValue
                                             Case "dot_code"
-                                                ozechea.SetMemberValue(member.Name, nouvDoc.dot_code) ' SetMemberValue
+                                                oEcheance.SetMemberValue(member.Name, nouvDoc.dot_code) ' SetMemberValue
                                             Case "doe_piece"
-                                                ozechea.SetMemberValue(member.Name, nouvDoc.doe_piece) ' SetMemberValue
+                                                oEcheance.SetMemberValue(member.Name, nouvDoc.doe_piece) ' SetMemberValue
                                             Case Else
-                                                ozechea.SetMemberValue(member.Name, dol.GetMemberValue(member.Name)) ' SetMemberValue
+                                                oEcheance.SetMemberValue(member.Name, dol.GetMemberValue(member.Name)) ' SetMemberValue
                                         End Select
                                     Next
                                     'Commit
@@ -1663,7 +1663,7 @@ Public Class DOCENTETE
 
         Dim TotalMontantEcheance As Decimal = 0.0
         Dim oEcheancier As XPCollection(Of DOCECHEANCIER) = New XPCollection(Of DOCECHEANCIER)(oUow, oBino, New SortProperty() {})
-        Dim odhecha As DOCECHEANCIER = Nothing
+        Dim oEcheance As DOCECHEANCIER = Nothing
         Try
             ' The existing schedule is always removed before rebuilding, so calling this twice
             ' does not duplicate rows.
@@ -1673,16 +1673,16 @@ Public Class DOCENTETE
             oUow.CommitChanges()
 
             Dim oC As CLIENT_MODELE_REGLEMENT
-            Dim oMLran As XPCollection(Of CLIENT_MODELE_REGLEMENT) = New XPCollection(Of CLIENT_MODELE_REGLEMENT)(oUow)
-            oMLran.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(New BinaryOperator("cli_code!Key", Me.doe_tiers),
+            Dim oModelesReglement As XPCollection(Of CLIENT_MODELE_REGLEMENT) = New XPCollection(Of CLIENT_MODELE_REGLEMENT)(oUow)
+            oModelesReglement.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(New BinaryOperator("cli_code!Key", Me.doe_tiers),
                                                                          New BinaryOperator("ccr_pardefaut", True))
             ' Sorting ascending puts ccr_solde = False first, so the balance row is computed last
             ' against the running total.
-            oMLran.Sorting.Add(New SortProperty("ccr_solde", SortingDirection.Ascending))
+            oModelesReglement.Sorting.Add(New SortProperty("ccr_solde", SortingDirection.Ascending))
             ' If the client has no default payment model, one is created from the dossier's
             ' default condition (soc_echeanceParDefaut). Nothing is created when that value is 0
             ' or the condition is missing, and the schedule then stays empty.
-            If oMLran.Count = 0 Then
+            If oModelesReglement.Count = 0 Then
                 Dim m_dossier As DOSSIER = oUow.FindObject(Of DOSSIER)(New DevExpress.Data.Filtering.BinaryOperator("dos_code", 1, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual))
                 If Not IsNothing(m_dossier) Then
                     If m_dossier.soc_echeanceParDefaut <> 0 Then
@@ -1709,55 +1709,55 @@ Public Class DOCENTETE
                 End If
             End If
             ' Reload picks up a model created just above.
-            oMLran.Reload()
+            oModelesReglement.Reload()
 
             Dim odossier As DOSSIER = oUow.FindObject(Of DOSSIER)(New DevExpress.Data.Filtering.BinaryOperator("dos_code", 1, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual))
-            If oMLran.Count > 0 Then
-                For Each oC In oMLran
-                    odhecha = New DOCECHEANCIER(oUow)
+            If oModelesReglement.Count > 0 Then
+                For Each oC In oModelesReglement
+                    oEcheance = New DOCECHEANCIER(oUow)
                     If Not IsNothing(Me.doe_tiers) Then
-                        odhecha.doe_tiers = Me.doe_tiers.cli_code
+                        oEcheance.doe_tiers = Me.doe_tiers.cli_code
                     End If
 
                     If oC.cmd_code = 0 Or IsNothing(oC.cmd_code) Then
                         If Not IsNothing(odossier) Then
-                            odhecha.cmd_code = odossier.soc_echeanceParDefaut
+                            oEcheance.cmd_code = odossier.soc_echeanceParDefaut
                         End If
                     Else
-                        odhecha.cmd_code = oC.cmd_code
+                        oEcheance.cmd_code = oC.cmd_code
                     End If
 
-                    odhecha.doe_code = Me
-                    odhecha.doe_piece = Me.doe_piece
-                    odhecha.doe_date = Me.doe_date
-                    odhecha.dot_code = Me.dot_code
+                    oEcheance.doe_code = Me
+                    oEcheance.doe_piece = Me.doe_piece
+                    oEcheance.doe_date = Me.doe_date
+                    oEcheance.dot_code = Me.dot_code
                     ' Schedule amounts are based on doe_montantHT, which already includes web
                     ' shipping minus web discount.
-                    odhecha.doe_montantTTC = Me.doe_montantHT
-                    odhecha.mre_code = oC.mre_code
-                    odhecha.deh_solde = oC.ccr_solde
-                    odhecha.deh_NbJour = oC.ccr_nbJour
-                    odhecha.deh_leJour = oC.ccr_leJour
-                    odhecha.deh_repartition = oC.ccr_repartition
+                    oEcheance.doe_montantTTC = Me.doe_montantHT
+                    oEcheance.mre_code = oC.mre_code
+                    oEcheance.deh_solde = oC.ccr_solde
+                    oEcheance.deh_NbJour = oC.ccr_nbJour
+                    oEcheance.deh_leJour = oC.ccr_leJour
+                    oEcheance.deh_repartition = oC.ccr_repartition
                     'calc montant 
-                    If odhecha.deh_solde Then
+                    If oEcheance.deh_solde Then
                         ' The balance row takes whatever is left after the percentage rows, so it
                         ' absorbs rounding. This only works because the models are sorted by
                         ' ccr_solde ascending, which puts non-balance rows first. For example, HT
                         ' 100 with a 33.33% row and a balance row gives 33.33 and 66.67.
-                        odhecha.deh_montantEcheance = Me.doe_montantHT - TotalMontantEcheance
+                        oEcheance.deh_montantEcheance = Me.doe_montantHT - TotalMontantEcheance
                     Else
                         ' Percentage rows round to 2 decimals. With HT 1000 and 30%, the row is
                         ' 300 and the running total becomes 300.
-                        odhecha.deh_montantEcheance = System.Math.Round((Me.doe_montantHT * odhecha.deh_repartition) / 100, 2)
-                        TotalMontantEcheance += odhecha.deh_montantEcheance
+                        oEcheance.deh_montantEcheance = System.Math.Round((Me.doe_montantHT * oEcheance.deh_repartition) / 100, 2)
+                        TotalMontantEcheance += oEcheance.deh_montantEcheance
                     End If
                     If Not IsNothing(oC.cte_code) Then
-                        odhecha.deh_type = oC.cte_code.cte_code
+                        oEcheance.deh_type = oC.cte_code.cte_code
                     End If
 
-                    odhecha.deh_dateEcheance = FonctionsDate.CalculEcheance(oUow, Me.doe_date, odhecha.deh_type, odhecha.deh_NbJour, odhecha.deh_leJour)
-                    odhecha.Save()
+                    oEcheance.deh_dateEcheance = FonctionsDate.CalculEcheance(oUow, Me.doe_date, oEcheance.deh_type, oEcheance.deh_NbJour, oEcheance.deh_leJour)
+                    oEcheance.Save()
                     ' A failed commit for one row is logged and the loop carries on with the next
                     ' model.
                     Try
@@ -1784,7 +1784,7 @@ Public Class DOCENTETE
         Dim oBino As New DevExpress.Data.Filtering.BinaryOperator("doe_code!Key", Me.doe_code)
 
         Dim TotalMontantEcheance As Decimal = 0.0
-        Dim odhecha As DOCECHEANCIER = Nothing
+        Dim oEcheance As DOCECHEANCIER = Nothing
         Dim oC As CLIENT_MODELE_REGLEMENT
         Dim ReinitEcheancier As Boolean = False
         Try
@@ -1808,11 +1808,11 @@ Public Class DOCENTETE
             End If
 
             If oEcheancier.Count = 0 Then
-                Dim oMLran As XPCollection(Of CLIENT_MODELE_REGLEMENT) = New XPCollection(Of CLIENT_MODELE_REGLEMENT)(uow)
-                oMLran.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(New BinaryOperator("cli_code!Key", Me.doe_tiers),
+                Dim oModelesReglement As XPCollection(Of CLIENT_MODELE_REGLEMENT) = New XPCollection(Of CLIENT_MODELE_REGLEMENT)(uow)
+                oModelesReglement.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(New BinaryOperator("cli_code!Key", Me.doe_tiers),
                                                                              New BinaryOperator("ccr_pardefaut", True))
-                oMLran.Sorting.Add(New SortProperty("ccr_solde", DevExpress.Xpo.DB.SortingDirection.Ascending))
-                If oMLran.Count = 0 Then
+                oModelesReglement.Sorting.Add(New SortProperty("ccr_solde", DevExpress.Xpo.DB.SortingDirection.Ascending))
+                If oModelesReglement.Count = 0 Then
                     Dim m_dossier As DOSSIER = uow.FindObject(Of DOSSIER)(New DevExpress.Data.Filtering.BinaryOperator("dos_code", 1, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual))
                     If Not IsNothing(m_dossier) Then
                         If m_dossier.soc_echeanceParDefaut <> 0 Then
@@ -1838,38 +1838,38 @@ Public Class DOCENTETE
                         End If
                     End If
                 End If
-                oMLran.Reload()
-                If oMLran.Count > 0 Then
-                    For Each oC In oMLran
-                        odhecha = New DOCECHEANCIER(uow)
+                oModelesReglement.Reload()
+                If oModelesReglement.Count > 0 Then
+                    For Each oC In oModelesReglement
+                        oEcheance = New DOCECHEANCIER(uow)
                         If Not IsNothing(Me.doe_tiers) Then
-                            odhecha.doe_tiers = Me.doe_tiers.cli_code
+                            oEcheance.doe_tiers = Me.doe_tiers.cli_code
                         End If
 
-                        odhecha.doe_code = Me
-                        odhecha.doe_piece = Me.doe_piece
-                        odhecha.doe_date = Me.doe_date
-                        odhecha.dot_code = Me.dot_code
-                        odhecha.doe_montantTTC = Me.doe_montantHT
-                        odhecha.cmd_code = oC.cmd_code
-                        odhecha.mre_code = oC.mre_code
-                        odhecha.deh_solde = oC.ccr_solde
-                        odhecha.deh_NbJour = oC.ccr_nbJour
-                        odhecha.deh_leJour = oC.ccr_leJour
-                        odhecha.deh_repartition = oC.ccr_repartition
+                        oEcheance.doe_code = Me
+                        oEcheance.doe_piece = Me.doe_piece
+                        oEcheance.doe_date = Me.doe_date
+                        oEcheance.dot_code = Me.dot_code
+                        oEcheance.doe_montantTTC = Me.doe_montantHT
+                        oEcheance.cmd_code = oC.cmd_code
+                        oEcheance.mre_code = oC.mre_code
+                        oEcheance.deh_solde = oC.ccr_solde
+                        oEcheance.deh_NbJour = oC.ccr_nbJour
+                        oEcheance.deh_leJour = oC.ccr_leJour
+                        oEcheance.deh_repartition = oC.ccr_repartition
                         'calc montant 
-                        If odhecha.deh_solde Then
-                            odhecha.deh_montantEcheance = Me.doe_montantHT - TotalMontantEcheance
+                        If oEcheance.deh_solde Then
+                            oEcheance.deh_montantEcheance = Me.doe_montantHT - TotalMontantEcheance
                         Else
-                            odhecha.deh_montantEcheance = System.Math.Round((Me.doe_montantHT * odhecha.deh_repartition) / 100, 2)
-                            TotalMontantEcheance += odhecha.deh_montantEcheance
+                            oEcheance.deh_montantEcheance = System.Math.Round((Me.doe_montantHT * oEcheance.deh_repartition) / 100, 2)
+                            TotalMontantEcheance += oEcheance.deh_montantEcheance
                         End If
                         If Not IsNothing(oC.cte_code) Then
-                            odhecha.deh_type = oC.cte_code.cte_code
+                            oEcheance.deh_type = oC.cte_code.cte_code
                         End If
 
-                        odhecha.deh_dateEcheance = FonctionsDate.CalculEcheance(uow, Me.doe_date, odhecha.deh_type, odhecha.deh_NbJour, odhecha.deh_leJour)
-                        odhecha.Save()
+                        oEcheance.deh_dateEcheance = FonctionsDate.CalculEcheance(uow, Me.doe_date, oEcheance.deh_type, oEcheance.deh_NbJour, oEcheance.deh_leJour)
+                        oEcheance.Save()
                         Try
                             uow.CommitChanges()
                         Catch ex As Exception
@@ -1879,34 +1879,34 @@ Public Class DOCENTETE
                 End If
             Else
                 'MAJ 
-                For Each odhecha In oEcheancier
+                For Each oEcheance In oEcheancier
                     ' Dates and amounts are refreshed first and committed, so the sort by
                     ' deh_dateEcheance uses the recomputed due dates.
-                    odhecha.doe_date = Me.doe_date
-                    odhecha.doe_montantTTC = Me.doe_montantHT
-                    odhecha.deh_dateEcheance = FonctionsDate.CalculEcheance(uow, Me.doe_date, odhecha.deh_type, odhecha.deh_NbJour, odhecha.deh_leJour)
-                    odhecha.Save()
+                    oEcheance.doe_date = Me.doe_date
+                    oEcheance.doe_montantTTC = Me.doe_montantHT
+                    oEcheance.deh_dateEcheance = FonctionsDate.CalculEcheance(uow, Me.doe_date, oEcheance.deh_type, oEcheance.deh_NbJour, oEcheance.deh_leJour)
+                    oEcheance.Save()
                 Next
                 uow.CommitChanges()
                 ' Rows are re-read in due-date order so the latest due date becomes the balance
                 ' row.
                 oEcheancier.Sorting.Add(New SortProperty("deh_dateEcheance", DevExpress.Xpo.DB.SortingDirection.Ascending))
                 Dim cpt As Integer = 0
-                For Each odhecha In oEcheancier
+                For Each oEcheance In oEcheancier
                     cpt += 1
                     ' The last row is forced to be the balance row. Its repartition is reset to 0
                     ' and it gets the remainder whatever percentage it had before. For example, HT
                     ' 500 with rows at 40% and 60% gives 200 and 300.
                     If cpt = oEcheancier.Count Then
-                        odhecha.deh_solde = True
-                        odhecha.deh_repartition = 0
-                        odhecha.deh_montantEcheance = Me.doe_montantHT - TotalMontantEcheance
+                        oEcheance.deh_solde = True
+                        oEcheance.deh_repartition = 0
+                        oEcheance.deh_montantEcheance = Me.doe_montantHT - TotalMontantEcheance
                     Else
-                        odhecha.deh_solde = False
-                        odhecha.deh_montantEcheance = System.Math.Round((Me.doe_montantHT * odhecha.deh_repartition) / 100, 2)
-                        TotalMontantEcheance += odhecha.deh_montantEcheance
+                        oEcheance.deh_solde = False
+                        oEcheance.deh_montantEcheance = System.Math.Round((Me.doe_montantHT * oEcheance.deh_repartition) / 100, 2)
+                        TotalMontantEcheance += oEcheance.deh_montantEcheance
                     End If
-                    odhecha.Save()
+                    oEcheance.Save()
                     uow.CommitChanges()
                 Next
             End If

@@ -841,8 +841,8 @@ Public Class DOCENTETE
                     Olig.Criteria = New BinaryOperator("doe_code!Key", Me.doe_code)
                     Olig.Sorting.Add(New SortProperty("dol_code", DevExpress.Xpo.DB.SortingDirection.Ascending))
                     If Olig.Count > 0 Then
-                        For Each oZ As DOCLIGNE In Olig
-                            oZ.dupliquer(uow, newDoc)
+                        For Each ligne As DOCLIGNE In Olig
+                            ligne.dupliquer(uow, newDoc)
                         Next
                     End If
                     Olig.Dispose()
@@ -852,8 +852,8 @@ Public Class DOCENTETE
                     Opied = New XPCollection(Of DOCPIED)(uow)
                     Opied.Criteria = New BinaryOperator("doe_code!Key", Me.doe_code)
                     If Opied.Count > 0 Then
-                        For Each ozPied As DOCPIED In Opied
-                            ozPied.dupliquer(uow, newDoc)
+                        For Each pied As DOCPIED In Opied
+                            pied.dupliquer(uow, newDoc)
                         Next
                     End If
                     Opied.Dispose()
@@ -863,8 +863,8 @@ Public Class DOCENTETE
                     EcheancierO = New XPCollection(Of DOCECHEANCIER)(uow)
                     EcheancierO.Criteria = New BinaryOperator("doe_code!Key", Me.doe_code)
                     If EcheancierO.Count > 0 Then
-                        For Each ozEch As DOCECHEANCIER In EcheancierO
-                            ozEch.dupliquer(uow, newDoc)
+                        For Each echeance As DOCECHEANCIER In EcheancierO
+                            echeance.dupliquer(uow, newDoc)
                         Next
                     End If
                     EcheancierO.Dispose()
@@ -1445,15 +1445,15 @@ Public Class DOCENTETE
                             Dim OLigDocPied As New XPCollection(Of DOCPIED)(uow)
                             OLigDocPied.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(New BinaryOperator("doe_code", DocEntOri.doe_code))
                             If OLigDocPied.Count > 0 Then
-                                Dim ozPied As DOCPIED
+                                Dim oPied As DOCPIED
                                 For Each dol As DOCPIED In OLigDocPied
-                                    ozPied = New DOCPIED(uow)
+                                    oPied = New DOCPIED(uow)
                                     For Each member As DevExpress.Xpo.Metadata.XPMemberInfo In oLigClass.PersistentProperties
                                         Select Case member.Name
                                             Case "doe_code"
-                                                ozPied.SetMemberValue(member.Name, nouvDoc) ' SetMemberValue
+                                                oPied.SetMemberValue(member.Name, nouvDoc) ' SetMemberValue
                                             Case Else
-                                                ozPied.SetMemberValue(member.Name, dol.GetMemberValue(member.Name)) ' SetMemberValue
+                                                oPied.SetMemberValue(member.Name, dol.GetMemberValue(member.Name)) ' SetMemberValue
                                         End Select
                                     Next
                                     'Commit

@@ -978,14 +978,14 @@ Public Class DOCENTETE
             'si prise en compte des infos labos pour remplissage du commentaire de prepa 
             If odoss.soc_MajCommInterneDetailLabo Then
                 If Me.dot_code = DocumentTypeCST.CommandeVente Then
-                    Using ovIxPrep As New XPView(uow1, GetType(DOCLIGNE))
-                        ovIxPrep.Criteria = New BinaryOperator("doe_code", Me)
-                        ovIxPrep.AddProperty("labo", "art_code.lab_code.lab_codePrepa", True, True, DevExpress.Xpo.SortDirection.Ascending)
-                        If ovIxPrep.Count > 0 Then
+                    Using ovPrepaLabo As New XPView(uow1, GetType(DOCLIGNE))
+                        ovPrepaLabo.Criteria = New BinaryOperator("doe_code", Me)
+                        ovPrepaLabo.AddProperty("labo", "art_code.lab_code.lab_codePrepa", True, True, DevExpress.Xpo.SortDirection.Ascending)
+                        If ovPrepaLabo.Count > 0 Then
                             Me.doe_commentairePrepa = String.Empty
-                            For [iF] As Integer = 0 To ovIxPrep.Count - 1
-                                If Not IsNothing(ovIxPrep([iF])("labo")) Then
-                                    Me.doe_commentairePrepa = Me.doe_commentairePrepa + "+" & ovIxPrep([iF])("labo")
+                            For i As Integer = 0 To ovPrepaLabo.Count - 1
+                                If Not IsNothing(ovPrepaLabo(i)("labo")) Then
+                                    Me.doe_commentairePrepa = Me.doe_commentairePrepa + "+" & ovPrepaLabo(i)("labo")
                                 End If
                             Next
                         End If

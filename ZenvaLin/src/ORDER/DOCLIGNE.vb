@@ -746,7 +746,7 @@ Public Class DOCLIGNE
         Try
             ' The rate-10 TVA replaces the category's rate on lines of an external-service
             ' document, unless the article's sub-family is excluded.
-            Dim oTvaAlcool As TVA = uow.FindObject(Of TVA)(New BinaryOperator("tva_taux", 10))
+            Dim oTvaPrestaExt As TVA = uow.FindObject(Of TVA)(New BinaryOperator("tva_taux", 10))
             Dim oCategorieComptable As CATEGORIE_COMPTABLE_VISU
 
             Dim bResultat As Boolean = True
@@ -759,11 +759,11 @@ Public Class DOCLIGNE
             ' the rate-10 one. If no TVA is flagged, the rate-20 TVA gets the flag and is
             ' committed, a lasting side effect of this call. If neither exists, the comparison
             ' below throws and the error is logged.
-            Dim oTvaAlcool2 As TVA = uow.FindObject(Of TVA)(New BinaryOperator("tva_Alcool", True))
-            If IsNothing(oTvaAlcool2) Then
-                oTvaAlcool2 = uow.FindObject(Of TVA)(New BinaryOperator("tva_taux", 20))
-                If Not IsNothing(oTvaAlcool2) Then
-                    oTvaAlcool2.tva_Alcool = True
+            Dim oTvaAlcool As TVA = uow.FindObject(Of TVA)(New BinaryOperator("tva_Alcool", True))
+            If IsNothing(oTvaAlcool) Then
+                oTvaAlcool = uow.FindObject(Of TVA)(New BinaryOperator("tva_taux", 20))
+                If Not IsNothing(oTvaAlcool) Then
+                    oTvaAlcool.tva_Alcool = True
                     uow.CommitChanges()
                 End If
             End If
@@ -776,13 +776,13 @@ Public Class DOCLIGNE
                         oCategorieComptable = uow.FindObject(Of CATEGORIE_COMPTABLE_VISU)(BinaryOperator.And(oBinObjTypeArt, oBinObjCodeArt, oBinObjCompta))
                         If Not IsNothing(oCategorieComptable) Then
                             If Not IsNothing(oCategorieComptable.tva_code) Then
-                                If oCategorieComptable.tva_code.tva_taux <> oTvaAlcool2.tva_taux Then
+                                If oCategorieComptable.tva_code.tva_taux <> oTvaAlcool.tva_taux Then
                                     ' Without a sub-family there is no exclusion flag to read, so
                                     ' the category's own rate is kept.
                                     If Not IsNothing(art_code.sfm_code) Then
                                         If doe_code.doe_prestaExterieur And Not art_code.sfm_code.sfm_exclurePrestaExt Then
-                                            tva_code = oTvaAlcool
-                                            dol_tauxtva = oTvaAlcool.tva_taux
+                                            tva_code = oTvaPrestaExt
+                                            dol_tauxtva = oTvaPrestaExt.tva_taux
                                         Else
                                             tva_code = oCategorieComptable.tva_code
                                             dol_tauxtva = oCategorieComptable.tva_code.tva_taux
@@ -810,10 +810,10 @@ Public Class DOCLIGNE
                             oCategorieComptable = uow.FindObject(Of CATEGORIE_COMPTABLE_VISU)(BinaryOperator.And(oBinObjTypeArt, oBinObjCodeSousFam, oBinObjCompta))
                             If Not IsNothing(oCategorieComptable) Then
                                 If Not IsNothing(oCategorieComptable.tva_code) Then
-                                    If oCategorieComptable.tva_code.tva_taux <> oTvaAlcool2.tva_taux Then
+                                    If oCategorieComptable.tva_code.tva_taux <> oTvaAlcool.tva_taux Then
                                         If doe_code.doe_prestaExterieur And Not art_code.sfm_code.sfm_exclurePrestaExt Then
-                                            tva_code = oTvaAlcool
-                                            dol_tauxtva = oTvaAlcool.tva_taux
+                                            tva_code = oTvaPrestaExt
+                                            dol_tauxtva = oTvaPrestaExt.tva_taux
 
                                         Else
                                             tva_code = oCategorieComptable.tva_code
@@ -836,11 +836,11 @@ Public Class DOCLIGNE
                             oCategorieComptable = uow.FindObject(Of CATEGORIE_COMPTABLE_VISU)(BinaryOperator.And(oBinObjTypeArt, oBinObjCodeFam, oBinObjCompta))
                             If Not IsNothing(oCategorieComptable) Then
                                 If Not IsNothing(oCategorieComptable.tva_code) Then
-                                    If oCategorieComptable.tva_code.tva_taux <> oTvaAlcool2.tva_taux Then
+                                    If oCategorieComptable.tva_code.tva_taux <> oTvaAlcool.tva_taux Then
                                         If Not IsNothing(art_code.sfm_code) Then
                                             If doe_code.doe_prestaExterieur And Not art_code.sfm_code.sfm_exclurePrestaExt Then
-                                                tva_code = oTvaAlcool
-                                                dol_tauxtva = oTvaAlcool.tva_taux
+                                                tva_code = oTvaPrestaExt
+                                                dol_tauxtva = oTvaPrestaExt.tva_taux
                                             Else
                                                 tva_code = oCategorieComptable.tva_code
                                                 dol_tauxtva = oCategorieComptable.tva_code.tva_taux

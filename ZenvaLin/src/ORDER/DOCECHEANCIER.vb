@@ -254,20 +254,20 @@ Public Class DOCECHEANCIER
             ' Building the copy runs AfterConstruction, but the loop then overwrites deh_user and
             ' deh_dateCreation with the source's values. OnSaving later resets deh_user and
             ' deh_dateModif.
-            Dim NoDoc As New DOCECHEANCIER(uow)
+            Dim objCopy As New DOCECHEANCIER(uow)
 
             For Each prop As XPMemberInfo In clsInfo.PersistentProperties
                 If prop.Name = "doe_piece" Then
-                    NoDoc.SetMemberValue(prop.Name, oDocEntete.doe_piece)
+                    objCopy.SetMemberValue(prop.Name, oDocEntete.doe_piece)
                 ElseIf Not prop.IsKey Then
-                    NoDoc.SetMemberValue(prop.Name, Me.GetMemberValue(prop.Name))
+                    objCopy.SetMemberValue(prop.Name, Me.GetMemberValue(prop.Name))
                 End If
             Next
             ' This must come after the loop, which would otherwise leave the copy attached to the
             ' source's document.
-            NoDoc.doe_code = oDocEntete
-            NoDoc.Save()
-            oDocEntete.DOCECHEANCIERs.Add(NoDoc)
+            objCopy.doe_code = oDocEntete
+            objCopy.Save()
+            oDocEntete.DOCECHEANCIERs.Add(objCopy)
             ' This commits the whole unit of work, so any other pending changes in uow are saved
             ' together with the copy.
             uow.CommitChanges()

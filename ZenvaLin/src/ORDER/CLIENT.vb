@@ -51,7 +51,7 @@ Partial Public Class CLIENT : Inherits XPBaseObject
     ''' <param name="uow"></param>
     ''' <param name="dateLiv"></param>
     Public Function verifDateLivFournisseur(ByVal uow As UnitOfWork, ByVal dateLiv As DateTime, ByRef strJour As String) As Boolean
-        Dim iCouple As Integer = 0
+        Dim iNumJour As Integer = 0
         Dim isJourliv As Boolean = False
         Dim iNumSemaine As Integer = 0
         Dim xpc As XPCollection(Of CLIENT_JOUR_LIVRAISON) = Nothing
@@ -60,7 +60,7 @@ Partial Public Class CLIENT : Inherits XPBaseObject
             ' Stored rows are matched on this week number and on DayOfWeek, which runs from Sunday
             ' 0 to Saturday 6. clj_numSemaine and clj_numJour must use the same numbering.
             iNumSemaine = FonctionsDate.NumSemaine(dateLiv)
-            iCouple = dateLiv.DayOfWeek
+            iNumJour = dateLiv.DayOfWeek
             Debug.Print(dateLiv.DayOfWeek)
             xpc = Me.CLIENT_JOUR_LIVRAISONs
             oldCriteria = xpc.Criteria
@@ -69,7 +69,7 @@ Partial Public Class CLIENT : Inherits XPBaseObject
             xpc.Criteria = New BinaryOperator("clj_numSemaine", iNumSemaine)
             If xpc.Count > 0 Then
                 For Each ligne In Me.CLIENT_JOUR_LIVRAISONs
-                    If iCouple = ligne.clj_numJour Then
+                    If iNumJour = ligne.clj_numJour Then
                         isJourliv = True
                     End If
                     ' strJour is appended to, not reset. Every row of the week is listed with a

@@ -191,8 +191,8 @@ Partial Public Class CLIENT : Inherits XPBaseObject
             Me.cli_livcodepostal = String.Empty
             Me.cli_livville = String.Empty
 
-            Dim xpScale As XPCollection(Of CLIENT_LIVRAISON) = New XPCollection(Of CLIENT_LIVRAISON)(uow1, New BinaryOperator("cli_code", Me.cli_code))
-            For Each Livr As CLIENT_LIVRAISON In xpScale
+            Dim xpLivraisons As XPCollection(Of CLIENT_LIVRAISON) = New XPCollection(Of CLIENT_LIVRAISON)(uow1, New BinaryOperator("cli_code", Me.cli_code))
+            For Each Livr As CLIENT_LIVRAISON In xpLivraisons
                 Livr.clv_adresse1 = String.Empty
                 Livr.clv_adresse2 = String.Empty
                 Livr.clv_adresse3 = String.Empty
@@ -206,7 +206,7 @@ Partial Public Class CLIENT : Inherits XPBaseObject
                 Livr.clv_raisonSociale = "ID Adresse " & Livr.clv_code
 
             Next
-            xpScale.Dispose()
+            xpLivraisons.Dispose()
             ' This one commit saves the addresses, and it saves the client's changes only if the
             ' client was loaded in uow1. An exception before this line leaves the changes pending
             ' in uow1.

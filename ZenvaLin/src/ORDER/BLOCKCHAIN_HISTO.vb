@@ -164,19 +164,19 @@ Namespace ORDER
             Try
 
 
-                Dim _numfac As Integer = 1
+                Dim numBloc As Integer = 1
                 Using xpv1 As New XPView(uow1, GetType(BLOCKCHAIN_HISTO))
                     xpv1.AddProperty("NumMax", "Max(bkc_code)", False, True, SortDirection.None)
                     ' On an empty table the Max is null, IsNumeric is False and the number stays
                     ' 1.
                     If xpv1.Count > 0 Then
                         If IsNumeric(xpv1(0)(0)) Then
-                            _numfac = CInt(xpv1(0)(0)) + 1
+                            numBloc = CInt(xpv1(0)(0)) + 1
                         End If
                     End If
                 End Using
 
-                Return _numfac
+                Return numBloc
             Catch ex As Exception
                 Ralnono.Core.Messaging.LogMsg(ex)
                 Return -1

@@ -232,7 +232,7 @@ Public Class UTILISATEUR
                     usrsit = New UTILISATEUR_SITE(uow)
                     usrsit.CodeUtilisateur = Me
                     usrsit.sit_code = site
-                    If Me.CodeProfil = 99 Then
+                    If Me.CodeProfil = SuiviProdEnum.Profil.AdminRALNONO Then
                         usrsit.usi_actif = True
                     End If
                     ' Each new row is committed on its own. A failed commit is logged, its pending

@@ -1415,7 +1415,7 @@ Public Class ARTICLE
 
                             ' Mode 1 keeps the TTC price and derives the HT price and margin from
                             ' it.
-                            Case 1 'Méthode prix HT
+                            Case SuiviProdEnum.ModeCalculMargeArt.Marge 'Méthode prix HT
                                 'Calcul Prix HT 
                                 If art_tauxTVA = 0 Then
                                     art_prixVenteHT = art_prixVente
@@ -1445,7 +1445,7 @@ Public Class ARTICLE
 
                             ' Mode 2 keeps the margin rate and derives the prices. A purchase
                             ' price of 6.00 at 0.5 gives 9.00 HT, which is 10.80 TTC at 0.20 VAT.
-                            Case 2 'Méthode % marge
+                            Case SuiviProdEnum.ModeCalculMargeArt.PrixVente 'Méthode % marge
 
                                 'Calcul Prix HT 
                                 art_prixVenteHT = Math.Round(art_prixAchat * (1 + art_tauxMarge), 2)

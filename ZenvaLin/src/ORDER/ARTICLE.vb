@@ -1047,7 +1047,6 @@ Public Class ARTICLE
         m_prixRevient = 0
 
         Dim xpcComposant As New XPCollection(Of ARTICLE_COMPOSANT)(uow)
-        Dim l_art_composantPrixRevient As Decimal
 
         Try
             If Me.art_type = "COMPOSE" Then
@@ -1055,9 +1054,7 @@ Public Class ARTICLE
                 xpcComposant.Criteria = New BinaryOperator("art_code!Key", Me.art_code)
                 If xpcComposant.Count > 0 Then
                     For Each art_comp As ARTICLE_COMPOSANT In xpcComposant
-                        l_art_composantPrixRevient = art_comp.art_composantPrixRevient
-
-                        m_prixBrut += l_art_composantPrixRevient
+                        m_prixBrut += art_comp.art_composantPrixRevient
                     Next
                 End If
 
@@ -1491,7 +1488,6 @@ Public Class ARTICLE
         m_critereDateFin = Nothing
         m_critereArticle = Nothing
 
-        Dim m_qteDispo As Decimal = 0
         Dim qteTotApro As Decimal = 0
 
         Try
@@ -1536,8 +1532,7 @@ Public Class ARTICLE
                     ' Supply 100, art_quantiteVente 20, oldSaisie 5 and qteSaisie 8 give 117. The
                     ' result moves by oldSaisie − qteSaisie, so entering the same quantity again
                     ' leaves it unchanged.
-                    m_qteDispo = (Me.art_quantiteAppro + qteTotApro) - qteSaisie
-                    Return m_qteDispo
+                    Return (Me.art_quantiteAppro + qteTotApro) - qteSaisie
                 End If
             End If
 
@@ -1558,7 +1553,6 @@ Public Class ARTICLE
     ''' </summary>
     Function getTvaWeb(uow As UnitOfWork) As Decimal
 
-        Dim m_tva As Decimal = 0
         Dim m_cpt_visu As CATEGORIE_COMPTABLE_VISU
         Dim m_critere, m_critereCateg, m_critereDefaut, m_critereType, m_critereCodeStr, m_critereCodeNum As BinaryOperator
         Dim m_visuDefaut As Boolean = True
@@ -1577,8 +1571,7 @@ Public Class ARTICLE
                 ' A setting without a VAT code does not stop the search; the next level is tried.
                 If IsNothing(m_cpt_visu) = False Then
                     If IsNothing(m_cpt_visu.tva_code) = False Then
-                        m_tva = m_cpt_visu.tva_code.tva_taux
-                        Return m_tva
+                        Return m_cpt_visu.tva_code.tva_taux
                     End If
                 End If
 
@@ -1589,8 +1582,7 @@ Public Class ARTICLE
                     If IsNothing(m_cpt_visu) = False Then
                         If IsNothing(m_cpt_visu.tva_code) = False Then
 
-                            m_tva = m_cpt_visu.tva_code.tva_taux
-                            Return m_tva
+                            Return m_cpt_visu.tva_code.tva_taux
 
                         End If
                     End If
@@ -1603,16 +1595,14 @@ Public Class ARTICLE
                     m_cpt_visu = uow.FindObject(Of CATEGORIE_COMPTABLE_VISU)(CriteriaOperator.And(m_critereType, m_critereCodeNum, m_critereCateg))
                     If IsNothing(m_cpt_visu) = False Then
                         If IsNothing(m_cpt_visu.tva_code) = False Then
-                            m_tva = m_cpt_visu.tva_code.tva_taux
-                            Return m_tva
+                            Return m_cpt_visu.tva_code.tva_taux
                         End If
                     End If
                 End If
 
 
                 If IsNothing(m_categorie.tva_code) = False Then
-                    m_tva = m_categorie.tva_code.tva_taux
-                    Return m_tva
+                    Return m_categorie.tva_code.tva_taux
                 End If
             End If
             Return 0

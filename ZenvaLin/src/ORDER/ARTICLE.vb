@@ -838,7 +838,7 @@ Public Class ARTICLE
     Public Sub MajTarif(uow As UnitOfWork)
         Dim xpcArt As New XPCollection(Of ARTICLE_COMPOSANT)(uow)
         Dim aryArticle As New ArrayList
-        Dim m_drtCode As String = ""
+        Dim m_dernierCode As String = ""
         Dim m_articleCompose As ARTICLE = Nothing
         Try
 
@@ -854,9 +854,9 @@ Public Class ARTICLE
                     If IsNothing(art_comp.art_code.art_code) = False Then
                         ' Only a repeat of the code just added is skipped. A parent that reappears
                         ' after another one is added again and recomputed twice.
-                        If m_drtCode <> art_comp.art_code.art_code Then
-                            m_drtCode = art_comp.art_code.art_code
-                            aryArticle.Add(m_drtCode)
+                        If m_dernierCode <> art_comp.art_code.art_code Then
+                            m_dernierCode = art_comp.art_code.art_code
+                            aryArticle.Add(m_dernierCode)
                         End If
                     End If
                     ' Changes are committed after each line, so an exception part way through

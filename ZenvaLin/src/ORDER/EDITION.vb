@@ -179,7 +179,7 @@ Public Class EDITION
 
                 ' New rows get fic_type 1, which is TypeFichier.TypeRepx.
                 query = "INSERT INTO FICHIER (fic_nom,fic_fichier,fic_version,fic_typeEdition,fic_type) VALUES ('" & sNomFichier & "', " _
-                    & "@BLOBData,'" & version & "', " & edi_typeEdition & "," & 1 & ")"
+                    & "@BLOBData,'" & version & "', " & edi_typeEdition & "," & FICHIER.TypeFichier.TypeRepx & ")"
             Else
                 'Update
                 query = "UPDATE FICHIER SET fic_fichier = @BLOBData, fic_version = '" & version & "', OptimisticLockField=OptimisticLockField+1 " _

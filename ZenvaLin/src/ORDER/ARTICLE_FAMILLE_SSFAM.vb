@@ -277,9 +277,8 @@ Public Class ARTICLE_FAMILLE_SSFAM
                     SqlCmd.Parameters.AddWithValue("@couleurPolice", sfm_couleurPolice)
                     SqlCmd.Parameters.AddWithValue("@visibleTuile", sfm_visibleTuile)
                 End If
-                Dim file As String = cheminFile
                 Dim stream As IO.FileStream
-                stream = New IO.FileStream(file, IO.FileMode.Open, IO.FileAccess.Read)
+                stream = New IO.FileStream(cheminFile, IO.FileMode.Open, IO.FileAccess.Read)
                 ' VB array bounds are upper indexes, so a 1024-byte file gives data(1023), which
                 ' is 1024 elements. An empty file gives data(-1), an empty array.
                 Dim data(stream.Length - 1) As Byte

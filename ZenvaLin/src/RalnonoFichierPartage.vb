@@ -39,19 +39,19 @@ Public Class RalnonoFichierPartage
         GlobHashFichier.Clear()
         Using myUow As New DevExpress.Xpo.UnitOfWork
             Using Coll As New DevExpress.Xpo.XPCollection(Of ZenvaLin.ORDER.FICHIER)(myUow)
-                For Each mixedFichier As ZenvaLin.ORDER.FICHIER In Coll
+                For Each oFichier As ZenvaLin.ORDER.FICHIER In Coll
                     ' Rows with no content are never cached.
-                    If IsNothing(mixedFichier.fic_fichier) Then Continue For
+                    If IsNothing(oFichier.fic_fichier) Then Continue For
                     ' Cache keys are a type prefix plus fic_code. Example: type 1 with code 12
                     ' gives "E12"; type 2 gives "P12".
-                    Dim mymix As New MemoryStream(mixedFichier.fic_fichier)
-                    Select Case mixedFichier.fic_type
+                    Dim contenu As New MemoryStream(oFichier.fic_fichier)
+                    Select Case oFichier.fic_type
                         Case ZenvaLin.ORDER.FICHIER.TypeFichier.TypeRepx
-                            GlobHashFichier.Add("E" & mixedFichier.fic_code, mymix)
+                            GlobHashFichier.Add("E" & oFichier.fic_code, contenu)
                         Case ZenvaLin.ORDER.FICHIER.TypeFichier.TypeParamGrille
-                            GlobHashFichier.Add("P" & mixedFichier.fic_code, mymix)
+                            GlobHashFichier.Add("P" & oFichier.fic_code, contenu)
                         Case Else
-                            Select Case If(mixedFichier.fic_nom IsNot Nothing AndAlso mixedFichier.fic_nom.StartsWith("LOGOSITE", StringComparison.Ordinal), "LOGOSITE", mixedFichier.fic_nom)
+                            Select Case If(oFichier.fic_nom IsNot Nothing AndAlso oFichier.fic_nom.StartsWith("LOGOSITE", StringComparison.Ordinal), "LOGOSITE", oFichier.fic_nom)
                                 Case "LOGO"
                                     ' The first DOSSIER with dos_code >= 0 is used as the company
                                     ' record. The logo is written to disk only when no file exists
@@ -60,12 +60,12 @@ Public Class RalnonoFichierPartage
                                     Dim dosObj As ORDER.DOSSIER = myUow.FindObject(Of ZenvaLin.ORDER.DOSSIER)(New DevExpress.Data.Filtering.BinaryOperator("dos_code", 0, DevExpress.Data.Filtering.BinaryOperatorType.GreaterOrEqual))
                                     If Not IsNothing(dosObj) Then
                                         If Not String.IsNullOrEmpty(dosObj.soc_CheminImage) AndAlso Not File.Exists(dosObj.soc_CheminImage) Then
-                                            If Not IsNothing(mymix) Then
+                                            If Not IsNothing(contenu) Then
                                                 Dim fi = New FileInfo(dosObj.soc_CheminImage)
                                                 If Not Directory.Exists(fi.DirectoryName) Then
                                                     Directory.CreateDirectory(fi.DirectoryName)
                                                 End If
-                                                Using img As Image = Image.FromStream(mymix)
+                                                Using img As Image = Image.FromStream(contenu)
                                                     img.Save(dosObj.soc_CheminImage)
                                                 End Using
 
@@ -73,19 +73,19 @@ Public Class RalnonoFichierPartage
                                         End If
                                     End If
                                 Case "LOGOSITE"
-                                    Dim count As Integer = -1
-                                    Dim result As String = mixedFichier.fic_nom.Replace("LOGOSITE", String.Empty)
-                                    Dim vrac As Integer = -1
-                                    If Integer.TryParse(result, vrac) Then count = vrac
-                                    Dim sitObj As ORDER.SITE = myUow.FindObject(Of ZenvaLin.ORDER.SITE)(New DevExpress.Data.Filtering.BinaryOperator("sit_code", count))
+                                    Dim codeSite As Integer = -1
+                                    Dim result As String = oFichier.fic_nom.Replace("LOGOSITE", String.Empty)
+                                    Dim codeLu As Integer = -1
+                                    If Integer.TryParse(result, codeLu) Then codeSite = codeLu
+                                    Dim sitObj As ORDER.SITE = myUow.FindObject(Of ZenvaLin.ORDER.SITE)(New DevExpress.Data.Filtering.BinaryOperator("sit_code", codeSite))
                                     If Not IsNothing(sitObj) Then
                                         If Not String.IsNullOrEmpty(sitObj.sit_CheminImage) AndAlso Not File.Exists(sitObj.sit_CheminImage) Then
-                                            If Not IsNothing(mymix) Then
+                                            If Not IsNothing(contenu) Then
                                                 Dim fi = New FileInfo(sitObj.sit_CheminImage)
                                                 If Not Directory.Exists(fi.DirectoryName) Then
                                                     Directory.CreateDirectory(fi.DirectoryName)
                                                 End If
-                                                Using img As Image = Image.FromStream(mymix)
+                                                Using img As Image = Image.FromStream(contenu)
                                                     img.Save(sitObj.sit_CheminImage)
                                                 End Using
                                             End If
@@ -133,19 +133,19 @@ Public Class RalnonoFichierPartage
                         HashList.Add(itemedition.edi_code)
                     Next
                     For I As Integer = 0 To HashList.Count - 1
-                        Dim clobObj As ZenvaLin.ORDER.EDITION = UnitOfWork1.FindObject(Of ZenvaLin.ORDER.EDITION)(New DevExpress.Data.Filtering.BinaryOperator("edi_code", HashList.Item(I)))
-                        If Not IsNothing(clobObj) Then
-                            If File.Exists(clobObj.edi_cheminFichier) Then
-                                codeFichier = clobObj.saveRepxSql(UnitOfWork1, clobObj.edi_cheminFichier)
+                        Dim oEdition As ZenvaLin.ORDER.EDITION = UnitOfWork1.FindObject(Of ZenvaLin.ORDER.EDITION)(New DevExpress.Data.Filtering.BinaryOperator("edi_code", HashList.Item(I)))
+                        If Not IsNothing(oEdition) Then
+                            If File.Exists(oEdition.edi_cheminFichier) Then
+                                codeFichier = oEdition.saveRepxSql(UnitOfWork1, oEdition.edi_cheminFichier)
                                 ' -1 means nothing was stored. The file is then left in place and
                                 ' tried again on the next run.
                                 If codeFichier <> -1 Then
-                                    clobObj.fic_code = codeFichier
+                                    oEdition.fic_code = codeFichier
                                     ' Renaming to .bak keeps the next run's File.Exists check from
                                     ' importing it twice. File.Move throws if the .bak name
                                     ' already exists, and that ends the whole run through the
                                     ' Catch.
-                                    File.Move(clobObj.edi_cheminFichier, clobObj.edi_cheminFichier & ".bak")
+                                    File.Move(oEdition.edi_cheminFichier, oEdition.edi_cheminFichier & ".bak")
                                     UnitOfWork1.CommitChanges()
                                 End If
 
@@ -164,23 +164,23 @@ Public Class RalnonoFichierPartage
                         HashList2.Add(prmItem.prm_code)
                     Next
                     For I As Integer = 0 To HashList2.Count - 1
-                        Dim clobObj As PARAM_GRILLE = UnitOfWork1.FindObject(Of PARAM_GRILLE)(New DevExpress.Data.Filtering.BinaryOperator("prm_code", HashList2.Item(I)))
-                        If Not IsNothing(clobObj) Then
+                        Dim oParamGrille As PARAM_GRILLE = UnitOfWork1.FindObject(Of PARAM_GRILLE)(New DevExpress.Data.Filtering.BinaryOperator("prm_code", HashList2.Item(I)))
+                        If Not IsNothing(oParamGrille) Then
                             ' prm_fichier is relative to the parametrage folder.
-                            Dim cheminFichier As String = IO.Path.Combine(chemin, clobObj.prm_fichier)
+                            Dim cheminFichier As String = IO.Path.Combine(chemin, oParamGrille.prm_fichier)
                             If File.Exists(cheminFichier) Then
                                 ' The FICHIER row is committed before saveFichierSql so that the
                                 ' row already exists in the database. Version 0 marks a first
                                 ' import.
                                 Dim fic As New ZenvaLin.ORDER.FICHIER(UnitOfWork1)
-                                fic.fic_nom = clobObj.prm_nom
+                                fic.fic_nom = oParamGrille.prm_nom
                                 fic.fic_type = ZenvaLin.ORDER.FICHIER.TypeFichier.TypeParamGrille
                                 fic.fic_version = 0
                                 fic.fic_user = GlobCodeUtilisateur
                                 UnitOfWork1.CommitChanges()
                                 codeFichier = fic.saveFichierSql(UnitOfWork1, cheminFichier, ZenvaLin.ORDER.FICHIER.TypeFichier.TypeParamGrille)
                                 If codeFichier <> -1 Then
-                                    clobObj.fic_code = codeFichier
+                                    oParamGrille.fic_code = codeFichier
                                     File.Move(cheminFichier, cheminFichier & ".bak")
                                     UnitOfWork1.CommitChanges()
                                 Else
@@ -207,18 +207,18 @@ Public Class RalnonoFichierPartage
                 End If
 
                 Using collid As New DevExpress.Xpo.XPCollection(Of ZenvaLin.ORDER.SITE)(UnitOfWork1)
-                    For Each sitemvt In collid
-                        If IO.File.Exists(sitemvt.sit_CheminImage) Then
+                    For Each oSite In collid
+                        If IO.File.Exists(oSite.sit_CheminImage) Then
                             ' Site logos are named "LOGOSITE" plus sit_code. Example: site 3 gives
                             ' "LOGOSITE3".
-                            Dim fic As ORDER.FICHIER = UnitOfWork1.FindObject(Of ZenvaLin.ORDER.FICHIER)(New DevExpress.Data.Filtering.BinaryOperator("fic_nom", "LOGOSITE" & sitemvt.sit_code))
+                            Dim fic As ORDER.FICHIER = UnitOfWork1.FindObject(Of ZenvaLin.ORDER.FICHIER)(New DevExpress.Data.Filtering.BinaryOperator("fic_nom", "LOGOSITE" & oSite.sit_code))
                             If IsNothing(fic) Then
                                 fic = New ZenvaLin.ORDER.FICHIER(UnitOfWork1)
-                                fic.fic_nom = "LOGOSITE" & sitemvt.sit_code
+                                fic.fic_nom = "LOGOSITE" & oSite.sit_code
                                 fic.fic_type = ZenvaLin.ORDER.FICHIER.TypeFichier.TypeLogo
                                 UnitOfWork1.CommitChanges()
                             End If
-                            codeFichierVieux = fic.saveFichierSql(UnitOfWork1, sitemvt.sit_CheminImage, ZenvaLin.ORDER.FICHIER.TypeFichier.TypeLogo)
+                            codeFichierVieux = fic.saveFichierSql(UnitOfWork1, oSite.sit_CheminImage, ZenvaLin.ORDER.FICHIER.TypeFichier.TypeLogo)
                         End If
                     Next
                 End Using

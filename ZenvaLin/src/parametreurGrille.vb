@@ -206,20 +206,20 @@ Public Class parametreurGrille
         Dim colUser = New BinaryOperator("prm_user", Environment.UserName)
         Dim colDefaut = New BinaryOperator("prm_defaut", True)
 
-        Dim pacsParamDefaut = uow.FindObject(Of PARAM_GRILLE)(CriteriaOperator.And(colFenetre, colUser, colDefaut))
-        If Not pacsParamDefaut Is Nothing Then
+        Dim paramDefaut = uow.FindObject(Of PARAM_GRILLE)(CriteriaOperator.And(colFenetre, colUser, colDefaut))
+        If Not paramDefaut Is Nothing Then
             Dim chemin = Ralnono.Core.cheminParametrage.getCheminParametrage()
             Try
                 ' A fic_code of 0 means the layout is an XML file under the settings path. Any
                 ' other value names a shared file fetched as "P" followed by the code.
-                If pacsParamDefaut.fic_code = 0 Then
-                    gridview.RestoreLayoutFromXml(chemin & pacsParamDefaut.prm_fichier)
+                If paramDefaut.fic_code = 0 Then
+                    gridview.RestoreLayoutFromXml(chemin & paramDefaut.prm_fichier)
                 Else
-                    gridview.RestoreLayoutFromStream(RalnonoFichierPartage.GetMemoryStream("P" & pacsParamDefaut.fic_code))
+                    gridview.RestoreLayoutFromStream(RalnonoFichierPartage.GetMemoryStream("P" & paramDefaut.fic_code))
                 End If
                 ' This is set only after a successful restore, so a failure keeps the previous
                 ' current layout.
-                curParamGrille = pacsParamDefaut.prm_code
+                curParamGrille = paramDefaut.prm_code
             Catch ex As Exception
                 XtraMessageBox.Show(ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Try
@@ -305,23 +305,23 @@ Public Class parametreurGrille
                 Dim xpparam = uow.FindObject(Of PARAM_GRILLE)(New DevExpress.Data.Filtering.BinaryOperator("prm_code", curParamGrille))
                 ' The Tag is the prm_code set when the menu was built. If no row matches, the
                 ' click does nothing.
-                Dim pacsParamApply = uow.FindObject(Of PARAM_GRILLE)(New DevExpress.Data.Filtering.BinaryOperator("prm_code", b.Tag))
-                If Not pacsParamApply Is Nothing Then
+                Dim paramChoisi = uow.FindObject(Of PARAM_GRILLE)(New DevExpress.Data.Filtering.BinaryOperator("prm_code", b.Tag))
+                If Not paramChoisi Is Nothing Then
                     Try
                         If Not xpparam Is Nothing Then
                             xpparam.remettreLignesBase(uow)
                         End If
-                        If pacsParamApply.fic_code <> 0 Then
-                            gridview.RestoreLayoutFromStream(RalnonoFichierPartage.GetMemoryStream("P" & pacsParamApply.fic_code))
+                        If paramChoisi.fic_code <> 0 Then
+                            gridview.RestoreLayoutFromStream(RalnonoFichierPartage.GetMemoryStream("P" & paramChoisi.fic_code))
                         Else
                             ' A missing local file is skipped without a message, yet
                             ' curParamGrille still moves to the chosen layout.
-                            If IO.File.Exists(chemin & pacsParamApply.prm_fichier) Then
-                                gridview.RestoreLayoutFromXml(chemin & pacsParamApply.prm_fichier)
+                            If IO.File.Exists(chemin & paramChoisi.prm_fichier) Then
+                                gridview.RestoreLayoutFromXml(chemin & paramChoisi.prm_fichier)
                             End If
                         End If
 
-                        curParamGrille = pacsParamApply.prm_code
+                        curParamGrille = paramChoisi.prm_code
                         ' Rebuilding the menu moves the current-layout image to the chosen entry.
                         If IsNothing(DDB) <> True Then
                             MAJMenuParamGrille()

@@ -12,8 +12,8 @@ Namespace Ralnono.Lexiquelocal
 
             Dim obj As LexiqueTerme
 
-            Dim vViewPriceList As New DevExpress.Xpo.XPView(vUow, GetType(LEXIQUE))
-            vViewPriceList.Properties.AddRange(New DevExpress.Xpo.ViewProperty() _
+            Dim vViewLexique As New DevExpress.Xpo.XPView(vUow, GetType(LEXIQUE))
+            vViewLexique.Properties.AddRange(New DevExpress.Xpo.ViewProperty() _
                  {
                      New DevExpress.Xpo.ViewProperty("lex_champ", DevExpress.Xpo.SortDirection.None, "[lex_champ]", False, True),
                      New DevExpress.Xpo.ViewProperty("lex_LibelleClair", DevExpress.Xpo.SortDirection.None, "[lex_LibelleClair]", False, True),
@@ -24,18 +24,18 @@ Namespace Ralnono.Lexiquelocal
             ' Cleared first so that calling initColl again rebuilds the whole lookup instead of
             ' adding to it.
             MyColl.Clear()
-            For i = 0 To vViewPriceList.Count - 1
+            For i = 0 To vViewLexique.Count - 1
                 ' Keys are upper-cased, so the first row for a field wins. Later rows whose names
                 ' differ only by case are skipped.
-                If Not MyColl.ContainsKey(vViewPriceList(i)("lex_champ").ToString.ToUpper) Then
+                If Not MyColl.ContainsKey(vViewLexique(i)("lex_champ").ToString.ToUpper) Then
                     obj = New LexiqueTerme
 
                     ' NomChamp keeps the database casing; only the dictionary key is upper-cased.
-                    obj.NomChamp = vViewPriceList(i)("lex_champ").ToString
-                    obj.NomClair = vViewPriceList(i)("lex_LibelleClair").ToString
-                    obj.Description = vViewPriceList(i)("lex_Description").ToString
-                    obj.typechamp = vViewPriceList(i)("lex_typechamp").ToString
-                    MyColl.Add(vViewPriceList(i)("lex_champ").ToString.ToUpper, obj)
+                    obj.NomChamp = vViewLexique(i)("lex_champ").ToString
+                    obj.NomClair = vViewLexique(i)("lex_LibelleClair").ToString
+                    obj.Description = vViewLexique(i)("lex_Description").ToString
+                    obj.typechamp = vViewLexique(i)("lex_typechamp").ToString
+                    MyColl.Add(vViewLexique(i)("lex_champ").ToString.ToUpper, obj)
                 End If
             Next
             Debug.Print("fin lexique:" & Now.ToString)

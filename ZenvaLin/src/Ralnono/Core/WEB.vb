@@ -21,10 +21,10 @@ Public Class Web
     End Function
 
     Public Shared Function IsNetworkConnected() As Boolean
-        Dim bUdpKill As Boolean = False
+        Dim bConnecte As Boolean = False
         ' The adapter query is skipped when Windows reports no network at all.
         If System.Windows.Forms.SystemInformation.Network = True Then
-            bUdpKill = False
+            bConnecte = False
             Using searcher As New System.Management.ManagementObjectSearcher("SELECT NetConnectionStatus FROM Win32_NetworkAdapter")
                 Using results As System.Management.ManagementObjectCollection = searcher.Get()
                     For Each manOb As System.Management.ManagementObject In results
@@ -32,7 +32,7 @@ Public Class Web
                         If (Not (manOb.Item("NetConnectionStatus") Is Nothing)) Then
                             ' One adapter with status 2 is enough to return True.
                             If (Convert.ToInt32(manOb.Item("NetConnectionStatus")) = 2) Then
-                                bUdpKill = True
+                                bConnecte = True
                                 Exit For
                             End If
                         End If
@@ -40,7 +40,7 @@ Public Class Web
                 End Using
             End Using
         End If
-        Return bUdpKill
+        Return bConnecte
     End Function
 
 End Class

@@ -111,7 +111,7 @@ Public Class PARAM_GRILLE
             For Each gcol In gridv.Columns
                 ' An UnboundType of 0 is the Bound value. Any other unbound type marks the line as
                 ' unbound.
-                If gcol.UnboundType = 0 Then isBound = False Else isBound = True
+                If gcol.UnboundType = DevExpress.Data.UnboundColumnType.Bound Then isBound = False Else isBound = True
                 ' Columns are matched by GridColumn.Name, not FieldName. Renaming a column's Name
                 ' creates a new line and leaves the old one in place.
                 criteritmp = New DevExpress.Data.Filtering.BinaryOperator("prl_colonne", gcol.Name)

@@ -361,24 +361,24 @@ Public Class ParametreurReport
                         Case 110
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Aperçu Avoir")
                             If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
-                        Case 50
+                        Case SuiviProdEnum.TypeDoc.Ticket
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Ticket")
                             If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Ticket"
 
-                        Case 90
+                        Case SuiviProdEnum.TypeDoc.Article
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Fiche article")
                             If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Article"
-                        Case 40
+                        Case SuiviProdEnum.TypeDoc.Etiquette
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Etiquette par commande et par article")
                             If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Etiquette"
-                        Case 105
+                        Case SuiviProdEnum.TypeDoc.PreparationArticle
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Préparation par article")
                             If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Prepa Art"
-                        Case 109
+                        Case SuiviProdEnum.TypeDoc.PreparationBarquette
                             ' Barquette and laboratory entries exist only when the matching
                             ' DOSSIER option is on, as in the stored-layout branch.
                             If odossier.soc_optBarquettage Then
@@ -389,15 +389,15 @@ Public Class ParametreurReport
                                 item1 = Nothing
                             End If
 
-                        Case 106
+                        Case SuiviProdEnum.TypeDoc.PreparationCde
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Préparation par commande")
                             If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Prepa CDE"
-                        Case 107
+                        Case SuiviProdEnum.TypeDoc.PreparationClient
                             item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Préparation par client")
                             If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
                             item1.Tag = "Prepa Client"
-                        Case 108
+                        Case SuiviProdEnum.TypeDoc.PreparationLabo
                             If odossier.soc_optionLabo Then
                                 item1 = New DevExpress.XtraBars.BarButtonItem(barManager, "Préparation par laboratoire")
                                 If Not IsNothing(m_imagecollection) Then item1.ImageOptions.SvgImage = m_imagecollection(4)
@@ -465,7 +465,7 @@ Public Class ParametreurReport
             ' Mail is offered only for a single piece with no preparation filter and not for
             ' article sheets (type 90). Each of the three constructor paths that set these fields
             ' therefore hides the entry.
-            If Not m_EstListeCommande And IsNothing(m_filtrePrepa) And m_typeDoc <> 90 Then
+            If Not m_EstListeCommande And IsNothing(m_filtrePrepa) And m_typeDoc <> SuiviProdEnum.TypeDoc.Article Then
                 Dim item3 As DevExpress.XtraBars.BarButtonItem = New DevExpress.XtraBars.BarButtonItem(barManager, "Envoi par mail", 5)
                 If Not IsNothing(m_imagecollection) Then item3.ImageOptions.SvgImage = m_imagecollection(5)
                 If Not IsNothing(DDB) Then
@@ -547,11 +547,11 @@ Public Class ParametreurReport
                                         Case "Ticket"
                                             ' Tags set by initButton map to fixed type codes.
                                             ' Untagged or unknown tags fall back to m_typeDoc.
-                                            ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, 50, m_codePiece, False, m_ListeCodePiece, item.Caption, fenOrigine, "", False)
+                                            ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, SuiviProdEnum.TypeDoc.Ticket, m_codePiece, False, m_ListeCodePiece, item.Caption, fenOrigine, "", False)
                                         Case "Etiquette - 105mm-57mm"
-                                            ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, 40, m_codePiece, False, m_ListeCodePiece, item.Caption, fenOrigine, "", False)
+                                            ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, SuiviProdEnum.TypeDoc.Etiquette, m_codePiece, False, m_ListeCodePiece, item.Caption, fenOrigine, "", False)
                                         Case "Etiquette - 100mm-76mm"
-                                            ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, 40, m_codePiece, False, m_ListeCodePiece, item.Caption, fenOrigine, "", False)
+                                            ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, SuiviProdEnum.TypeDoc.Etiquette, m_codePiece, False, m_ListeCodePiece, item.Caption, fenOrigine, "", False)
                                         Case Else
                                             ZenvaLin.Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, m_typeDoc, m_codePiece, False, m_ListeCodePiece, item.Caption, fenOrigine, "", False)
                                     End Select
@@ -573,7 +573,7 @@ Public Class ParametreurReport
                 If item.Caption = "Envoi par mail" Then
                     estMail = True
                 End If
-                If m_typeDoc = 90 Then
+                If m_typeDoc = SuiviProdEnum.TypeDoc.Article Then
                     Dim OkArticle As Boolean = False
                     ' Confirmation only above one article. With m_totalArt of 0 or 1 the sheets
                     ' print directly, and with 25 the question reads "Voulez-vous imprimer les 25

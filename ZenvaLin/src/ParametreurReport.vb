@@ -496,7 +496,7 @@ Public Class ParametreurReport
     Private Sub barManager_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         Dim xpview As XPView = Nothing
         Dim myString As String = ""
-        Dim ocreatedEdition As EDITION
+        Dim oEdition As EDITION
         Dim estMail As Boolean = False
         Dim estImprimer As Boolean = False
 
@@ -523,21 +523,21 @@ Public Class ParametreurReport
                                 ' For the print entry, the layout is chosen through choixEdition.
                                 ' Any other entry's caption is itself a layout name.
                                 If estImprimer Then
-                                    ocreatedEdition = choixEdition()
-                                    If Not IsNothing(ocreatedEdition) Then
+                                    oEdition = choixEdition()
+                                    If Not IsNothing(oEdition) Then
                                         ' The wait cursor set above is reset only after this
                                         ' branch, inside the DOSSIER check.
-                                        Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, ocreatedEdition.edi_typeEdition, m_codePiece,
-                                                                                 False, m_ListeCodePiece, ocreatedEdition.edi_nomEdition, fenOrigine, "", estImprimer)
+                                        Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, oEdition.edi_typeEdition, m_codePiece,
+                                                                                 False, m_ListeCodePiece, oEdition.edi_nomEdition, fenOrigine, "", estImprimer)
                                     End If
                                 Else
                                     ' The layout is found by name alone, with no weight-management
                                     ' or workstation filter. Two layouts sharing a name resolve to
                                     ' whichever one FindObject returns. If none is found, nothing
                                     ' is printed and no message is shown.
-                                    ocreatedEdition = uow.FindObject(Of EDITION)(New BinaryOperator("edi_nomEdition", item.Caption))
-                                    If Not IsNothing(ocreatedEdition) Then
-                                        Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, ocreatedEdition.edi_typeEdition, m_codePiece,
+                                    oEdition = uow.FindObject(Of EDITION)(New BinaryOperator("edi_nomEdition", item.Caption))
+                                    If Not IsNothing(oEdition) Then
+                                        Ralnono.Core.Imprimer.ImprimerMultiDocument(uow, oEdition.edi_typeEdition, m_codePiece,
                                                                      False, m_ListeCodePiece, item.Caption, fenOrigine, "", False)
                                     End If
                                 End If

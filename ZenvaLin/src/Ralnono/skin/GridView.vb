@@ -55,7 +55,7 @@ Namespace Ralnono.skin
                 ' Touch mode rows are 30 here but 50 in GridFilter, and 25 in both otherwise.
                 mygrd.RowHeight = 30
             Else
-                mygrd.RowHeight = 25
+                mygrd.RowHeight = CstRowHeight
             End If
             mygrd.OptionsView.GroupFooterShowMode = GroupFooterShowMode.VisibleAlways
             mygrd.OptionsView.NewItemRowPosition = NewItemRowPosition.None
@@ -117,7 +117,7 @@ Namespace Ralnono.skin
             If GlobTactile Then
                 mygrd.RowHeight = 50
             Else
-                mygrd.RowHeight = 25
+                mygrd.RowHeight = CstRowHeight
             End If
             mygrd.OptionsView.GroupFooterShowMode = GroupFooterShowMode.VisibleAlways
             ' New rows are entered at the bottom here, while the banded grid puts them at the top.

@@ -48,11 +48,11 @@ Module ModTraitement
             XpvDispo.AddProperty("QteDispo", "Sum(dol_quantitesigne)", False, True)
             XpvDispo.AddProperty("PoidsDispo", "Sum(dol_poidssigne)", False, True)
             XpvDispo.Criteria = filterTmp
-            Dim fieldName As String
+            Dim codeArticle As String
             Dim i As Integer
             For i = 0 To XpvDispo.Count - 1
-                fieldName = XpvDispo(i)("art_code")?.art_code
-                Diagnostics.Debug.Print(fieldName)
+                codeArticle = XpvDispo(i)("art_code")?.art_code
+                Diagnostics.Debug.Print(codeArticle)
                 ' A zero net quantity skips the row, so its weight stays at zero even if the
                 ' weights do not cancel.
                 If Not CDbl(XpvDispo(i)("QteDispo")) = 0 Then
@@ -76,11 +76,11 @@ Module ModTraitement
             XpvApprov.AddProperty("PoidsAppro", "Sum(dol_poidssigne)", False, True)
             ' Same sums as above, limited to documents of type 10.
             XpvApprov.Criteria = CriteriaOperator.And(filterTmp, New BinaryOperator("doe_type", 10))
-            Dim fieldNameAppro As String
+            Dim codeArticleAppro As String
             Dim iAppro As Integer
             For iAppro = 0 To XpvApprov.Count - 1
-                fieldNameAppro = XpvApprov(iAppro)("art_code")?.art_code
-                Diagnostics.Debug.Print(fieldNameAppro)
+                codeArticleAppro = XpvApprov(iAppro)("art_code")?.art_code
+                Diagnostics.Debug.Print(codeArticleAppro)
                 If Not CDbl(XpvApprov(iAppro)("QteAppro")) = 0 Then
                     xpcArticles.Filter = New BinaryOperator("art_code", XpvApprov(iAppro)("art_code"))
                     If xpcArticles.Count = 1 Then
@@ -98,11 +98,11 @@ Module ModTraitement
             xpvVente.AddProperty("PoidsVente", "Sum(dol_poidssigne)", False, True)
             ' Same sums, limited to documents of type 20.
             xpvVente.Criteria = CriteriaOperator.And(filterTmp, New BinaryOperator("doe_type", 20))
-            Dim fieldNameVente As String
+            Dim codeArticleVente As String
             Dim iVente As Integer
             For iVente = 0 To xpvVente.Count - 1
-                fieldNameVente = xpvVente(iVente)("art_code")?.art_code
-                Debug.Print(fieldNameVente)
+                codeArticleVente = xpvVente(iVente)("art_code")?.art_code
+                Debug.Print(codeArticleVente)
                 If Not CDbl(xpvVente(iVente)("QteVente")) = 0 Then
                     xpcArticles.Filter = New BinaryOperator("art_code", xpvVente(iVente)("art_code"))
                     If xpcArticles.Count = 1 Then

@@ -86,16 +86,16 @@ Namespace Ralnono.Core
 
         Public Shared Function NumAutoDoc(uow As UnitOfWork, m_dossier As DOSSIER, m_typedoc As Integer, oSite As SITE) As String
 
-            Dim m_ldoc As String = ""
+            Dim pieceMax As String = ""
             Dim prefix As String = ""
             Dim longPref As Integer = 0
-            Dim xpVxBL As XPView = New XPView(uow, GetType(DOCENTETE)) 'DECLA
+            Dim xpVxDoc As XPView = New XPView(uow, GetType(DOCENTETE)) 'DECLA
 
             Try
-                xpVxBL.AddProperty("Commande", "doe_piece", False, True, SortDirection.Descending) 'DECLA
-                xpVxBL.AddProperty("Type", "dot_code") 'DECLA
-                xpVxBL.AddProperty("doe_piece", "doe_piece")
-                xpVxBL.Sorting.Add(New SortProperty("doe_piece", DevExpress.Xpo.DB.SortingDirection.Descending))
+                xpVxDoc.AddProperty("Commande", "doe_piece", False, True, SortDirection.Descending) 'DECLA
+                xpVxDoc.AddProperty("Type", "dot_code") 'DECLA
+                xpVxDoc.AddProperty("doe_piece", "doe_piece")
+                xpVxDoc.Sorting.Add(New SortProperty("doe_piece", DevExpress.Xpo.DB.SortingDirection.Descending))
 
 
                 ' Order of rules: a SITE_NUMAUTO entry for this site and document type wins, then
@@ -104,23 +104,23 @@ Namespace Ralnono.Core
                     If Not IsNothing(oSite) Then
                         Dim oSiteCfg = uow.FindObject(Of SITE_NUMAUTO)(CriteriaOperator.And(New BinaryOperator("sit_code", oSite), New BinaryOperator("dot_code", m_typedoc)))
                         If Not IsNothing(oSiteCfg) Then
-                            prefix = PrefixNumAutoSite(oSiteCfg, uow, m_ldoc, longPref)
+                            prefix = PrefixNumAutoSite(oSiteCfg, uow, pieceMax, longPref)
                             ' Filtering on the exact length keeps the descending text sort in step
                             ' with numeric order; a shorter or longer piece with the same prefix
                             ' could otherwise come first.
-                            xpVxBL.Criteria = CriteriaOperator.Parse("Len(doe_piece) = ? AND doe_piece LIKE ?", longPref, prefix & "%")
-                            xpVxBL.TopReturnedRecords = 10
-                            Return NumAuto(prefix, uow, xpVxBL, "Commande")
+                            xpVxDoc.Criteria = CriteriaOperator.Parse("Len(doe_piece) = ? AND doe_piece LIKE ?", longPref, prefix & "%")
+                            xpVxDoc.TopReturnedRecords = 10
+                            Return NumAuto(prefix, uow, xpVxDoc, "Commande")
                         End If
                     End If
                 End If
 
                 If m_dossier.soc_numerotationAutoPerso Then
-                    prefix = PrefixNumAuto(m_typedoc, uow, m_ldoc, longPref)
+                    prefix = PrefixNumAuto(m_typedoc, uow, pieceMax, longPref)
 
-                    xpVxBL.Criteria = CriteriaOperator.Parse("Len(doe_piece) = ? AND doe_piece LIKE ?", longPref, prefix & "%")
-                    xpVxBL.TopReturnedRecords = 10
-                    Return NumAuto(prefix, uow, xpVxBL, "Commande")
+                    xpVxDoc.Criteria = CriteriaOperator.Parse("Len(doe_piece) = ? AND doe_piece LIKE ?", longPref, prefix & "%")
+                    xpVxDoc.TopReturnedRecords = 10
+                    Return NumAuto(prefix, uow, xpVxDoc, "Commande")
                 Else
                     ' Fixed prefixes followed by the last two digits of the current year; type
                     ' codes not listed use the DEVIS series.
@@ -128,66 +128,66 @@ Namespace Ralnono.Core
                         Case 10
 
                             prefix = "ACHAT" & Mid(Now.Year.ToString, 3)
-                            xpVxBL.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
-                            xpVxBL.TopReturnedRecords = 10
+                            xpVxDoc.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
+                            xpVxDoc.TopReturnedRecords = 10
                             ' With no piece in this series yet, the prefix becomes the full first
                             ' number, which NumAuto returns unchanged.
-                            If xpVxBL.Count = 0 Then
+                            If xpVxDoc.Count = 0 Then
                                 prefix = "ACHAT" & Mid(Now.Year.ToString, 3) & "00001"
                             End If
-                            Return NumAuto(prefix, uow, xpVxBL, "Commande")
+                            Return NumAuto(prefix, uow, xpVxDoc, "Commande")
 
 
                         Case 20
 
                             prefix = "CDE" & Mid(Now.Year.ToString, 3)
-                            xpVxBL.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
-                            xpVxBL.TopReturnedRecords = 10
-                            If xpVxBL.Count = 0 Then
+                            xpVxDoc.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
+                            xpVxDoc.TopReturnedRecords = 10
+                            If xpVxDoc.Count = 0 Then
                                 prefix = "CDE" & Mid(Now.Year.ToString, 3) & "00001"
                             End If
-                            Return NumAuto(prefix, uow, xpVxBL, "Commande")
+                            Return NumAuto(prefix, uow, xpVxDoc, "Commande")
 
 
                         Case 70
 
                             prefix = "APP" & Mid(Now.Year.ToString, 3)
-                            xpVxBL.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
-                            xpVxBL.TopReturnedRecords = 10
-                            If xpVxBL.Count = 0 Then
+                            xpVxDoc.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
+                            xpVxDoc.TopReturnedRecords = 10
+                            If xpVxDoc.Count = 0 Then
                                 prefix = "APP" & Mid(Now.Year.ToString, 3) & "00001"
                             End If
-                            Return NumAuto(prefix, uow, xpVxBL, "Commande")
+                            Return NumAuto(prefix, uow, xpVxDoc, "Commande")
 
                         Case 100
 
                             prefix = "FAC" & Mid(Now.Year.ToString, 3)
-                            xpVxBL.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
-                            xpVxBL.TopReturnedRecords = 10
-                            If xpVxBL.Count = 0 Then
+                            xpVxDoc.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
+                            xpVxDoc.TopReturnedRecords = 10
+                            If xpVxDoc.Count = 0 Then
                                 prefix = "FAC" & Mid(Now.Year.ToString, 3) & "00001"
                             End If
-                            Return NumAuto(prefix, uow, xpVxBL, "Commande")
+                            Return NumAuto(prefix, uow, xpVxDoc, "Commande")
 
                         Case 110 ' Avoir
 
                             prefix = "AV" & Mid(Now.Year.ToString, 3)
-                            xpVxBL.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
-                            xpVxBL.TopReturnedRecords = 10
-                            If xpVxBL.Count = 0 Then
+                            xpVxDoc.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
+                            xpVxDoc.TopReturnedRecords = 10
+                            If xpVxDoc.Count = 0 Then
                                 prefix = "AV" & Mid(Now.Year.ToString, 3) & "00001"
                             End If
-                            Return NumAuto(prefix, uow, xpVxBL, "Commande")
+                            Return NumAuto(prefix, uow, xpVxDoc, "Commande")
 
                         Case Else
 
                             prefix = "DEVIS" & Mid(Now.Year.ToString, 3)
-                            xpVxBL.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
-                            xpVxBL.TopReturnedRecords = 10
-                            If xpVxBL.Count = 0 Then
+                            xpVxDoc.Criteria = New BinaryOperator("doe_piece", prefix & "%", BinaryOperatorType.Like)
+                            xpVxDoc.TopReturnedRecords = 10
+                            If xpVxDoc.Count = 0 Then
                                 prefix = "DEVIS" & Mid(Now.Year.ToString, 3) & "00001"
                             End If
-                            Return NumAuto(prefix, uow, xpVxBL, "Commande")
+                            Return NumAuto(prefix, uow, xpVxDoc, "Commande")
 
 
                     End Select

@@ -30,7 +30,7 @@ Public Class XDateADate
         Dim critDeb As CriteriaOperator = Nothing
         Dim critFin As CriteriaOperator = Nothing
 
-        Dim critCloture As CriteriaOperator = New BinaryOperator("dot_code", m_typeDoc)
+        Dim critTypeDoc As CriteriaOperator = New BinaryOperator("dot_code", m_typeDoc)
 
         Try
 
@@ -60,7 +60,7 @@ Public Class XDateADate
 
             End If
 
-            listDoc.Criteria = CriteriaOperator.And(critDeb, critFin, critCloture)
+            listDoc.Criteria = CriteriaOperator.And(critDeb, critFin, critTypeDoc)
 
 
             If listDoc.Count > 0 Then
@@ -110,7 +110,7 @@ Public Class XDateADate
         Dim critDeb As CriteriaOperator = Nothing
         Dim critFin As CriteriaOperator = Nothing
 
-        Dim critCloture As CriteriaOperator = New BinaryOperator("dot_code", m_typeDoc)
+        Dim critTypeDoc As CriteriaOperator = New BinaryOperator("dot_code", m_typeDoc)
 
         Try
 
@@ -140,7 +140,7 @@ Public Class XDateADate
 
             End If
 
-            listDoc.Criteria = CriteriaOperator.And(critDeb, critFin, critCloture)
+            listDoc.Criteria = CriteriaOperator.And(critDeb, critFin, critTypeDoc)
 
             If listDoc.Count > 0 Then
 

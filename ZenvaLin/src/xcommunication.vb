@@ -106,11 +106,11 @@ Public Class XCommunication
                 ' in the list, so a client shows in only one grid. The base filter repeats the
                 ' designer CriteriaString and must stay identical to it.
                 XpCollClientSelec.Criteria = New DevExpress.Data.Filtering.InOperator("cli_code", listeCodeClientSelect)
-                Dim cri_in As DevExpress.Data.Filtering.CriteriaOperator = New DevExpress.Data.Filtering.NotOperator(New DevExpress.Data.Filtering.InOperator("cli_code", listeCodeClientSelect))
+                Dim cri_not As DevExpress.Data.Filtering.CriteriaOperator = New DevExpress.Data.Filtering.NotOperator(New DevExpress.Data.Filtering.InOperator("cli_code", listeCodeClientSelect))
                 Dim cri_critere As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.And(New DevExpress.Data.Filtering.BinaryOperator("cli_portable", "", DevExpress.Data.Filtering.BinaryOperatorType.NotEqual),
                                                                                                                                New DevExpress.Data.Filtering.BinaryOperator("cli_refusSMS", False))
 
-                XpCollClient.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(cri_critere, cri_in)
+                XpCollClient.Criteria = DevExpress.Data.Filtering.CriteriaOperator.And(cri_critere, cri_not)
             End If
             ' The left selection is cleared even when the limit refuses the add.
             GrvClient.ClearSelection()

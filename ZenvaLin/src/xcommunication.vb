@@ -377,7 +377,7 @@ Public Class XCommunication
         Try
             Ralnono.Core.waitForm.ShowWait(Me, String.Empty)
             Dim messagingservice As New com.esendex.sdk.messaging.MessagingService(loginSms, mdpSms)
-            Dim message As com.esendex.sdk.messaging.MessagingResult
+            Dim resultatEnvoi As com.esendex.sdk.messaging.MessagingResult
 
             Dim oClient As ORDER.CLIENT
 
@@ -395,9 +395,9 @@ Public Class XCommunication
                 idClient = TabPortable(i, 0)
                 ' Rejected numbers are not sent, recorded or counted.
                 If Not IsNothing(numEtendu) Then
-                    Dim message2 As New com.esendex.sdk.messaging.SmsMessage(numEtendu, messageTxt, odossier.soc_identifiantSMS)
-                    message2.Originator = odossier.soc_nomSMS
-                    message = messagingservice.SendMessage(message2)
+                    Dim smsAEnvoyer As New com.esendex.sdk.messaging.SmsMessage(numEtendu, messageTxt, odossier.soc_identifiantSMS)
+                    smsAEnvoyer.Originator = odossier.soc_nomSMS
+                    resultatEnvoi = messagingservice.SendMessage(smsAEnvoyer)
 
                     oClient = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New DevExpress.Data.Filtering.BinaryOperator("cli_code", idClient))
                     If Not IsNothing(oClient) Then

@@ -38,9 +38,8 @@ Public Class XCommunication
     End Sub
 
     Private Sub Memo_Sms_EditValueChanging(sender As Object, e As DevExpress.XtraEditors.Controls.ChangingEventArgs) Handles Memo_Sms.EditValueChanging
-        Dim quantite = Memo_Sms.Properties.MaxLength
         ' MaxLength is 159 in the designer, so the caption reads, for example, "42/159".
-        LayoutControlGroup4.Text = "SMS : (160 caractères minimum) " & vbCrLf & "Nombre total de caractère : " & Memo_Sms.Text.Length & "/" & quantite
+        LayoutControlGroup4.Text = "SMS : (160 caractères minimum) " & vbCrLf & "Nombre total de caractère : " & Memo_Sms.Text.Length & "/" & Memo_Sms.Properties.MaxLength
     End Sub
 
     Private Sub Spl_Quitter_Click(sender As Object, e As EventArgs) Handles Spl_Quitter.Click
@@ -409,7 +408,7 @@ Public Class XCommunication
                         SmsLigne.smsl_message = messageTxt
                         ' The gateway batch id is the only link from the stored line to the sent
                         ' message.
-                        SmsLigne.smsl_idSms = message.BatchId.ToString
+                        SmsLigne.smsl_idSms = resultatEnvoi.BatchId.ToString
                         UnitOfWork1.CommitChanges()
                     End If
 

@@ -728,23 +728,23 @@ Public Class XPaveTactil
     End Function
 
     Public Sub majQteViaPortion()
-        Dim qte As Decimal = 0
-        Dim pcb As Decimal = 0
         Dim Nbportion As Decimal = 0
+        Dim pcb As Decimal = 0
+        Dim qte As Decimal = 0
         Try
             ' Convert.ToDecimal returns 0 for Nothing but throws on text it cannot parse. In that
             ' case the exception is logged and the quantity is left unchanged.
-            qte = Convert.ToDecimal(TxtQtePortion.EditValue)
+            Nbportion = Convert.ToDecimal(TxtQtePortion.EditValue)
             pcb = Convert.ToDecimal(TxtPcb.EditValue)
             If pcb > 0 Then
                 ' Portions are divided back into quantity, e.g. 12 / 6 = 2. With pcb at 0 or
                 ' below, the quantity becomes 0.
-                Nbportion = qte / pcb
+                qte = Nbportion / pcb
             End If
 
             ' Setting the quantity in code raises EditValueChanging but not Validated, so the two
             ' conversions do not call each other back and forth.
-            TextQte.EditValue = Nbportion
+            TextQte.EditValue = qte
 
 
         Catch ex As Exception

@@ -35,10 +35,10 @@ Public Class XDocStatut
 
             If (e.Button.ButtonType = DevExpress.XtraEditors.NavigatorButtonType.Remove) Then
                 If XtraMessageBox.Show("Etes-vous sûr de vouloir supprimer cette élément", "Demande de confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                    Dim currentDoc As XPCollection(Of ORDER.DOCENTETE) = New XPCollection(Of ORDER.DOCENTETE)(UnitOfWork1)
+                    Dim documentsLies As XPCollection(Of ORDER.DOCENTETE) = New XPCollection(Of ORDER.DOCENTETE)(UnitOfWork1)
                     ' Any document header whose doe_statut equals this code blocks the delete.
-                    currentDoc.Criteria = New DevExpress.Data.Filtering.BinaryOperator("doe_statut", currentItem.dst_code)
-                    If currentDoc.Count > 0 Then
+                    documentsLies.Criteria = New DevExpress.Data.Filtering.BinaryOperator("doe_statut", currentItem.dst_code)
+                    If documentsLies.Count > 0 Then
                         XtraMessageBox.Show("Cet élément est en lien avec un ou plusieurs documents (Vente/Achat).", "Suppression", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
                     Else

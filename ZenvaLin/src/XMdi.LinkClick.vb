@@ -341,8 +341,8 @@ Partial Public Class XMdi
                 End If
             Case "NavBarMAJ"
                 If MessageBox.Show("Vous allez quitter l'application. Etes-vous sûr de vouloir mettre à jour votre logiciel?", "Demande de confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                    Dim dxAssM As Assembly = Assembly.GetAssembly(GetType(DevExpress.XtraEditors.TileControl))
-                    Dim dxAssN As AssemblyName = dxAssM.GetName
+                    Dim dxAssembly As Assembly = Assembly.GetAssembly(GetType(DevExpress.XtraEditors.TileControl))
+                    Dim dxAssemblyName As AssemblyName = dxAssembly.GetName
                     Dim urlMaj As String = "http://updates.example/recup/Lumis/MajLogiciel/LumisTraiteur/"
                     System.Diagnostics.Process.Start(urlMaj & "setup_LumisTraiteur.exe")
 

@@ -19,7 +19,7 @@ Public Class XAnalyseDashBoard
         End If
     End Sub
 
-    Private Sub XDashBoardView_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub XAnalyseDashBoard_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The default range is the whole current month.
         Me.DateEdit1.EditValue = DateSerial(Year(Date.Now()), Month(Date.Now()), 1)
         Me.DateEdit2.EditValue = Ralnono.Core.FonctionsDate.GetLastDateOfMonth(Now)

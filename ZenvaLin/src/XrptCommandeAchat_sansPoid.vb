@@ -81,7 +81,7 @@ Partial Public Class XrptCommandeAchat_sansPoid
 
 #Region "BeforePrint"
 
-    Private Sub XrptCommande_BeforePrint(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.BeforePrint
+    Private Sub XrptCommandeAchat_sansPoid_BeforePrint(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.BeforePrint
         ' This only ever hides the barcodes. When the flag is True they keep the visibility set in
         ' the designer.
         If m_ImpCodeBarre = False Then

@@ -36,7 +36,7 @@ Partial Public Class XRUArticle
     ''' Reloading on each activation shows changes made in a product card once this list is focused
     ''' again.
     ''' </summary>
-    Private Sub XArticle_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub XRUArticle_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         XpArticle.Reload()
         Actualiser(BarCheckMiseSommeil.EditValue, BarCompose.EditValue)
 
@@ -53,7 +53,7 @@ Partial Public Class XRUArticle
     End Sub
 
 
-    Private Sub XArticle_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub XRUArticle_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Only products with art_isSupp False are listed.
         XpArticle.Criteria = New DevExpress.Data.Filtering.BinaryOperator("art_isSupp", False)
 

@@ -24,7 +24,7 @@ Public Class XRUClient
   ''' Reloading on every activation brings in changes saved from customer record windows opened from
   ''' this list.
   ''' </summary>
-  Private Sub XClient_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+  Private Sub XRUClient_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
     XpCollClient.Reload()
   End Sub
   ''' <summary>

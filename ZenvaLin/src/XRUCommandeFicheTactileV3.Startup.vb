@@ -432,9 +432,9 @@ Partial Public Class XRUCommandeFicheTactileV3
                 waitForm.ShowWait(Me, String.Empty)
                 ' The schedule opens as a modal dialog keyed by the document code, and the wait
                 ' form is closed once it returns.
-                Dim fEy As New XRUEcheancier(ocom.doe_code)
-                fEy.StartPosition = FormStartPosition.CenterScreen
-                fEy.ShowDialog()
+                Dim frmEcheancier As New XRUEcheancier(ocom.doe_code)
+                frmEcheancier.StartPosition = FormStartPosition.CenterScreen
+                frmEcheancier.ShowDialog()
                 waitForm.CloseWait(Me)
             End If
 

@@ -163,9 +163,9 @@ Public Class XRUEcheancier
     ''' The payment mode is editable only while the focused handle has no row object behind it.
     ''' </summary>
     Private Sub GrvEcheancier_FocusedRowChanged(sender As Object, e As Views.Base.FocusedRowChangedEventArgs) Handles GrvEcheancier.FocusedRowChanged
-        Dim DetA As ORDER.DOCECHEANCIER
-        DetA = GrvEcheancier.GetRow(e.FocusedRowHandle)
-        If Not DetA Is Nothing Then
+        Dim oEcheance As ORDER.DOCECHEANCIER
+        oEcheance = GrvEcheancier.GetRow(e.FocusedRowHandle)
+        If Not oEcheance Is Nothing Then
             colmre_code.OptionsColumn.ReadOnly = True
         Else
             colmre_code.OptionsColumn.ReadOnly = False

@@ -203,8 +203,8 @@ Public Class XRUClient
     Dim s As String
     If IsNothing(GrvwClient.GetFocusedRowCellValue("cli_code")) Then Return
     s = GrvwClient.GetFocusedRowCellValue("cli_code").ToString
-    Dim o1 As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", s))
-    If XtraMessageBox.Show("Voulez-vous supprimer le client " & o1.cli_facintitule & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+    Dim oClient As ORDER.CLIENT = UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", s))
+    If XtraMessageBox.Show("Voulez-vous supprimer le client " & oClient.cli_facintitule & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
       Dim xCol As New XPCollection(Of ORDER.DOCENTETE)(UnitOfWork1)
       xCol.Criteria = New BinaryOperator("doe_tiers", s)
       ' Any order header whose doe_tiers equals this code blocks the deletion; only the first such
@@ -219,7 +219,7 @@ Public Class XRUClient
           Dim xcolliv As New XPCollection(Of ORDER.CLIENT_LIVRAISON)(UnitOfWork1)
           ' "cli_code!Key" compares against the key of the referenced CLIENT, not the object
           ' itself; the SMS and payment-model lookups below use the same form.
-          xcolliv.Criteria = New BinaryOperator("cli_code!Key", o1.cli_code)
+          xcolliv.Criteria = New BinaryOperator("cli_code!Key", oClient.cli_code)
           If xcolliv.Count > 0 Then
             UnitOfWork1.Delete(xcolliv)
             ' PurgeDeletedObjects removes the rows from the database rather than leaving them
@@ -229,7 +229,7 @@ Public Class XRUClient
           xcolliv.Dispose()
 
           Dim xcolsms As New XPCollection(Of ORDER.SMSLIGNE)(UnitOfWork1)
-          xcolsms.Criteria = New BinaryOperator("cli_code!Key", o1.cli_code)
+          xcolsms.Criteria = New BinaryOperator("cli_code!Key", oClient.cli_code)
           If xcolsms.Count > 0 Then
             UnitOfWork1.Delete(xcolsms)
             UnitOfWork1.PurgeDeletedObjects()
@@ -237,14 +237,14 @@ Public Class XRUClient
           xcolsms.Dispose()
 
           Dim xcolreg As New XPCollection(Of ORDER.CLIENT_MODELE_REGLEMENT)(UnitOfWork1)
-          xcolreg.Criteria = New BinaryOperator("cli_code!Key", o1.cli_code)
+          xcolreg.Criteria = New BinaryOperator("cli_code!Key", oClient.cli_code)
           If xcolreg.Count > 0 Then
             UnitOfWork1.Delete(xcolreg)
             UnitOfWork1.PurgeDeletedObjects()
           End If
           xcolreg.Dispose()
 
-          UnitOfWork1.Delete(o1)
+          UnitOfWork1.Delete(oClient)
           UnitOfWork1.PurgeDeletedObjects()
           UnitOfWork1.CommitChanges()
         Catch ex As Exception

@@ -18,31 +18,31 @@ Partial Public Class XRUCommandeFiche
     ''' again, so each value set below can trigger another branch of this handler.
     ''' </summary>
     Private Sub GrvLigne_CellValueChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GrvLigne.CellValueChanged
-        Dim ocollart As ORDER.ARTICLE
-        Dim oColfourn As ORDER.ARTICLE_FOURNISSEUR
+        Dim oArticle As ORDER.ARTICLE
+        Dim oArtFourn As ORDER.ARTICLE_FOURNISSEUR
         Dim oclient As ORDER.CLIENT
 
 
         If e.Column Is colart_code Then
-            ocollart = UnitOfWork1.FindObject(Of ORDER.ARTICLE)(New BinaryOperator("art_code", GrvLigne.GetFocusedRowCellValue("art_code!Key")))
-            If Not IsNothing(ocollart) Then
+            oArticle = UnitOfWork1.FindObject(Of ORDER.ARTICLE)(New BinaryOperator("art_code", GrvLigne.GetFocusedRowCellValue("art_code!Key")))
+            If Not IsNothing(oArticle) Then
                 ' DIVERS articles keep the designation and price that were typed. Pcb, portions
                 ' and weight equivalent are still filled below.
-                If ocollart.art_type = "DIVERS" Then
+                If oArticle.art_type = "DIVERS" Then
                 Else
                     'alimentation du designation
-                    GrvLigne.SetFocusedRowCellValue("dol_designation", ocollart.art_libelle)
+                    GrvLigne.SetFocusedRowCellValue("dol_designation", oArticle.art_libelle)
                     Select Case m_typedoc
 
                         Case 10
                             ' Type 10 takes the purchase price, types 20, 30, 100 and 110 take the
                             ' sale price, and any other type keeps the current price. Setting the
                             ' price re-enters the handler and recomputes the amount.
-                            GrvLigne.SetFocusedRowCellValue("dol_prixHT", ocollart.art_prixAchat)
+                            GrvLigne.SetFocusedRowCellValue("dol_prixHT", oArticle.art_prixAchat)
 
                         Case 20, 30, 100, 110
                             ' recherche du code du client
-                            GrvLigne.SetFocusedRowCellValue("dol_prixHT", ocollart.art_prixVente)
+                            GrvLigne.SetFocusedRowCellValue("dol_prixHT", oArticle.art_prixVente)
 
                     End Select
                 End If
@@ -50,7 +50,7 @@ Partial Public Class XRUCommandeFiche
                 Dim nbpcb As Decimal = 0
 
                 oclient = Nothing
-                oColfourn = Nothing
+                oArtFourn = Nothing
 
 
                 'Rechercher de Pcb
@@ -63,9 +63,9 @@ Partial Public Class XRUCommandeFiche
                                 ' For type 10, the code chosen in LkpClient is matched against
                                 ' codeFournisseur. If no supplier article is found, dol_pcb keeps
                                 ' its previous value.
-                                oColfourn = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FOURNISSEUR)(CriteriaOperator.And(New BinaryOperator("art_code", ocollart.art_code), New BinaryOperator("codeFournisseur", oclient.cli_code)))
-                                If Not IsNothing(oColfourn) Then
-                                    GrvLigne.SetFocusedRowCellValue("dol_pcb", oColfourn.Pcb)
+                                oArtFourn = UnitOfWork1.FindObject(Of ORDER.ARTICLE_FOURNISSEUR)(CriteriaOperator.And(New BinaryOperator("art_code", oArticle.art_code), New BinaryOperator("codeFournisseur", oclient.cli_code)))
+                                If Not IsNothing(oArtFourn) Then
+                                    GrvLigne.SetFocusedRowCellValue("dol_pcb", oArtFourn.Pcb)
                                 End If
                             End If
                         End If
@@ -75,15 +75,15 @@ Partial Public Class XRUCommandeFiche
 
                 If oDossier.soc_activeCalculMarge Then
                     'alimentation du qtePortion
-                    If Not IsNothing(ocollart.art_unite) Then
+                    If Not IsNothing(oArticle.art_unite) Then
                         ' COMPOSE is read from the type of the article's unit, not from the
                         ' article itself.
-                        If ocollart.art_unite.art_type = "COMPOSE" Then
-                            GrvLigne.SetFocusedRowCellValue("dol_parCbPortion", ocollart.art_NbPortion)
+                        If oArticle.art_unite.art_type = "COMPOSE" Then
+                            GrvLigne.SetFocusedRowCellValue("dol_parCbPortion", oArticle.art_NbPortion)
                         End If
                     End If
                     'Alimentation Equivalent Poids
-                    GrvLigne.SetFocusedRowCellValue("dol_equivalentPoidsUnitaire", ocollart.art_equivalentPoidsUnitaire)
+                    GrvLigne.SetFocusedRowCellValue("dol_equivalentPoidsUnitaire", oArticle.art_equivalentPoidsUnitaire)
                 End If
                 MajFocusLigne()
             End If
@@ -212,11 +212,11 @@ Partial Public Class XRUCommandeFiche
             Case coldol_qtePortion.FieldName
                 If oDossier.soc_activeCalculMarge Then
 
-                    Dim ocollart2 As ORDER.ARTICLE
-                    ocollart2 = UnitOfWork1.FindObject(Of ORDER.ARTICLE)(New BinaryOperator("art_code", GrvLigne.GetFocusedRowCellValue("art_code!Key")))
-                    If Not IsNothing(ocollart2) Then
-                        If Not IsNothing(ocollart2.art_unite) Then
-                            If ocollart2.art_unite.art_type = "COMPOSE" Then
+                    Dim oArticle2 As ORDER.ARTICLE
+                    oArticle2 = UnitOfWork1.FindObject(Of ORDER.ARTICLE)(New BinaryOperator("art_code", GrvLigne.GetFocusedRowCellValue("art_code!Key")))
+                    If Not IsNothing(oArticle2) Then
+                        If Not IsNothing(oArticle2.art_unite) Then
+                            If oArticle2.art_unite.art_type = "COMPOSE" Then
                                 Dim qtePortion As Decimal = 0
                                 Dim parCbPortion As Decimal = 0
                                 Dim qteCarton As Decimal = 0

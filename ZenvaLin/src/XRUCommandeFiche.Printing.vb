@@ -429,7 +429,7 @@ Partial Public Class XRUCommandeFiche
             Ralnono.Core.waitForm.CloseWait(Me)
         End If
 
-        Dim ocol As ORDER.DOCENTETE = CType(TryCast(BindingContext(XpCollCommande), CurrencyManager).Current, ORDER.DOCENTETE)
+        Dim oEntete As ORDER.DOCENTETE = CType(TryCast(BindingContext(XpCollCommande), CurrencyManager).Current, ORDER.DOCENTETE)
         ActualiseClient()
         XpCollClient.Reload()
 
@@ -439,7 +439,7 @@ Partial Public Class XRUCommandeFiche
         If XpVwLiv.Count = 0 Then
             ' Here the fallback text depends on whether a current header exists. A header with no
             ' matching customer leaves NullText unchanged.
-            If Not IsNothing(ocol) Then
+            If Not IsNothing(oEntete) Then
                 If Not IsNothing(oclient) Then
                     LkpLivraison.Properties.NullText = oclient.cli_facadresse1 + " - " + oclient.cli_faccodepostal + " " + oclient.cli_facville
                 End If

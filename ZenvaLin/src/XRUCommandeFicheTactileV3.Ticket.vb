@@ -268,12 +268,12 @@ Partial Public Class XRUCommandeFicheTactileV3
                             End Try
                             Exit For
                         ElseIf olignedoc.dol_niveaucomposant > 0 Then
-                            Dim lc_impDL As DOCLIGNE
-                            lc_impDL = UnitOfWork1.FindObject(Of DOCLIGNE)(New BinaryOperator("dol_code", olignedoc.dol_codeligne_compose))
+                            Dim ligneCompose As DOCLIGNE
+                            ligneCompose = UnitOfWork1.FindObject(Of DOCLIGNE)(New BinaryOperator("dol_code", olignedoc.dol_codeligne_compose))
 
-                            If Not IsNothing(lc_impDL) Then
-                                If Not IsNothing(lc_impDL.art_code) Then
-                                    oArticle = UnitOfWork1.FindObject(Of ARTICLE)(New BinaryOperator("art_code", lc_impDL.art_code.art_code))
+                            If Not IsNothing(ligneCompose) Then
+                                If Not IsNothing(ligneCompose.art_code) Then
+                                    oArticle = UnitOfWork1.FindObject(Of ARTICLE)(New BinaryOperator("art_code", ligneCompose.art_code.art_code))
                                     If Not IsNothing(oArticle) Then
                                         If oArticle.art_venteChoix Then
                                             XtraMessageBox.Show("Pour la modification d'un composant. Veuillez double cliquez sur le composé", "Modification", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -393,7 +393,7 @@ Partial Public Class XRUCommandeFicheTactileV3
             Dim nbArticleTraiteur As Integer = 0
             Dim nbArticleTraiteur_ As Integer = 0
             Dim total As Decimal
-            Dim lc_l As Integer
+            Dim longueur As Integer
             Dim milieu As String
             Dim milieuNeutre As String = ""
             Dim milieuCom As String = ""
@@ -436,10 +436,10 @@ Partial Public Class XRUCommandeFicheTactileV3
                             ' toward the 30-character limit.
                             milieu = olignedoc.dol_qtepoids.ToString("n0") + " - " + milieu
                         End If
-                        lc_l = Len(milieu)
+                        longueur = Len(milieu)
                         ' Designations over 30 characters are cut to 28 plus "...", 31 in all,
                         ' matching the PadRight(31) column; 40 characters become 31.
-                        If lc_l > 30 Then
+                        If longueur > 30 Then
                             milieu = Mid(milieu, 1, 28)
                             milieu = milieu & "..."
                         End If
@@ -488,8 +488,8 @@ Partial Public Class XRUCommandeFicheTactileV3
                         nbArticleTraiteur = nbArticleTraiteur_
                         totalSousTotal = totalSousTotal + total
                     Else
-                        lc_l = Len(olignedoc.dol_designation)
-                        If lc_l > 30 Then
+                        longueur = Len(olignedoc.dol_designation)
+                        If longueur > 30 Then
                             milieu = Mid(olignedoc.dol_designation, 1, 28)
                             milieu = milieu & "..."
                         Else

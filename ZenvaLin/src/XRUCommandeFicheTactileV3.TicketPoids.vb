@@ -46,7 +46,7 @@ Partial Class XRUCommandeFicheTactileV3
             Dim NomArticle As String
             Dim ligneArticle As String = ""
             Dim lignesoustotal As String = ""
-            Dim motest As String = ""
+            Dim entete As String = ""
             Dim ST As Decimal = 0
 
             Dim index As Integer = 0
@@ -76,11 +76,11 @@ Partial Class XRUCommandeFicheTactileV3
                     ' Separator is three spaces, and PadLeft never shortens, so
                     ' Separator.PadLeft(2) still yields three spaces. "Qté * Poids" is 11
                     ' characters, so PadLeft(7) leaves it unchanged.
-                    motest = "Désignation".PadRight(31, " ") & Separator.PadLeft(2, " ") & "Qté * Poids".PadLeft(7, " ") & Separator.PadLeft(4, " ") & "PU".PadLeft(4, " ") & Separator.PadLeft(5, " ") & "Montant".PadLeft(7, " ")
+                    entete = "Désignation".PadRight(31, " ") & Separator.PadLeft(2, " ") & "Qté * Poids".PadLeft(7, " ") & Separator.PadLeft(4, " ") & "PU".PadLeft(4, " ") & Separator.PadLeft(5, " ") & "Montant".PadLeft(7, " ")
                 Else
-                    motest = "Désignation".PadRight(31, " ") & Separator.PadLeft(4, " ") & "Qte".PadLeft(7, " ") & Separator.PadLeft(3, " ") & "PU".PadLeft(7, " ") & Separator.PadLeft(5, " ") & "Montant".PadLeft(7, " ")
+                    entete = "Désignation".PadRight(31, " ") & Separator.PadLeft(4, " ") & "Qte".PadLeft(7, " ") & Separator.PadLeft(3, " ") & "PU".PadLeft(7, " ") & Separator.PadLeft(5, " ") & "Montant".PadLeft(7, " ")
                 End If
-                ImageTicket.Items.Add(motest)
+                ImageTicket.Items.Add(entete)
                 ImageTicket.Items.Add(separatorTraitPointille)
                 For Each ligne As ORDER.DOCLIGNE In XpCollLigne
                     ' The weight column reads "quantity*weight", e.g. 2 and 1.25 with "n3" give
@@ -245,7 +245,7 @@ Partial Class XRUCommandeFicheTactileV3
             Dim NomArticle As String
             Dim ligneArticle As String = ""
             Dim lignesoustotal As String = ""
-            Dim motest As String = ""
+            Dim entete As String = ""
             Dim ST As Decimal = 0
 
             Dim index As Integer = 0
@@ -269,8 +269,8 @@ Partial Class XRUCommandeFicheTactileV3
             If xpCollLigneCompose.Count > 0 Then
                 ImageTicket.Items.Add(separatorTrait)
                 ImageTicket.Items.Add("*** COMPOSE ***")
-                motest = "Désignation".PadRight(31, " ") & Separator.PadLeft(4, " ") & "Qte".PadLeft(7, " ") & Separator.PadLeft(3, " ") & "PU".PadLeft(7, " ") & Separator.PadLeft(5, " ") & "Montant".PadLeft(7, " ")
-                ImageTicket.Items.Add(motest)
+                entete = "Désignation".PadRight(31, " ") & Separator.PadLeft(4, " ") & "Qte".PadLeft(7, " ") & Separator.PadLeft(3, " ") & "PU".PadLeft(7, " ") & Separator.PadLeft(5, " ") & "Montant".PadLeft(7, " ")
+                ImageTicket.Items.Add(entete)
                 ImageTicket.Items.Add(separatorTraitPointille)
                 ' This overwrites the criteria on the shared XpCollLigne, so it now holds every
                 ' line of document m_code. Anything that runs after this and relies on the

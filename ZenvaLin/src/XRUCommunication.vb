@@ -130,12 +130,12 @@ Public Class XRUCommunication
                 Dim critInverse As CriteriaOperator = New NotOperator(New InOperator("cli_code", listeClientSelec))
                 Dim critSms As CriteriaOperator = New BinaryOperator("telSMS", "", BinaryOperatorType.NotEqual)
                 Dim critRefus As CriteriaOperator = New BinaryOperator("cli_refusSMS", False)
-                Dim critBrnOp = CriteriaOperator.And(critSms, critRefus)
+                Dim critBase = CriteriaOperator.And(critSms, critRefus)
 
                 ' The left grid keeps its base filter (SMS number present, SMS not refused) and
                 ' hides every code already in the recipient list. The two grids always partition
                 ' the eligible clients by m_listeClient.
-                Me.XpCollClient.Criteria = CriteriaOperator.And(critBrnOp, critInverse)
+                Me.XpCollClient.Criteria = CriteriaOperator.And(critBase, critInverse)
             End If
 
             Me.GrvClient.ClearSelection()
@@ -158,9 +158,9 @@ Public Class XRUCommunication
                 Dim critInverse As CriteriaOperator = New NotOperator(New InOperator("cli_code", m_listeClient))
                 Dim critSms As CriteriaOperator = New BinaryOperator("telSMS", "", BinaryOperatorType.NotEqual)
                 Dim critRefus As CriteriaOperator = New BinaryOperator("cli_refusSMS", False)
-                Dim critBrnOp = CriteriaOperator.And(critSms, critRefus)
+                Dim critBase = CriteriaOperator.And(critSms, critRefus)
 
-                XpCollClient.Criteria = CriteriaOperator.And(critBrnOp, critInverse)
+                XpCollClient.Criteria = CriteriaOperator.And(critBase, critInverse)
             End If
 
             waitForm.CloseWait(Me)

@@ -39,7 +39,7 @@ Public Class XRUCalculMarge
         Dim objZtmpCalculMarge As ZTMP_CALCULMARGE = Nothing
         Dim objArticle As ARTICLE = Nothing
         Dim Var_prixVenteHT As Decimal = 0
-        Dim var_tvt As Decimal = 0
+        Dim var_tauxTVA As Decimal = 0
         Dim Critere As BinaryOperator = Nothing
         Dim ObjSite As SITE = Nothing
         Dim listedoclignetmp As XPCollection(Of ZTMP_CALCULMARGE)
@@ -113,8 +113,8 @@ Public Class XRUCalculMarge
                             ' art_tauxTVA is held as a fraction and scaled to percent here. For
                             ' example, 0.055 gives 5.5, and a price of 10.55 incl. tax becomes
                             ' 10.55 / 1.055 = 10.00 before tax.
-                            var_tvt = objArticle.art_tauxTVA * 100
-                            Var_prixVenteHT = objArticle.art_prixVente / ((100 + var_tvt) / 100)
+                            var_tauxTVA = objArticle.art_tauxTVA * 100
+                            Var_prixVenteHT = objArticle.art_prixVente / ((100 + var_tauxTVA) / 100)
                             objZtmpCalculMarge.prixVenteHT = Var_prixVenteHT
 
                             ' The ratio is zero when the price is zero or the cost is not
@@ -151,7 +151,7 @@ Public Class XRUCalculMarge
                             If objArticle.art_prixVente > 0 Then
                                 If objZtmpCalculMarge.coutMatiere > objZtmpCalculMarge.FT Then
                                     If objZtmpCalculMarge.FT > 0 Then
-                                        objZtmpCalculMarge.pvTTC_necessaire = (objArticle.art_totaltheoApresPerteHT / objZtmpCalculMarge.FT) * ((100 + var_tvt) / 100)
+                                        objZtmpCalculMarge.pvTTC_necessaire = (objArticle.art_totaltheoApresPerteHT / objZtmpCalculMarge.FT) * ((100 + var_tauxTVA) / 100)
                                     Else
                                         objZtmpCalculMarge.pvTTC_necessaire = 0
                                     End If

@@ -237,7 +237,7 @@ Partial Public Class XRUCommandeFiche
         End Try
     End Sub
 
-    Private Sub doe_PreneurCdeTextEdit_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles CmbVendeur.ButtonClick
+    Private Sub CmbVendeur_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles CmbVendeur.ButtonClick
         ' Only the "add" button opens the user list. The view is then reloaded so newly created
         ' salespersons appear.
         If e.Button.Caption = "add" Then

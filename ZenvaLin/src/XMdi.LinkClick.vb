@@ -343,7 +343,7 @@ Partial Public Class XMdi
                 If MessageBox.Show("Vous allez quitter l'application. Etes-vous sûr de vouloir mettre à jour votre logiciel?", "Demande de confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     Dim dxAssembly As Assembly = Assembly.GetAssembly(GetType(DevExpress.XtraEditors.TileControl))
                     Dim dxAssemblyName As AssemblyName = dxAssembly.GetName
-                    Dim urlMaj As String = "http://updates.example/recup/Lumis/MajLogiciel/LumisTraiteur/"
+                    Dim urlMaj As String = "https://updates.example/recup/Lumis/MajLogiciel/LumisTraiteur/"
                     System.Diagnostics.Process.Start(urlMaj & "setup_LumisTraiteur.exe")
 
                     Application.Exit()

@@ -483,7 +483,7 @@ Namespace Ralnono.skin
                         TileItem1.AppearanceItem.Normal.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
                         TileItem1.Tag = "NavBarAttribut"
                         TileItem1.AppearanceItem.Normal.Font = myFont
-                        If SvgImageCollection1.Count > 3 Then
+                        If SvgImageCollection1.Count > 17 Then
                             TileItem1.ImageOptions.SvgImage = SvgImageCollection1(17)
                         End If
                         TileItem1.Elements.Add(New TileItemElement())
@@ -846,7 +846,7 @@ Namespace Ralnono.skin
                                 TileItem1.AppearanceItem.Normal.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
                                 TileItem1.Tag = "NavBarCalculMarge"
                                 TileItem1.AppearanceItem.Normal.Font = myFont
-                                If SvgImageCollection1.Count > 7 Then
+                                If SvgImageCollection1.Count > 12 Then
                                     TileItem1.ImageOptions.SvgImage = SvgImageCollection1(12)
                                 End If
                                 TileItem1.Elements.Add(New TileItemElement())

@@ -39,10 +39,10 @@ Public Class RalnonoAPIGeo
             Dim communes As Object = JsonConvert.DeserializeObject(Of List(Of ExpandoObject))(rep)
 
             If Not IsNothing(communes) Then
+                ' The list is cleared for every answer, so an empty answer returns True with an
+                ' empty list.
+                ArrayCommune.Clear()
                 If communes.count > 0 Then
-                    ' The list is cleared only when results arrive, so an empty answer still
-                    ' returns True and leaves the caller's earlier entries in place.
-                    ArrayCommune.Clear()
                     For index As Integer = 0 To communes.count - 1
                         For i As Integer = 0 To communes(index).codesPostaux.count - 1
                             Debug.Print(communes(index).code & " - " & communes(index).nom & "-" & " - " & communes(index).codesPostaux(i))
@@ -89,8 +89,8 @@ Public Class RalnonoAPIGeo
             Dim communes As Object = JsonConvert.DeserializeObject(Of List(Of ExpandoObject))(rep)
 
             If Not IsNothing(communes) Then
+                ArrayCommune.Clear()
                 If communes.count > 0 Then
-                    ArrayCommune.Clear()
                     For index As Integer = 0 To communes.count - 1
 
                         Dim uneCommune As New Commune

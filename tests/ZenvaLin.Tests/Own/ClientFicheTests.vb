@@ -39,4 +39,50 @@ Public Class ClientFicheTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Recherche de communes par ville : une ville sans réponse après une ville trouvée ne laisse pas les communes de la
+    ''' recherche d'avant. Les requêtes vers geo.api.gouv.fr vont à un serveur HTTP local.
+    ''' </summary>
+    <Fact>
+    Public Sub RechercheParVille_SansReponseApresUneVilleTrouvee_ListeVide()
+        Dim ecoute As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        ecoute.Start()
+        Dim port = CType(ecoute.LocalEndpoint, Net.IPEndPoint).Port
+        ecoute.Stop()
+        Using serveur As New Net.HttpListener()
+            serveur.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            serveur.Start()
+            Dim reponses As New Threading.Thread(Sub()
+                                                     While serveur.IsListening
+                                                         Try
+                                                             Dim ctx = serveur.GetContext()
+                                                             Dim corps = Text.Encoding.UTF8.GetBytes(If(ctx.Request.Url.Query.Contains("nom=Paris"), "[{""nom"":""Paris"",""code"":""75056"",""codesPostaux"":[""75001"",""75002""]}]", "[]"))
+                                                             ctx.Response.ContentType = "application/json"
+                                                             ctx.Response.OutputStream.Write(corps, 0, corps.Length)
+                                                             ctx.Response.Close()
+                                                         Catch ex As Exception
+                                                         End Try
+                                                     End While
+                                                 End Sub) With {.IsBackground = True}
+            reponses.Start()
+            _portGeo = port
+            Net.WebRequest.RegisterPrefix("https://geo.api.gouv.fr/", New VersServeurLocal())
+            Dim communes As New ArrayList
+            Assert.True(RalnonoAPIGeo.RechercheParVille("Paris", Principale, communes))
+            Assert.Equal(2, communes.Count)
+            Assert.True(RalnonoAPIGeo.RechercheParVille("Zzz", Principale, communes))
+            Assert.Empty(communes)
+        End Using
+    End Sub
+
+    Private Shared _portGeo As Integer
+
+    ''' <summary>Adresse https de l'API géo menée au serveur local du test.</summary>
+    Private Class VersServeurLocal
+        Implements Net.IWebRequestCreate
+        Public Function Create(uri As Uri) As Net.WebRequest Implements Net.IWebRequestCreate.Create
+            Return Net.WebRequest.CreateHttp("http://127.0.0.1:" & _portGeo & uri.PathAndQuery)
+        End Function
+    End Class
+
 End Class

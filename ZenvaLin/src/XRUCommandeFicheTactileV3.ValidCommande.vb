@@ -477,12 +477,10 @@ Partial Public Class XRUCommandeFicheTactileV3
                             objLigne.dol_quantitesigne = coeffSigne * objLigne.dol_quantite
                             UnitOfWork1.CommitChanges()
 
-                            ' Only the parent line is deleted here; the purge then removes the
-                            ' objects marked as deleted.
+                            ' Removing the composed article deletes the line together with its
+                            ' components at both levels.
                             If frmChoix.m_suppArticleCompose = True Then
-                                UnitOfWork1.Delete(objLigne)
-                                UnitOfWork1.PurgeDeletedObjects()
-                                UnitOfWork1.CommitChanges()
+                                ORDER.DOCLIGNE.SupprimeLigneEtComposant(UnitOfWork1, objLigne)
                             End If
                         End If
                         waitForm.CloseWait(Me)

@@ -721,4 +721,34 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    ''' <summary>Le menu composé (au choix) d'une commande tactile validé ligne par ligne, « supprimer le composé » choisi dans son menu.</summary>
+    <Fact>
+    Public Sub CommandeTactile_ComposeSupprimeDuMenu_SesComposantsPartentAvecLui()
+        Dim cli = Preparer()
+        Dim uow = CType(cli.Session, UnitOfWork)
+        Dim menu As New ARTICLE(uow) With {.art_code = "MENU", .art_libelle = "Menu", .art_type = "COMPOSE", .art_venteChoix = True}
+        Dim boisson As New ARTICLE(uow) With {.art_code = "BOIS", .art_libelle = "Boisson"}
+        Dim compo As New ARTICLE_COMPOSANT(uow) With {.art_code = menu, .art_composant = "BOIS", .art_composantQte = 1}
+        Dim doc As New DOCENTETE(uow) With {.doe_piece = "CV0001", .doe_tiers = cli, .dot_code = 20, .doe_date = New Date(2026, 12, 14),
+            .doe_datelivraison = New Date(2026, 12, 15), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
+        Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = 20, .doe_piece = "CV0001", .art_code = menu, .dol_quantite = 1, .dol_imprimer = True}
+        uow.CommitChanges()
+        Using choix As New Timer With {.Interval = 100}
+            AddHandler choix.Tick, Sub()
+                                       For Each f In Application.OpenForms.OfType(Of XRUMenuChoix)().ToList()
+                                           f.m_suppArticleCompose = True
+                                           f.Close()
+                                       Next
+                                   End Sub
+            choix.Start()
+            Using fiche As New XRUCommandeFicheTactileV3(doc.doe_code, 20)
+                fiche.Show()
+                fiche.ValidCommandeV1(ligne.dol_code)
+            End Using
+        End Using
+        Using lecture As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of DOCLIGNE)(lecture))
+        End Using
+    End Sub
+
 End Class

@@ -399,9 +399,9 @@ Partial Public Class XRUCommandeFicheTactileV3
                                         objLigneCompo.doe_type = objLigne.doe_type
                                         objLigneCompo.doe_piece = objLigne.doe_piece
                                         objLigneCompo.art_code = artCompo
-                                        ' Quantity comes from the top-level line, not the
-                                        ' first-level one: 0.5 per unit × 4 ordered = 2.
-                                        objLigneCompo.dol_quantite = compo2.art_composantQte * objLigne.dol_quantite
+                                        ' Quantity comes from the first-level line, as in
+                                        ' GenereCompose: 0.5 per unit × 8 on that line = 4.
+                                        objLigneCompo.dol_quantite = compo2.art_composantQte * objLigneParentCompoCompo.dol_quantite
                                         If m_AffichageQteDispoComp = True Then objLigneCompo.dol_quantitesigne = coeffSigne * objLigneCompo.dol_quantite
                                         objLigneCompo.dol_designation = artCompo.art_libelle
                                         If Not IsNothing(compo2.artc_etape) Then
@@ -435,7 +435,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                                         If m_ModifComp = True Then
                                             objLigneCompo.dol_quantite = objLigneCompo.dol_quantite
                                         Else
-                                            objLigneCompo.dol_quantite = compo2.art_composantQte * objLigne.dol_quantite
+                                            objLigneCompo.dol_quantite = compo2.art_composantQte * objLigneParentCompoCompo.dol_quantite
                                         End If
 
                                         If m_AffichageQteDispoComp = True Then objLigneCompo.dol_quantitesigne = coeffSigne * objLigneCompo.dol_quantite

@@ -751,4 +751,27 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    ''' <summary>Validation ligne par ligne d'un menu de 4 dont chacun a 2 sandwichs, chaque sandwich un demi-pain : 4 pains.</summary>
+    <Fact>
+    Public Sub CommandeTactile_ComposeDansUnCompose_QuantiteParLeComposantDuDessus()
+        Dim cli = Preparer()
+        Dim uow = CType(cli.Session, UnitOfWork)
+        Dim menu As New ARTICLE(uow) With {.art_code = "MENU", .art_libelle = "Menu", .art_type = "COMPOSE"}
+        Dim sand As New ARTICLE(uow) With {.art_code = "SAND", .art_libelle = "Sandwich", .art_type = "COMPOSE"}
+        Dim pain As New ARTICLE(uow) With {.art_code = "PAIN", .art_libelle = "Pain"}
+        Dim c1 As New ARTICLE_COMPOSANT(uow) With {.art_code = menu, .art_composant = "SAND", .art_composantQte = 2}
+        Dim c2 As New ARTICLE_COMPOSANT(uow) With {.art_code = sand, .art_composant = "PAIN", .art_composantQte = 0.5D}
+        Dim doc As New DOCENTETE(uow) With {.doe_piece = "CV0001", .doe_tiers = cli, .dot_code = 20, .doe_date = New Date(2026, 12, 14),
+            .doe_datelivraison = New Date(2026, 12, 15), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
+        Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = 20, .doe_piece = "CV0001", .art_code = menu, .dol_quantite = 4, .dol_imprimer = True}
+        uow.CommitChanges()
+        Using fiche As New XRUCommandeFicheTactileV3(doc.doe_code, 20)
+            fiche.Show()
+            fiche.ValidCommandeV1(ligne.dol_code)
+        End Using
+        Using lecture As New UnitOfWork()
+            Assert.Equal(4D, lecture.FindObject(Of DOCLIGNE)(New BinaryOperator("art_code.art_code", "PAIN")).dol_quantite)
+        End Using
+    End Sub
+
 End Class

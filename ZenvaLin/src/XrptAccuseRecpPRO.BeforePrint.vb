@@ -65,12 +65,13 @@ Partial Public Class XrptAccuseRecpPRO
         Else
             If CStr(GetCurrentColumnValue("vlt_code")) = "A" Then
                 ' Only lines with code "A" that have nothing left to deliver get the shipped mark.
-                ' Lines with code "A" and a quantity still to deliver keep whatever text the label
-                ' already holds.
+                ' Lines with code "A" and a quantity still to deliver get a blank note.
                 If CDec(GetCurrentColumnValue("vtl_quantiteResteAlivrer")) = 0 Then
                     ' n0 prints the quantity rounded to a whole number, with the current culture's
                     ' thousands separator; 12.6 prints as 13.
                     XrLabel18.Text = "(expédié) " & CDec(GetCurrentColumnValue("vtl_quantite")).ToString("n0")
+                Else
+                    XrLabel18.Text = ""
                 End If
             Else
                 ' Any code other than "A" blanks the note, so a text left over from an earlier

@@ -156,4 +156,20 @@ Public Class ImpressionTests
         End Using
     End Sub
 
+    ''' <summary>Accusé de réception : une ligne de code A expédiée, puis une ligne de code A qui reste à livrer.</summary>
+    <Fact>
+    Public Sub AccuseReception_LigneResteALivrerApresLigneExpediee_SansMentionExpedie()
+        Dim etat As New XrptAccuseRecpPRO()
+        Dim note As New XRLabel With {.Name = "XrLabel18", .SizeF = New SizeF(500, 20)}
+        etat.GetType().GetProperty("XrLabel18", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(etat, note)
+        Dim detail As New DetailBand With {.Name = "Detail", .HeightF = 20}
+        detail.Controls.Add(note)
+        etat.Bands.Add(detail)
+        etat.DataSource = {New Hashtable From {{"vlt_code", "A"}, {"vtl_quantite", 3D}, {"vtl_quantiteResteAlivrer", 0D}},
+                           New Hashtable From {{"vlt_code", "A"}, {"vtl_quantite", 5D}, {"vtl_quantiteResteAlivrer", 2D}}}
+        etat.CreateDocument()
+        Dim texte = String.Join(Environment.NewLine, etat.Pages.Cast(Of Object)().Select(Function(p) p.ToString()))
+        Assert.Single(Text.RegularExpressions.Regex.Matches(texte, "expédié"))
+    End Sub
+
 End Class

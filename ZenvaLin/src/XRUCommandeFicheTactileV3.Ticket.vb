@@ -237,9 +237,7 @@ Partial Public Class XRUCommandeFicheTactileV3
                                     If choix.m_suppArticleCompose = True Then
 
 
-                                        UnitOfWork1.Delete(olignedoc)
-                                        UnitOfWork1.PurgeDeletedObjects()
-                                        UnitOfWork1.CommitChanges()
+                                        DOCLIGNE.SupprimeLigneEtComposant(UnitOfWork1, olignedoc)
                                     Else
 
                                         ' When the composed article is kept, its component lines

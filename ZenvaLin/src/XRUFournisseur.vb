@@ -69,6 +69,7 @@ Public Class XRUFournisseur
     End Sub
 
     Private Sub BarBtnSupprimer_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarBtnSupprimer.ItemClick
+        If IsNothing(Me.GrvFournisseur.GetFocusedRowCellValue("cli_code")) Then Exit Sub
         Dim idClient As String = (Me.GrvFournisseur.GetFocusedRowCellValue("cli_code")).ToString
         Dim oClient As ORDER.CLIENT = Me.UnitOfWork1.FindObject(Of ORDER.CLIENT)(New BinaryOperator("cli_code", idClient))
         If XtraMessageBox.Show("Voulez-vous supprimer le fournisseur " & oClient.cli_facintitule & " ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then

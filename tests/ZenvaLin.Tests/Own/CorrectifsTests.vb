@@ -774,4 +774,17 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    ''' <summary>Supprimer dans la liste des fournisseurs, aucune ligne n'y étant, ne supprime rien et ne plante pas.</summary>
+    <Fact>
+    Public Sub ListeDesFournisseursVide_Supprimer_RienNEstSupprime()
+        Preparer()
+        Using liste As New XRUFournisseur(), reponses = Repondre(DialogResult.Yes)
+            liste.Show()
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(liste, "BarBtnSupprimer").PerformClick()
+        End Using
+        Using lecture As New UnitOfWork()
+            Assert.Single(New XPCollection(Of CLIENT)(lecture))
+        End Using
+    End Sub
+
 End Class

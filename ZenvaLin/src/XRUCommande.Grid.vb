@@ -457,9 +457,14 @@ Partial Public Class XRUCommande
 
                                     'attention on traite la facture comme la commande ici 
                                     'on utilise donc le code de la commande pour le transfert 
-                                    facture.TransfererDoc(UnitOfWork1, Me, facture.doe_code,
+                                    ' A failed transfer has already shown its error: what it left
+                                    ' unsaved is dropped and the tick undone, as in the catch below.
+                                    If Not facture.TransfererDoc(UnitOfWork1, Me, facture.doe_code,
                                                           TypeDocument.Facture,
-                                                          dateDoc)
+                                                          dateDoc) Then
+                                        UnitOfWork1.RollbackTransaction()
+                                        GrvCommande.SetFocusedRowCellValue("doe_factureVente", False)
+                                    End If
 
                                 Else
                                     'passer la valeur à false 
@@ -505,9 +510,12 @@ Partial Public Class XRUCommande
                                     ' The invoice's own doe_code is the source for the credit
                                     ' note, just as the order's code is the source for the invoice
                                     ' above.
-                                    facture.TransfererDoc(UnitOfWork1, Me, facture.doe_code,
+                                    If Not facture.TransfererDoc(UnitOfWork1, Me, facture.doe_code,
                                                               TypeDocument.Avoir,
-                                                              dateDoc)
+                                                              dateDoc) Then
+                                        UnitOfWork1.RollbackTransaction()
+                                        GrvCommande.SetFocusedRowCellValue("doe_factureVente", False)
+                                    End If
 
                                 Else
                                     'passer la valeur à false 

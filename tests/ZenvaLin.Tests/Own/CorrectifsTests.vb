@@ -95,12 +95,19 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
-    ''' <summary>Répond aux messages (Oui, Non ou OK) et valide la date de facture que le programme demande.</summary>
-    Private Shared Function Repondre(reponse As DialogResult) As Timer
+    ''' <summary>Répond aux messages (Oui, Non ou OK) et valide la date de facture que le programme demande, après avoir
+    ''' fait ce qui se passe pendant qu'elle est demandée.</summary>
+    Private Shared Function Repondre(reponse As DialogResult, Optional pendantLaDate As Action = Nothing) As Timer
         Dim reponses As New Timer With {.Interval = 100}
         AddHandler reponses.Tick, Sub()
                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
-                                          If TypeOf f Is XInputDateDoc Then Champ(Of DevExpress.XtraBars.BarButtonItem)(f, "BarBtnOk").PerformClick() Else f.DialogResult = reponse
+                                          If TypeOf f Is XInputDateDoc Then
+                                              pendantLaDate?.Invoke()
+                                              pendantLaDate = Nothing
+                                              Champ(Of DevExpress.XtraBars.BarButtonItem)(f, "BarBtnOk").PerformClick()
+                                          Else
+                                              f.DialogResult = reponse
+                                          End If
                                       Next
                                   End Sub
         reponses.Start()
@@ -785,6 +792,33 @@ Public Class CorrectifsTests
         Using lecture As New UnitOfWork()
             Assert.Single(New XPCollection(Of CLIENT)(lecture))
         End Using
+    End Sub
+
+    ''' <summary>La commande est enregistrée ailleurs pendant qu'on choisit la date de facture : le transfert échoue (son
+    ''' erreur s'affiche) et la commande ne reste pas cochée comme facturée.</summary>
+    <Fact>
+    Public Sub FactureCochee_CommandeEnregistreeAilleursPendantLaDate_LaCocheEstRetiree()
+        Dim cli = Preparer()
+        Piece(cli, 20, "CV0001", 5).DOCLIGNEs(0).dol_prixHT = 2
+        cli.Session.CommitChanges()
+        Dim ailleurs = Sub()
+                           Using autre As New UnitOfWork()
+                               autre.FindObject(Of DOCENTETE)(New BinaryOperator("doe_piece", "CV0001")).doe_commentaireInterne = "Vue au comptoir"
+                               autre.CommitChanges()
+                           End Using
+                       End Sub
+        ModMain.globModeFacturation = True
+        Try
+            Using liste As New XRUCommande(20), reponses = Repondre(DialogResult.Yes, ailleurs)
+                liste.BindingContext = Principale.BindingContext
+                liste.Show()
+                Cliquer(Champ(Of DevExpress.XtraGrid.GridControl)(liste, "GrdCtlCommande"), 0, "Facturevente")
+                Assert.False(liste.IsDisposed)
+                Assert.False(CBool(Champ(Of GridView)(liste, "GrvCommande").GetRowCellValue(0, "doe_factureVente")))
+            End Using
+        Finally
+            ModMain.globModeFacturation = False
+        End Try
     End Sub
 
 End Class

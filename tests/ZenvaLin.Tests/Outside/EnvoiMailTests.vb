@@ -25,6 +25,23 @@ Public Class EnvoiMailTests
     End Sub
 
     <Fact>
+    Public Sub CorpsHtmlAvecStyleEtImageDeSignature_Envoye()
+        Using serveur As PairLocal = PairLocal.Smtp(), boites As New BoitesDeMessage()
+            Dim image As String = Path.Combine(serveur.Dossier, "signature.png")
+            File.WriteAllBytes(image, {137, 80, 78, 71})
+            Dim erreur As String = ""
+
+            Dim ok As Boolean = STMailKit.SendMail("127.0.0.1", serveur.Port, True, False, "compta@traiteur.test", "secret",
+                                                   "", "", False, "Votre devis", "<style>p {color: red}</style><p>Bonjour</p>",
+                                                   "compta@traiteur.test", New ArrayList From {"client@exemple.test"}, Nothing, Nothing,
+                                                   Nothing, "<p>Le traiteur</p>", image, True, erreur)
+
+            Assert.True(ok, erreur)
+            Assert.Contains("p {color: red}", File.ReadAllText(Directory.GetFiles(Path.Combine(serveur.Dossier, "boite", "new")).Single()))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AdresseInvalide_RefuseeSansEnvoi()
         Dim erreur As String = ""
 

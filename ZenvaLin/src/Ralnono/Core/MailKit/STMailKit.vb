@@ -164,10 +164,10 @@ Namespace Ralnono.Core.MailKit
 
                         If Not String.IsNullOrEmpty(TxtSignature) Then
                             'Mise en place de la signature formant du nom ,tel , mail ...
-                            bodybuilder1.HtmlBody = String.Format(MailBody + TxtSignature + "<img src=""cid:{0}"">", TextPartSignature.ContentId)
+                            bodybuilder1.HtmlBody = MailBody + TxtSignature + String.Format("<img src=""cid:{0}"">", TextPartSignature.ContentId)
                         Else
                             'Sans signature
-                            bodybuilder1.HtmlBody = String.Format(MailBody + "<p></p><img src=""cid:{0}"">", TextPartSignature.ContentId)
+                            bodybuilder1.HtmlBody = MailBody + String.Format("<p></p><img src=""cid:{0}"">", TextPartSignature.ContentId)
                         End If
 
                     Else

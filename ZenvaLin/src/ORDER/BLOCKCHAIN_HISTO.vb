@@ -150,7 +150,7 @@ Namespace ORDER
         ''' entries. Anything derived earlier from that text would then no longer match.
         ''' </summary>
         Function GetDataBlockChain() As String
-            Return doe_piece & "-" & dot_code & " - " & doe_date.ToString("dd/mm/yyy") & "-" & doe_tiers
+            Return doe_piece & "-" & dot_code & " - " & doe_date.ToString("dd/MM/yyy") & "-" & doe_tiers
         End Function
 
         ''' <summary>

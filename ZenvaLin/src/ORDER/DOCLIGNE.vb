@@ -528,7 +528,7 @@ Public Class DOCLIGNE
     End Sub
     ''' <summary>
     ''' Copies every persistent member but the key into a new line attached to oDocEntete, taking doe_piece from
-    ''' that header. It commits twice; an error is logged, not thrown, and earlier commits stay.
+    ''' that header. It commits twice; an error is logged and thrown again, and earlier commits stay.
     ''' </summary>
     Public Sub dupliquer(uow As UnitOfWork, oDocEntete As DOCENTETE)
         Try
@@ -565,6 +565,7 @@ Public Class DOCLIGNE
             End If
         Catch ex As Exception
             LogMsg(ex)
+            Throw
         End Try
 
     End Sub
@@ -716,6 +717,7 @@ Public Class DOCLIGNE
         'Note that collection member values are not copied, because they 
         'are not accessible via the member.SetValue(obj, value) statement.
         For Each member As DevExpress.Xpo.Metadata.XPMemberInfo In ClassInfo.PersistentProperties
+            If member.IsKey Then Continue For
             mynewobj.SetMemberValue(member.Name, Me.GetMemberValue(member.Name))
         Next
         Return mynewobj

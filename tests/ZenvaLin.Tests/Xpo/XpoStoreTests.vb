@@ -222,6 +222,16 @@ Public Class XpoStoreTests
     End Sub
 
     <Fact>
+    Public Sub ClonedLine_DoesNotShareTheKeyOfTheOriginalBeforeItIsSaved()
+        SeedOrder()
+        Using uow As New UnitOfWork()
+            Dim line As DOCLIGNE = uow.FindObject(Of DOCLIGNE)(New BinaryOperator("dol_numEdition", 3))
+            Dim copy As DOCLIGNE = line.clone()
+            Assert.NotEqual(line.dol_code, copy.dol_code)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ExistingTable_GetsTheMissingColumnsOfItsClass()
         Dim plain As IDataLayer = XpoDefault.GetDataLayer("XpoProvider=SQLite;Data Source=" & _file, AutoCreateOption.SchemaAlreadyExists)
         Using uow As New UnitOfWork(plain)

@@ -272,9 +272,9 @@ Public Class DOCECHEANCIER
             ' together with the copy.
             uow.CommitChanges()
         Catch ex As Exception
-            ' Errors are only logged, so the caller gets no exception and cannot tell whether the
-            ' copy was saved.
+            ' The error is logged and passed on, so the caller knows the copy was not saved.
             Messaging.LogMsg(ex)
+            Throw
         End Try
     End Sub
 End Class

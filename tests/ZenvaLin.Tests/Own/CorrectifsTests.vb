@@ -522,6 +522,19 @@ Public Class CorrectifsTests
         Assert.Null(copie.doe_facturePiece)
     End Sub
 
+    <Fact>
+    Public Sub CommandeDupliquee_EcheanceRefuseeParLaBase_LaDuplicationEchoue()
+        Dim cli = Preparer()
+        Dim uow = CType(cli.Session, UnitOfWork)
+        Dim cde = Piece(cli, 20, "CV0001", 5)
+        Dim echeance As New DOCECHEANCIER(uow) With {.doe_code = cde, .deh_montantEcheance = 5}
+        uow.CommitChanges()
+        uow.ExecuteNonQuery("CREATE TRIGGER refus BEFORE INSERT ON DOCECHEANCIER BEGIN SELECT RAISE(ABORT, 'refus'); END")
+        Using boites As New BoitesDeMessage()
+            Assert.Equal(-1, cde.dupliquer(uow, uow.FindObject(Of DOSSIER)(Nothing), "C001", 0, New Date(2026, 12, 20), New Date(2000, 1, 1, 12, 0, 0)))
+        End Using
+    End Sub
+
     ''' <summary>Le bouton « supprimer » du navigateur de la liste des clients, sur C001, puis la réponse donnée ;
     ''' rend les codes des clients restés en base une fois la liste enregistrée.</summary>
     Private Function SupprimerDuNavigateur(reponse As DialogResult) As String()

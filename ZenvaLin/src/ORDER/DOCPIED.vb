@@ -142,7 +142,7 @@ Public Class DOCPIED
 
     ''' <summary>
     ''' Copies every persistent member but the key of this footer into a new footer in uow, attaches it to
-    ''' oDocEntete and commits uow. Errors are only logged, so the caller gets no signal that the
+    ''' oDocEntete and commits uow. An error is logged and thrown again, so the caller knows the
     ''' copy failed.
     ''' </summary>
     Public Sub dupliquer(uow As DevExpress.Xpo.UnitOfWork, oDocEntete As DOCENTETE)
@@ -174,6 +174,7 @@ Public Class DOCPIED
             uow.CommitChanges()
         Catch ex As Exception
             Messaging.LogMsg(ex)
+            Throw
         End Try
     End Sub
 End Class

@@ -52,17 +52,15 @@ Public Class ClientFicheTests
         Using serveur As New Net.HttpListener()
             serveur.Prefixes.Add("http://127.0.0.1:" & port & "/")
             serveur.Start()
+            ' Une réponse par recherche : le fil se termine après les deux recherches du test.
             Dim reponses As New Threading.Thread(Sub()
-                                                     While serveur.IsListening
-                                                         Try
-                                                             Dim ctx = serveur.GetContext()
-                                                             Dim corps = Text.Encoding.UTF8.GetBytes(If(ctx.Request.Url.Query.Contains("nom=Paris"), "[{""nom"":""Paris"",""code"":""75056"",""codesPostaux"":[""75001"",""75002""]}]", "[]"))
-                                                             ctx.Response.ContentType = "application/json"
-                                                             ctx.Response.OutputStream.Write(corps, 0, corps.Length)
-                                                             ctx.Response.Close()
-                                                         Catch ex As Exception
-                                                         End Try
-                                                     End While
+                                                     For i = 1 To 2
+                                                         Dim ctx = serveur.GetContext()
+                                                         Dim corps = Text.Encoding.UTF8.GetBytes(If(ctx.Request.Url.Query.Contains("nom=Paris"), "[{""nom"":""Paris"",""code"":""75056"",""codesPostaux"":[""75001"",""75002""]}]", "[]"))
+                                                         ctx.Response.ContentType = "application/json"
+                                                         ctx.Response.OutputStream.Write(corps, 0, corps.Length)
+                                                         ctx.Response.Close()
+                                                     Next
                                                  End Sub) With {.IsBackground = True}
             reponses.Start()
             _portGeo = port
@@ -72,6 +70,7 @@ Public Class ClientFicheTests
             Assert.Equal(2, communes.Count)
             Assert.True(RalnonoAPIGeo.RechercheParVille("Zzz", Principale, communes))
             Assert.Empty(communes)
+            reponses.Join()
         End Using
     End Sub
 

@@ -48,6 +48,13 @@ Public Class ChaineFacturesTests
 
         Assert.Equal({True, True}, Controler())
 
+        ' Le maillon d'une pièce redonne le texte haché de la pièce.
+        Using uow As New UnitOfWork()
+            Dim facture As DOCENTETE = uow.FindObject(Of DOCENTETE)(New BinaryOperator("doe_piece", "FA0001"))
+            Dim maillon As BLOCKCHAIN_HISTO = uow.FindObject(Of BLOCKCHAIN_HISTO)(New BinaryOperator("doe_piece", "FA0001"))
+            Assert.Equal(facture.GetDataBlockChain(), maillon.GetDataBlockChain())
+        End Using
+
         ' Une pièce validée modifiée après coup : son maillon et le suivant ne correspondent plus.
         Using uow As New UnitOfWork()
             Dim facture As DOCENTETE = uow.FindObject(Of DOCENTETE)(New BinaryOperator("doe_piece", "FA0001"))
@@ -56,23 +63,6 @@ Public Class ChaineFacturesTests
         End Using
 
         Assert.Equal({False, False}, Controler())
-    End Sub
-
-    <Fact>
-    Public Sub FactureValidee_LeMaillonRedonneLeTexteHacheDeLaPiece()
-        Using uow As New UnitOfWork()
-            Dim dos As New DOSSIER(uow) With {.dos_code = 1}
-            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
-            Dim modele As New CLIENT_MODELE_REGLEMENT(uow) With {.cli_code = cli, .ccr_pardefaut = True, .ccr_solde = True}
-            uow.CommitChanges()
-            ValiderFacture(uow, cli, "FA0001")
-        End Using
-
-        Using uow As New UnitOfWork()
-            Dim facture As DOCENTETE = uow.FindObject(Of DOCENTETE)(New BinaryOperator("doe_piece", "FA0001"))
-            Dim maillon As BLOCKCHAIN_HISTO = uow.FindObject(Of BLOCKCHAIN_HISTO)(New BinaryOperator("doe_piece", "FA0001"))
-            Assert.Equal(facture.GetDataBlockChain(), maillon.GetDataBlockChain())
-        End Using
     End Sub
 
     ''' <summary>Facturation active : l'échéancier d'une commande ouverte refait dans son écran (sa propre unité de

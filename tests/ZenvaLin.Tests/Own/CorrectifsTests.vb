@@ -29,13 +29,13 @@ Public Class CorrectifsTests
         Return cli
     End Function
 
-    ''' <summary>Une pièce du type donné, d'une ligne de l'article A1.</summary>
-    Private Shared Function Piece(cli As CLIENT, typeDoc As Integer, numero As String, quantite As Decimal) As DOCENTETE
+    ''' <summary>Une pièce du type donné, d'une ligne de l'article donné (par défaut l'article A1).</summary>
+    Private Shared Function Piece(cli As CLIENT, typeDoc As Integer, numero As String, quantite As Decimal, Optional art As ARTICLE = Nothing) As DOCENTETE
         Dim uow As UnitOfWork = CType(cli.Session, UnitOfWork)
-        Dim art As ARTICLE = If(uow.GetObjectByKey(Of ARTICLE)("A1"), New ARTICLE(uow) With {.art_code = "A1", .art_libelle = "Tarte"})
+        If art Is Nothing Then art = If(uow.GetObjectByKey(Of ARTICLE)("A1"), New ARTICLE(uow) With {.art_code = "A1", .art_libelle = "Tarte"})
         Dim doc As New DOCENTETE(uow) With {.doe_piece = numero, .doe_tiers = cli, .dot_code = typeDoc, .doe_date = New Date(2026, 12, 14),
             .doe_datelivraison = New Date(2026, 12, 15), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
-        Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = typeDoc, .art_code = art, .dol_quantite = quantite,
+        Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = typeDoc, .doe_piece = numero, .art_code = art, .dol_quantite = quantite,
             .dol_quantitesigne = If(typeDoc = 20, -quantite, quantite), .dol_imprimer = True}
         uow.CommitChanges()
         Return doc
@@ -749,10 +749,7 @@ Public Class CorrectifsTests
         Dim menu As New ARTICLE(uow) With {.art_code = "MENU", .art_libelle = "Menu", .art_type = "COMPOSE", .art_venteChoix = True}
         Dim boisson As New ARTICLE(uow) With {.art_code = "BOIS", .art_libelle = "Boisson"}
         Dim compo As New ARTICLE_COMPOSANT(uow) With {.art_code = menu, .art_composant = "BOIS", .art_composantQte = 1}
-        Dim doc As New DOCENTETE(uow) With {.doe_piece = "CV0001", .doe_tiers = cli, .dot_code = 20, .doe_date = New Date(2026, 12, 14),
-            .doe_datelivraison = New Date(2026, 12, 15), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
-        Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = 20, .doe_piece = "CV0001", .art_code = menu, .dol_quantite = 1, .dol_imprimer = True}
-        uow.CommitChanges()
+        Dim doc = Piece(cli, 20, "CV0001", 1, menu)
         Using choix As New Timer With {.Interval = 100}
             AddHandler choix.Tick, Sub()
                                        For Each f In Application.OpenForms.OfType(Of XRUMenuChoix)().ToList()
@@ -763,7 +760,7 @@ Public Class CorrectifsTests
             choix.Start()
             Using fiche As New XRUCommandeFicheTactileV3(doc.doe_code, 20)
                 fiche.Show()
-                fiche.ValidCommandeV1(ligne.dol_code)
+                fiche.ValidCommandeV1(doc.DOCLIGNEs(0).dol_code)
             End Using
         End Using
         Using lecture As New UnitOfWork()
@@ -781,13 +778,10 @@ Public Class CorrectifsTests
         Dim pain As New ARTICLE(uow) With {.art_code = "PAIN", .art_libelle = "Pain"}
         Dim c1 As New ARTICLE_COMPOSANT(uow) With {.art_code = menu, .art_composant = "SAND", .art_composantQte = 2}
         Dim c2 As New ARTICLE_COMPOSANT(uow) With {.art_code = sand, .art_composant = "PAIN", .art_composantQte = 0.5D}
-        Dim doc As New DOCENTETE(uow) With {.doe_piece = "CV0001", .doe_tiers = cli, .dot_code = 20, .doe_date = New Date(2026, 12, 14),
-            .doe_datelivraison = New Date(2026, 12, 15), .doe_heurelivraison = New Date(2000, 1, 1, 12, 0, 0)}
-        Dim ligne As New DOCLIGNE(uow) With {.doe_code = doc, .doe_type = 20, .doe_piece = "CV0001", .art_code = menu, .dol_quantite = 4, .dol_imprimer = True}
-        uow.CommitChanges()
+        Dim doc = Piece(cli, 20, "CV0001", 4, menu)
         Using fiche As New XRUCommandeFicheTactileV3(doc.doe_code, 20)
             fiche.Show()
-            fiche.ValidCommandeV1(ligne.dol_code)
+            fiche.ValidCommandeV1(doc.DOCLIGNEs(0).dol_code)
         End Using
         Using lecture As New UnitOfWork()
             Assert.Equal(4D, lecture.FindObject(Of DOCLIGNE)(New BinaryOperator("art_code.art_code", "PAIN")).dol_quantite)

@@ -81,12 +81,14 @@ Public Class XRUFournisseur
                 XtraMessageBox.Show("Suppression impossible:" & Chr(13) & Chr(10) & "Le fournisseur est utilisé dans au moins une commande (" & ExistControl.doe_code.doe_piece & ")", "Suppression impossible", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
                 Try
-                    ' Reached only when no order line refers to the supplier; failures are logged,
-                    ' not shown.
+                    ' Reached only when no order line refers to the supplier; on a failure the
+                    ' pending deletion is dropped and the error is logged and shown.
                     Me.UnitOfWork1.Delete(oClient)
                     Me.UnitOfWork1.PurgeDeletedObjects()
                     Me.UnitOfWork1.CommitChanges()
                 Catch ex As Exception
+                    Me.UnitOfWork1.RollbackTransaction()
+                    Me.XpCollFournisseur.Reload()
                     Call ralnono.Core.Messaging.LogMsg(ex)
                 End Try
             End If

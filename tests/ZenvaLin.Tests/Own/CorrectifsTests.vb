@@ -828,4 +828,21 @@ Public Class CorrectifsTests
         End Try
     End Sub
 
+    ''' <summary>La base refuse la suppression du fournisseur : il reste en base, même quand la liste enregistre ensuite.</summary>
+    <Fact>
+    Public Sub Fournisseur_SuppressionRefuseeParLaBase_IlResteApresUnAutreEnregistrement()
+        Dim uow = CType(Preparer().Session, UnitOfWork)
+        Dim fou As New CLIENT(uow) With {.cli_code = "F001", .cli_facintitule = "Minoterie", .cli_type = "FOURNISSEUR"}
+        uow.CommitChanges()
+        uow.ExecuteNonQuery("CREATE TRIGGER refus BEFORE DELETE ON CLIENT BEGIN SELECT RAISE(ABORT, 'refus'); END")
+        Using liste As New XRUFournisseur(), reponses = Repondre(DialogResult.Yes)
+            liste.Show()
+            Champ(Of GridView)(liste, "GrvFournisseur").FocusedRowHandle = 0
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(liste, "BarBtnSupprimer").PerformClick()
+            Assert.Equal(1, Champ(Of GridView)(liste, "GrvFournisseur").RowCount)
+            uow.ExecuteNonQuery("DROP TRIGGER refus")
+            Champ(Of UnitOfWork)(liste, "UnitOfWork1").CommitChanges()
+        End Using
+        Assert.NotNull(New UnitOfWork().GetObjectByKey(Of CLIENT)("F001"))
+    End Sub
 End Class

@@ -185,6 +185,9 @@ Public Class XUtilisateursListe
                         Me.UnitOfWork1.CommitChanges()
                     Catch ex As Exception
                         Messaging.LogMsg(ex)
+                        Me.UnitOfWork1.RollbackTransaction()
+                        XpCollUtilisateurs.Reload()
+                        XpCollUserSite.Reload()
                     End Try
                 Else
                     e.Handled = True

@@ -845,4 +845,23 @@ Public Class CorrectifsTests
         End Using
         Assert.NotNull(New UnitOfWork().GetObjectByKey(Of CLIENT)("F001"))
     End Sub
+
+    ''' <summary>La base refuse la suppression de l'utilisateur : il reste en base, même quand la liste enregistre ensuite.</summary>
+    <Fact>
+    Public Sub Utilisateur_SuppressionRefuseeParLaBase_IlResteApresUnAutreEnregistrement()
+        Dim uow = CType(Preparer().Session, UnitOfWork)
+        Dim vendeur As New UTILISATEUR(uow) With {.CodeUtilisateur = "VEND2", .Nom = "Nom", .Prenom = "Prenom", .CodeProfil = 99}
+        uow.CommitChanges()
+        uow.ExecuteNonQuery("CREATE TRIGGER refus BEFORE DELETE ON UTILISATEUR BEGIN SELECT RAISE(ABORT, 'refus'); END")
+        Using liste As New XUtilisateursListe(False), reponses = Repondre(DialogResult.Yes)
+            liste.Show()
+            Dim grille = Champ(Of GridView)(liste, "GrdVwUser")
+            grille.FocusedRowHandle = Enumerable.Range(0, grille.RowCount).First(Function(i) CStr(grille.GetRowCellValue(i, "CodeUtilisateur")) = "VEND2")
+            Dim navigateur = Champ(Of DevExpress.XtraGrid.GridControl)(liste, "GrdCtlUser").EmbeddedNavigator
+            navigateur.PerformClick(navigateur.Buttons.Remove)
+            uow.ExecuteNonQuery("DROP TRIGGER refus")
+            Champ(Of UnitOfWork)(liste, "UnitOfWork1").CommitChanges()
+        End Using
+        Assert.NotNull(New UnitOfWork().GetObjectByKey(Of UTILISATEUR)("VEND2"))
+    End Sub
 End Class

@@ -86,6 +86,7 @@ Partial Public Class XRUCommande
         Dim CoFTR As ORDER.DOCENTETE
         Dim ok As Boolean = False
         Dim msg As String = ""
+        If IsNothing(GrvCommande.GetFocusedRowCellValue("doe_code")) Then Exit Sub
         doecode = CInt(GrvCommande.GetFocusedRowCellValue("doe_code").ToString)
 
         commande = UnitOfWork1.FindObject(Of ORDER.DOCENTETE)(New DevExpress.Data.Filtering.BinaryOperator("doe_code", doecode))
@@ -378,8 +379,9 @@ Partial Public Class XRUCommande
     End Sub
 
     Private Sub BarBtnRecodifier_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarBtnRecodifier.ItemClick
-        ' No action is taken while the auto-filter row is focused. Any other handle, including row 0, goes
-        ' ahead.
+        ' No action is taken while no data row or the auto-filter row is focused. Any other handle,
+        ' including row 0, goes ahead.
+        If IsNothing(GrvCommande.GetFocusedRowCellValue("doe_code")) Then Exit Sub
         If Not GrvCommande.FocusedRowHandle = DevExpress.XtraGrid.GridControl.AutoFilterRowHandle Then
             Dim piececde As String = (GrvCommande.GetFocusedRowCellValue("doe_piece")).ToString
             Dim doecode As Integer = CInt(GrvCommande.GetFocusedRowCellValue("doe_code"))

@@ -864,4 +864,16 @@ Public Class CorrectifsTests
         End Using
         Assert.NotNull(New UnitOfWork().GetObjectByKey(Of UTILISATEUR)("VEND2"))
     End Sub
+
+    ''' <summary>Supprimer ou recodifier dans la liste des commandes, aucune ligne n'y étant, ne plante pas.</summary>
+    <Fact>
+    Public Sub ListeDesCommandesVide_Supprimer_NePlantePas()
+        Preparer()
+        Using liste As New XRUCommande(20), reponses = Repondre(DialogResult.Yes)
+            liste.Show()
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(liste, "BarBtnSupprimer").PerformClick()
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(liste, "BarBtnRecodifier").PerformClick()
+        End Using
+    End Sub
+
 End Class

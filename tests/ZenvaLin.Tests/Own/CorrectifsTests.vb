@@ -876,4 +876,20 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TuilesAvecReapproEtFacturation_FactureEtAvoirGardentLeurPlace()
+        Preparer()
+        Dim uow As New UnitOfWork()
+        Dim profil As Integer = uow.FindObject(Of UTILISATEUR)(New BinaryOperator("CodeUtilisateur", ModMain.GlobCodeUtilisateur)).CodeProfil
+        Dim facture As New MENU_PROFIL(uow) With {.menuItem = "NavBarFacture", .codeProfil = profil, .actif = True}
+        uow.CommitChanges()
+        ModMain.globModeFacturation = True
+        Try
+            Ralnono.skin.Menu.reorgTuile(uow, True)
+        Finally
+            ModMain.globModeFacturation = False
+        End Try
+        Assert.Equal(5, facture.OrdreTuile)
+    End Sub
+
 End Class

@@ -43,9 +43,9 @@ Namespace Ralnono.skin
 
             If cmd.Count > 0 Then
                 For Each oMenup As MENU_PROFIL In cmd
-                    ' With restocking, Appro, Communication and HistoSMS take 4 to 6. Facture and
-                    ' Avoir are not touched in this branch, even when globModeFacturation is set.
-                    If reappro Then
+                    ' With restocking but without invoicing, Appro, Communication and HistoSMS take
+                    ' 4 to 6. Facture and Avoir are not touched in this branch.
+                    If reappro And Not globModeFacturation Then
                         Select Case oMenup.menuItem
                             Case "NavBarAppro"
                                 oMenup.OrdreTuile = 4
@@ -57,7 +57,7 @@ Namespace Ralnono.skin
                     Else
                         ' With invoicing but without restocking, Facture, Avoir, Communication and
                         ' HistoSMS take 4 to 7. Appro keeps whatever value it had.
-                        If globModeFacturation Then
+                        If globModeFacturation And Not reappro Then
                             Select Case oMenup.menuItem
                                 Case "NavBarFacture"
                                     oMenup.OrdreTuile = 4

@@ -892,4 +892,19 @@ Public Class CorrectifsTests
         Assert.Equal(5, facture.OrdreTuile)
     End Sub
 
+    <Fact>
+    Public Sub AccueilEnModeSMS_TuileHistoriqueDesSMS()
+        Preparer()
+        ModMain.GlobModeSMS = True
+        Try
+            Using accueil As New Xaccueil(Principale.NavBarControl1)
+                accueil.Show()
+                Dim tuiles = Champ(Of DevExpress.XtraEditors.TileControl)(accueil, "TileControl1").Groups.Cast(Of DevExpress.XtraEditors.TileGroup)().SelectMany(Function(g) g.Items.Cast(Of DevExpress.XtraEditors.TileItem)())
+                Assert.Contains("NavBarHistoSMS", tuiles.Select(Function(t) CStr(t.Tag)))
+            End Using
+        Finally
+            ModMain.GlobModeSMS = False
+        End Try
+    End Sub
+
 End Class

@@ -500,7 +500,7 @@ Namespace Ralnono.skin
         ''' Gestion tiles are built from MENU rows through creationTuile. Some need an option on top
         ''' of the right: Appro needs soc_afficheApproParSite, Facture and Avoir need
         ''' globModeFacturation, SynchroWeb needs globPrestashop. With globModuleArticle, only
-        ''' Commande and SynchroWeb can appear.
+        ''' Commande, HistoSMS and SynchroWeb can appear.
         ''' </summary>
         Public Shared Sub AjoutGestion(ByVal UnitOfWork1 As DevExpress.Xpo.UnitOfWork, ByVal odos As DOSSIER, ByVal m_navbar As DevExpress.XtraNavBar.NavBarControl, ByVal SvgImageCollection1 As DevExpress.Utils.SvgImageCollection, ByVal m_colorGestion As System.Drawing.Color, ByRef TileControl1 As DevExpress.XtraEditors.TileControl, ByVal tabDroitMenu As ArrayList)
             Dim gestionFull As Boolean = True
@@ -613,6 +613,10 @@ Namespace Ralnono.skin
                             Dim mn As ZenvaLin.ORDER.MENU = UnitOfWork1.FindObject(Of ZenvaLin.ORDER.MENU)(New BinaryOperator("menuItem", "NavBarCommunication"))
                             creationTuile(mn, gGest, odos, SvgImageCollection1)
                         End If
+                    End If
+                    If AjoutSMS = True Or gestionFull = True Then
+                        Dim mn As ZenvaLin.ORDER.MENU = UnitOfWork1.FindObject(Of ZenvaLin.ORDER.MENU)(New BinaryOperator("menuItem", "NavBarHistoSMS"))
+                        creationTuile(mn, gGest, odos, SvgImageCollection1)
                     End If
                     If AjoutSynchroWEb = True Or gestionFull = True Then
                         Dim mn As ZenvaLin.ORDER.MENU = UnitOfWork1.FindObject(Of ZenvaLin.ORDER.MENU)(New BinaryOperator("menuItem", "NavBarSynchroWeb"))
@@ -1113,8 +1117,8 @@ sortie:
 
         ''' <summary>
         ''' Fixed rights for SMS mode, the same for every user. Through the Ajout rules this gives a
-        ''' Structure group with Clients only; a Gestion group (its Communication tile only when
-        ''' globModuleArticle is off); no Analyse group, since no entry belongs to it; and Outils
+        ''' Structure group with Clients only; a Gestion group (HistoSMS, and Communication only
+        ''' when globModuleArticle is off); no Analyse group, since no entry belongs to it; and Outils
         ''' with Dossier, Télé maintenance and Sauvegarde.
         ''' </summary>
         Private Shared Function getTuileSMS(ByVal uow As DevExpress.Xpo.UnitOfWork) As ArrayList

@@ -247,6 +247,7 @@ Public Class XRUEcheancier
 
             Catch ex As Exception
                 Ralnono.Core.Messaging.LogMsg(ex)
+                e.Valid = False
             End Try
         End If
     End Sub

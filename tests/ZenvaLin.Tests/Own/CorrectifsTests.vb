@@ -907,4 +907,20 @@ Public Class CorrectifsTests
         End Try
     End Sub
 
+    ''' <summary>L'échéance modifiée est refusée par la base : la ligne n'est pas acceptée et reste ouverte.</summary>
+    <Fact>
+    Public Sub Echeancier_EcheanceRefuseeParLaBase_LaLigneResteOuverte()
+        Dim cli = Preparer()
+        Dim cde = Piece(cli, 20, "CV0001", 5)
+        Dim echeance As New DOCECHEANCIER(cli.Session) With {.doe_code = cde, .doe_tiers = "C001", .deh_type = "N", .deh_montantEcheance = 5}
+        cli.Session.CommitChanges()
+        cli.Session.ExecuteNonQuery("CREATE TRIGGER refus BEFORE UPDATE ON DOCECHEANCIER BEGIN SELECT RAISE(ABORT, 'refus'); END")
+        Using ecran As New XRUEcheancier(cde.doe_code), reponses = Repondre(DialogResult.Yes)
+            ecran.Show()
+            Dim grille = Champ(Of GridView)(ecran, "GrvEcheancier")
+            grille.SetRowCellValue(0, "deh_montantEcheance", 4D)
+            Assert.False(grille.UpdateCurrentRow())
+        End Using
+    End Sub
+
 End Class

@@ -129,9 +129,10 @@ Public Class XRUTransfertComptable
                                         file.WriteLine(ligne)
                                     Next
                                 End If
-                                ' Each document is committed as soon as its lines are written. If a
-                                ' later document fails, the earlier ones stay marked as transferred
+                                ' Each document's lines are flushed to the file before it is committed.
+                                ' If a later document fails, the earlier ones stay marked as transferred
                                 ' and the next run will not pick them up again.
+                                file.Flush()
                                 oDocEntete.doe_estTransfertComptable = True
                                 UnitOfWork1.CommitChanges()
                                 ' Moves past the number used by this document's last line, so the next

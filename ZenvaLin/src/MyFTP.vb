@@ -130,11 +130,11 @@ Public Class MyFTP
         Try
             ' Each call opens and closes its own session; nothing is kept between calls.
             If (Me.Connexion()) Then
-                If (Not IO.Directory.Exists(repertoire1)) Then
+                If (Not ftpClient.ChangeDirectory(repertoire1)) Then
                     ftpClient.MakeDirectory(repertoire1)
                 End If
 
-                If (Not IO.Directory.Exists(repertoire2)) Then
+                If (Not ftpClient.ChangeDirectory(repertoire2)) Then
                     ftpClient.MakeDirectory(repertoire2)
                     ftpClient.PutFile(nomLocal, nomDistant)
                 Else

@@ -136,4 +136,16 @@ Public Class EchangesFtpTests
         End Using
     End Sub
 
+    ''' <summary>Dossiers d'envoi absents du FTP mais de même chemin sur ce poste : ils sont créés sur le FTP et le fichier y arrive.</summary>
+    <Fact>
+    Public Sub DossierAbsentDuFtpMaisPresentEnLocal_CreeSurLeFtpEtFichierEnvoye()
+        Dim fichier As String = Path.Combine(Dossier, "commande.edi")
+        File.WriteAllText(fichier, "UNA:+.? '")
+
+        Dim ftp As New MyFTP("127.0.0.1", _serveur.Port, "fournisseur", "secret", False, False)
+        ftp.putFile(fichier, Dossier & "/commande.edi", Path.GetDirectoryName(Dossier), Dossier)
+
+        Assert.True(File.Exists(_serveur.Dossier & Dossier & "/commande.edi"))
+    End Sub
+
 End Class

@@ -192,8 +192,8 @@ Namespace Ralnono.Core.MailKit
                         _mySmtp.Timeout = 60000
 
 
-                        ' The token is fetched before connecting. The user id and token it returns
-                        ' feed the SASL OAuth2 mechanism.
+                        ' The token is fetched before connecting. The SASL OAuth2 mechanism gets it
+                        ' with the mailbox address smtpUsername as user name.
                         If GetAccessTokenFail(clientId, cleSecret, strUserID, strAccessToken, msgErreur) = True Then
                             If ENABLESSL Then
                                 _mySmtp.Connect(Hostname, Port, SecureSocketOptions.StartTls)
@@ -203,7 +203,7 @@ Namespace Ralnono.Core.MailKit
                                 _mySmtp.Connect(Hostname, Port, False)
                             End If
 
-                            Dim ouath2 As SaslMechanismOAuth2 = New SaslMechanismOAuth2(strUserID, strAccessToken)
+                            Dim ouath2 As SaslMechanismOAuth2 = New SaslMechanismOAuth2(smtpUsername, strAccessToken)
 
                             _mySmtp.Authenticate(ouath2)
                         End If
@@ -291,8 +291,8 @@ Namespace Ralnono.Core.MailKit
                 ' Once we have a UserCredential object we can extract the Access Token which we 
                 ' can use to seed the OAuth2 string
                 strAccessToken = credential.Token.AccessToken
-                ' UserId is the user key passed to AuthorizeAsync above. It is used as the SASL
-                ' user name.
+                ' UserId is the user key passed to AuthorizeAsync above. It names the stored token,
+                ' not the mailbox, so it is not the SASL user name.
                 strUserId = credential.UserId
 
                 Return True

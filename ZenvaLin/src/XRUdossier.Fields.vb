@@ -43,13 +43,16 @@ Partial Public Class XRUdossier
                     ' logs the error without a message to the user.
                     If EnvoiEMail(soc_hoteTextEdit.Text, CInt(soc_portTextEdit.Text), CBool(soc_authentificationCheckEdit.EditValue), CBool(soc_envoiSecuriseCheckEdit.EditValue), soc_smptUserTextEdit.Text, soc_smptMdpTextEdit.Text, sujet, corpsMsg, soc_mailTextEdit.Text, destinataires, Nothing, Nothing, Nothing, oDoss.soc_signature, erreur) Then
                         waitForm.CloseWait(Me)
-                        ' A message shows only when the call returns True. A non-empty erreur is
-                        ' shown instead of the success text.
+                        ' A non-empty erreur is shown instead of the success text; a False return
+                        ' shows the failure with erreur.
                         If Not String.IsNullOrEmpty(erreur) Then
                             XtraMessageBox.Show(erreur, "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
                             XtraMessageBox.Show("Mail envoyé.", "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
+                    Else
+                        waitForm.CloseWait(Me)
+                        XtraMessageBox.Show("Le mail n'a pas été envoyé :" & vbNewLine & erreur, "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 Else
 
@@ -66,13 +69,15 @@ Partial Public Class XRUdossier
                         Else
                             XtraMessageBox.Show("Mail envoyé.", "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
+                    Else
+                        waitForm.CloseWait(Me)
+                        XtraMessageBox.Show("Le mail n'a pas été envoyé :" & vbNewLine & erreur, "Envoi de mail", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
 
 
                 End If
 
-                ' This runs on every path through the branch, including a False return where no
-                ' message appears, so the wait form always closes.
+                ' This runs on every path through the branch, so the wait form always closes.
                 waitForm.CloseWait(Me)
             Else
                 waitForm.CloseWait(Me)

@@ -923,4 +923,20 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    ''' <summary>Dossier → test d'envoi de mail vers une adresse invalide : le mail ne part pas et une boîte le dit.</summary>
+    <Fact>
+    Public Sub TestDeMailDuDossier_AdresseInvalide_EchecAffiche()
+        Preparer()
+        Using boites As New BoitesDeMessage(), fiche As New XRUdossier()
+            fiche.Show()
+            Champ(Of TabbedControlGroup)(fiche, "TabAnalyse").SelectedTabPage = Champ(Of LayoutControlGroup)(fiche, "TabMail")
+            Application.DoEvents()
+            Champ(Of DevExpress.XtraEditors.TextEdit)(fiche, "soc_mailTextEdit").Text = "compta@traiteur.test"
+            Champ(Of DevExpress.XtraEditors.TextEdit)(fiche, "soc_portTextEdit").Text = "25"
+            Champ(Of DevExpress.XtraEditors.TextEdit)(fiche, "TextMailDestinataire").Text = "pas-une-adresse"
+            Champ(Of DevExpress.XtraEditors.SimpleButton)(fiche, "SplTestMail").PerformClick()
+            Assert.Contains(boites.Textes, Function(t) t.StartsWith("Envoi de mail"))
+        End Using
+    End Sub
+
 End Class

@@ -939,4 +939,28 @@ Public Class CorrectifsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub NouveauClient_FicheFermeeSansClient_LaCommandeResteOuverte()
+        Preparer()
+        Using reponses = Repondre(DialogResult.Cancel), fiche As New XRUCommandeFiche(0, 20)
+            fiche.Show()
+            fiche.GetType().GetMethod("SplAjoutClient_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(fiche, New Object() {Nothing, EventArgs.Empty})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ArticlesDuFournisseur_AjoutRefuseParLaBase_LAttenteEstFermee()
+        Dim uow = CType(Preparer(True).Session, UnitOfWork)
+        Dim fou As New CLIENT(uow) With {.cli_code = "F001", .cli_facintitule = "Minoterie", .cli_type = "FOURNISSEUR"}
+        Dim cde = Piece(fou, 10, "CA0001", 8)
+        Dim artFou As New ARTICLE_FOURNISSEUR(uow) With {.art_code = cde.DOCLIGNEs(0).art_code, .codeFournisseur = "F001", .Pcb = "4"}
+        uow.CommitChanges()
+        uow.ExecuteNonQuery("CREATE TRIGGER refus BEFORE INSERT ON DOCLIGNE BEGIN SELECT RAISE(ABORT, 'refus'); END")
+        Using reponses = Repondre(DialogResult.Yes), fiche As New XRUCommandeFiche(cde.doe_code, 10)
+            fiche.Show()
+            Champ(Of DevExpress.XtraBars.BarButtonItem)(fiche, "BarBtnAjoutArtFourn").PerformClick()
+            Assert.Equal(Cursors.Default, fiche.Cursor)
+        End Using
+    End Sub
+
 End Class

@@ -124,9 +124,8 @@ Public Class ChaineFacturesTests
         End Using
     End Sub
 
-    ''' <summary>Transfert comptable d'une facture validée : le fichier EBP commence par sa ligne de format, puis l'en-tête de la facture.</summary>
-    <Fact>
-    Public Sub TransfertComptable_FactureValidee_FichierEbpOuvertParSaLigneDeFormat()
+    ''' <summary>Le dossier (écritures dans Dossier) et une facture validée FA0001 de Dupont : une ligne de Tarte et son pied de TVA à 5,5 %.</summary>
+    Private Sub FactureValidee()
         Using uow As New UnitOfWork()
             Dim dos As New DOSSIER(uow) With {.dos_code = 1, .soc_repertoireEcriture = Dossier, .soc_prefixComptable = "411", .soc_NbreCaractCompteComptable = 10}
             Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
@@ -137,6 +136,12 @@ Public Class ChaineFacturesTests
             Dim pied As New DOCPIED(uow) With {.doe_code = facture, .tauxTva = 5.5D, .dop_montantReelHT = 10D, .dop_montantTVA = 0.55D}
             uow.CommitChanges()
         End Using
+    End Sub
+
+    ''' <summary>Transfert comptable d'une facture validée : le fichier EBP commence par sa ligne de format, puis l'en-tête de la facture.</summary>
+    <Fact>
+    Public Sub TransfertComptable_FactureValidee_FichierEbpOuvertParSaLigneDeFormat()
+        FactureValidee()
         Dim titres As IEnumerable(Of String)
         Using boites As New BoitesDeMessage(DialogResult.Yes), ecran As New XRUTransfertComptable()
             ecran.Show()
@@ -161,16 +166,7 @@ Public Class ChaineFacturesTests
     ''' <summary>Transfert comptable sur un disque plein : le fichier EBP ne s'écrit pas, la facture n'est pas marquée transférée.</summary>
     <Fact>
     Public Sub TransfertComptable_DisquePlein_FactureNonMarqueeTransferee()
-        Using uow As New UnitOfWork()
-            Dim dos As New DOSSIER(uow) With {.dos_code = 1, .soc_repertoireEcriture = Dossier, .soc_prefixComptable = "411", .soc_NbreCaractCompteComptable = 10}
-            Dim cli As New CLIENT(uow) With {.cli_code = "C001", .cli_facintitule = "Dupont", .cli_type = "CLIENT"}
-            Dim tva As New TVA(uow) With {.tva_libelle = "Réduite", .tva_taux = 5.5D, .tva_compte = "445710"}
-            Dim facture As New DOCENTETE(uow) With {.doe_piece = "FA0001", .doe_tiers = cli, .dot_code = 100, .doe_date = Today, .doe_estDocValide = True, .doe_montantHT = 10.55D}
-            Dim ligne As New DOCLIGNE(uow) With {.doe_code = facture, .doe_type = 100, .art_code = New ARTICLE(uow) With {.art_code = "A1", .art_libelle = "Tarte"},
-                .dol_compteArticle = "706000", .dol_quantite = 1, .dol_montantHT = 10.55D, .dol_montantReelHT = 10D, .dol_montantTVA = 0.55D}
-            Dim pied As New DOCPIED(uow) With {.doe_code = facture, .tauxTva = 5.5D, .dop_montantReelHT = 10D, .dop_montantTVA = 0.55D}
-            uow.CommitChanges()
-        End Using
+        FactureValidee()
         ' Le fichier EBP de chacune des secondes à venir mène à /dev/full, où toute écriture échoue faute de place.
         For s = 0 To 30
             symlink("/dev/full", Path.Combine(Dossier, "EBP_" & Now.AddSeconds(s).ToString("yyyyMMdd_HHmmss") & ".txt"))
